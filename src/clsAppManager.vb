@@ -1,0 +1,166 @@
+Option Explicit On
+Option Strict On
+Imports System.IO
+Imports App
+
+''' <summary>
+''' Startup entry point and one-time initialisation: settings location, legacy file migration,
+''' version and registration data, and the stop for copies marked unlicensed.
+''' </summary>
+Public NotInheritable Class clsAppManager
+
+    <STAThread()>
+    Public Shared Sub Main()
+        Call Application.Run(AppState.MainForm)
+    End Sub
+
+    Public Shared Sub AppInit()
+        Dim i As Integer
+        Dim tmpChar As String
+        Dim tmpCategoryName As String
+        Dim tmpRegistrationInfo As String
+
+        'determine path to configuration repository
+
+        AppState.FileExtension = ControlHelper.appendBackslash(My.Application.Info.DirectoryPath)
+
+        ' A settings.ini beside the executable selects portable mode, and all configuration then
+        ' stays in the application folder.
+        If File.Exists((AppState.FileExtension & "settings.ini")) = True Then
+            '--> settings.ini exists in application directory
+            '    --> application better be installed on a USB drive  
+            'use working directory (which holds settings.ini) as configuration repository (portable app)
+
+            AppState.FolderPath = AppState.FileExtension
+            ' In both branches the INI path is built only after FolderPath is set, because the
+            ' later registration reads depend on it.
+            AppState.SearchPattern = AppState.FolderPath & "BraviNia.ini"
+
+        Else
+            '--> settings.ini is in AppData Local subdirectory in user's profile
+            '    --> application better be installed locally or on a network share
+            'set configration repository to AppData Local subdirectory in user's profile 
+
+            AppState.FolderPath = System.Environment.GetFolderPath(System.Environment.SpecialFolder.LocalApplicationData) & "\" & My.Application.Info.ProductName & "\"
+            If Directory.Exists(AppState.FolderPath) = False Then
+                ' create configuration repository
+                Dim di As DirectoryInfo = Directory.CreateDirectory(AppState.FolderPath)
+            End If
+            ' The copies below fill the new per-user folder from files still in the application
+            ' folder. Each one runs only when the target is missing and the source exists, so
+            ' existing user files are never overwritten.
+            AppState.SearchPattern = AppState.FolderPath & "BraviNia.ini"
+
+            'create backward compatible configuration files if necessary
+            If (File.Exists(AppState.SearchPattern) = False) And (File.Exists((AppState.FileExtension & "BraviNia.ini")) = True) Then File.Copy((AppState.FileExtension & "BraviNia.ini"), AppState.SearchPattern)
+            If (File.Exists((AppState.FolderPath & "DESIGNER.rfile")) = False) And (File.Exists((AppState.FileExtension & "DESIGNER.rfile")) = True) Then File.Copy((AppState.FileExtension & "DESIGNER.rfile"), (AppState.FolderPath & "DESIGNER.rfile"))
+            If (File.Exists((AppState.FolderPath & "MRU.lst")) = False) And (File.Exists((AppState.FileExtension & "MRU.lst")) = True) Then File.Copy((AppState.FileExtension & "MRU.lst"), (AppState.FolderPath & "MRU.lst"))
+
+            If File.Exists((AppState.FileExtension & "LastDesigner.txt")) Then
+                ' previous experimental code version may have saved this txt file in the application directory (overriding earlier save location)
+                FileCopier.fTextFile((AppState.FileExtension & "LastDesigner.txt"), (AppState.FolderPath & "LastDesigner.txt"))
+            End If
+            ' This file is copied with overwrite on, so on every start the application folder's
+            ' copy replaces the per-user one.
+            If File.Exists((AppState.FileExtension & "frmAddInExtractorTemplate.txt")) = True Then
+                ' don't care, if file isn't there
+                ' if user wants it (currently not recommended) he may then place the file into Local AppData subdirectory
+                File.Copy((AppState.FileExtension & "frmAddInExtractorTemplate.txt"), (AppState.FolderPath & "frmAddInExtractorTemplate.txt"), True)
+            End If
+
+            ' upgrade my.settings if coming from an older version
+            Call ControlHelper.upgradeMySettings()
+        End If
+
+        ' dll for managing various Microsoft "registries"
+        Call DialogHelper.loadFileVersionRegistryInfoDLL()
+
+        ' -------------------------------------------------------------------
+
+        ' create version string for about box
+        AppState.NamePrefix = CStr(My.Application.Info.Version.Major) & "." & CStr(My.Application.Info.Version.Minor) & CStr(My.Application.Info.Version.Build)
+
+        ' update, if necessary, by following date string when releasing a version 
+        AppState.NumberStep = 37
+
+        ' -----------------------------------------------------------------------------------------
+
+        'initializing registration info
+        AppState.InsertText = PathTracker.fstrGetProfileString("Registration", "Serial", AppState.SearchPattern)
+
+        ' A blank or whitespace-only serial falls back to an all-digit placeholder. Any other
+        ' serial is lower-cased before the letter scan below.
+        If AppState.InsertText.Trim = "" Then
+            AppState.InsertText = "00000-00000-00000-00000"
+        Else
+            AppState.InsertText = AppState.InsertText.ToLower()
+        End If
+
+        'collect the letters contained in the serial (upper case)
+        AppState.AttributeText = ""
+        ' Keeps each character whose upper-case form differs from itself. After lower-casing,
+        ' those are exactly the letters. The placeholder serial has no letters, so this leaves an
+        ' empty string.
+        i = 1
+        Do While i <= AppState.InsertText.Length
+            tmpChar = Mid(AppState.InsertText, i, 1)
+            If (tmpChar.ToUpper <> tmpChar) Then
+                AppState.AttributeText = AppState.AttributeText + tmpChar.ToUpper
+            End If
+            i = i + 1
+        Loop
+
+        AppState.DateFormat = "Registration Second Level"
+
+        AppState.PanelTitles(0) = "Name"
+        AppState.PanelTitles(1) = "Company"
+
+        ' This takes at most 26 characters. The 23-character placeholder is taken whole.
+        AppState.PanelTitles(2) = "Key for Purchase Order " + Microsoft.VisualBasic.Left(AppState.InsertText, 26).ToUpper
+        AppState.PanelTitles(3) = AppState.PanelTitles(2).ToLower
+
+        Call CollectionBuilder.fInsertCollectionItemBasedOnTwoStrings(AppState.OperationLists(0), "Purchase Order #1 Second Level")
+        Call CollectionBuilder.fInsertCollectionItemBasedOnTwoStrings(AppState.OperationLists(1), "Purchase Order #2 Second Level")
+        Call CollectionBuilder.fInsertCollectionItemBasedOnTwoStrings(AppState.OperationLists(2), "Purchase Order #3 Second Level")
+        Call CollectionBuilder.fInsertCollectionItemBasedOnTwoStrings(AppState.OperationLists(3), "Purchase Order #4 Second Level")
+
+        ' This collection is recreated on each call, so purchase orders from an earlier run do not
+        ' pile up.
+        AppState.OperationLists(4) = New Collection
+
+        Dim k As Integer = 0
+        ' Reads "Purchase Order #1", "#2" and so on, stopping at the first missing or empty key,
+        ' so entries after a gap are never read. Each value is also its own key, so a repeated
+        ' value raises an error from Collection.Add.
+        Do
+            k = k + 1
+            tmpCategoryName = "Purchase Order #" + k.ToString
+            tmpRegistrationInfo = PathTracker.fstrGetProfileString("Purchase Orders", tmpCategoryName, AppState.SearchPattern)
+            If (tmpRegistrationInfo <> "") Then
+                AppState.OperationLists(4).Add(tmpRegistrationInfo, tmpRegistrationInfo)
+            End If
+        Loop While tmpRegistrationInfo <> ""
+    End Sub
+
+    Public Shared Sub checkIfPirateCopy()
+        If AppState.NumberStep = 37 And SessionState.ProcessedCount = -1 Then
+            '--> valid purchase order number and serial have been entered
+        End If
+
+        ' Only "Unknown User" ends the program. Any other message returns with no effect.
+        Select Case SessionState.LastMessage
+            Case "Unknown User"
+                'moderately force to enter registration data
+                Dim dlgResult As MsgBoxResult
+                dlgResult = MsgBox("Cracked version has been modified after the program has been created." & vbCr & _
+                                         "ATTENTION! ILLEGAL COPY OF BraviNia!", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "STOP!")
+                ' The file is deleted before End, because End stops the process at once and no
+                ' cleanup code runs after it.
+                If File.Exists(AppState.FileExtension & "LastDesigner.txt") = True Then File.Delete(AppState.FileExtension & "LastDesigner.txt")
+                End
+            Case Else
+                Exit Sub
+        End Select
+    End Sub
+
+End Class

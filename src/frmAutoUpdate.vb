@@ -1,0 +1,120 @@
+Imports App
+
+Partial Class frmAutoUpdate
+	Dim FormIsInMode As Boolean = True
+
+	Public Sub setFormMode()
+		Dim yPos As Integer
+
+		FormIsInMode = False
+		ControlHelper.setUIEnabledState(False, cmdCancel, cmdOptUpdate, cmdUpdate, lblOptUpdateInfo, lblProgress1, lblProgress2, lblUpdateInfo, pgbMain)
+
+
+		'=============================================================================
+		' OPTIONAL UPDATE - SETS THE FORM MODE FOR THE OPTIONAL UPDATE VERSION FIRST ON
+		'	 TOP. SECOND ON TOP IS THE PROGRESS INFO FROM PROCESSING THIS OPTIONAL VERSION
+		'=============================================================================
+		If Me.Tag.ToString.ToLower() = "optupdate" Then
+			DialogHelper.setFormCaption(Me, "")
+			ControlHelper.setUIEnabledState(True, cmdCancel, lblProgress1, lblProgress2)
+
+			cmdCancel.Top = 100
+			Me.Height = 170
+
+			ControlHelper.setFormColors(Me, RGB(0, 160, 255), RGB(255, 255, 255))
+			Me.Refresh()
+			AppState.MainForm.Refresh()
+			StatusReporter.setStatus("")
+
+			'=============================================================================
+			' NON-OPTIONAL UPDATE
+			'=============================================================================
+		ElseIf Me.Tag.ToString.ToLower() = "update" Then
+			DialogHelper.setFormCaption(Me, "Caption")
+
+			ControlHelper.setUIEnabledState(True, cmdCancel, lblProgress1, lblProgress2)
+
+			yPos = lblProgress1.Top + lblProgress1.Height + 15
+
+			If cmdUpdate.Text <> "" Then
+				cmdUpdate.Top = yPos
+				yPos = cmdUpdate.Top + cmdUpdate.Height + 10
+				cmdUpdate.Visible = True
+
+				If lblUpdateInfo.Text <> "" Then
+					lblUpdateInfo.Top = yPos
+					yPos = lblUpdateInfo.Top + lblUpdateInfo.Height + 20
+					lblUpdateInfo.Visible = True
+
+				Else
+					yPos = yPos + 15
+				End If
+			End If
+
+			If cmdOptUpdate.Text <> "" Then
+				cmdOptUpdate.Top = yPos
+				yPos = cmdOptUpdate.Top + cmdOptUpdate.Height + 10
+				cmdOptUpdate.Visible = True
+
+				If lblOptUpdateInfo.Text <> "" Then
+					lblOptUpdateInfo.Top = yPos
+					yPos = lblOptUpdateInfo.Top + lblOptUpdateInfo.Height + 20
+					lblOptUpdateInfo.Visible = True
+
+				Else
+					yPos = yPos + 15
+				End If
+			End If
+
+			lblProgress2.Top = yPos
+
+			cmdCancel.Top = (lblProgress2.Top + lblProgress2.Height + 15)
+			Me.Height = (cmdCancel.Top + cmdCancel.Height) + (Me.Height - Me.ClientSize.Height) + 10
+
+		ElseIf Me.Tag.ToString.ToLower() = "download" Then
+			DialogHelper.setFormCaption(Me, "Download in Progress...")
+
+			ControlHelper.setUIEnabledState(True, lblProgress1, pgbMain)
+
+			pgbMain.Top = lblProgress1.Top + lblProgress1.Height + 15
+			Me.Height = (pgbMain.Top + pgbMain.Height) + (Me.Height - Me.ClientSize.Height) + 10
+
+		End If
+
+		ControlHelper.setFormColors(Me, RGB(0, 160, 255), RGB(255, 255, 255))
+
+		Me.Refresh()
+
+		Me.CenterToParent()
+	End Sub
+
+	Private Sub Button2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+		Me.Close()
+
+	End Sub
+
+	Private Sub cmdUpdate_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdUpdate.Click, cmdOptUpdate.Click
+		Dim BtnCaption As String
+
+		Me.Tag = "Download"
+		Call setFormMode()
+
+		BtnCaption = ToolTip1.GetToolTip(CType(eventSender, Button))
+
+		StatusReporter.downloadFile(BtnCaption, FolderPath & "\setup.exe", pgbMain)
+
+		If New System.IO.FileInfo(FolderPath & "\setup.exe").Length > 100 Then
+			Dim msg As String = DialogHelper.getString("2004", "2005")
+			Dim response As MsgBoxResult = MsgBox(msg, MsgBoxStyle.Information, DialogHelper.getString("2004", "2006"))
+			Process.Start(FolderPath & "\setup.exe")
+			End
+		End If
+
+	End Sub
+
+	Private Sub formAutoUpdate_Activated(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles MyBase.Activated
+		If FormIsInMode = True Then
+			Call setFormMode()
+		End If
+	End Sub
+End Class

@@ -1,0 +1,251 @@
+Option Strict On
+Option Explicit On
+
+Imports App
+
+Public NotInheritable Class frmDateTime
+    Inherits System.Windows.Forms.Form
+#Region "Upgrade Support "
+	' Track each form that is created which has an MDIParent.
+	' This is needed to support the MDIParent property.
+	Private Shared Forms As New System.Collections.Generic.List(Of System.WeakReference)
+
+	Private m_strHelpName As String
+
+	Public Sub New()
+        MyBase.New()
+
+        SyncLock Forms
+            Forms.Add(New System.WeakReference(Me))
+        End SyncLock
+
+        m_strHelpName = AppState.NameSuffix & StringTable.GetString(2285)
+        InitializeComponent()
+	End Sub
+#End Region
+
+
+    Private Sub AddChoicesTocmbType()
+
+        'Remove any existing choices
+        cmbType.Items.Clear()
+
+        'Place new choices into Combobox
+        With cmbType
+            .Items.Add(DialogHelper.GetTranslatedString(Me.Name, StringTable.GetString(1983)))
+            .Items.Add(DialogHelper.GetTranslatedString(Me.Name, StringTable.GetString(2002)) & StringTable.GetString(2021))
+            .Items.Add(DialogHelper.GetTranslatedString(Me.Name, StringTable.GetString(2002)) & StringTable.GetString(2030))
+            .Items.Add(DialogHelper.GetTranslatedString(Me.Name, StringTable.GetString(1983)) & StringTable.GetString(2043) & DialogHelper.GetTranslatedString(Me.Name, StringTable.GetString(2002)))
+            .Items.Add(DialogHelper.GetTranslatedString(Me.Name, StringTable.GetString(2046)))
+            'Make the first choice the default selection.
+            .SelectedIndex = 0
+        End With
+    End Sub
+
+
+    Private Sub chkIntChr_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkIntChr.CheckStateChanged
+        cmbIntChr.Enabled = CheckStateConverter.ToBoolean(chkIntChr.CheckState, False)
+    End Sub
+
+
+    Private Sub chkReplace_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkReplace.CheckStateChanged
+        'Enable or disable txtRepName
+        txtRepName.Enabled = CheckStateConverter.ToBoolean(chkReplace.CheckState, False)
+    End Sub
+
+
+    Private Sub cmdApply_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdApply.Click
+        Dim filetype As Integer
+        Dim intchr As String
+        ' This default is passed unchanged when chkReplace is unchecked.
+        Dim rplto As String = "File.fr"
+        Dim intLoopCounter As Integer
+
+        ' This uses the same condition under which Load saved the list with mode 1 for Columns =
+        ' 0, so the list is restored before a new stamp is applied.
+        If (AppState.IncludeSubfolders Or AppState.CounterStart <> -1) And FormatOptions.Columns = 0 Then
+
+            'restore file list
+            Call ControlHelper.recreatePreviewFromFileList(Me, Me.Name, 1)
+        End If
+
+
+        If FormatOptions.Width = 1 Then
+
+            Call ControlHelper.recreatePreviewFromFileList(Me, StringTable.GetString(2072), 2)
+
+        End If
+
+        ' The loop leaves intLoopCounter at Count + 1, so the call after it adds one more entry
+        ' with an empty value. With 3 operations, entries 1 to 3 get the list items and entry 4
+        ' gets "". With 0 operations, only entry 1 is written.
+        For intLoopCounter = 1 To AppState.OperationLists(4).Count
+            PathTracker.setNewFolderAndFileNames(StringTable.GetString(2075), StringTable.GetString(2094) & intLoopCounter.ToString(), AppState.OperationLists(4).Item(intLoopCounter).ToString, AppState.SearchPattern)
+        Next intLoopCounter
+
+        'call setting functions
+        PathTracker.setNewFolderAndFileNames(StringTable.GetString(2075), StringTable.GetString(2094) & intLoopCounter.ToString(), "", AppState.SearchPattern)
+
+        ' filetype is 1 for prefix and 2 for suffix. It stays 0 if neither option is checked.
+        If optPrefix.Checked Then
+            filetype = 1
+        ElseIf optSuffix.Checked Then
+            filetype = 2
+        End If
+
+        If chkIntChr.CheckState = CheckState.Unchecked Then
+            intchr = ""
+        Else
+
+            ' The first entry maps to a fixed string from the table rather than its display text.
+            If cmbIntChr.SelectedIndex = 0 Then
+                intchr = StringTable.GetString(2097)
+            Else
+                intchr = cmbIntChr.SelectedItem.ToString()
+            End If
+
+        End If
+
+        If chkReplace.CheckState = CheckState.Checked Then
+            rplto = txtRepName.Text
+        End If
+
+
+        Me.Cursor = Cursors.WaitCursor
+
+
+
+        ' Apply and OK stay disabled while the rename runs, so a second click cannot start another
+        ' pass.
+        ControlHelper.setButtonStateWithoutUpdate(False, cmdApply, cmdOK)
+
+
+        'Call the Apply Date/Time Routine
+        FileRenamer.Apply_DateTime_Date(cmbSource.SelectedIndex, txtFormat.Text, filetype, intchr, rplto)
+
+        ControlHelper.setButtonStateWithoutUpdate(True, cmdApply, cmdOK)
+
+        Me.Cursor = Cursors.Default
+
+
+    End Sub
+
+    Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
+        Me.Close()
+    End Sub
+
+    Private Sub cmdHelp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdHelp.Click
+        Call ControlHelper.ShowHelp(Me, m_strHelpName)
+    End Sub
+    Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
+
+        'Apply the Date/Time
+        'Then close the form.
+        cmdApply_Click(Nothing, Nothing)
+        Me.Close()
+
+    End Sub
+
+    Private Sub cmdSelFormat_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdSelFormat.Click
+        '  Show the list of formats and select from them
+
+        AppState.DateTimeFormatForm = New frmDateTimeFormat()
+
+        AppState.DateTimeFormatForm.myParentForm = Me
+
+        ' The format picker opens at the top-left corner of the "..." button, in screen
+        ' coordinates.
+        AppState.DateTimeFormatForm.Location = cmdSelFormat.PointToScreen(Point.Empty)
+
+        Dim dlResult As DialogResult = AppState.DateTimeFormatForm.ShowDialog()
+
+        ' The shared reference is held only while the modal picker is open.
+        AppState.DateTimeFormatForm = Nothing
+
+    End Sub
+    Private Sub frmDateTime_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
+
+        Select Case FormatOptions.Columns
+            Case 1, 2
+                Me.Text = DialogHelper.GetTranslatedString(StringTable.GetString(2100), StringTable.GetString(2119)) & " " & Me.Text
+                cmdOK.Focus()
+
+                If FormatOptions.Columns = 1 Then
+                    ' With Columns = 1, activating the form runs OK at once, which applies the
+                    ' stamp and closes the dialog without user input.
+                    cmdOK_Click(cmdOK, New System.EventArgs())
+                End If
+        End Select
+
+        ' The default format is set only when the field is empty, so a format already chosen
+        ' survives reactivation. Setting the text also fires TextChanged, which fills the preview.
+        If txtFormat.Text = "" Then
+            txtFormat.Text = StringTable.GetString(2151)
+        End If
+
+    End Sub
+    Private Sub frmDateTime_KeyUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
+
+        If eventArgs.KeyData = Windows.Forms.Keys.F1 Then
+
+            Call ControlHelper.ShowHelp(Me, m_strHelpName)
+        End If
+
+    End Sub
+
+
+    Private Sub frmDateTime_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+        Call DialogHelper.SetFontForMainForm(Me, "")
+
+        AddChoicesTocmbType()
+
+        ToolTipHelper.setControlForms(ToolTip1, cmdApply, cmdCancel, cmdHelp, cmdOK, _
+                        cmdSelFormat)
+
+        ToolTipHelper.InitializeBackColorForVisibleControls(Me, -1, -1)
+        Call ControlHelper.FillComboBox(CObj(cmbIntChr), StringTable.GetString(2172) & DialogHelper.GetTranslatedString("Replace", StringTable.GetString(2175)) & StringTable.GetString(2192), 1)
+
+        ' The list is saved under the form name with mode 1 for Columns = 0, and under Priority
+        ' with mode 2 for Columns 1 or 2.
+        Select Case FormatOptions.Columns
+            Case 0
+                If (AppState.IncludeSubfolders Or AppState.CounterStart <> -1) Then
+
+                    Call ControlHelper.SaveFileList(Me, Me.Name, 1)
+                End If
+            Case Is = 1, 2
+
+                Call ControlHelper.SaveFileList(Me, CStr(FormatOptions.Priority), 2)
+        End Select
+
+
+    End Sub
+
+    Private Sub txtFormat_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtFormat.TextChanged
+
+        ' The preview always uses en-US culture, whatever the machine's settings.
+        txtFormatPreview.Text = CDate(Now).ToString(txtFormat.Text, New System.Globalization.CultureInfo("en-US"))
+
+    End Sub
+
+    Private Sub txtRepName_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtRepName.Enter
+
+        ' All text is selected on entry, so typing replaces the old name.
+        txtRepName.SelectionStart = 0
+        txtRepName.SelectionLength = txtRepName.Text.Length
+
+
+    End Sub
+
+    Private Sub txtRepName_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtRepName.KeyPress
+
+        If InStr(StringTable.GetString(2266), eventArgs.KeyChar) > 0 Then
+            ' Setting the key to Chr(0) and marking it handled drops any character listed in the
+            ' table string.
+            eventArgs.KeyChar = Chr(0)
+            eventArgs.Handled = True
+        End If
+
+    End Sub
+
+End Class

@@ -1,0 +1,104 @@
+Imports App
+
+Public NotInheritable Class frmFileExtension
+
+    Dim strHelpFile As String = AppState.NameSuffix & ""
+
+    Private Sub cmdApply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdApply.Click
+        Dim strTemp As String
+        ' Saves the control values under the form name in mode 1, which Load reads back when
+        ' Columns is 0.
+        If AppState.IncludeSubfolders Or AppState.CounterStart <> -1 Then
+            If FormatOptions.Columns = 0 Then
+                ControlHelper.ObjectsSetForm(Me, Me.Name, 1)
+            End If
+        End If
+        If FormatOptions.Width = 1 Then
+            ControlHelper.ObjectsSetForm(Me, "frmFileExtension", 2)
+        End If
+        Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
+        ControlHelper.ObjectsEnable(False, cmdApply, cmdOK)
+        txtFE.Text = txtFE.Text.Trim()
+        ' Typed "*" is blocked in KeyPress, but pasted text can still start with it, and a leading
+        ' "*" here would double the separator added below.
+        While Strings.Left(txtFE.Text, 1) = "*"
+            txtFE.Text = Mid(txtFE.Text, 2)
+        End While
+        ' With "New" checked, "Add old" ticked and "txt" entered, this becomes: NewNamePartChoice
+        ' = "AddOldExtension"*txt. With "None" checked, nothing follows the "= ".
+        strTemp = "NewNamePartChoice = "
+        If optNewFE.Checked = True Then
+            If chkAddOldFE.CheckState = CheckState.Checked Then
+                strTemp = strTemp & """AddOldExtension"""
+            End If
+            If Not txtFE.Text.Trim = "" Then
+                strTemp = strTemp & "*" & txtFE.Text
+            End If
+        End If
+        FileRenamer.ChangeRenameFields(strTemp)
+        ControlHelper.ObjectsEnable(True, cmdApply, cmdOK)
+        Me.Cursor = System.Windows.Forms.Cursors.Default
+    End Sub
+    Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
+        Me.Close()
+    End Sub
+    Private Sub cmdHelp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdHelp.Click
+        ControlHelper.ShowHelp(Me, strHelpFile)
+    End Sub
+    Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
+        ' Apply ignores its arguments, so passing Nothing is enough.
+        cmdApply_Click(Nothing, Nothing)
+        Me.Close()
+    End Sub
+    Private Sub frmFileExtension_Activated(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
+        Select Case FormatOptions.Columns
+            Case 1, 2
+                Me.Text = DialogHelper.LoadResString("452", "Rename to") & " " & Me.Text
+                cmdOK.Focus()
+                If FormatOptions.Columns = 1 Then
+                    ' When Columns is 1 the dialog applies and closes itself on activation,
+                    ' without waiting for the user.
+                    Me.cmdOK_Click(cmdOK, New System.EventArgs())
+                End If
+        End Select
+
+    End Sub
+    Private Sub frmFileExtension_KeyUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+        Select Case eventArgs.KeyData
+            Case Keys.F1 : ControlHelper.ShowHelp((Me), strHelpFile)
+        End Select
+    End Sub
+    Private Sub frmFileExtension_Load(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+        DialogHelper.FormPosition(Me, "")
+        ToolTipHelper.ToolTips(ToolTip1, cmdApply, cmdCancel, cmdHelp, cmdOK)
+        ToolTipHelper.FormSize(Me, -1, -1)
+        Select Case FormatOptions.Columns
+            Case 0
+                If AppState.IncludeSubfolders Or AppState.CounterStart <> -1 Then
+                    ControlHelper.ObjectsGetForm(Me, Me.Name, 1)
+                End If
+            Case 1, 2
+                ControlHelper.ObjectsGetForm(Me, CStr(FormatOptions.Priority), 2)
+        End Select
+
+    End Sub
+    Private Sub optNewFE_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles optNewFE.CheckedChanged
+        ' Choosing "None" disables the extension inputs.
+        ControlHelper.ObjectsEnable(optNewFE.Checked, chkAddOldFE, txtFE)
+    End Sub
+    Private Sub txtFE_Enter(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles txtFE.Enter
+        With txtFE
+            ' Selects all the text so typing replaces the old extension.
+            .SelectionStart = 0
+            .SelectionLength = .Text.Length
+        End With
+    End Sub
+    Private Sub txtFE_KeyPress(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtFE.KeyPress
+        ' Drops keystrokes for characters Windows forbids in file names. Control keys such as
+        ' Backspace still pass.
+        If InStr("\/:*?""<>|", CStr(eventArgs.KeyChar)) > 0 Then
+            eventArgs.KeyChar = Chr(0)
+            eventArgs.Handled = True
+        End If
+    End Sub
+End Class

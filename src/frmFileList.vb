@@ -1,0 +1,510 @@
+Option Strict Off
+Option Explicit On
+Imports VB = Microsoft.VisualBasic
+Imports App
+''' <summary>
+''' Dialog with two modes picked by Me.Tag: the file-list section shows fraFileList and copies to
+''' the clipboard, while the MP3 and EXIF sections show fraFileInfos and export the checked elements
+''' to a delimited file.
+''' </summary>
+Public Class frmFileList
+
+	Dim strHelpTopic As String
+	''' <summary>
+	''' While True, the next Activated event rebuilds the element list and colApply. It is set in
+	''' Load and again after an export is cancelled or has no elements.
+	''' </summary>
+	Dim bIsInit As Boolean
+	''' <summary>
+	''' Snapshot of the main list rows to export, built in Activated. Its items are copies, so
+	''' sorting them here never reorders the main list.
+	''' </summary>
+	Dim colApply As List(Of ListViewItem)
+	
+	Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
+		Me.Close()
+    End Sub
+    Private Sub CopyFileInfosToClipboard()
+        Dim vOutput As String
+        Dim vCurrVol As String = ""
+        Dim bFormatted As Boolean
+        Dim iFile As Integer
+        Dim i, iMax As Integer
+
+        My.Computer.Clipboard.Clear()
+
+        'Retrieve options 
+        bFormatted = optFormatFormattedText.Checked
+
+        'Make header
+        If bFormatted Then
+            vOutput = Main.strHtml_Start & My.Application.Info.ProductName & Main.strHtml_Start_2 & Format(Now, Main.strFILEDATEFORMAT) & Main.strHtml_End
+        Else
+            vOutput = My.Application.Info.ProductName & Main.strNEWLINE_HEADER & Format(Now, Main.strFILEDATEFORMAT) & Main.strNEWLINE
+        End If
+
+        'Sort array if path written once
+        If optOutputPathOnce.Checked Then
+            ' The directory header is written only when SubItems(1) differs from the previous
+            ' item. Sorting keeps each directory's files together so its header appears once.
+            colApply.Sort(AddressOf New clsListViewSorter(0, SortOrder.Ascending).Compare)
+        End If
+
+        'Add data lines
+        With colApply
+            i = 0
+            iMax = colApply.Count - 1
+            For iFile = i To iMax
+
+                'Write out file information according to what user wanted
+                If optOutputFileName.Checked Then
+                    ' Ampersands are doubled in every branch. The plain-text path at 548 collapses
+                    ' "&&" back, so "a&b" round-trips as "a&b".
+                    vOutput = vOutput & Main.strHtml_Tab & .Item(iFile).SubItems(2).Text.Replace("&", "&&")
+                ElseIf optOutputFullPath.Checked Then
+                    vOutput = vOutput & Main.strHtml_Tab & .Item(iFile).Text.Replace("&", "&&")
+                ElseIf optOutputPathOnce.Checked Then
+                    ' vCurrVol starts empty, so the first file always gets a header unless its
+                    ' directory text is empty.
+                    If Not vCurrVol = .Item(iFile).SubItems(1).Text Then
+                        vOutput = vOutput & Main.strHtml_Path & ControlHelper.OptimizePath(.Item(iFile).SubItems(1).Text).Replace("&", "&&")
+                        vCurrVol = .Item(iFile).SubItems(1).Text
+                    End If
+                    vOutput = vOutput & Main.strHtml_Path_2 & .Item(iFile).SubItems(2).Text.Replace("&", "&&")
+                End If
+
+                'Check if file details are wanted
+                If chkOutputCDate.CheckState = System.Windows.Forms.CheckState.Checked Or chkOutputMDate.CheckState = System.Windows.Forms.CheckState.Checked Or chkOutputSize.CheckState = System.Windows.Forms.CheckState.Checked Then
+                    'Add file details to export
+                    vOutput = vOutput & Main.strHtml_Sub
+                    If chkOutputSize.CheckState = System.Windows.Forms.CheckState.Checked Then
+                        ' colApply SubItems 3, 4 and 5 were copied from main list columns 7, 4 and
+                        ' 5, so the titles are read from those same columns.
+                        vOutput &= AppState.MainForm.lstFiles.Columns.Item(7).Text & Main.strHtml_Sub_2 & .Item(iFile).SubItems(3).Text & Main.strHtml_Sub_Size
+                    End If
+                    If chkOutputCDate.CheckState = System.Windows.Forms.CheckState.Checked Then
+                        vOutput &= AppState.MainForm.lstFiles.Columns.Item(4).Text & Main.strHtml_Sub_2 & .Item(iFile).SubItems(4).Text & Main.strHtml_Sub_3
+                    End If
+                    If chkOutputMDate.CheckState = System.Windows.Forms.CheckState.Checked Then
+                        vOutput &= AppState.MainForm.lstFiles.Columns.Item(5).Text & Main.strHtml_Sub_2 & .Item(iFile).SubItems(5).Text & Main.strHtml_Sub_3
+                    End If
+                    ' Drops the last two characters left by the final detail suffix before closing
+                    ' the group.
+                    vOutput = Microsoft.VisualBasic.Left(vOutput, vOutput.Length - 2) & Main.strHtml_Sub_4
+                End If
+
+            Next iFile
+        End With
+
+        'Close export
+        If optFormatFormattedText.Checked Then
+            vOutput = vOutput & Main.strHtml_Close
+            My.Computer.Clipboard.SetText(vOutput, System.Windows.Forms.TextDataFormat.Rtf)
+        Else
+            ' Only the tab marker becomes a newline in plain text; the other markers are left as
+            ' they are.
+            vOutput = vOutput.Replace(Main.strHtml_Tab, Main.strNEWLINE)
+            vOutput = vOutput.Replace("&&", "&")
+            My.Computer.Clipboard.SetText(vOutput)
+        End If
+
+        ' The dialog closes before the confirmation, so the message shows over the main window.
+        Me.Close()
+        MsgBox(DialogHelper.getLanguageString(Main.strLANGSECTION_MSGBOX, Main.MsgBoxCopy2Clipboard_Text, AppState.MainForm.tlsMain_lstApplyTo.Text), 64, DialogHelper.getLanguageString(Main.strLANGSECTION_MSGBOX, Main.MsgBoxCopy2Clipboard_Title))
+
+    End Sub
+	Private Sub cmdDown_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdDown.Click
+		' cmdDown is disabled on the last row, so Index + 1 stays in range. Calling the click
+		' handler again refreshes the button states for the new position.
+		ListViewHelper.moveItemundeordered(lstElements, lstElements.SelectedItems.Item(0), lstElements.SelectedItems.Item(0).Index + 1)
+		lstElements_Click(lstElements, New System.EventArgs())
+	End Sub
+	
+	Private Sub cmdHelp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdHelp.Click
+        ControlHelper.showHelp(Me, strHelpTopic)
+	End Sub
+	
+    Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
+
+        Dim oCollection As System.Windows.Forms.ListView.ListViewItemCollection
+        Dim vOptions, vAudioInfos As String
+        Dim i As Integer
+
+        'Save Settings
+        ControlHelper.saveUserControlSettings(Me, Me.Tag.ToString, 1)
+
+        'Save columns order and widths
+        oCollection = lstElements.Items
+        ' Order and check states must be saved here, before ExportFileInfos removes unchecked
+        ' items from lstElements.
+        If Me.Tag.ToString = Main.strSECTION_MP3INFO Or Me.Tag.ToString = Main.strSECTION_EXIFINFO Then    'If user set MP3/Exif columns
+            vOptions = ""
+            vAudioInfos = ""
+            With oCollection
+                For i = 0 To .Count - 1
+                    ' Element names are joined in list order. vAudioInfos gets one character per
+                    ' item, and Activated reads it back one character at a time.
+                    vOptions = vOptions & .Item(i).Name & Main.strKEY_SEPARATOR
+                    vAudioInfos = vAudioInfos & CheckStateConverter.BoolToInt(.Item(i).Checked)
+                Next i
+                ' Trimming one character assumes strKEY_SEPARATOR is a single character, the same
+                ' separator Split uses when reading it back.
+                If vOptions.Length > 0 Then vOptions = Microsoft.VisualBasic.Left(vOptions, vOptions.Length - 1)
+                PathTracker.saveStringIntoINI(Me.Tag.ToString, Main.MP3INFO_KEY_OPTORDER, vOptions, AppState.SearchPattern)
+                PathTracker.saveStringIntoINI(Me.Tag.ToString, Main.MP3INFO_KEY_OPTINFO, vAudioInfos, AppState.SearchPattern)
+            End With
+        End If
+        oCollection = Nothing
+
+        'Refresh 
+        Me.Visible = False
+        AppState.MainForm.Cursor = System.Windows.Forms.Cursors.WaitCursor
+        AppState.MainForm.Refresh()
+
+        'Treating output and closing dialog according to what user asked
+        Select Case Me.Tag.ToString
+
+            'Treat list of files details
+            Case Main.strSECTION_FILELIST
+                CopyFileInfosToClipboard()
+
+            'Otherwise user selected File properties or EXIF section
+            Case Main.strSECTION_MP3INFO, Main.strSECTION_EXIFINFO
+                ExportFileInfos()
+
+        End Select
+
+        AppState.MainForm.Cursor = System.Windows.Forms.Cursors.Default
+
+    End Sub
+
+    ''' <summary>
+    ''' Writes one column per checked element and one row per file in colApply. This removes
+    ''' unchecked items from lstElements itself, so any early exit reruns initialization to restore
+    ''' the full list.
+    ''' </summary>
+    Private Sub ExportFileInfos()
+        Dim iFile, j As Integer
+        Dim m As clsMP3Infos = New clsMP3Infos()
+        Dim vFilePath, vValue As String
+        Dim vExportData(,) As String
+        Dim vFields() As String
+        Dim res As Boolean
+        Dim oExif As clsEXIF
+        Dim oCollection As System.Windows.Forms.ListView.ListViewItemCollection = lstElements.Items
+
+        'Removing unchecked elements
+        For iFile = oCollection.Count - 1 To 0 Step -1
+            If Not oCollection.Item(iFile).Checked Then oCollection.RemoveAt(iFile)
+        Next iFile
+
+        If oCollection.Count = 0 Then
+            MsgBox(DialogHelper.getLanguageString(Main.strLANGSECTION_MSGBOX, Main.MsgBoxExportNoElement_Text, Main.MsgBoxExport2File_Param), 48, DialogHelper.getLanguageString(Main.strLANGSECTION_MSGBOX, Main.strMsgBoxExport2FileNoFilename_Title))
+            ' Reruns initialization so the list is reloaded from the language file and saved
+            ' settings, restoring the removed items.
+            bIsInit = True
+            frmFileList_Activated(Me, New System.EventArgs())
+        Else
+
+            'Retrieving element names
+            ReDim vFields(oCollection.Count - 1)
+            For iFile = 0 To oCollection.Count - 1
+                vFields(iFile) = oCollection.Item(iFile).Name
+            Next iFile
+
+            'Get export file name
+            vFilePath = PathTracker.getStringFromINI(Me.Tag.ToString, Main.EXPORTTABLE_KEY_FILENAME, AppState.SearchPattern)
+            If vFilePath = "" Then vFilePath = Main.strEXPORT_FILENAME_TABLES & Main.strEXPORT_EXTENSION_TABLE
+
+            'Asking file name
+            With AppState.MainForm.dlgSave
+                .Filter = Main.strDIALOGEXPORTFILTER
+                .FileName = vFilePath
+                If .ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+                    vFilePath = .FileName
+                Else
+                    vFilePath = ""
+                End If
+            End With
+            If vFilePath = "" Then 'Cancelling if user pressed Cancel
+                MsgBox(DialogHelper.getLanguageString(Main.strLANGSECTION_MSGBOX, Main.strMsgBoxExport2FileNoFilename_Text, Main.MsgBoxExport2File_Param), 48, DialogHelper.getLanguageString(Main.strLANGSECTION_MSGBOX, Main.strMsgBoxExport2FileNoFilename_Title))
+                bIsInit = True
+                frmFileList_Activated(Me, New System.EventArgs())
+            Else
+
+                'Refreshing UI
+                AppState.MainForm.Refresh()
+                Me.Refresh()
+
+                'Exporting data
+                ReDim vExportData(oCollection.Count - 1, colApply.Count - 1)
+                For iFile = 0 To colApply.Count - 1
+
+                    'Updating status bar
+                    AppState.MainForm.stbMain.Items(Main.MAINFORM_STATUSBAR_S4).Text = ControlHelper.sprintf(AppState.ColumnTitles(6), iFile.ToString, CStr(colApply.Count))
+                    AppState.MainForm.Refresh()
+                    ' Lets the main window repaint between files during a long export.
+                    System.Windows.Forms.Application.DoEvents()
+
+                    'Grabing MP3 details information
+                    If Me.Tag.ToString = Main.strSECTION_MP3INFO Then
+                        m = New clsMP3Infos()
+                        m.FilePath = colApply.Item(iFile).Text
+                        res = m.getFileInfos()
+                        For j = 0 To oCollection.Count - 1
+                            vValue = ""
+                            Select Case oCollection.Item(j).Name
+                                Case Main.strSORTKEY_FILEDIRECTORY
+                                    vValue = colApply.Item(iFile).SubItems(1).Text
+                                Case Main.strSORTKEY_FILEFILENAME
+                                    vValue = colApply.Item(iFile).SubItems(2).Text
+                                Case Main.strSORTKEY_FILEFULLPATH
+                                    vValue = colApply.Item(iFile).Text
+                                Case Else
+                                    Try
+                                        ' Element names carry one extra character at each end; Mid
+                                        ' keeps the part between them, so an 8-character name
+                                        ' yields the middle 6 as the property name. If
+                                        ' getFileInfos failed or the property lookup throws, the
+                                        ' cell stays empty.
+                                        If res Then vValue = CallByName(m, Mid(oCollection.Item(j).Name, 2, oCollection.Item(j).Name.Length - 2), CallType.Get).ToString
+                                    Catch ex As System.Exception
+                                    End Try
+                            End Select
+                            vExportData(j, iFile) = vValue
+                        Next j
+                        m.Dispose()
+                        m = Nothing
+
+                    'Otherwise treating EXIF details grabbing
+                    ElseIf Me.Tag.ToString = Main.strSECTION_EXIFINFO Then
+
+                        'Loading EXIF information
+                        oExif = New clsEXIF(colApply.Item(iFile).Text)
+                        ' When EXIF data does not load, no cell is assigned for this file, so its
+                        ' entries stay Nothing rather than "".
+                        If oExif.isLoaded Then
+
+                            'Retrieving values
+                            For j = 0 To oCollection.Count - 1
+                                vValue = ""
+                                Select Case oCollection.Item(j).Name
+                                    Case Main.strSORTKEY_FILEDIRECTORY
+                                        vValue = colApply.Item(iFile).SubItems(1).Text
+                                    Case Main.strSORTKEY_FILEFILENAME
+                                        vValue = colApply.Item(iFile).SubItems(2).Text
+                                    Case Main.strSORTKEY_FILEFULLPATH
+                                        vValue = colApply.Item(iFile).Text
+                                    Case Else
+                                        Try
+                                            vValue = CallByName(oExif, Mid(oCollection.Item(j).Name, 2, oCollection.Item(j).Name.Length - 2), CallType.Get).ToString
+                                        Catch ex As System.Exception
+                                        End Try
+                                End Select
+                                vExportData(j, iFile) = vValue
+                            Next j
+
+                        End If
+                        oExif.Dispose()
+                        oExif = Nothing
+
+                    End If
+
+                Next iFile
+
+                'Exporting information
+                vValue = cmbSeparator.Text
+                ' Only the tabs label is translated; any other separator text is written
+                ' literally.
+                If vValue = My.Resources.strSEPARATOR_TABS Then vValue = vbTab
+                StructureFile.exportArray2CSVFile(vFilePath, vExportData, vFields, vValue)
+                oCollection = Nothing
+
+                'Saving settings
+                PathTracker.saveStringIntoINI(Me.Tag.ToString, Main.EXPORTTABLE_KEY_FILENAME, vFilePath, AppState.SearchPattern)
+
+                'Updating UI
+                AppState.MainForm.refreshPreview()
+                Me.Close()
+
+            End If
+        End If
+
+    End Sub
+
+
+    Private Sub cmdUp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdUp.Click
+		ListViewHelper.moveItemundeordered(lstElements, lstElements.SelectedItems.Item(0), lstElements.SelectedItems.Item(0).Index - 1)
+		lstElements_Click(lstElements, New System.EventArgs())
+	End Sub
+	
+    ''' <summary>
+    ''' Runs on every activation, but the setup below runs only while bIsInit is True.
+    ''' </summary>
+    Private Sub frmFileList_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
+        Dim vData As String
+        Dim vIndex As Integer
+        Dim vArrSettings() As String
+        Dim vFldKey As String
+        Dim oItem As System.Windows.Forms.ListViewItem
+        Dim oCollection As System.Windows.Forms.ListView.ListViewItemCollection
+
+        Me.Visible = True
+        If bIsInit Then
+
+            'Display right title
+            DialogHelper.setTitleForForm(Me, Me.Tag.ToString)
+
+            'Then, center form on main window
+            ToolTipHelper.centerFormOnMain(Me, -1, -1)
+
+            'Adding tooltips to button
+            ToolTipHelper.addNormalToolTipToControl(Me.ToolTip1, New Control() {cmdCancel, cmdOK})
+
+            'Initializing fields
+            Visible = True
+            oCollection = lstElements.Items
+            oCollection.Clear()
+            vIndex = 1
+            ' Reads numbered keys starting at 1 and stops at the first missing one, so a gap in
+            ' numbering hides the later fields.
+            Do
+                vFldKey = My.Resources.KEYNAME_FIELD_ & vIndex.ToString
+                vData = DialogHelper.getLanguageString(My.Resources.KEYNAME_FIELD, vFldKey)
+                If vData <> "" Then
+                    ' An entry has the form key, separator, caption; the key becomes the item Name
+                    ' used for ordering and lookup. An entry without the separator makes Left get
+                    ' a negative length.
+                    oItem = oCollection.Add(Microsoft.VisualBasic.Left(vData, InStr(vData, Main.strKEY_SEPARATOR) - 1), Microsoft.VisualBasic.Mid(vData, InStr(vData, Main.strKEY_SEPARATOR) + 1), "")
+                End If
+                vIndex = vIndex + 1
+            Loop While Not vData = ""
+
+            'Set user preferences
+            Select Case Me.Tag.ToString
+                Case Main.strSECTION_FILELIST
+
+                    'Setting help file
+                    strHelpTopic = AppState.NameSuffix & Main.strHELP_EXPORTFILEINFOS
+
+                    'Initializing UI
+                    ControlHelper.enableControlsInFrame(True, fraFileList)
+
+                Case Main.strSECTION_MP3INFO
+
+                    'Setting help file
+                    strHelpTopic = AppState.NameSuffix & Main.strHELP_MP3INFOS
+
+                    'Initializing UI
+                    ControlHelper.enableControlsInFrame(True, fraFileInfos)
+                    ' Unlike the loop above, gaps are skipped here; up to 200 keys are tried.
+                    For vIndex = 1 To 200
+                        vFldKey = Main.MP3INFO_KEY & vIndex.ToString
+                        vData = DialogHelper.getLanguageString(My.Resources.KEYNAME_FIELD, vFldKey)
+                        If vData <> "" Then
+                            oItem = oCollection.Add(Microsoft.VisualBasic.Left(vData, InStr(vData, Main.strKEY_SEPARATOR) - 1), Microsoft.VisualBasic.Mid(vData, InStr(vData, Main.strKEY_SEPARATOR) + 1), "")
+                        End If
+                    Next vIndex
+
+                    'Setting Exif help file
+                Case Main.strSECTION_EXIFINFO
+
+                    'Setting help file
+                    strHelpTopic = AppState.NameSuffix & Main.strHELP_MP3INFOS
+
+                    'Initializing UI
+                    ControlHelper.enableControlsInFrame(True, fraFileInfos)
+                    For vIndex = 1 To 200
+                        vFldKey = Main.EXIFINFO_KEY & vIndex.ToString
+                        vData = DialogHelper.getLanguageString(My.Resources.KEYNAME_FIELD, vFldKey)
+                        If vData <> "" Then
+                            oItem = oCollection.Add(Microsoft.VisualBasic.Left(vData, InStr(vData, Main.strKEY_SEPARATOR) - 1), Microsoft.VisualBasic.Mid(vData, InStr(vData, Main.strKEY_SEPARATOR) + 1), "")
+                        End If
+                    Next vIndex
+            End Select
+
+            'Retrieve user initialization settings
+            ControlHelper.loadUserControlSettings(Me, Me.Tag.ToString, 1)
+
+            'Retrieving MP3/Exif columns order if needed
+            If Me.Tag.ToString = Main.strSECTION_MP3INFO Or Me.Tag.ToString = Main.strSECTION_EXIFINFO Then
+                vData = PathTracker.getStringFromINI(Me.Tag.ToString, Main.MP3INFO_KEY_OPTORDER, AppState.SearchPattern)
+                vArrSettings = Microsoft.VisualBasic.Split(vData, Main.strKEY_SEPARATOR)
+                For vIndex = 0 To UBound(vArrSettings)
+                    ' A saved name that no longer matches an item is ignored; each found item
+                    ' moves to its saved position.
+                    Try : ListViewHelper.moveItemundeordered(lstElements, lstElements.Items.Item(vArrSettings(vIndex)), vIndex)
+                    Catch ex As System.Exception : End Try
+                Next vIndex
+                vData = PathTracker.getStringFromINI(Me.Tag.ToString, Main.MP3INFO_KEY_OPTINFO, AppState.SearchPattern)
+                For vIndex = 1 To vData.Length
+                    ' Characters beyond the number of items are ignored, and items beyond the
+                    ' saved string keep their default check state.
+                    If vIndex <= oCollection.Count Then oCollection.Item(vIndex - 1).Checked = CheckStateConverter.IntToBool(CInt(Microsoft.VisualBasic.Mid(vData, vIndex, 1)), False)
+                Next vIndex
+            End If
+
+            'Preselecting first item and display right elements
+            If oCollection.Count > 0 Then lstElements.Items.Item(0).Selected = True
+            ' Sets cmdUp and cmdDown for the preselected item.
+            lstElements_Click(lstElements, New System.EventArgs())
+            oCollection = Nothing
+            colApply = New List(Of ListViewItem)
+            For vIndex = 0 To AppState.MainForm.lstFiles.Items.Count - 1
+                ' Apply-to index 0 takes all files, 1 only selected files and 2 only unselected
+                ' files.
+                If AppState.MainForm.tlsMain_lstApplyTo.SelectedIndex = 0 Or (AppState.MainForm.tlsMain_lstApplyTo.SelectedIndex = 1 And AppState.MainForm.lstFiles.Items(vIndex).Selected) Or (AppState.MainForm.tlsMain_lstApplyTo.SelectedIndex = 2 And Not AppState.MainForm.lstFiles.Items(vIndex).Selected) Then
+                    oItem = New ListViewItem
+                    oItem.Name = AppState.MainForm.lstFiles.Items(vIndex).Name
+                    ' Text holds the main item's Name, which the export uses as the file path.
+                    oItem.Text = AppState.MainForm.lstFiles.Items(vIndex).Name
+                    oItem.SubItems.Add(AppState.MainForm.lstFiles.Items(vIndex).SubItems(1).Text)
+                    oItem.SubItems.Add(AppState.MainForm.lstFiles.Items(vIndex).SubItems(2).Text)
+                    oItem.SubItems.Add(AppState.MainForm.lstFiles.Items(vIndex).SubItems(7).Text)
+                    oItem.SubItems.Add(AppState.MainForm.lstFiles.Items(vIndex).SubItems(4).Text)
+                    oItem.SubItems.Add(AppState.MainForm.lstFiles.Items(vIndex).SubItems(5).Text)
+                    colApply.Add(oItem)
+                End If
+            Next vIndex
+            ' colApply is built only here, so later activations reuse the same snapshot.
+            bIsInit = False
+
+        End If
+
+    End Sub
+
+
+    ''
+    ' Capture F1 key
+    '
+    ' @param eventSender
+    ' @param eventArgs
+    '/
+    Private Sub frmFileList_KeyUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
+        If eventArgs.KeyData = System.Windows.Forms.Keys.F1 Then ControlHelper.showHelp(Me, strHelpTopic)
+    End Sub
+	
+    Private Sub frmFileList_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+        ' Makes the first Activated event run the full setup.
+        bIsInit = True
+        ControlHelper.instantiateComboBox(cmbSeparator, Main.strSEPARATOR_LISTARRAY, 1)
+    End Sub
+
+    Private Sub lstElements_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lstElements.Click
+        If lstElements.Items.Count = 0 Then Exit Sub
+        If lstElements.SelectedItems.Count = 0 Then Exit Sub
+        ' Disabling Up on the first row and Down on the last keeps the move target within the
+        ' list.
+        If lstElements.SelectedItems.Item(0).Index = 0 Then : cmdUp.Enabled = False : Else : cmdUp.Enabled = True : End If
+        If lstElements.SelectedItems.Item(0).Index = lstElements.Items.Count - 1 Then : cmdDown.Enabled = False : Else : cmdDown.Enabled = True : End If
+        lstElements.SelectedItems.Item(0).EnsureVisible()
+    End Sub
+    Private Sub lstElements_CheckBoxClick(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.ItemCheckEventArgs) Handles lstElements.ItemCheck
+        ' ItemCheck fires before the state changes; selecting the row lets the button states
+        ' follow the item being checked. The click handler ignores its arguments, so passing
+        ' Nothing is harmless.
+        lstElements.Items.Item(eventArgs.Index).Selected = True
+        lstElements_Click(Nothing, Nothing)
+    End Sub
+
+End Class

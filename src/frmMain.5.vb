@@ -1,0 +1,354 @@
+Imports App
+
+Partial Public NotInheritable Class frmMain
+    Inherits System.Windows.Forms.Form
+
+
+#Region "Lokale Variablen"
+
+#End Region
+
+#Region "FormEvents"
+
+    '==================================================
+    'Form "frmMain" is closing
+    '==================================================
+    Private Sub SaveStateOnClose(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+
+        ' Holds the loop counter and also the answer from the message boxes, so its value
+        ' carries over between the two.
+        Dim lngCounter As Integer                    'general counter and answer of message-box
+        Dim strMessage As String                     'message from message-box
+        Dim strTitle As String                       'title of message-box
+        Dim strSection As String                     'name of the section in INI-file
+        Dim strKey As String                         'name of the key
+        Dim strValue As String                       'value of the key
+        Dim lngColumnWidth As Integer                'width of one column
+
+        ' While busy, the form closes with nothing saved and no questions asked.
+        If _isBusy = False Then
+
+            'save rename options
+            strSection = StringTable.GetString(3309)
+            strKey = StringTable.GetString(21292)
+            Call PathTracker.SaveValue(strSection, strKey, AppState.CaseFormat, AppState.SearchPattern)
+            strSection = StringTable.GetString(3309)
+            strKey = StringTable.GetString(21309)
+            strValue = AppState.SortOrder.ToString
+            Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SearchPattern)
+            strSection = StringTable.GetString(3309)
+            strKey = StringTable.GetString(21326)
+            strValue = AppState.FileCount.ToString
+            Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SearchPattern)
+
+            'Save state of mainwindow
+            strSection = StringTable.GetString(3309)
+            strKey = StringTable.GetString(21345)
+            ' CStr on the enum writes its number (0 normal, 1 minimized, 2 maximized), not its
+            ' name.
+            strValue = CStr(Me.WindowState)
+            Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SearchPattern)
+            ' Position and size are stored only in the normal state, because when minimized or
+            ' maximized these properties do not describe the restored window. The last normal
+            ' bounds already in the file stay as they are.
+            If Me.WindowState = FormWindowState.Normal Then
+                strSection = StringTable.GetString(3309)
+                strKey = StringTable.GetString(21350)
+                strValue = CStr(Me.Left)
+                Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SearchPattern)
+                strSection = StringTable.GetString(3309)
+                strKey = StringTable.GetString(21353)
+                strValue = CStr(Me.Top)
+                Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SearchPattern)
+                strSection = StringTable.GetString(3309)
+                strKey = StringTable.GetString(21356)
+                strValue = CStr(Me.Width)
+                Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SearchPattern)
+                strSection = StringTable.GetString(3309)
+                strKey = StringTable.GetString(21359)
+                strValue = CStr(Me.Height)
+                Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SearchPattern)
+            End If
+
+            'save width of columns
+            For lngCounter = 1 To 8
+                strSection = StringTable.GetString(3309)
+                strKey = StringTable.GetString(21362) & lngCounter.ToString
+                ' Column indexes start at 0 while the key suffix starts at 1, so column 0 is
+                ' stored under suffix 1. The list must have at least 8 columns, or Item
+                ' throws.
+                lngColumnWidth = lstFiles.Columns.Item(lngCounter - 1).Width
+                strValue = lngColumnWidth.ToString
+                Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SearchPattern)
+            Next
+
+            'shown file-details
+            If mnuViewDetails.Checked = True Then
+                strSection = StringTable.GetString(12017)
+                strKey = StringTable.GetString(21369)
+                strValue = StringTable.GetString(21394)
+                Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SearchPattern)
+
+                'shown file-details with icons
+            ElseIf mnuViewDetailsIcons.Checked = True Then
+                strSection = StringTable.GetString(12017)
+                strKey = StringTable.GetString(21369)
+                strValue = StringTable.GetString(21409)
+                Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SearchPattern)
+
+                'shown icons
+            ElseIf mnuViewIcons.Checked = True Then
+                strSection = StringTable.GetString(12017)
+                strKey = StringTable.GetString(21369)
+                strValue = StringTable.GetString(21434)
+                Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SearchPattern)
+            End If
+
+            'save view of gridlines
+            strSection = StringTable.GetString(12017)
+            strKey = StringTable.GetString(21445)
+            strValue = CheckStateConverter.ToFlag(mnuGridLines.Checked).ToString
+            Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SearchPattern)
+
+            ' lngCounter still holds 9 from the column loop, so when this question is not
+            ' asked it matches neither vbCancel (2) nor vbYes (6). Closing then goes on
+            ' without stopping the recording.
+            If FormatOptions.Width = 1 Or FormatOptions.Width = 2 Then
+                strSection = StringTable.GetString(1524)
+                strKey = StringTable.GetString(21478)
+                strMessage = DialogHelper.GetText(strSection, strKey)
+                strSection = StringTable.GetString(1524)
+                strKey = StringTable.GetString(21505)
+                strTitle = DialogHelper.GetText(strSection, strKey)
+
+                ' DefaultButton3 makes Cancel the default, so pressing Enter keeps the window
+                ' open. MsgBox returns 6 for Yes, 7 for No and 2 for Cancel.
+                lngCounter = CInt(MsgBox(strMessage, MsgBoxStyle.Question Or MsgBoxStyle.YesNoCancel Or MsgBoxStyle.DefaultButton3, strTitle))
+            End If
+
+            'Cancel exit?
+            If lngCounter = vbCancel Then
+                ' Leaving here skips every setting below and the Flush at the end, although
+                ' the window and column values above were already passed to SaveValue.
+                e.Cancel = True
+            End If
+            If e.Cancel = True Then
+                Exit Sub
+            End If
+
+            If lngCounter = vbYes Then
+                'stop recording
+                Call RunScript(mnuStopRecordScript, New System.EventArgs)
+            End If
+
+            'ask for saving changed names
+            If ChangedNameCount > 0 Then
+                strSection = StringTable.GetString(1524)
+                strKey = StringTable.GetString(21238)
+                strMessage = DialogHelper.GetText(strSection, strKey)
+                strSection = StringTable.GetString(1524)
+                strKey = StringTable.GetString(21128)
+                strTitle = DialogHelper.GetText(strSection, strKey)
+
+                lngCounter = CInt(MsgBox(strMessage, MsgBoxStyle.Question Or MsgBoxStyle.YesNoCancel Or MsgBoxStyle.DefaultButton3, strTitle))
+            End If
+
+            'Cancel exit?
+            If lngCounter = vbCancel Then
+                e.Cancel = True
+            End If
+            If e.Cancel = True Then
+                Exit Sub
+            End If
+
+            'YES => save list
+            If lngCounter = vbYes Then
+                ' Yes saves the list of changed names before the settings below are written.
+                Call ChangeHistory.SaveItems(-1)
+            End If
+
+            'view of splash-screen
+            strSection = StringTable.GetString(12017)
+            strKey = StringTable.GetString(21556)
+            strValue = CStr(CheckStateConverter.ToFlag(mnuShowSplash.Checked))
+            Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SearchPattern)
+
+            'View of Main Toolbar
+            strSection = StringTable.GetString(12017)
+            strKey = StringTable.GetString(17712)
+            strValue = CStr(CheckStateConverter.ToFlag(mnuShowTLSMain.Checked))
+            Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SearchPattern)
+
+            'view of Script Recording Toolbar
+            strSection = StringTable.GetString(12017)
+            strKey = StringTable.GetString(21569)
+            strValue = CheckStateConverter.ToFlag(mnuShowTLSScript.Checked).ToString
+            Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SearchPattern)
+
+            'Ansichtsgroesse der Liste sichern
+            strSection = StringTable.GetString(12017)
+            strKey = StringTable.GetString(21594)
+            ' IIf always evaluates both GetString calls, whichever one it returns.
+            strValue = IIf(mnuShowLargeIcons.Checked, StringTable.GetString(21625), StringTable.GetString(21630)).ToString
+            Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SearchPattern)
+
+            'Button "File Selection"
+            strSection = StringTable.GetString(12017)
+            strKey = StringTable.GetString(17727)
+            ' Tag must be set on each of these three buttons, because ToString on Nothing
+            ' throws and the save stops here.
+            strValue = tlsMain_OpenFile.Tag.ToString
+            Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SearchPattern)
+
+            'Button "Delete Form List"
+            strSection = StringTable.GetString(12017)
+            strKey = StringTable.GetString(17915)
+            strValue = tlsMain_DelList.Tag.ToString
+            Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SearchPattern)
+
+            'Button "Take Changes"
+            strSection = StringTable.GetString(12017)
+            strKey = StringTable.GetString(18222)
+            strValue = tlsMain_TakeChanges.Tag.ToString
+            Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SearchPattern)
+
+            'current setting for column-listing
+            For lngCounter = 0 To mnuViewSorting.DropDownItems.Count - 1
+                If CType(mnuViewSorting.DropDownItems.Item(lngCounter), ToolStripMenuItem).Checked = True Then
+                    strSection = StringTable.GetString(12017)
+                    strKey = StringTable.GetString(21635)
+                    strValue = lngCounter.ToString
+                    Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SearchPattern)
+                End If
+            Next
+
+            'save mode and position of assistant window
+            If AppState.AssistantForm.FormMode = StringTable.GetString(21225) Then
+                strSection = StringTable.GetString(885)
+                strKey = StringTable.GetString(21664)
+                strValue = StringTable.GetString(220)
+                Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SearchPattern)
+                strSection = StringTable.GetString(885)
+                strKey = StringTable.GetString(904)
+                strValue = AppState.AssistantForm.Left.ToString
+                Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SearchPattern)
+                strSection = StringTable.GetString(885)
+                strKey = StringTable.GetString(913)
+                strValue = AppState.AssistantForm.Top.ToString
+                Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SearchPattern)
+            Else
+                strSection = StringTable.GetString(885)
+                strKey = StringTable.GetString(21664)
+                strValue = StringTable.GetString(21679)
+                Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SearchPattern)
+            End If
+
+            'save counter settings
+            strSection = StringTable.GetString(21682)
+            strKey = StringTable.GetString(21697)
+            strValue = AppState.CounterStep.ToString
+            Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SearchPattern)
+            strSection = StringTable.GetString(21682)
+            strKey = StringTable.GetString(21716)
+            strValue = AppState.CounterDigits.ToString
+            Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SearchPattern)
+
+            'save preview setting
+            strSection = StringTable.GetString(12017)
+            strKey = StringTable.GetString(21735)
+            strValue = IIf(AppState.PreviewEnabled, StringTable.GetString(220), StringTable.GetString(21756)).ToString
+            Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SearchPattern)
+
+            'save undo and confirmation settings
+            strSection = StringTable.GetString(12017)
+            strKey = StringTable.GetString(21761)
+            strValue = CheckStateConverter.ToFlag(AppState.UndoEnabled).ToString
+            Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SearchPattern)
+            strSection = StringTable.GetString(12017)
+            strKey = StringTable.GetString(21788)
+            strValue = CheckStateConverter.ToFlag(AppState.ConfirmBeforeRename).ToString
+            Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SearchPattern)
+
+            'save autostart setting
+            strSection = StringTable.GetString(7429)
+            strKey = StringTable.GetString(21817)
+            strValue = CheckStateConverter.ToFlag(AppState.AutoStart).ToString
+            Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SearchPattern)
+
+            'save current status
+            Call PathTracker.Flush(AppState.SearchPattern)
+
+        End If
+
+    End Sub
+
+    '==================================================
+    'ShortCut
+    '==================================================
+    Private Sub HandleSelectionShortcuts(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+        Dim lngCounter As Integer                    'general counter
+
+        'no items in the list?
+        With lstFiles
+            ' An empty list ignores all shortcuts, so Ctrl+A and Ctrl+T do nothing.
+            If .Items.Count = 0 Then
+                Exit Sub
+            End If
+
+            'Is the ctrl-key pressed?
+            If e.Control = True Then
+
+                'shortcuts with Ctrl-Key
+                Select Case e.KeyCode
+
+                    '****** CTRL-A (Select All) ******
+                    Case Keys.A
+                        ' Ctrl+A works as a toggle. If every item is already selected it
+                        ' clears the selection, otherwise it selects all items.
+                        If .Items.Count = .SelectedItems.Count Then
+                            .SelectedItems.Clear()
+                            ' The info is refreshed explicitly only on the clearing branch;
+                            ' the select-all loop does not call it.
+                            UpdateSelectedFileInfo(Nothing, Nothing)
+                        Else
+                            For lngCounter = 0 To .Items.Count - 1
+                                .Items.Item(lngCounter).Selected = True
+                            Next
+                        End If
+
+                        '****** CTRL-T (Toggle Selection) ******
+                    Case Keys.T
+                        For lngCounter = 0 To .Items.Count - 1
+                            ' Each item is flipped on its own, so for example 3 selected out
+                            ' of 10 become the other 7.
+                            .Items.Item(lngCounter).Selected = Not .Items.Item(lngCounter).Selected
+                        Next
+                        ' The info is refreshed once after the whole inversion, not once for
+                        ' each item.
+                        UpdateSelectedFileInfo(Nothing, Nothing)
+
+                End Select
+
+            End If
+        End With
+
+    End Sub
+
+    '==================================================
+    'key has been released
+    '==================================================
+    Private Sub HandleHelpKey(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+
+        'check key
+        Select Case e.KeyData
+
+            '****** F1 (Help) ******
+            Case Keys.F1
+                ShowHelp(Nothing, Nothing)
+
+        End Select
+    End Sub
+
+#End Region
+
+End Class

@@ -1,0 +1,103 @@
+Partial Public NotInheritable Class frmPrefixSuffix
+#Region "Reference Page - Class level Fields"
+    Private _MyHelpKey As String = App.AppState.NameSuffix & "BraviNia.chm" & "::/htm/frm_PrefixSuffix.htm"
+#End Region
+
+    Public Sub New()
+        MyBase.New()
+        'This call is required by the Windows Form Designer.
+        Call InitializeComponent()
+    End Sub
+
+    Private Sub cmdApply_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) _
+                               Handles cmdApply.Click
+        Dim strNames As String
+        ' This mirrors the Load condition for Columns 0, so the preview turned on there in
+        ' mode 1 is turned off again before applying.
+        If (App.AppState.IncludeSubfolders Or App.AppState.CounterStart <> -1) And _
+            App.FormatOptions.Columns = 0 Then App.ControlHelper.TurnOffPreview(Me, Me.Name, 1)
+        If App.FormatOptions.Width = 1 Then App.ControlHelper.TurnOffPreview(Me, "", 2)
+        ' Prefix comes first and suffix second, each followed by "|"; a prefix of "A" and a
+        ' suffix of "B" gives "A|B|".
+        strNames = txtPrefix.Text & "|" & txtSuffix.Text & "|"
+        Call App.FileRenamer.ValidateTextboxes(strNames)
+    End Sub
+
+    Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
+        Me.Close()
+    End Sub
+
+    Private Sub cmdHelp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdHelp.Click
+        App.ControlHelper.DisplayHelp(Me, _MyHelpKey)
+    End Sub
+
+    Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
+        ' OK reuses the Apply handler with Nothing for both arguments, so cmdApply_Click must
+        ' never read its sender or event args.
+        cmdApply_Click(Nothing, Nothing)
+        Me.Close()
+    End Sub
+
+    Private Sub frmPrefixSuffix_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) _
+        Handles Me.Activated
+        Select Case App.FormatOptions.Columns
+            Case 1, 2
+                Me.Text = App.DialogHelper.DefineFilenamePage("", "", New String() {}) & "" & Text
+                Dim blnFocused As Boolean = cmdOK.Focus()
+                ' When Columns is 1, activating the form applies and closes it at once, with
+                ' no input from the user.
+                If App.FormatOptions.Columns = 1 Then Call cmdOK_Click(Nothing, Nothing)
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' KeyPreview is set on the form, so F1 reaches this handler whichever control has focus.
+    ''' </summary>
+    Private Sub frmPrefixSuffix_KeyUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) _
+            Handles Me.KeyUp
+        ' Handler for F1 KeyUp
+        If eventArgs.KeyData = System.Windows.Forms.Keys.F1 Then App.ControlHelper.DisplayHelp(Me, _MyHelpKey)
+    End Sub
+
+    Private Sub frmPrefixSuffix_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+        Call App.DialogHelper.InitializeMasterForms(Me, "")
+        'change the text ot be friendlier
+        lblPrefix.Text = Strings.Left(Text, InStr(Text, "") - 1) + " :"
+        lblSuffix.Text = Mid(Text, InStr(Text, "") + 1, InStr(Text, "") - InStr(Text, "") - 1) + " :"
+        'set all of the tooltips
+        App.ToolTipHelper.SetToolTips(ToolTip1, New System.Windows.Forms.Control() {cmdApply, cmdCancel, cmdHelp, cmdOK})
+        Call App.ToolTipHelper.CenterChildFormOnParent(Me, -1, -1)
+        'set checkbox for Preview Window to ON
+        Select Case App.FormatOptions.Columns
+            Case 0
+                If App.AppState.IncludeSubfolders Or App.AppState.CounterStart <> -1 Then App.ControlHelper.TurnOnPreview(Me, Me.Name, 1)
+            Case 1, 2
+                App.ControlHelper.TurnOnPreview(Me, CStr(App.FormatOptions.Priority), 2)
+        End Select
+    End Sub
+
+    'highlight the desired field
+    Private Sub txtControl_Enter( _
+        ByVal eventSender As System.Object, _
+        ByVal eventArgs As System.EventArgs) _
+    Handles txtPrefix.Enter, txtSuffix.Enter
+        With CType(eventSender, System.Windows.Forms.TextBox)
+            'select the first character of the textbox
+            .SelectionStart = 0
+            ' The whole text is selected, so typing on entry replaces the old value.
+            .SelectionLength = .Text.Length
+        End With
+    End Sub
+
+    Private Sub txtControl_KeyPress( _
+        ByVal eventSender As System.Object, _
+        ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) _
+    Handles txtPrefix.KeyPress, txtSuffix.KeyPress
+        If InStr("", CStr(eventArgs.KeyChar)) > 0 Then
+            ' Clearing the character and marking the event handled keeps the key out of the
+            ' text box.
+            eventArgs.KeyChar = ChrW(0)
+            eventArgs.Handled = True
+        End If
+    End Sub
+End Class

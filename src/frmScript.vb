@@ -1,0 +1,86 @@
+Imports System.IO
+Imports App
+Public Class frmScript
+	Inherits System.Windows.Forms.Form
+	
+	Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
+		' Columns 0 marks a cancel; Start sets 1 for run all or 2 for step by step.
+		FormatOptions.Columns = 0
+		Me.Close()
+	End Sub
+	
+	Private Sub cmdStart_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdStart.Click
+        Dim mstrFile As String
+		
+		If optDelete.Checked Then
+            mstrFile = DialogHelper.ShowCaption("Delete", "frmScript_1", New String() {lstScript.Text})
+            ' 292 is YesNo + Question + DefaultButton2, so No is the default answer.
+            If MsgBox(mstrFile, 292, DialogHelper.ShowCaption("Delete", "frmScript_2", New String() {})) = MsgBoxResult.Yes Then
+                ' Read the selected item's path before RemoveAt, which changes the selection.
+                File.Delete(CType(lstScript.SelectedItem, clsListWithItemData).ItemTag)
+                lstScript.Items.RemoveAt(lstScript.SelectedIndex)
+                If lstScript.Items.Count > 0 Then lstScript.SelectedIndex = 0
+                ' Called directly so Start is disabled once the last script is deleted and nothing
+                ' is left to select.
+                lstScript_SelectedIndexChanged(lstScript, New System.EventArgs())
+                Call FormatOptions.DisableUndo()
+            End If
+        Else
+            Call ControlHelper.SaveXMLRecent(Me, Me.Name, 1)
+            If optRunAll.Checked = True Then FormatOptions.Columns = 1
+            If optRunSingleSteps.Checked = True Then FormatOptions.Columns = 2
+            ' ItemTag holds the script's full path, not its displayed title.
+            FormatOptions.Description = CType(lstScript.SelectedItem, clsListWithItemData).ItemTag
+            Me.Close()
+        End If
+    End Sub
+
+    Private Sub frmScript_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Load
+        DialogHelper.Startup_Form(Me, "")
+        Call ToolTipHelper.FillToolTips(ToolTip1, New System.Windows.Forms.Control() {cmdCancel, cmdStart})
+        Call ToolTipHelper.aFormSensitivity(Me, -1, -1)
+
+        Dim filelist1() As String
+        Dim i As Integer, sFullName As String, sName As String
+        Dim bEnabled As Boolean
+
+
+        lstScript.Items.Clear()
+        If (Directory.Exists(AppState.FolderPath & "Scripts")) Then
+            filelist1 = Directory.GetFiles(AppState.FolderPath & "Scripts")
+            i = 0
+
+            Do While i < filelist1.Length
+                sFullName = filelist1(i)
+                If sFullName Like "*.xml" Then
+                    ' Files whose title cannot be read are left out of the list without notice.
+                    Try
+                        sName = PathTracker.GetScriptTitle("frmScript", "lstScript_1", sFullName)
+                        lstScript.Items.Add(New clsListWithItemData(sName, sFullName))
+                    Catch ex As Exception
+                    End Try
+                End If
+                i = i + 1
+            Loop
+        End If
+        If lstScript.Items.Count > 0 Then
+            lstScript.SelectedIndex = 0
+            bEnabled = True
+
+            ' With no scripts, Start and the options stay disabled as set in the designer.
+            Call ControlHelper.DisableFormControls(bEnabled, New Object() {cmdStart, optDelete, optRunAll, optRunSingleSteps})
+
+        End If
+
+
+    End Sub
+
+    Private Sub lstScript_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lstScript.SelectedIndexChanged
+        If lstScript.SelectedIndex > -1 Then
+            cmdStart.Enabled = True
+        Else
+            cmdStart.Enabled = False
+        End If
+    End Sub
+
+End Class

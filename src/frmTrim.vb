@@ -1,0 +1,192 @@
+Imports App
+
+Public Class frmTrim
+    ' Класс формы для функции "Обрезка".
+#Region "Методы"
+    Private HelpFile As String = AppState.NameSuffix & "HelpFiles.ini"
+    Private bInit As Boolean = True
+    Private Sub cmdApply_Click(
+        ByVal Sender As Object,
+        ByVal e As EventArgs) Handles cmdApply.Click
+
+        Dim strBuf As String = ""
+        Dim strOptions As String = cmdGetPos.Tag.ToString
+        Select Case strOptions
+            Case "optChrFirst"
+                strBuf = "Строка обрезается начиная с позиции " & CInt(nudPos_0.Value).ToString & ", включая символ этой позиции."
+
+            Case "optChrLast"
+                strBuf = "Строка обрезается по позицию " & CInt(nudPos_1.Value).ToString & ", включая символ этой позиции."
+
+            Case "optChrFromTo"
+                strBuf = "Строка обрезается начиная с позиции " & CInt(nudFrom.Value).ToString & _
+                    ", включая символ этой позиции по " & CInt(nudTo.Value).ToString & ", включая символ этой позиции."
+
+            Case "optDosName"
+                strBuf = "Удаление символов, запрещенных в именах файлов OS DOS."
+
+        End Select
+
+        If (AppState.IncludeSubfolders Or AppState.CounterStart <> -1) And FormatOptions.Columns = 0 Then
+            ControlHelper.f_ToolTipSpecial(Me, Me.Name, 1)
+        End If
+
+        If FormatOptions.Width = 1 Then
+            ControlHelper.f_ToolTipSpecial(Me, "ToolTips", 2)
+        End If
+
+        ' optMaxPath leaves strBuf empty and trims by the nudMaxPath length instead.
+        If cmdGetPos.Tag.ToString = "optMaxPath" Then
+            FileRenamer.f_TrimMaxPath(CInt(nudMaxPath.Value))
+        Else
+            FileRenamer.f_Trim(strBuf)
+        End If
+
+    End Sub
+    Private Sub cmdCancel_Click(
+        ByVal Sender As Object,
+        ByVal e As EventArgs) Handles cmdCancel.Click
+        Me.Close()
+    End Sub
+    Private Sub cmdGetPos_Click(
+        ByVal Sender As Object,
+        ByVal e As EventArgs) Handles cmdGetPos.Click
+
+        Dim frmTemp As New frmGetPos
+        Dim Temp As Decimal
+        Select Case cmdGetPos.Tag.ToString
+            Case "optChrFirst"
+                frmTemp.nudSrc = nudPos_0
+                frmTemp.Tag = "frmTrim_"
+            Case "optChrLast"
+                frmTemp.nudSrc = nudPos_1
+                frmTemp.Tag = "frmTrim_1"
+            Case "optChrFromTo"
+                ' Swap so that From is not greater than To; From 8 and To 3 become 3 and 8.
+                If nudFrom.Value > nudTo.Value Then
+                    Temp = nudFrom.Value
+                    nudFrom.Value = nudTo.Value
+                    nudTo.Value = Temp
+                End If
+                frmTemp.nudFromSrc = nudFrom
+                frmTemp.nudDst = nudTo
+                frmTemp.Tag = "frmTrim_2"
+        End Select
+
+        ' A form shown with ShowDialog is not disposed on close, hence the Dispose below.
+        Dim dlgResult As DialogResult = frmTemp.ShowDialog
+        frmTemp.Dispose()
+    End Sub
+    Private Sub cmdHelp_Click(
+        ByVal Sender As Object,
+        ByVal e As EventArgs) Handles cmdHelp.Click
+
+        ControlHelper.f_HelpFromFile(Me, HelpFile)
+    End Sub
+    Private Sub cmdOK_Click(
+        ByVal Sender As Object,
+        ByVal e As EventArgs) Handles cmdOK.Click
+
+        ' OK is Apply followed by Close.
+        cmdApply_Click(Nothing, Nothing)
+        Me.Close()
+    End Sub
+    Private Sub frmTrim_Activated(
+        ByVal sender As Object,
+        ByVal e As EventArgs) Handles Me.Activated
+        ' The tooltips and the From/To swap run only on the first activation; the Columns block
+        ' below runs on every activation.
+        If bInit Then
+            Select Case FormatOptions.Columns
+                Case 0
+                    If AppState.IncludeSubfolders Or AppState.CounterStart <> -1 Then
+                        ControlHelper.SetToolTip(Me, Me.Name, 1)
+                    End If
+                Case 1, 2
+                    ControlHelper.SetToolTip(Me, CStr(FormatOptions.Priority), 2)
+            End Select
+
+            If nudFrom.Value > nudTo.Value Then
+                Dim Temp As Decimal = nudFrom.Value
+                nudFrom.Value = nudTo.Value
+                nudTo.Value = Temp
+            End If
+            bInit = False
+
+        End If
+
+        Select Case FormatOptions.Columns
+            Case 1, 2
+                Me.Text = DialogHelper.lng("Обрезка") & " | " & Me.Text
+                Dim Temp As Boolean = cmdOK.Focus()
+                ' With Columns = 1 the dialog applies the trim and closes without user input.
+                If FormatOptions.Columns = 1 Then
+                    cmdOK_Click(cmdOK, New System.EventArgs)
+                End If
+
+        End Select
+
+    End Sub
+    Private Sub frmTrim_KeyUp(
+        ByVal sender As Object,
+        ByVal e As KeyEventArgs) Handles Me.KeyUp
+
+        ' The form gets F1 before its controls because KeyPreview is True.
+        If e.KeyData = Keys.F1 Then
+            ControlHelper.f_HelpFromFile(Me, HelpFile)
+        End If
+    End Sub
+    Private Sub frmTrim_Load(
+        ByVal sender As Object,
+        ByVal e As EventArgs) Handles Me.Load
+
+        DialogHelper.SetControlDefault(Me, "")
+        ToolTipHelper.SetToolTip(ToolTip1, cmdApply, cmdCancel, cmdHelp, cmdOK)
+        ToolTipHelper.SetControlMaxWidth(Me, -1, -1)
+
+        ControlHelper.f_RadioButtonLinkControl(optChrFirst, nudPos_0)
+        ControlHelper.f_RadioButtonLinkControl(optChrLast, nudPos_1)
+        ControlHelper.f_RadioButtonLinkControl(optChrFromTo, nudFrom, nudTo)
+        ControlHelper.f_RadioButtonLinkControl(optMaxPath, nudMaxPath)
+
+    End Sub
+    Private Sub optChr_CheckedChanged(
+        ByVal Sender As Object,
+        ByVal e As EventArgs) _
+    Handles optChrFirst.CheckedChanged, optChrLast.CheckedChanged, optChrFromTo.CheckedChanged, optDosName.CheckedChanged, optMaxPath.CheckedChanged
+
+        Dim optTemp As RadioButton = Sender
+        ' CheckedChanged fires for the button being unchecked as well as the one being checked.
+        ' Stopping here makes the work run once per switch.
+        If Not optTemp.Checked Then Exit Sub
+        Dim bEnabled As Boolean = False
+        ' Disable every linked control first, then enable only those of the chosen option.
+        ' optDosName enables nothing.
+        ControlHelper.f_EnabledControl(bEnabled, nudPos_0, nudPos_1, nudFrom, nudTo, cmdGetPos, nudMaxPath)
+        ' cmdGetPos.Tag holds the name of the checked option. cmdApply_Click and cmdGetPos_Click
+        ' choose their action from it, so option names and their Case labels must match.
+        cmdGetPos.Tag = optTemp.Name
+        Select Case optTemp.Name
+            Case "optChrFirst"
+                bEnabled = True
+                ControlHelper.f_EnabledControl(bEnabled, nudPos_0, cmdGetPos)
+                ' Moves cmdGetPos onto the row of the chosen option, 2 pixels above it.
+                cmdGetPos.Top = optChrFirst.Top - 2
+
+            Case "optChrLast"
+                bEnabled = True
+                ControlHelper.f_EnabledControl(bEnabled, nudPos_1, cmdGetPos)
+                cmdGetPos.Top = optChrLast.Top - 2
+
+            Case "optChrFromTo"
+                bEnabled = True
+                ControlHelper.f_EnabledControl(bEnabled, nudFrom, nudTo, cmdGetPos)
+                cmdGetPos.Top = optChrFromTo.Top - 2
+
+            Case "optMaxPath"
+                nudMaxPath.Enabled = True
+        End Select
+
+    End Sub
+#End Region ' Методы
+End Class
