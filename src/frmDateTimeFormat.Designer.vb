@@ -60,11 +60,11 @@ Partial Class frmDateTimeFormat
         Me.cmdFormatOK.ForeColor = System.Drawing.SystemColors.ControlText
         Me.cmdFormatOK.Image = App.Icons.OK_16
         Me.cmdFormatOK.Location = New System.Drawing.Point(90, 140)
-        Me.cmdFormatOK.Name = App.StringTable.GetValue(2332)
+        Me.cmdFormatOK.Name = App.StringTable.GetString(2332)
         Me.cmdFormatOK.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.cmdFormatOK.Size = New System.Drawing.Size(32, 32)
         Me.cmdFormatOK.TabIndex = 16
-        Me.cmdFormatOK.Tag = App.StringTable.GetValue(2355)
+        Me.cmdFormatOK.Tag = App.StringTable.GetString(2355)
         Me.cmdFormatOK.UseVisualStyleBackColor = False
         '
         'cmbType
@@ -74,7 +74,7 @@ Partial Class frmDateTimeFormat
         Me.cmbType.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbType.ForeColor = System.Drawing.SystemColors.WindowText
         Me.cmbType.Location = New System.Drawing.Point(90, 17)
-        Me.cmbType.Name = App.StringTable.GetValue(1928)
+        Me.cmbType.Name = App.StringTable.GetString(1928)
         Me.cmbType.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.cmbType.Size = New System.Drawing.Size(182, 23)
         Me.cmbType.TabIndex = 2
@@ -86,7 +86,7 @@ Partial Class frmDateTimeFormat
         Me.lstFormat.ForeColor = System.Drawing.SystemColors.WindowText
         Me.lstFormat.ItemHeight = 15
         Me.lstFormat.Location = New System.Drawing.Point(90, 44)
-        Me.lstFormat.Name = App.StringTable.GetValue(2382)
+        Me.lstFormat.Name = App.StringTable.GetString(2382)
         Me.lstFormat.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.lstFormat.Size = New System.Drawing.Size(182, 79)
         Me.lstFormat.TabIndex = 4
@@ -98,7 +98,7 @@ Partial Class frmDateTimeFormat
         Me._cmbFormat_0.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me._cmbFormat_0.ForeColor = System.Drawing.SystemColors.WindowText
         Me._cmbFormat_0.Location = New System.Drawing.Point(280, 17)
-        Me._cmbFormat_0.Name = App.StringTable.GetValue(2401)
+        Me._cmbFormat_0.Name = App.StringTable.GetString(2401)
         Me._cmbFormat_0.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me._cmbFormat_0.Size = New System.Drawing.Size(92, 23)
         Me._cmbFormat_0.TabIndex = 22
@@ -114,7 +114,7 @@ Partial Class frmDateTimeFormat
         Me.txtFormat.ForeColor = System.Drawing.SystemColors.WindowText
         Me.txtFormat.Location = New System.Drawing.Point(90, 20)
         Me.txtFormat.MaxLength = 0
-        Me.txtFormat.Name = App.StringTable.GetValue(1615)
+        Me.txtFormat.Name = App.StringTable.GetString(1615)
         Me.txtFormat.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.txtFormat.Size = New System.Drawing.Size(182, 21)
         Me.txtFormat.TabIndex = 13
@@ -126,11 +126,11 @@ Partial Class frmDateTimeFormat
         Me.cmdFormatCancel.ForeColor = System.Drawing.SystemColors.ControlText
         Me.cmdFormatCancel.Image = App.Icons.Cancel_16
         Me.cmdFormatCancel.Location = New System.Drawing.Point(130, 140)
-        Me.cmdFormatCancel.Name = App.StringTable.GetValue(2426)
+        Me.cmdFormatCancel.Name = App.StringTable.GetString(2426)
         Me.cmdFormatCancel.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.cmdFormatCancel.Size = New System.Drawing.Size(32, 32)
         Me.cmdFormatCancel.TabIndex = 17
-        Me.cmdFormatCancel.Tag = App.StringTable.GetValue(2457)
+        Me.cmdFormatCancel.Tag = App.StringTable.GetString(2457)
         Me.cmdFormatCancel.UseVisualStyleBackColor = False
         '
         'lblFormat
@@ -140,11 +140,11 @@ Partial Class frmDateTimeFormat
         Me.lblFormat.Cursor = System.Windows.Forms.Cursors.Default
         Me.lblFormat.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lblFormat.Location = New System.Drawing.Point(10, 20)
-        Me.lblFormat.Name = App.StringTable.GetValue(1727)
+        Me.lblFormat.Name = App.StringTable.GetString(1727)
         Me.lblFormat.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.lblFormat.Size = New System.Drawing.Size(14, 15)
         Me.lblFormat.TabIndex = 12
-        Me.lblFormat.Text = App.StringTable.GetValue(275)
+        Me.lblFormat.Text = App.StringTable.GetString(275)
         '
         'lblPre
         '
@@ -153,12 +153,12 @@ Partial Class frmDateTimeFormat
         Me.lblPre.Cursor = System.Windows.Forms.Cursors.Default
         Me.lblPre.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lblPre.Location = New System.Drawing.Point(10, 70)
-        Me.lblPre.Name = App.StringTable.GetValue(2492)
+        Me.lblPre.Name = App.StringTable.GetString(2492)
         Me.lblPre.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.lblPre.Size = New System.Drawing.Size(14, 15)
         Me.lblPre.TabIndex = 14
-        Me.lblPre.Tag = App.StringTable.GetValue(2505)
-        Me.lblPre.Text = App.StringTable.GetValue(275)
+        Me.lblPre.Tag = App.StringTable.GetString(2505)
+        Me.lblPre.Text = App.StringTable.GetString(275)
         '
         'lblPreview
         '
@@ -167,7 +167,7 @@ Partial Class frmDateTimeFormat
         Me.lblPreview.Cursor = System.Windows.Forms.Cursors.Default
         Me.lblPreview.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lblPreview.Location = New System.Drawing.Point(90, 70)
-        Me.lblPreview.Name = App.StringTable.GetValue(2520)
+        Me.lblPreview.Name = App.StringTable.GetString(2520)
         Me.lblPreview.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.lblPreview.Size = New System.Drawing.Size(181, 56)
         Me.lblPreview.TabIndex = 15
@@ -181,7 +181,7 @@ Partial Class frmDateTimeFormat
         Me.fraBtnBar.Cursor = System.Windows.Forms.Cursors.Default
         Me.fraBtnBar.ForeColor = System.Drawing.SystemColors.ControlText
         Me.fraBtnBar.Location = New System.Drawing.Point(280, 44)
-        Me.fraBtnBar.Name = App.StringTable.GetValue(2541)
+        Me.fraBtnBar.Name = App.StringTable.GetString(2541)
         Me.fraBtnBar.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.fraBtnBar.Size = New System.Drawing.Size(32, 102)
         Me.fraBtnBar.TabIndex = 7
@@ -193,7 +193,7 @@ Partial Class frmDateTimeFormat
         Me.cmdFormatDel.ForeColor = System.Drawing.SystemColors.ControlText
         Me.cmdFormatDel.Image = App.Icons.Remove
         Me.cmdFormatDel.Location = New System.Drawing.Point(0, 60)
-        Me.cmdFormatDel.Name = App.StringTable.GetValue(2560)
+        Me.cmdFormatDel.Name = App.StringTable.GetString(2560)
         Me.cmdFormatDel.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.cmdFormatDel.Size = New System.Drawing.Size(25, 25)
         Me.cmdFormatDel.TabIndex = 10
@@ -206,7 +206,7 @@ Partial Class frmDateTimeFormat
         Me.cmdFormatEdit.ForeColor = System.Drawing.SystemColors.ControlText
         Me.cmdFormatEdit.Image = App.Icons.EditMan
         Me.cmdFormatEdit.Location = New System.Drawing.Point(0, 30)
-        Me.cmdFormatEdit.Name = App.StringTable.GetValue(2585)
+        Me.cmdFormatEdit.Name = App.StringTable.GetString(2585)
         Me.cmdFormatEdit.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.cmdFormatEdit.Size = New System.Drawing.Size(25, 25)
         Me.cmdFormatEdit.TabIndex = 9
@@ -219,7 +219,7 @@ Partial Class frmDateTimeFormat
         Me.cmdFormatAdd.ForeColor = System.Drawing.SystemColors.ControlText
         Me.cmdFormatAdd.Image = App.Icons.Add
         Me.cmdFormatAdd.Location = New System.Drawing.Point(0, 0)
-        Me.cmdFormatAdd.Name = App.StringTable.GetValue(2612)
+        Me.cmdFormatAdd.Name = App.StringTable.GetString(2612)
         Me.cmdFormatAdd.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.cmdFormatAdd.Size = New System.Drawing.Size(25, 25)
         Me.cmdFormatAdd.TabIndex = 8
@@ -236,7 +236,7 @@ Partial Class frmDateTimeFormat
         Me.fraEdit.Controls.Add(Me.lblPreview)
         Me.fraEdit.ForeColor = System.Drawing.SystemColors.ControlText
         Me.fraEdit.Location = New System.Drawing.Point(12, 3)
-        Me.fraEdit.Name = App.StringTable.GetValue(2637)
+        Me.fraEdit.Name = App.StringTable.GetString(2637)
         Me.fraEdit.Padding = New System.Windows.Forms.Padding(0)
         Me.fraEdit.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.fraEdit.Size = New System.Drawing.Size(321, 182)
@@ -261,7 +261,7 @@ Partial Class frmDateTimeFormat
         Me.fraOverview.Controls.Add(Me.lblFormats)
         Me.fraOverview.ForeColor = System.Drawing.SystemColors.ControlText
         Me.fraOverview.Location = New System.Drawing.Point(12, 3)
-        Me.fraOverview.Name = App.StringTable.GetValue(2652)
+        Me.fraOverview.Name = App.StringTable.GetString(2652)
         Me.fraOverview.Padding = New System.Windows.Forms.Padding(0)
         Me.fraOverview.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.fraOverview.Size = New System.Drawing.Size(321, 181)
@@ -276,7 +276,7 @@ Partial Class frmDateTimeFormat
         Me.cmdCancel.ForeColor = System.Drawing.SystemColors.ControlText
         Me.cmdCancel.Image = App.Icons.Cancel_16
         Me.cmdCancel.Location = New System.Drawing.Point(130, 140)
-        Me.cmdCancel.Name = App.StringTable.GetValue(994)
+        Me.cmdCancel.Name = App.StringTable.GetString(994)
         Me.cmdCancel.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.cmdCancel.Size = New System.Drawing.Size(32, 32)
         Me.cmdCancel.TabIndex = 24
@@ -290,7 +290,7 @@ Partial Class frmDateTimeFormat
         Me.cmdOK.ForeColor = System.Drawing.SystemColors.ControlText
         Me.cmdOK.Image = App.Icons.OK_16
         Me.cmdOK.Location = New System.Drawing.Point(90, 140)
-        Me.cmdOK.Name = App.StringTable.GetValue(672)
+        Me.cmdOK.Name = App.StringTable.GetString(672)
         Me.cmdOK.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.cmdOK.Size = New System.Drawing.Size(32, 32)
         Me.cmdOK.TabIndex = 23
@@ -304,7 +304,7 @@ Partial Class frmDateTimeFormat
         Me._cmbFormat_1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me._cmbFormat_1.ForeColor = System.Drawing.SystemColors.WindowText
         Me._cmbFormat_1.Location = New System.Drawing.Point(280, 17)
-        Me._cmbFormat_1.Name = App.StringTable.GetValue(2675)
+        Me._cmbFormat_1.Name = App.StringTable.GetString(2675)
         Me._cmbFormat_1.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me._cmbFormat_1.Size = New System.Drawing.Size(92, 23)
         Me._cmbFormat_1.TabIndex = 21
@@ -317,7 +317,7 @@ Partial Class frmDateTimeFormat
         Me._cmbFormat_2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me._cmbFormat_2.ForeColor = System.Drawing.SystemColors.WindowText
         Me._cmbFormat_2.Location = New System.Drawing.Point(280, 17)
-        Me._cmbFormat_2.Name = App.StringTable.GetValue(2700)
+        Me._cmbFormat_2.Name = App.StringTable.GetString(2700)
         Me._cmbFormat_2.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me._cmbFormat_2.Size = New System.Drawing.Size(92, 23)
         Me._cmbFormat_2.TabIndex = 20
@@ -330,7 +330,7 @@ Partial Class frmDateTimeFormat
         Me._cmbFormat_3.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me._cmbFormat_3.ForeColor = System.Drawing.SystemColors.WindowText
         Me._cmbFormat_3.Location = New System.Drawing.Point(280, 17)
-        Me._cmbFormat_3.Name = App.StringTable.GetValue(2725)
+        Me._cmbFormat_3.Name = App.StringTable.GetString(2725)
         Me._cmbFormat_3.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me._cmbFormat_3.Size = New System.Drawing.Size(92, 23)
         Me._cmbFormat_3.TabIndex = 19
@@ -343,7 +343,7 @@ Partial Class frmDateTimeFormat
         Me._cmbFormat_4.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me._cmbFormat_4.ForeColor = System.Drawing.SystemColors.WindowText
         Me._cmbFormat_4.Location = New System.Drawing.Point(280, 17)
-        Me._cmbFormat_4.Name = App.StringTable.GetValue(2750)
+        Me._cmbFormat_4.Name = App.StringTable.GetString(2750)
         Me._cmbFormat_4.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me._cmbFormat_4.Size = New System.Drawing.Size(92, 23)
         Me._cmbFormat_4.TabIndex = 18
@@ -356,11 +356,11 @@ Partial Class frmDateTimeFormat
         Me.lblType.Cursor = System.Windows.Forms.Cursors.Default
         Me.lblType.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lblType.Location = New System.Drawing.Point(10, 20)
-        Me.lblType.Name = App.StringTable.GetValue(2775)
+        Me.lblType.Name = App.StringTable.GetString(2775)
         Me.lblType.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.lblType.Size = New System.Drawing.Size(14, 15)
         Me.lblType.TabIndex = 1
-        Me.lblType.Text = App.StringTable.GetValue(275)
+        Me.lblType.Text = App.StringTable.GetString(275)
         '
         'lblFormats
         '
@@ -369,11 +369,11 @@ Partial Class frmDateTimeFormat
         Me.lblFormats.Cursor = System.Windows.Forms.Cursors.Default
         Me.lblFormats.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lblFormats.Location = New System.Drawing.Point(10, 50)
-        Me.lblFormats.Name = App.StringTable.GetValue(2790)
+        Me.lblFormats.Name = App.StringTable.GetString(2790)
         Me.lblFormats.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.lblFormats.Size = New System.Drawing.Size(14, 15)
         Me.lblFormats.TabIndex = 3
-        Me.lblFormats.Text = App.StringTable.GetValue(275)
+        Me.lblFormats.Text = App.StringTable.GetString(275)
         '
         'cmdHelp
         '
@@ -382,7 +382,7 @@ Partial Class frmDateTimeFormat
         Me.cmdHelp.ForeColor = System.Drawing.SystemColors.ControlText
         Me.cmdHelp.Image = App.Icons.Help_Large
         Me.cmdHelp.Location = New System.Drawing.Point(346, 11)
-        Me.cmdHelp.Name = App.StringTable.GetValue(514)
+        Me.cmdHelp.Name = App.StringTable.GetString(514)
         Me.cmdHelp.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.cmdHelp.Size = New System.Drawing.Size(46, 46)
         Me.cmdHelp.TabIndex = 33
@@ -397,13 +397,13 @@ Partial Class frmDateTimeFormat
         Me.Controls.Add(Me.cmdHelp)
         Me.Controls.Add(Me.fraEdit)
         Me.Controls.Add(Me.fraOverview)
-        Me.Font = New System.Drawing.Font(App.StringTable.GetValue(182), 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Font = New System.Drawing.Font(App.StringTable.GetString(182), 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
-        Me.Name = App.StringTable.GetValue(2811)
+        Me.Name = App.StringTable.GetString(2811)
         Me.ShowIcon = False
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
-        Me.Text = App.StringTable.GetValue(275)
+        Me.Text = App.StringTable.GetString(275)
         Me.fraBtnBar.ResumeLayout(False)
         Me.fraEdit.ResumeLayout(False)
         Me.fraEdit.PerformLayout()

@@ -4,14 +4,14 @@ Imports System.Globalization
 Public NotInheritable Class frmDateTimeFormat
 
     Public myParentForm As Form
-    Private sHelpFile As String = App.AppState.NameSuffix & App.StringTable.GetValue(2930)
+    Private sHelpFile As String = App.AppState.NameSuffix & App.StringTable.GetString(2930)
 
     Private Sub LoadTypes()
         'Take over the types of the parent form
-        Dim objItems(CType(myParentForm.Controls.Item(App.StringTable.GetValue(1928)), ComboBox).Items.Count - 1) As Object
-        CType(myParentForm.Controls.Item(App.StringTable.GetValue(1928)), ComboBox).Items.CopyTo(objItems, 0)
+        Dim objItems(CType(myParentForm.Controls.Item(App.StringTable.GetString(1928)), ComboBox).Items.Count - 1) As Object
+        CType(myParentForm.Controls.Item(App.StringTable.GetString(1928)), ComboBox).Items.CopyTo(objItems, 0)
         cmbType.Items.AddRange(objItems)
-        cmbType.SelectedIndex = CType(myParentForm.Controls.Item(App.StringTable.GetValue(1928)), ComboBox).SelectedIndex
+        cmbType.SelectedIndex = CType(myParentForm.Controls.Item(App.StringTable.GetString(1928)), ComboBox).SelectedIndex
     End Sub
 
     Private Sub cmbType_SelectedIndexChanged(ByVal sender As Object, ByVal eventArgs As EventArgs) Handles cmbType.SelectedIndexChanged
@@ -32,10 +32,10 @@ Public NotInheritable Class frmDateTimeFormat
 
         For i = 1 To objTmpColl.Count
 
-            lstFormat.Items.Add(D.Now.ToString(objTmpColl.Item(i).ToString, New CultureInfo(App.StringTable.GetValue(2255))))
+            lstFormat.Items.Add(D.Now.ToString(objTmpColl.Item(i).ToString, New CultureInfo(App.StringTable.GetString(2255))))
             ' Preselects the pattern the parent already holds. With duplicates the last match
             ' wins, and with no match the first entry is selected.
-            If objTmpColl.Item(i).ToString = CType(myParentForm.Controls.Item(App.StringTable.GetValue(1615)), TextBox).Text Then
+            If objTmpColl.Item(i).ToString = CType(myParentForm.Controls.Item(App.StringTable.GetString(1615)), TextBox).Text Then
                 iTmpLstIndex = i - 1
             End If
 
@@ -69,7 +69,7 @@ Public NotInheritable Class frmDateTimeFormat
 
     Private Sub cmdFormatAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFormatAdd.Click
         'Add own format
-        cmdFormatOK.Tag = App.StringTable.GetValue(2846)
+        cmdFormatOK.Tag = App.StringTable.GetString(2846)
         ' Clearing the text fires TextChanged, which disables OK until a usable pattern is typed.
         txtFormat.Text = ""
         fraOverview.Visible = False
@@ -89,7 +89,7 @@ Public NotInheritable Class frmDateTimeFormat
         Dim iHandle As Integer
         ' 292 is 4 + 32 + 256: Yes/No buttons, question icon, and No as the default button. A
         ' return of 6 means Yes.
-        iHandle = MsgBox(App.DialogHelper.GetText(App.StringTable.GetValue(1524), App.StringTable.GetValue(2853)), 292, App.DialogHelper.GetText(App.StringTable.GetValue(1524), App.StringTable.GetValue(2884)))
+        iHandle = MsgBox(App.DialogHelper.GetText(App.StringTable.GetString(1524), App.StringTable.GetString(2853)), 292, App.DialogHelper.GetText(App.StringTable.GetString(1524), App.StringTable.GetString(2884)))
 
         If iHandle <> 6 Then Exit Sub
         ' OperationLists holds VB Collections, which are 1-based, so list index + 1 addresses the
@@ -102,7 +102,7 @@ Public NotInheritable Class frmDateTimeFormat
 
     Private Sub cmdFormatEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFormatEdit.Click
         'Edit selected format
-        cmdFormatOK.Tag = App.StringTable.GetValue(2921)
+        cmdFormatOK.Tag = App.StringTable.GetString(2921)
         txtFormat.Text = App.AppState.OperationLists(4).Item(lstFormat.SelectedIndex + 1).ToString()
         fraOverview.Visible = False
         fraEdit.Visible = True
@@ -113,13 +113,13 @@ Public NotInheritable Class frmDateTimeFormat
     Private Sub cmdFormatOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFormatOK.Click
         'Save informations about any user-specific format
         Select Case cmdFormatOK.Tag.ToString
-            Case (App.StringTable.GetValue(2846))
+            Case (App.StringTable.GetString(2846))
                 'Add new format
                 App.CollectionBuilder.AddItem(App.AppState.OperationLists(4), txtFormat.Text, txtFormat.Text)
                 cmbType_SelectedIndexChanged(cmbType, New System.EventArgs())
                 ' Selects the last list entry, zero-based. With 5 formats, the index is 4.
                 lstFormat.SelectedIndex = CInt(App.AppState.OperationLists(4).Count - 1)
-            Case (App.StringTable.GetValue(2921))
+            Case (App.StringTable.GetString(2921))
                 'Save edited format
                 App.AppState.OperationLists(4).Remove(lstFormat.SelectedIndex + 1)
                 App.CollectionBuilder.AddItem(App.AppState.OperationLists(4), txtFormat.Text, txtFormat.Text)
@@ -135,8 +135,8 @@ Public NotInheritable Class frmDateTimeFormat
 
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
         'Ok
-        CType(myParentForm.Controls.Item(App.StringTable.GetValue(1928)), ComboBox).SelectedIndex = cmbType.SelectedIndex
-        CType(myParentForm.Controls.Item(App.StringTable.GetValue(1615)), TextBox).Text = App.AppState.OperationLists(cmbType.SelectedIndex).Item(lstFormat.SelectedIndex + 1).ToString()
+        CType(myParentForm.Controls.Item(App.StringTable.GetString(1928)), ComboBox).SelectedIndex = cmbType.SelectedIndex
+        CType(myParentForm.Controls.Item(App.StringTable.GetString(1615)), TextBox).Text = App.AppState.OperationLists(cmbType.SelectedIndex).Item(lstFormat.SelectedIndex + 1).ToString()
         Me.Close()
 
     End Sub
@@ -177,7 +177,7 @@ Public NotInheritable Class frmDateTimeFormat
         Dim KeyAscii As Integer = Asc(e.KeyChar)
 
         'Special chars are rejected at input
-        If (InStr(App.StringTable.GetValue(2266), Chr(KeyAscii))) > 0 Then
+        If (InStr(App.StringTable.GetString(2266), Chr(KeyAscii))) > 0 Then
             ' A zero character is marked handled below, so the rejected key never reaches the text
             ' box.
             KeyAscii = 0
@@ -207,7 +207,7 @@ Public NotInheritable Class frmDateTimeFormat
         If txtFormat.Text.Trim = "" Then Exit Sub
 
         Try
-            lblPreview.Text = DateTime.Now().ToString(txtFormat.Text, New CultureInfo(App.StringTable.GetValue(2255)))
+            lblPreview.Text = DateTime.Now().ToString(txtFormat.Text, New CultureInfo(App.StringTable.GetString(2255)))
             cmdFormatOK.Enabled = True
         Catch ex As Exception
             'In case of any errors - we do nothing

@@ -47,7 +47,7 @@ Public Class frmFileList
         If optOutputPathOnce.Checked Then
             ' The directory header is written only when SubItems(1) differs from the previous
             ' item. Sorting keeps each directory's files together so its header appears once.
-            colApply.Sort(AddressOf New clsListViewSorter(0, SortOrder.Ascending).Compare)
+            colApply.Sort(AddressOf New clsListViewSorter(0, Windows.Forms.SortOrder.Ascending).Compare)
         End If
 
         'Add data lines

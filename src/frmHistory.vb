@@ -90,7 +90,7 @@ Public Class frmHistory
         End Try
     End Sub
 
-    Private Sub SortListview(ByRef column As Integer, Optional ByVal SortOrder As SortOrder = SortOrder.None)
+    Private Sub SortListview(ByRef column As Integer, Optional ByVal SortOrder As SortOrder = Windows.Forms.SortOrder.None)
         ' Static, so it keeps the last sorted column between calls; clicking that column again
         ' while ascending turns it descending.
         Static Listbox_SortColumn As Integer
@@ -208,7 +208,7 @@ Public Class frmHistory
             ' checked again.
             DeleteHistoryFile()
             DisplayHistoryFile()
-            SortListview(0, SortOrder.Descending)
+            SortListview(0, Windows.Forms.SortOrder.Descending)
             On Error GoTo 0
         End If
 
@@ -242,7 +242,7 @@ ErrorMessage:
         Call DisplayHistoryFile()
 
         'Sort history file by time stamp descending
-        Call SortListview(intIndex, SortOrder.Descending)
+        Call SortListview(intIndex, Windows.Forms.SortOrder.Descending)
     End Sub
 
     Private Sub lstFiles_Click(sender As Object, e As EventArgs) Handles lstFiles.Click

@@ -191,11 +191,11 @@ Partial Public NotInheritable Class frmID3Data
 		' still returns True.
 		If blnDataChanged = True And blnPerformCloseAction = True Then
 			
-			strPromptLabel = StringTable.GetText(1524)
-			strPrompt = StringTable.GetText(10525)
+			strPromptLabel = StringTable.GetString(1524)
+			strPrompt = StringTable.GetString(10525)
 			strReturnCode = DialogHelper.FormatStringForReturnCode(strPromptLabel, strPrompt)
-			strTitleLabel = StringTable.GetText(1524)
-			strTitle = StringTable.GetText(6318)
+			strTitleLabel = StringTable.GetString(1524)
+			strTitle = StringTable.GetString(6318)
 			intResult = MsgBox(strReturnCode, MsgBoxStyle.Question + MsgBoxStyle.YesNo, DialogHelper.FormatStringForReturnCode(strTitleLabel, strTitle))
 			If intResult = MsgBoxResult.Yes Then
 				
@@ -217,11 +217,11 @@ Partial Public NotInheritable Class frmID3Data
 		
 		' Green means the field is kept, red means it is cleared, and any other text means a
 		' pattern.
-		If ctlControl.Text = StringTable.GetText(2172) & mnuKeep.Text & StringTable.GetText(8360) Then
+		If ctlControl.Text = StringTable.GetString(2172) & mnuKeep.Text & StringTable.GetString(8360) Then
 			
 			ctlControl.BackColor = Color.LightGreen
 			
-		ElseIf ctlControl.Text = StringTable.GetText(2172) & mnuDelete.Text & StringTable.GetText(8360) Then
+		ElseIf ctlControl.Text = StringTable.GetString(2172) & mnuDelete.Text & StringTable.GetString(8360) Then
 			
 			ctlControl.BackColor = Color.Red
 			
@@ -274,9 +274,9 @@ Partial Public NotInheritable Class frmID3Data
 				' Tag must not be Nothing, or ToString throws. Here Tag holds the keep marker, the
 				' clear marker or a pattern.
 				strControlTagValue = ctlParameter.Tag.ToString
-				If strControlTagValue = StringTable.GetText(2172) & mnuKeep.Text & StringTable.GetText(8360) Then
+				If strControlTagValue = StringTable.GetString(2172) & mnuKeep.Text & StringTable.GetString(8360) Then
 					
-				ElseIf strControlTagValue = StringTable.GetText(2172) & mnuDelete.Text & StringTable.GetText(8360) Then 'SET FIELD TO EMPTY
+				ElseIf strControlTagValue = StringTable.GetString(2172) & mnuDelete.Text & StringTable.GetString(8360) Then 'SET FIELD TO EMPTY
 					
 					If TypeOf ctlParameter Is TextBox Then
 						
@@ -295,12 +295,12 @@ Partial Public NotInheritable Class frmID3Data
 						' Rewrites Tag for good, turning the keep marker inside the pattern into
 						' the placeholder from text 10560. A later call finds the placeholder
 						' already in place.
-						ctlParameter.Tag = Replace(ctlParameter.Tag.ToString, StringTable.GetText(2172) & mnuKeep.Text & StringTable.GetText(8360), StringTable.GetText(10560))
+						ctlParameter.Tag = Replace(ctlParameter.Tag.ToString, StringTable.GetString(2172) & mnuKeep.Text & StringTable.GetString(8360), StringTable.GetString(10560))
 						' Puts the current text in place of the placeholder, matching it in any
 						' case, then expands the pattern for the current file. For example, a
 						' pattern of the keep marker plus " (Live)" on "Song" becomes "Song
 						' (Live)" before expansion. _entryIndex must point into _entryCollection.
-						ctlParameter.Text = FileRenamer.ReplaceString(AppState.MainForm.lstFiles.Items(_entryCollection(_entryIndex).ToString).Index, Replace(ctlParameter.Tag.ToString, StringTable.GetText(10560), ctlParameter.Text, Compare:=CompareMethod.Text))
+						ctlParameter.Text = FileRenamer.ReplaceString(AppState.MainForm.lstFiles.Items(_entryCollection(_entryIndex).ToString).Index, Replace(ctlParameter.Tag.ToString, StringTable.GetString(10560), ctlParameter.Text, Compare:=CompareMethod.Text))
 						
 					ElseIf TypeOf ctlParameter Is ComboBox Then
 						

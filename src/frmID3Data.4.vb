@@ -149,7 +149,7 @@ Partial Public Class frmID3Data
         '----------------------------------------------------------------------
 
         'Get ButtonArray.
-        _controlArray = CType(clsControlArrays.getControlArray(Me, StringTable.gv(11011)), System.Windows.Forms.Button())
+        _controlArray = CType(clsControlArrays.getControlArray(Me, StringTable.GetString(11011)), System.Windows.Forms.Button())
 
         Dim i As Integer
         Dim strSetting As String
@@ -161,11 +161,11 @@ Partial Public Class frmID3Data
         ToolTipHelper.SetToolTips(ToolTip1, New System.Windows.Forms.Control() {cmdApply, cmdCancel, cmdHelp})
         ' Both copy buttons get the same text pieces, with the last two arguments swapped between
         ' them.
-        ToolTip1.SetToolTip(cmdCopyData_1, DialogHelper.GetText(StringTable.gv(11042), StringTable.gv(11057), StringTable.gv(11086), StringTable.gv(11097)))
-        ToolTip1.SetToolTip(cmdCopyData_2, DialogHelper.GetText(StringTable.gv(11042), StringTable.gv(11057), StringTable.gv(11097), StringTable.gv(11086)))
+        ToolTip1.SetToolTip(cmdCopyData_1, DialogHelper.GetText(StringTable.GetString(11042), StringTable.GetString(11057), StringTable.GetString(11086), StringTable.GetString(11097)))
+        ToolTip1.SetToolTip(cmdCopyData_2, DialogHelper.GetText(StringTable.GetString(11042), StringTable.GetString(11057), StringTable.GetString(11097), StringTable.GetString(11086)))
 
         'Copy Capitalisation-Menu without keyboard-shortcuts.
-        mnuCapitalization.Text = Replace(AppState.MainForm.mnuRename04.Text, StringTable.gv(11008), "")
+        mnuCapitalization.Text = Replace(AppState.MainForm.mnuRename04.Text, StringTable.GetString(11008), "")
 
 
         'Position Form.
@@ -181,21 +181,21 @@ Partial Public Class frmID3Data
         ' checked separately for the ID3Data menu and the Capitalization menu, and empty settings
         ' add no item.
         For i = 1 To 1000
-            strSetting = DialogHelper.GetText(StringTable.gv(6627), StringTable.gv(6769) & i.ToString())
+            strSetting = DialogHelper.GetText(StringTable.GetString(6627), StringTable.GetString(6769) & i.ToString())
             If strSetting <> "" Then
                 mnuItem1 = New System.Windows.Forms.ToolStripMenuItem()
                 ' Text after the first separator becomes the caption, and the part before it
                 ' becomes the Tag. With the separator at position 5, characters 1 to 4 go to Tag
                 ' and characters 6 onward go to Text.
-                mnuItem1.Text = Mid(strSetting, InStr(strSetting, StringTable.gv(6570)) + 1)
-                mnuItem1.Tag = Strings.Left(strSetting, InStr(strSetting, StringTable.gv(6570)) - 1)
+                mnuItem1.Text = Mid(strSetting, InStr(strSetting, StringTable.GetString(6570)) + 1)
+                mnuItem1.Tag = Strings.Left(strSetting, InStr(strSetting, StringTable.GetString(6570)) - 1)
                 mnuID3Data.DropDownItems.Add(mnuItem1)
             End If
-            strSetting = DialogHelper.GetText(StringTable.gv(6627), StringTable.gv(11108) & i.ToString())
+            strSetting = DialogHelper.GetText(StringTable.GetString(6627), StringTable.GetString(11108) & i.ToString())
             If strSetting <> "" Then
                 mnuItem2 = New System.Windows.Forms.ToolStripMenuItem()
-                mnuItem2.Text = Mid(strSetting, InStr(strSetting, StringTable.gv(6570)) + 1)
-                mnuItem2.Tag = Strings.Left(strSetting, InStr(strSetting, StringTable.gv(6570)) - 1)
+                mnuItem2.Text = Mid(strSetting, InStr(strSetting, StringTable.GetString(6570)) + 1)
+                mnuItem2.Tag = Strings.Left(strSetting, InStr(strSetting, StringTable.GetString(6570)) - 1)
                 mnuCapitalization.DropDownItems.Add(mnuItem2)
             End If
         Next i
@@ -210,7 +210,7 @@ Partial Public Class frmID3Data
 
         ' The clicked item's Tag appears twice in the built text, between the prefix, middle and
         ' suffix pieces.
-        ApplyContextText(StringTable.gv(2172) & strTag & StringTable.gv(11145) & strTag & StringTable.gv(8360))
+        ApplyContextText(StringTable.GetString(2172) & strTag & StringTable.GetString(11145) & strTag & StringTable.GetString(8360))
     End Sub
 
     Private Sub OnContextMenuOpening(ByVal eventSender As Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles mnuContextButtons.Opening
@@ -225,7 +225,7 @@ Partial Public Class frmID3Data
     End Sub
 
     Public Sub mnuDelete_Click(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles mnuDelete.Click
-        ApplyContextText(StringTable.gv(2172) & mnuDelete.Text & StringTable.gv(8360))
+        ApplyContextText(StringTable.GetString(2172) & mnuDelete.Text & StringTable.GetString(8360))
     End Sub
 
 	Public Sub mnuID3DataItem_Click(ByVal eventSender As Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles mnuID3Data.DropDownItemClicked
@@ -233,7 +233,7 @@ Partial Public Class frmID3Data
 	End Sub
 	
 	Public Sub mnuKeep_Click(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles mnuKeep.Click
-		ApplyContextText(StringTable.gv(2172) & mnuKeep.Text & StringTable.gv(8360))
+		ApplyContextText(StringTable.GetString(2172) & mnuKeep.Text & StringTable.GetString(8360))
     End Sub
 
     Public Sub mnuNamePart_Click(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles mnuNamePart.Click
@@ -245,41 +245,41 @@ Partial Public Class frmID3Data
 
         ' A name not listed here leaves TargetControl unassigned before the dialog is shown.
         Select Case mnuContextButtons.Tag.ToString()
-            Case StringTable.gv(9856)
+            Case StringTable.GetString(9856)
                 Create_Control.TargetControl = txtTrack_1
-            Case StringTable.gv(9823)
+            Case StringTable.GetString(9823)
                 Create_Control.TargetControl = txtArtist_1
-            Case StringTable.gv(9790)
+            Case StringTable.GetString(9790)
                 Create_Control.TargetControl = txtSongTitle_1
-            Case StringTable.gv(9757)
+            Case StringTable.GetString(9757)
                 Create_Control.TargetControl = txtAlbum_1
-            Case StringTable.gv(9724)
+            Case StringTable.GetString(9724)
                 Create_Control.TargetControl = txtYear_1
-            Case StringTable.gv(9691)
+            Case StringTable.GetString(9691)
                 Create_Control.TargetControl = txtComment_1
 
                 ' Version 2
-            Case StringTable.gv(8998)
+            Case StringTable.GetString(8998)
                 Create_Control.TargetControl = txtTrack_2
-            Case StringTable.gv(8965)
+            Case StringTable.GetString(8965)
                 Create_Control.TargetControl = txtArtist_2
-            Case StringTable.gv(8932)
+            Case StringTable.GetString(8932)
                 Create_Control.TargetControl = txtSongTitle_2
-            Case StringTable.gv(8897)
+            Case StringTable.GetString(8897)
                 Create_Control.TargetControl = txtAlbum_2
-            Case StringTable.gv(8862)
+            Case StringTable.GetString(8862)
                 Create_Control.TargetControl = txtYear_2
-            Case StringTable.gv(8827)
+            Case StringTable.GetString(8827)
                 Create_Control.TargetControl = txtComment_2
-            Case StringTable.gv(8792)
+            Case StringTable.GetString(8792)
                 Create_Control.TargetControl = txtComposer_2
-            Case StringTable.gv(8757)
+            Case StringTable.GetString(8757)
                 Create_Control.TargetControl = txtLyricist_2
-            Case StringTable.gv(8722)
+            Case StringTable.GetString(8722)
                 Create_Control.TargetControl = txtOrgArtist_2
-            Case StringTable.gv(8687)
+            Case StringTable.GetString(8687)
                 Create_Control.TargetControl = txtOrgAlbum_2
-            Case StringTable.gv(8462)
+            Case StringTable.GetString(8462)
                 Create_Control.TargetControl = txtCopyright_2
         End Select
 

@@ -307,8 +307,8 @@ Partial Public Class frmMain
         Next i
     End Sub
 
-    Public WithEvents mnuDelList As ToolStripMenuItem, mnuDelList1 As ToolStripMenuItem, mnuDelList2 As ToolStripMenuItem, mnuDelList3 As ToolStripMenuItem
-    Public WithEvents mnuViewDetails As ToolStripMenuItem, mnuViewIconSizeMain As ToolStripMenuItem, mnuViewPreview As ToolStripMenuItem, mnuViewSorting As ToolStripMenuItem
-    Public WithEvents mnuEditMan As ToolStripMenuItem, mnuID3Data1 As ToolStripMenuItem
+    Public WithEvents mnuDelList As ToolStripMenuItem
+    Public WithEvents mnuViewDetails As ToolStripMenuItem
+    Public WithEvents mnuEditMan As ToolStripMenuItem
 
 End Class 'frmMain

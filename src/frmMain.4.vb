@@ -19,7 +19,7 @@ Partial Public NotInheritable Class frmMain
 
         HideExtraColumns()
 
-        Me.stbMain.Items(gv(6457)).Text = App.DialogHelper.cjv(gv(10590), gv(21196))
+        Me.stbMain.Items(GetString(6457)).Text = App.DialogHelper.cjv(GetString(10590), GetString(21196))
         Me.stbMain.Refresh()
 
         'enable/disable the most important menu items and toolbar buttons based on the list content
@@ -40,7 +40,7 @@ Partial Public NotInheritable Class frmMain
             Select Case Me.tlsMain.Items(i).Name
                 ' Unnamed items and the three listed names keep their state; every other toolbar
                 ' item is disabled until the list is known to have content.
-                Case "", gv(17727), gv(19395), gv(19337)
+                Case "", GetString(17727), GetString(19395), GetString(19337)
                 Case Else
                     Me.tlsMain.Items(i).Enabled = False
             End Select
@@ -80,7 +80,7 @@ Partial Public NotInheritable Class frmMain
                 Me.lstFiles.Items(i).SubItems(0).ForeColor = Color.Black
             End If
             ' Records the item's position so sorting by column 20 restores the list order.
-            Me.lstFiles.Items(i).SubItems(20).Text = Format(i, gv(7080))
+            Me.lstFiles.Items(i).SubItems(20).Text = Format(i, GetString(7080))
         Next
         Me.FolderCount = flNames.Count
         flNames = Nothing
@@ -133,7 +133,7 @@ Partial Public NotInheritable Class frmMain
                 Select Case Me.tlsMain.Items(i).Name
                     ' This is a string range test, so every item whose name sorts between the two
                     ' values is enabled.
-                    Case gv(17915), gv(18461) To gv(19152)
+                    Case GetString(17915), GetString(18461) To GetString(19152)
                         Me.tlsMain.Items(i).Enabled = True
                 End Select
             Next
@@ -145,7 +145,7 @@ Partial Public NotInheritable Class frmMain
         End If
 
         'if Assistant is shown switch back to step x with copy/rename action
-        If App.AppState.AssistantForm.FormMode = gv(21225) Then
+        If App.AppState.AssistantForm.FormMode = GetString(21225) Then
             If Me.mnuTakeChanges.Enabled = True Then
                 App.AppState.AssistantForm.setStep(App.AppState.AssistantForm.intCurrentStep)
             Else
@@ -155,9 +155,9 @@ Partial Public NotInheritable Class frmMain
             App.AppState.AssistantForm.Close()
         End If
 
-        Me.stbMain.Items(gv(6457)).Tag = 0
-        Me.stbMain.Items(gv(6457)).Text = App.AppState.ColumnTitles(1)
-        Me.stbMain.Items(gv(6457)).Text = App.ControlHelper.cfx(Me.stbMain.Items(gv(6457)).Text, CStr(Me.lstFiles.Items.Count), CStr(Me.FolderCount), CStr(Me.ChangedNameCount))
+        Me.stbMain.Items(GetString(6457)).Tag = 0
+        Me.stbMain.Items(GetString(6457)).Text = App.AppState.ColumnTitles(1)
+        Me.stbMain.Items(GetString(6457)).Text = App.ControlHelper.cfx(Me.stbMain.Items(GetString(6457)).Text, CStr(Me.lstFiles.Items.Count), CStr(Me.FolderCount), CStr(Me.ChangedNameCount))
 
         ' Activation errors are ignored so the refresh itself still completes.
         Try
@@ -173,7 +173,7 @@ Partial Public NotInheritable Class frmMain
         ' A minimized form has no usable size, so layout is skipped.
         If Not Me.WindowState = FormWindowState.Minimized Then
             Me.Picture1.Width = Me.Width - 60
-            Me.stbMain.Items(gv(6457)).Width = Me.Picture1.Width
+            Me.stbMain.Items(GetString(6457)).Width = Me.Picture1.Width
             ' Keeps the left toolbar flush with the bottom of the client area.
             Me.tlsLeft.Top = Me.ClientRectangle.Height - Me.tlsLeft.Height
         End If
@@ -198,7 +198,7 @@ Partial Public NotInheritable Class frmMain
             Me.lstFiles.SmallImageList = Me.imgListPreviewDummy
             Me.lstFiles.LargeImageList = Me.imgListPreviewDummy
             For i = 0 To Me.lstFiles.Items.Count - 1
-                Me.lstFiles.Items(i).ImageKey = gv(20087)
+                Me.lstFiles.Items(i).ImageKey = GetString(20087)
             Next
             Me.lstFiles.Columns(0).Width = 0
             Me.lstFiles.SmallImageList = Nothing
@@ -221,13 +221,13 @@ Partial Public NotInheritable Class frmMain
 
         ' This adds a placeholder cross on the button colour for items without a preview. It is
         ' created again after each size change, because the clear removes it.
-        If Not Me.imgListPreview.Images.ContainsKey(gv(20087)) Then
+        If Not Me.imgListPreview.Images.ContainsKey(GetString(20087)) Then
             bmp = New Bitmap(Me.CurrentIconSize, Me.CurrentIconSize, Me.CreateGraphics)
             g = Graphics.FromImage(bmp)
             g.Clear(SystemColors.ButtonFace)
             g.DrawLine(New System.Drawing.Pen(System.Drawing.SystemColors.WindowText, 2), 0, 0, Me.CurrentIconSize, Me.CurrentIconSize)
             g.DrawLine(New System.Drawing.Pen(System.Drawing.SystemColors.WindowText, 2), Me.CurrentIconSize, 0, 0, Me.CurrentIconSize)
-            Me.imgListPreview.Images.Add(gv(20087), bmp)
+            Me.imgListPreview.Images.Add(GetString(20087), bmp)
             g = Nothing
             bmp = Nothing
         End If
@@ -244,7 +244,7 @@ Partial Public NotInheritable Class frmMain
             For j = 0 To Me.lstFiles.Items.Count - 1
                 ' Previews are keyed by the item's Name. Items with no cached image get the
                 ' placeholder.
-                Me.lstFiles.Items(j).ImageKey = IIf(Me.imgListPreview.Images.ContainsKey(Me.lstFiles.Items(j).Name), Me.lstFiles.Items(j).Name, gv(20087)).ToString
+                Me.lstFiles.Items(j).ImageKey = IIf(Me.imgListPreview.Images.ContainsKey(Me.lstFiles.Items(j).Name), Me.lstFiles.Items(j).Name, GetString(20087)).ToString
             Next
 
             Me.lstFiles.Refresh()
@@ -342,7 +342,7 @@ Partial Public NotInheritable Class frmMain
         End Select
 
         For i = 1 To itm.Columns.Count - 1
-            itm.Columns.Item(i).Text = LTrim(Replace(Replace(itm.Columns.Item(i).Text, gv(8050), ""), gv(8053), ""))
+            itm.Columns.Item(i).Text = LTrim(Replace(Replace(itm.Columns.Item(i).Text, GetString(8050), ""), GetString(8053), ""))
             ' The sort menu holds two entries per column, at i*2-1 and i*2. Columns beyond the
             ' menu's range only get their header text updated.
             If i * 2 <= Me.mnuViewSorting.DropDownItems.Count Then
@@ -356,9 +356,9 @@ Partial Public NotInheritable Class frmMain
                     CType(Me.mnuViewSorting.DropDownItems.Item((i - 1) * 2 + itm.Sorting), ToolStripMenuItem).Checked = True
                 End If
                 If itm.Sorting = SortOrder.Ascending Then
-                    itm.Columns.Item(i).Text = gv(8056) & itm.Columns.Item(i).Text
+                    itm.Columns.Item(i).Text = GetString(8056) & itm.Columns.Item(i).Text
                 Else
-                    itm.Columns.Item(i).Text = gv(8061) & itm.Columns.Item(i).Text
+                    itm.Columns.Item(i).Text = GetString(8061) & itm.Columns.Item(i).Text
                 End If
             End If
         Next
@@ -384,13 +384,13 @@ Partial Public NotInheritable Class frmMain
 
     Public Sub takeChanges()
 
-        Me.tlsMain_TakeChanges.ToolTipText = Replace(Me.mnuTakeChanges.Text & gv(21021) & App.DialogHelper.cjv(gv(10590), Me.tlsMain_TakeChanges.Tag.ToString) & gv(21026), gv(11008), "")
+        Me.tlsMain_TakeChanges.ToolTipText = Replace(Me.mnuTakeChanges.Text & GetString(21021) & App.DialogHelper.cjv(GetString(10590), Me.tlsMain_TakeChanges.Tag.ToString) & GetString(21026), GetString(11008), "")
         Select Case Me.tlsMain_TakeChanges.Tag.ToString
-            Case gv(14088) 'rename files in the list
+            Case GetString(14088) 'rename files in the list
                 ' When panel 2 is visible the user must confirm first. Answering No leaves the
                 ' names and the list unchanged.
                 If App.AppState.PanelVisibility(2) Then
-                    If MsgBox(App.DialogHelper.cjv(gv(1524), gv(21238)), MsgBoxStyle.Question + MsgBoxStyle.YesNo, App.DialogHelper.cjv(gv(1524), gv(21128))) = MsgBoxResult.Yes Then
+                    If MsgBox(App.DialogHelper.cjv(GetString(1524), GetString(21238)), MsgBoxStyle.Question + MsgBoxStyle.YesNo, App.DialogHelper.cjv(GetString(1524), GetString(21128))) = MsgBoxResult.Yes Then
                         ' The list is refreshed after applying, so colours, counts and menus match
                         ' the new names.
                         App.ChangeHistory.clc(-1)
@@ -400,9 +400,9 @@ Partial Public NotInheritable Class frmMain
                     App.ChangeHistory.clc(-1)
                     Me.refreshPreview()
                 End If
-            Case gv(14144)
+            Case GetString(14144)
                 Dim f As New frmSelAction
-                f.Tag = gv(21267)
+                f.Tag = GetString(21267)
                 f.ShowDialog()
                 ' A form shown with ShowDialog is not disposed on close, so it is disposed here.
                 f.Dispose()
@@ -466,7 +466,7 @@ Partial Public NotInheritable Class frmMain
         ' The end dialog is shown only when ChangedNameCount is not -1 and ProcessedCount is -1.
         If Not App.AppState.MainForm.ChangedNameCount = -1 And App.SessionState.ProcessedCount = -1 Then
             Dim f As New frmEndTest
-            f.Tag = gv(3230)
+            f.Tag = GetString(3230)
             f.ShowDialog()
             f.Dispose()
         End If

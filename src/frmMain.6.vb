@@ -541,7 +541,7 @@ Partial Public NotInheritable Class frmMain
 
 
     Private Sub SortByColumn(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lstFiles.ColumnClick
-        SortByColumn(lstFiles.Columns.Item(e.Column).Index, SortOrder.None)
+        SortByColumn(lstFiles.Columns.Item(e.Column).Index, Windows.Forms.SortOrder.None)
     End Sub
 
 #End Region

@@ -83,14 +83,14 @@ Partial Class frmReplace
         Me.cmdSelectEntry.BackColor = System.Drawing.SystemColors.Control
         Me.cmdSelectEntry.ContextMenuStrip = Me.mnuContextButtons
         Me.cmdSelectEntry.Cursor = System.Windows.Forms.Cursors.Default
-        Me.cmdSelectEntry.Font = New System.Drawing.Font(StringTable.LoadResString(12371), 9.0!)
+        Me.cmdSelectEntry.Font = New System.Drawing.Font(StringTable.GetString(12371), 9.0!)
         Me.cmdSelectEntry.ForeColor = System.Drawing.SystemColors.ControlText
         Me.cmdSelectEntry.Location = New System.Drawing.Point(349, 20)
         Me.cmdSelectEntry.Name = "cmdSelectEntry"
         Me.cmdSelectEntry.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.cmdSelectEntry.Size = New System.Drawing.Size(22, 22)
         Me.cmdSelectEntry.TabIndex = 25
-        Me.cmdSelectEntry.Text = StringTable.LoadResString(12415)
+        Me.cmdSelectEntry.Text = StringTable.GetString(12415)
         Me.cmdSelectEntry.UseVisualStyleBackColor = False
         '
         'mnuContextButtons
@@ -103,7 +103,7 @@ Partial Class frmReplace
         '
         Me.mnuContextBlank.Name = "mnuContextBlank"
         Me.mnuContextBlank.Size = New System.Drawing.Size(144, 22)
-        Me.mnuContextBlank.Text = StringTable.LoadResString(13082)
+        Me.mnuContextBlank.Text = StringTable.GetString(13082)
         '
         'optRemove
         '
@@ -117,7 +117,7 @@ Partial Class frmReplace
         Me.optRemove.Size = New System.Drawing.Size(32, 19)
         Me.optRemove.TabIndex = 23
         Me.optRemove.TabStop = True
-        Me.optRemove.Text = StringTable.LoadResString(275)
+        Me.optRemove.Text = StringTable.GetString(275)
         Me.optRemove.UseVisualStyleBackColor = False
         '
         'optReplace
@@ -133,7 +133,7 @@ Partial Class frmReplace
         Me.optReplace.Size = New System.Drawing.Size(32, 19)
         Me.optReplace.TabIndex = 22
         Me.optReplace.TabStop = True
-        Me.optReplace.Text = StringTable.LoadResString(275)
+        Me.optReplace.Text = StringTable.GetString(275)
         Me.optReplace.UseVisualStyleBackColor = False
         '
         'txtRepBy
@@ -193,7 +193,7 @@ Partial Class frmReplace
         Me.chkExceptions.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.chkExceptions.Size = New System.Drawing.Size(33, 19)
         Me.chkExceptions.TabIndex = 19
-        Me.chkExceptions.Text = StringTable.LoadResString(275)
+        Me.chkExceptions.Text = StringTable.GetString(275)
         Me.chkExceptions.UseVisualStyleBackColor = False
         '
         'txtExceptions
@@ -239,7 +239,7 @@ Partial Class frmReplace
         Me.optTxt2Repl.Size = New System.Drawing.Size(32, 19)
         Me.optTxt2Repl.TabIndex = 1
         Me.optTxt2Repl.TabStop = True
-        Me.optTxt2Repl.Text = StringTable.LoadResString(275)
+        Me.optTxt2Repl.Text = StringTable.GetString(275)
         Me.optTxt2Repl.UseVisualStyleBackColor = False
         '
         'optFollowingChr
@@ -254,7 +254,7 @@ Partial Class frmReplace
         Me.optFollowingChr.Size = New System.Drawing.Size(32, 19)
         Me.optFollowingChr.TabIndex = 3
         Me.optFollowingChr.TabStop = True
-        Me.optFollowingChr.Text = StringTable.LoadResString(275)
+        Me.optFollowingChr.Text = StringTable.GetString(275)
         Me.optFollowingChr.UseVisualStyleBackColor = False
         '
         'optAllChrExcept
@@ -269,7 +269,7 @@ Partial Class frmReplace
         Me.optAllChrExcept.Size = New System.Drawing.Size(32, 19)
         Me.optAllChrExcept.TabIndex = 4
         Me.optAllChrExcept.TabStop = True
-        Me.optAllChrExcept.Text = StringTable.LoadResString(275)
+        Me.optAllChrExcept.Text = StringTable.GetString(275)
         Me.optAllChrExcept.UseVisualStyleBackColor = False
         '
         'panChars
@@ -359,7 +359,7 @@ Partial Class frmReplace
         Me.optChrFromTo.Size = New System.Drawing.Size(32, 19)
         Me.optChrFromTo.TabIndex = 8
         Me.optChrFromTo.TabStop = True
-        Me.optChrFromTo.Text = StringTable.LoadResString(275)
+        Me.optChrFromTo.Text = StringTable.GetString(275)
         Me.optChrFromTo.UseVisualStyleBackColor = False
         '
         'optChrLast
@@ -375,7 +375,7 @@ Partial Class frmReplace
         Me.optChrLast.Size = New System.Drawing.Size(32, 19)
         Me.optChrLast.TabIndex = 7
         Me.optChrLast.TabStop = True
-        Me.optChrLast.Text = StringTable.LoadResString(275)
+        Me.optChrLast.Text = StringTable.GetString(275)
         Me.optChrLast.UseVisualStyleBackColor = False
         '
         'optChrFirst
@@ -392,7 +392,7 @@ Partial Class frmReplace
         Me.optChrFirst.Size = New System.Drawing.Size(32, 19)
         Me.optChrFirst.TabIndex = 6
         Me.optChrFirst.TabStop = True
-        Me.optChrFirst.Text = StringTable.LoadResString(275)
+        Me.optChrFirst.Text = StringTable.GetString(275)
         Me.optChrFirst.UseVisualStyleBackColor = False
         '
         'optChr2Repl
@@ -407,7 +407,7 @@ Partial Class frmReplace
         Me.optChr2Repl.Size = New System.Drawing.Size(32, 19)
         Me.optChr2Repl.TabIndex = 2
         Me.optChr2Repl.TabStop = True
-        Me.optChr2Repl.Text = StringTable.LoadResString(275)
+        Me.optChr2Repl.Text = StringTable.GetString(275)
         Me.optChr2Repl.UseVisualStyleBackColor = False
         '
         'txtToRep
@@ -430,7 +430,7 @@ Partial Class frmReplace
         Me.cmdCancel.BackColor = System.Drawing.SystemColors.Control
         Me.cmdCancel.Cursor = System.Windows.Forms.Cursors.Default
         Me.cmdCancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.cmdCancel.Font = New System.Drawing.Font(StringTable.LoadResString(182), 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdCancel.Font = New System.Drawing.Font(StringTable.GetString(182), 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cmdCancel.ForeColor = System.Drawing.SystemColors.ControlText
         Me.cmdCancel.Image = CType(Icons.Cancel_32, System.Drawing.Image)
         Me.cmdCancel.Location = New System.Drawing.Point(257, 432)
@@ -439,7 +439,7 @@ Partial Class frmReplace
         Me.cmdCancel.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.cmdCancel.Size = New System.Drawing.Size(107, 65)
         Me.cmdCancel.TabIndex = 32
-        Me.cmdCancel.Text = StringTable.LoadResString(275)
+        Me.cmdCancel.Text = StringTable.GetString(275)
         Me.cmdCancel.TextAlign = System.Drawing.ContentAlignment.BottomCenter
         Me.cmdCancel.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         Me.cmdCancel.UseVisualStyleBackColor = False
@@ -468,7 +468,7 @@ Partial Class frmReplace
         Me.cmdOK.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.cmdOK.Size = New System.Drawing.Size(107, 65)
         Me.cmdOK.TabIndex = 30
-        Me.cmdOK.Text = StringTable.LoadResString(275)
+        Me.cmdOK.Text = StringTable.GetString(275)
         Me.cmdOK.TextAlign = System.Drawing.ContentAlignment.BottomCenter
         Me.cmdOK.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         Me.cmdOK.UseVisualStyleBackColor = False
@@ -484,7 +484,7 @@ Partial Class frmReplace
         Me.cmdApply.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.cmdApply.Size = New System.Drawing.Size(107, 65)
         Me.cmdApply.TabIndex = 31
-        Me.cmdApply.Text = StringTable.LoadResString(275)
+        Me.cmdApply.Text = StringTable.GetString(275)
         Me.cmdApply.TextAlign = System.Drawing.ContentAlignment.BottomCenter
         Me.cmdApply.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         Me.cmdApply.UseVisualStyleBackColor = False
@@ -501,7 +501,7 @@ Partial Class frmReplace
         Me.Controls.Add(Me.cmdApply)
         Me.Controls.Add(Me.fraReplaceBy)
         Me.Controls.Add(Me.fraReplace)
-        Me.Font = New System.Drawing.Font(StringTable.LoadResString(182), 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Font = New System.Drawing.Font(StringTable.GetString(182), 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.KeyPreview = True
         Me.MaximizeBox = False
@@ -510,7 +510,7 @@ Partial Class frmReplace
         Me.ShowIcon = False
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = StringTable.LoadResString(275)
+        Me.Text = StringTable.GetString(275)
         Me.fraReplaceBy.ResumeLayout(False)
         Me.fraReplaceBy.PerformLayout()
         Me.mnuContextButtons.ResumeLayout(False)

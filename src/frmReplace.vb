@@ -34,7 +34,7 @@ Public Class frmReplace
 
         MyBase.New()
 
-        sAboutText = AppState.NameSuffix & StringTable.LoadResString(31436)
+        sAboutText = AppState.NameSuffix & StringTable.GetString(31436)
         bLoading = True
         InitializeComponent()
     End Sub
@@ -101,13 +101,13 @@ Public Class frmReplace
         bApplied = True
 
         If iFromCharType = 1 And txtToRep.Text = "" Then
-            MsgBox(DialogHelper.GetLangString(StringTable.LoadResString(1524), StringTable.LoadResString(31074)), MsgBoxStyle.Information, DialogHelper.GetLangString(StringTable.LoadResString(1524), StringTable.LoadResString(13139)))
+            MsgBox(DialogHelper.GetLangString(StringTable.GetString(1524), StringTable.GetString(31074)), MsgBoxStyle.Information, DialogHelper.GetLangString(StringTable.GetString(1524), StringTable.GetString(13139)))
             ' The message can come while the form is hidden, and focus can only move to a visible
             ' control.
             If Not Me.Visible Then Me.Show()
             txtToRep.Focus()
         ElseIf iRemType = 1 And txtRepBy.Text = "" Then
-            MsgBox(DialogHelper.GetLangString(StringTable.LoadResString(1524), StringTable.LoadResString(31105)), MsgBoxStyle.Information, DialogHelper.GetLangString(StringTable.LoadResString(1524), StringTable.LoadResString(13139)))
+            MsgBox(DialogHelper.GetLangString(StringTable.GetString(1524), StringTable.GetString(31105)), MsgBoxStyle.Information, DialogHelper.GetLangString(StringTable.GetString(1524), StringTable.GetString(13139)))
             If Not Me.Visible Then Me.Show()
             txtRepBy.Focus()
         Else
@@ -117,7 +117,7 @@ Public Class frmReplace
                 ControlHelper.SetControlToFocusCommand(Me, Me.Name, 1)
             End If
             If FormatOptions.Width = 1 Then
-                ControlHelper.SetControlToFocusCommand(Me, StringTable.LoadResString(31142), 2)
+                ControlHelper.SetControlToFocusCommand(Me, StringTable.GetString(31142), 2)
             End If
 
             ' In modes 3 and 4 the characters to replace are built here and overwrite whatever
@@ -127,15 +127,15 @@ Public Class frmReplace
                 ' choice. Load sets SelectedIndex 0, so SelectedItem is set here.
                 Select Case CType(cmbRemove.SelectedItem, clsListWithItemData).ItemData
                     Case 1
-                        txtToRep.Text = StringTable.LoadResString(31145)
+                        txtToRep.Text = StringTable.GetString(31145)
                     Case 2
-                        txtToRep.Text = StringTable.LoadResString(31264)
+                        txtToRep.Text = StringTable.GetString(31264)
                     Case 3
                         txtToRep.Text = ""
                         ' Chr uses the system ANSI code page, so codes 128 to 255 give different
                         ' characters on different systems.
                         For iChr = 33 To 255
-                            If InStr(StringTable.LoadResString(31285), Chr(iChr)) = 0 Then
+                            If InStr(StringTable.GetString(31285), Chr(iChr)) = 0 Then
                                 txtToRep.Text = txtToRep.Text & Chr(iChr)
                             End If
                         Next
@@ -182,10 +182,10 @@ Public Class frmReplace
             Select Case iPos
                 Case 1
                     .nudPos = nudPos_0
-                    .Tag = StringTable.LoadResString(7590)
+                    .Tag = StringTable.GetString(7590)
                 Case 2
                     .nudPos = nudPos_1
-                    .Tag = StringTable.LoadResString(7607)
+                    .Tag = StringTable.GetString(7607)
                 Case 3
                     ' Swap before handing the pair over, so frmGetPos starts with From no greater
                     ' than To.
@@ -196,7 +196,7 @@ Public Class frmReplace
                     End If
                     .nudFrom = nudFrom
                     .nudTo = nudTo
-                    .Tag = StringTable.LoadResString(7622)
+                    .Tag = StringTable.GetString(7622)
             End Select
             ' show edit dialog
             .ShowDialog()
@@ -243,7 +243,7 @@ Public Class frmReplace
         ' without user input.
         Select Case FormatOptions.Columns
             Case 1, 2
-                Me.Text = DialogHelper.GetLangString(StringTable.LoadResString(2100), StringTable.LoadResString(2119)) & StringTable.LoadResString(2146) & Me.Text
+                Me.Text = DialogHelper.GetLangString(StringTable.GetString(2100), StringTable.GetString(2119)) & StringTable.GetString(2146) & Me.Text
                 cmdOK.Focus()
                 If FormatOptions.Columns = 1 Then cmdOK_Click(cmdOK, New System.EventArgs)
         End Select
@@ -261,8 +261,8 @@ Public Class frmReplace
 
         DialogHelper.SetControlCaption(Me, "")
 
-        DialogHelper.SetControlCaption(Me, StringTable.LoadResString(13262), mnuContextButtons)
-        mnuContextBlank.Text = DialogHelper.GetLangString(StringTable.LoadResString(31425), "mnuContextBlank")
+        DialogHelper.SetControlCaption(Me, StringTable.GetString(13262), mnuContextButtons)
+        mnuContextBlank.Text = DialogHelper.GetLangString(StringTable.GetString(31425), "mnuContextBlank")
 
         ' set tooltip item
         ToolTipHelper.SetToolTip(ToolTip1, cmdApply, cmdCancel, cmdHelp, cmdOK)
@@ -293,7 +293,7 @@ Public Class frmReplace
     End Sub
 
     Public Sub mnuContextBlank_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuContextBlank.Click
-        txtRepBy.Text = StringTable.LoadResString(13271)
+        txtRepBy.Text = StringTable.GetString(13271)
     End Sub
 
     Private Sub optAllChrExcept_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles optAllChrExcept.CheckedChanged
@@ -371,7 +371,7 @@ Public Class frmReplace
     Private Sub txtBox_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtRepBy.KeyPress, txtToRep.KeyPress
         ' Characters in this resource list are blocked by clearing KeyChar and marking the key
         ' handled. txtExceptions is not filtered.
-        If InStr(StringTable.LoadResString(2266), eventArgs.KeyChar) > 0 Then
+        If InStr(StringTable.GetString(2266), eventArgs.KeyChar) > 0 Then
             eventArgs.KeyChar = ChrW(0)
             eventArgs.Handled = True
         End If

@@ -30,9 +30,9 @@ Public Class frmSelAction
         ' Tag must be set before OK is pressed, because `And` evaluates both sides even when
         ' ProcessedCount is not -1. In this case the dialog only shows a message, marks the main
         ' form, resets button mode and closes without touching any file.
-        If SessionState.ProcessedCount = -1 And Me.Tag.ToString = VB6.GetResString(21267) Then
-            Dim answer As MsgBoxResult = MsgBox(DialogHelper.GetLanguageText(VB6.GetResString(1524), VB6.GetResString(8102)), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, DialogHelper.GetLanguageText(VB6.GetResString(1524), VB6.GetResString(6318)))
-            AppState.MainForm.tlsMain_TakeChanges.Tag = VB6.GetResString(14119)
+        If SessionState.ProcessedCount = -1 And Me.Tag.ToString = StringTable.GetString(21267) Then
+            Dim answer As MsgBoxResult = MsgBox(DialogHelper.GetLanguageText(StringTable.GetString(1524), StringTable.GetString(8102)), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, DialogHelper.GetLanguageText(StringTable.GetString(1524), StringTable.GetString(6318)))
+            AppState.MainForm.tlsMain_TakeChanges.Tag = StringTable.GetString(14119)
             ControlHelper.SetButtonMode(Me, Me.Name, 1)
             Me.Close()
             Return
@@ -41,7 +41,7 @@ Public Class frmSelAction
         With AppState.MainForm.lstFiles.Items
             'Check For double file names inside folder structre
             Select Case Me.Tag.ToString
-                Case VB6.GetResString(21267) 'Rename Files
+                Case StringTable.GetString(21267) 'Rename Files
                     ' Every later item is compared with every earlier one using exact text, so n
                     ' items cost n(n-1)/2 checks. Any match stops the run before a file is
                     ' touched.
@@ -49,13 +49,13 @@ Public Class frmSelAction
                         For iCounter2 = iCounter + 1 To .Count - 1
                             If optRenOriginal.Checked Then
                                 If .Item(iCounter).SubItems(2).Text = .Item(iCounter2).SubItems(2).Text Then
-                                    Dim answer As MsgBoxResult = MsgBox(DialogHelper.GetLanguageText(VB6.GetResString(1524), VB6.GetResString(32043)), MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, DialogHelper.GetLanguageText(VB6.GetResString(1524), VB6.GetResString(6318)))
+                                    Dim answer As MsgBoxResult = MsgBox(DialogHelper.GetLanguageText(StringTable.GetString(1524), StringTable.GetString(32043)), MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, DialogHelper.GetLanguageText(StringTable.GetString(1524), StringTable.GetString(6318)))
                                     Me.Cursor = System.Windows.Forms.Cursors.Default
                                     Exit Sub
                                 End If
                             Else
                                 If .Item(iCounter).SubItems(3).Text = .Item(iCounter2).SubItems(3).Text Then
-                                    Dim answer As MsgBoxResult = MsgBox(DialogHelper.GetLanguageText(VB6.GetResString(1524), VB6.GetResString(32043)), MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, DialogHelper.GetLanguageText(VB6.GetResString(1524), VB6.GetResString(6318)))
+                                    Dim answer As MsgBoxResult = MsgBox(DialogHelper.GetLanguageText(StringTable.GetString(1524), StringTable.GetString(32043)), MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, DialogHelper.GetLanguageText(StringTable.GetString(1524), StringTable.GetString(6318)))
                                     Me.Cursor = System.Windows.Forms.Cursors.Default
                                     Exit Sub
                                 End If
@@ -83,7 +83,7 @@ Public Class frmSelAction
                     'Display message if cancelled
                     If AppState.SelectedIndex = 1 Then
                         AppState.SelectedIndex = 0
-                        Dim answer As MsgBoxResult = MsgBox(DialogHelper.GetLanguageText(VB6.GetResString(1524), VB6.GetResString(32082)), MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, DialogHelper.GetLanguageText(VB6.GetResString(1524), VB6.GetResString(6318)))
+                        Dim answer As MsgBoxResult = MsgBox(DialogHelper.GetLanguageText(StringTable.GetString(1524), StringTable.GetString(32082)), MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, DialogHelper.GetLanguageText(StringTable.GetString(1524), StringTable.GetString(6318)))
                         Exit Sub
                     End If
 
@@ -107,7 +107,7 @@ Public Class frmSelAction
                         Next iCounter2
                     Next iCounter
 
-                Case VB6.GetResString(22047), VB6.GetResString(22146)
+                Case StringTable.GetString(22047), StringTable.GetString(22146)
                     'Copy files
                     For iCounter = 0 To .Count - 2
                         ' ApplyTo 0 means every item, 1 only selected items and 2 only unselected
@@ -118,7 +118,7 @@ Public Class frmSelAction
                         (AppState.MainForm.tlsMain_lstApplyTo.SelectedIndex = 2 And Not .Item(iCounter).Selected) Then
                             For iCounter2 = iCounter + 1 To .Count - 1
                                 If .Item(iCounter).SubItems(2).Text = .Item(iCounter2).SubItems(2).Text Then
-                                    Dim answer As MsgBoxResult = MsgBox(DialogHelper.GetLanguageText(VB6.GetResString(1524), VB6.GetResString(32043)), MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, DialogHelper.GetLanguageText(VB6.GetResString(1524), VB6.GetResString(6318)))
+                                    Dim answer As MsgBoxResult = MsgBox(DialogHelper.GetLanguageText(StringTable.GetString(1524), StringTable.GetString(32043)), MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, DialogHelper.GetLanguageText(StringTable.GetString(1524), StringTable.GetString(6318)))
                                     Me.Cursor = System.Windows.Forms.Cursors.Default
                                     Exit Sub
                                 End If
@@ -152,9 +152,9 @@ Public Class frmSelAction
                     Me.Cursor = System.Windows.Forms.Cursors.Default 'Change cursor
                     Me.Height = 295
                     ' The same Tag that chose this branch picks copy or move mode.
-                    If Me.Tag.ToString = VB6.GetResString(22047) Then
+                    If Me.Tag.ToString = StringTable.GetString(22047) Then
                         FileCopier.Copy_Multiple_Files(Source, Target, FileCopier.Copy_IOType.CopyFiles, chkOverwrite.Checked, prgMain, lblSourceText, lblDestinationText)
-                    ElseIf Me.Tag.ToString = VB6.GetResString(22146) Then
+                    ElseIf Me.Tag.ToString = StringTable.GetString(22146) Then
                         FileCopier.Copy_Multiple_Files(Source, Target, FileCopier.Copy_IOType.MoveFiles, chkOverwrite.Checked, prgMain, lblSourceText, lblDestinationText)
                     End If
 
@@ -218,21 +218,21 @@ Public Class frmSelAction
             txtTargetPath_TextChanged(txtTargetPath, New System.EventArgs)
             'Select File Rename Action
             Select Case Me.Tag.ToString
-                Case VB6.GetResString(21267)
+                Case StringTable.GetString(21267)
                     fraCopy.Visible = True
-                    sHelpFile = AppState.NameSuffix & VB6.GetResString(32119)
-                Case VB6.GetResString(22047), VB6.GetResString(22146)
+                    sHelpFile = AppState.NameSuffix & StringTable.GetString(32119)
+                Case StringTable.GetString(22047), StringTable.GetString(22146)
                     chkUpdateList.Visible = True
                     ' fraCopy stays hidden for copy and move, so the form shrinks and the buttons
                     ' move up into the freed space.
                     Me.Height = 250
                     cmdOK.Top = 145
                     cmdCancel.Top = cmdOK.Top
-                    If Me.Tag.ToString = VB6.GetResString(22146) Then
+                    If Me.Tag.ToString = StringTable.GetString(22146) Then
                         chkUpdateList.Enabled = False
                         chkUpdateList.CheckState = System.Windows.Forms.CheckState.Checked
                     End If
-                    sHelpFile = AppState.NameSuffix & VB6.GetResString(32164)
+                    sHelpFile = AppState.NameSuffix & StringTable.GetString(32164)
             End Select
             bFirstTime = False
         End If

@@ -5,7 +5,7 @@ Public NotInheritable Class frmULCase
 #Region "Variable Declarations"
     Dim mstrHelpFilename As String = _
     AppState.NameSuffix _
-    & StringTable.gv(34000)
+    & StringTable.GetString(34000)
     Dim mblnIsFormLoad As Boolean = True
     Private rdoOption() As System.Windows.Forms.RadioButton
     Private rdoApplyTo() As System.Windows.Forms.RadioButton
@@ -22,7 +22,7 @@ Public NotInheritable Class frmULCase
         End If
 
         If FormatOptions.Width = 1 Then
-            Call ControlHelper.ValidateForm(Me, StringTable.gv(33880), 2)
+            Call ControlHelper.ValidateForm(Me, StringTable.GetString(33880), 2)
         End If
 
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
@@ -37,15 +37,15 @@ Public NotInheritable Class frmULCase
         Next intLoop
         Select Case intOption
             Case 1
-                strConvert = StringTable.gv(23398)
+                strConvert = StringTable.GetString(23398)
             Case 2
-                strConvert = StringTable.gv(23393)
+                strConvert = StringTable.GetString(23393)
             Case 3
-                strConvert = StringTable.gv(23383)
+                strConvert = StringTable.GetString(23383)
             Case 4
-                strConvert = StringTable.gv(23388)
+                strConvert = StringTable.GetString(23388)
             Case 5
-                strConvert = StringTable.gv(23403)
+                strConvert = StringTable.GetString(23403)
         End Select
 
         ' If no target is checked, intApplyTo stays 0 and the bare conversion text is queued
@@ -57,13 +57,13 @@ Public NotInheritable Class frmULCase
         Next intLoop
         Select Case intApplyTo
             Case 1
-                strConvert = "AddField(" + strConvert + StringTable.gv(33883) + strConvert + StringTable.gv(33902)
+                strConvert = "AddField(" + strConvert + StringTable.GetString(33883) + strConvert + StringTable.GetString(33902)
             Case 2
-                strConvert = StringTable.gv(33917) + strConvert + StringTable.gv(33932) + strConvert + StringTable.gv(8360)
+                strConvert = StringTable.GetString(33917) + strConvert + StringTable.GetString(33932) + strConvert + StringTable.GetString(8360)
             Case 3
                 ' This reuses the start of case 1 and the ending of case 2, so the conversion text
                 ' appears four times.
-                strConvert = "AddField(" + strConvert + StringTable.gv(33883) + strConvert + StringTable.gv(33951) + strConvert + StringTable.gv(33932) + strConvert + StringTable.gv(8360)
+                strConvert = "AddField(" + strConvert + StringTable.GetString(33883) + strConvert + StringTable.GetString(33951) + strConvert + StringTable.GetString(33932) + strConvert + StringTable.GetString(8360)
         End Select
         Call FileRenamer.AddCommand(strConvert)
         Call ControlHelper.EnableDisableRelevantButtons(True, cmdApply, cmdOK)
@@ -92,7 +92,7 @@ Public NotInheritable Class frmULCase
                 Case 1, 2
                     Call ControlHelper.setStatusForm(Me, CStr(FormatOptions.Priority), 2)
                     ' The localized prefix is added in front of the existing title.
-                    Me.Text = DialogHelper.GetLocalizedString(StringTable.gv(2100), StringTable.gv(2119)) & StringTable.gv(2146) & Me.Text
+                    Me.Text = DialogHelper.GetLocalizedString(StringTable.GetString(2100), StringTable.GetString(2119)) & StringTable.GetString(2146) & Me.Text
                     Call cmdOK.Focus()
                     If FormatOptions.Columns = 1 Then
                         ' With Columns = 1 the dialog applies the command and closes on its first

@@ -118,7 +118,7 @@ Partial Public NotInheritable Class frmMain
         Dim objFrmSelAction As frmSelAction = New frmSelAction
 
         ' Tag tells the shared dialog which action to run; the move menu passes another value.
-        objFrmSelAction.Tag = StringTable.gv(22047)
+        objFrmSelAction.Tag = StringTable.GetString(22047)
         objResult = objFrmSelAction.ShowDialog()
         ' A form shown with ShowDialog is not disposed when it closes, so each dialog in this
         ' class is disposed right after it returns.
@@ -154,7 +154,7 @@ Partial Public NotInheritable Class frmMain
         Dim objTheDialog As New frmFileList
         Dim objResult As DialogResult
         ' Tag picks the kind of list frmFileList builds; the file and MP3 lists pass other values.
-        objTheDialog.Tag = StringTable.gv(6533)
+        objTheDialog.Tag = StringTable.GetString(6533)
         objResult = objTheDialog.ShowDialog()
         objTheDialog.Dispose()
 
@@ -167,10 +167,10 @@ Partial Public NotInheritable Class frmMain
     Public Sub mnuExperts_Click(eventSender As Object, eventArgs As System.EventArgs) Handles mnuExperts.MouseHover, mnuExperts.Click
 
         If Not AppState.PreviewEnabled Then
-            If MsgBox(DialogHelper.GetText(StringTable.gv(1524), StringTable.gv(22072)) & _
-                       StringTable.gv(11855) & _
-                       DialogHelper.GetText(StringTable.gv(1524), StringTable.gv(22107)), 292, _
-                       DialogHelper.GetText(StringTable.gv(1524), StringTable.gv(6318))) = MsgBoxResult.Yes Then
+            If MsgBox(DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(22072)) & _
+                       StringTable.GetString(11855) & _
+                       DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(22107)), 292, _
+                       DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(6318))) = MsgBoxResult.Yes Then
                 AppState.PreviewEnabled = True
                 setExpertMode()
             End If
@@ -190,7 +190,7 @@ Partial Public NotInheritable Class frmMain
 
         Dim objFrmFileList As frmFileList = New frmFileList
         Dim objResult As DialogResult
-        objFrmFileList.Tag = StringTable.gv(5878)
+        objFrmFileList.Tag = StringTable.GetString(5878)
         objResult = objFrmFileList.ShowDialog()
         objFrmFileList.Dispose()
 
@@ -217,7 +217,7 @@ Partial Public NotInheritable Class frmMain
     Private Sub ShowHelp(ByVal e As Object, _
                                ByVal h As System.EventArgs) Handles mnuHelpContent.Click
 
-        hlpProvider1.HelpNamespace = AppState.FileExtension & StringTable.gv(21065) & AppState.NameSuffix & StringTable.gv(21076)
+        hlpProvider1.HelpNamespace = AppState.FileExtension & StringTable.GetString(21065) & AppState.NameSuffix & StringTable.GetString(21076)
         Help.ShowHelp(Me, hlpProvider1.HelpNamespace)
 
     End Sub
@@ -291,7 +291,7 @@ Partial Public NotInheritable Class frmMain
         Dim objResult As DialogResult
         Dim objFrmSelAction As frmSelAction = New frmSelAction
 
-        objFrmSelAction.Tag = StringTable.gv(22146)
+        objFrmSelAction.Tag = StringTable.GetString(22146)
         objResult = objFrmSelAction.ShowDialog()
         objFrmSelAction.Dispose()
 
@@ -301,7 +301,7 @@ Partial Public NotInheritable Class frmMain
 
         Dim objFrmFileList As frmFileList = New frmFileList
         Dim objResult As DialogResult
-        objFrmFileList.Tag = StringTable.gv(5744)
+        objFrmFileList.Tag = StringTable.GetString(5744)
         objResult = objFrmFileList.ShowDialog()
         objFrmFileList.Dispose()
 
@@ -321,10 +321,10 @@ Partial Public NotInheritable Class frmMain
 
         ' Tag must be set before this runs. A value matching neither case does nothing.
         Select Case tlsMain_OpenFile.Tag.ToString
-            Case StringTable.gv(17820)
+            Case StringTable.GetString(17820)
                 FileList.loadFiles()
 
-            Case StringTable.gv(17890)
+            Case StringTable.GetString(17890)
                 Dim frmOpenPower As frmOpenPower = New frmOpenPower
                 Dim objResult As DialogResult
                 objResult = frmOpenPower.ShowDialog()
@@ -364,12 +364,12 @@ Partial Public NotInheritable Class frmMain
     Private Sub OpenWebsite(ByVal e As Object, _
                                       ByVal h As System.EventArgs) Handles mnuRegistration.Click
 
-        ControlHelper.writeHistory(Me, AppState.NameSuffix & StringTable.gv(22171))
+        ControlHelper.writeHistory(Me, AppState.NameSuffix & StringTable.GetString(22171))
 
-        Dim strReply As String = PathTracker.readSetting(StringTable.gv(3309), StringTable.gv(3318), AppState.SearchPattern)
+        Dim strReply As String = PathTracker.readSetting(StringTable.GetString(3309), StringTable.GetString(3318), AppState.SearchPattern)
         ' Only the first four characters of NamePrefix go into the address, or fewer if it is
         ' shorter.
-        Dim objProcess As Process = System.Diagnostics.Process.Start(StringTable.gv(3351) & Strings.Left(AppState.NamePrefix, 4) & StringTable.gv(3469) & strReply)
+        Dim objProcess As Process = System.Diagnostics.Process.Start(StringTable.GetString(3351) & Strings.Left(AppState.NamePrefix, 4) & StringTable.GetString(3469) & strReply)
 
     End Sub
 
@@ -380,8 +380,8 @@ Partial Public NotInheritable Class frmMain
 
         ' When panel 3 is hidden, the confirmation is skipped and treated as Yes. 292 is Yes/No
         ' with a question icon and No as the default button.
-        If AppState.PanelVisibility(3) Then intTemp = MsgBox(DialogHelper.GetText(StringTable.gv(1524), StringTable.gv(22216)), 292, _
-                                                     DialogHelper.GetText(StringTable.gv(1524), StringTable.gv(22249))) _
+        If AppState.PanelVisibility(3) Then intTemp = MsgBox(DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(22216)), 292, _
+                                                     DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(22249))) _
                 Else _
                 intTemp = vbYes
 
@@ -534,7 +534,7 @@ Partial Public NotInheritable Class frmMain
 
         If mnuShowAssistant.Checked Then
             AppState.AssistantForm = New frmAssistant
-            AppState.AssistantForm.FormMode = StringTable.gv(21225)
+            AppState.AssistantForm.FormMode = StringTable.GetString(21225)
             AppState.AssistantForm.Show()
             AppState.AssistantForm.Activate()
         Else
@@ -572,13 +572,13 @@ Partial Public NotInheritable Class frmMain
                 objTSButton = DirectCast(tlsMain.Items(intThis), clsExtToolStripButton)
                 ' Buttons with an empty ResourceName keep their current image.
                 If objTSButton.ResourceName <> "" Then _
-                        objTSButton.Image = Icons.ResourceManager.GetObject(objTSButton.ResourceName & StringTable.gv(4916) & intImageslize.ToString)
+                        objTSButton.Image = Icons.ResourceManager.GetObject(objTSButton.ResourceName & StringTable.GetString(4916) & intImageslize.ToString)
             End If
 
             If TypeOf (tlsMain.Items(intThis)) Is clsExtToolStripSplitButton Then
                 objTSSButton = DirectCast(tlsMain.Items(intThis), clsExtToolStripSplitButton)
                 If objTSSButton.ResourceName <> "" Then _
-                        objTSSButton.Image = Icons.ResourceManager.GetObject(objTSSButton.ResourceName & StringTable.gv(4916) & intImageslize.ToString)
+                        objTSSButton.Image = Icons.ResourceManager.GetObject(objTSSButton.ResourceName & StringTable.GetString(4916) & intImageslize.ToString)
             End If
 
         Next
@@ -592,13 +592,13 @@ Partial Public NotInheritable Class frmMain
             If TypeOf (tlsScript.Items(intThis)) Is clsExtToolStripButton Then
                 objTSButton = DirectCast(tlsScript.Items(intThis), clsExtToolStripButton)
                 If objTSButton.ResourceName <> "" Then _
-                        objTSButton.Image = Icons.ResourceManager.GetObject(objTSButton.ResourceName & StringTable.gv(4916) & intImageslize.ToString)
+                        objTSButton.Image = Icons.ResourceManager.GetObject(objTSButton.ResourceName & StringTable.GetString(4916) & intImageslize.ToString)
             End If
 
             If TypeOf (tlsScript.Items(intThis)) Is clsExtToolStripSplitButton Then
                 objTSSButton = DirectCast(tlsScript.Items(intThis), clsExtToolStripSplitButton)
                 If objTSSButton.ResourceName <> "" Then _
-                        objTSSButton.Image = Icons.ResourceManager.GetObject(objTSSButton.ResourceName & StringTable.gv(4916) & intImageslize.ToString)
+                        objTSSButton.Image = Icons.ResourceManager.GetObject(objTSSButton.ResourceName & StringTable.GetString(4916) & intImageslize.ToString)
             End If
 
         Next
@@ -671,7 +671,7 @@ Partial Public NotInheritable Class frmMain
 
         ' Tag records the mode for takeChanges. A click on the split button itself reuses the last
         ' mode set here.
-        tlsMain_TakeChanges.Tag = StringTable.gv(14088)
+        tlsMain_TakeChanges.Tag = StringTable.GetString(14088)
         takeChanges()
 
     End Sub
@@ -679,7 +679,7 @@ Partial Public NotInheritable Class frmMain
     Private Sub TakeSelectedChanges(ByVal e As Object, _
                                       ByVal h As System.EventArgs) Handles mnuTakeChanges2.Click, tlsMain_TakeChanges2.Click
 
-        tlsMain_TakeChanges.Tag = StringTable.gv(14144)
+        tlsMain_TakeChanges.Tag = StringTable.GetString(14144)
         takeChanges()
 
     End Sub
@@ -691,7 +691,7 @@ Partial Public NotInheritable Class frmMain
 
         ' When panel 1 is hidden, the undo runs without asking.
         If AppState.PanelVisibility(1) Then intTemp = _
-                MsgBox(DialogHelper.GetText(StringTable.gv(1524), StringTable.gv(22288)), vbYesNo Or vbQuestion) _
+                MsgBox(DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(22288)), vbYesNo Or vbQuestion) _
                 Else _
                 intTemp = vbYes
 
@@ -733,7 +733,7 @@ Partial Public NotInheritable Class frmMain
                                 ByVal h As System.EventArgs) Handles mnuUpdate.Click
 
         AppState.AutoUpdateForm = New frmAutoUpdate
-        AppState.AutoUpdateForm.Tag = StringTable.gv(22311)
+        AppState.AutoUpdateForm.Tag = StringTable.GetString(22311)
         Dim objResult As DialogResult = AppState.AutoUpdateForm.ShowDialog()
         AppState.AutoUpdateForm.Dispose()
 
@@ -786,7 +786,7 @@ Partial Public NotInheritable Class frmMain
 
         MnuItm = e
         ' The size number is whatever remains of the menu item's name once the prefix is stripped.
-        intTemp = Replace(MnuItm.Name, StringTable.gv(20924), "")
+        intTemp = Replace(MnuItm.Name, StringTable.GetString(20924), "")
 
         ' Choosing the size already in use does nothing, not even the settings write.
         If intTemp = LastIconSize Then Exit Sub
@@ -807,7 +807,7 @@ Partial Public NotInheritable Class frmMain
         UpdatePreviewImages()
 
         LastIconSize = intTemp
-        PathTracker.writeSetting(StringTable.gv(12017), StringTable.gv(20957), CStr(intTemp), AppState.SearchPattern)
+        PathTracker.writeSetting(StringTable.GetString(12017), StringTable.GetString(20957), CStr(intTemp), AppState.SearchPattern)
 
     End Sub
 
@@ -819,7 +819,7 @@ Partial Public NotInheritable Class frmMain
         Dim intImageSize As Integer
 
         MnuItm = e
-        intImageSize = Replace(MnuItm.Name, StringTable.gv(22338), "")
+        intImageSize = Replace(MnuItm.Name, StringTable.GetString(22338), "")
 
         MnuItm.Checked = Not MnuItm.Checked
 
@@ -849,12 +849,12 @@ Partial Public NotInheritable Class frmMain
         MnuItm = e
         ' The name suffix is converted to Integer implicitly, so a non-numeric suffix throws
         ' InvalidCastException.
-        intTemp = Replace(MnuItm.Name, StringTable.gv(20767), "")
+        intTemp = Replace(MnuItm.Name, StringTable.GetString(20767), "")
         intThis = (intTemp + 1) \ 2
         ' The number after the menu name prefix encodes both column and direction: column = (n +
         ' 1) \ 2, odd is ascending and even is descending. Example: suffix 5 gives column 3
         ' ascending, and 6 gives column 3 descending.
-        objSortMode = IIf(intTemp Mod 2 = 1, SortOrder.Ascending, SortOrder.Descending)
+        objSortMode = IIf(intTemp Mod 2 = 1, Windows.Forms.SortOrder.Ascending, Windows.Forms.SortOrder.Descending)
         SortByColumn(intThis, objSortMode)
 
     End Sub
@@ -864,7 +864,7 @@ Partial Public NotInheritable Class frmMain
                                                ByVal h As System.EventArgs) Handles mnuViewSortingUnsorted.Click
 
         ' Same call the drag reorder uses to clear the sort markers.
-        SortByColumn(20, SortOrder.None)
+        SortByColumn(20, Windows.Forms.SortOrder.None)
 
     End Sub
 
@@ -889,8 +889,8 @@ Partial Public NotInheritable Class frmMain
             ' 547 is Yes/No/Cancel with a question icon and Cancel as the default. Yes restores
             ' the old name before removal, No removes the entry with its pending name, and Cancel
             ' keeps it.
-            Dim ObjResult As MsgBoxResult = MsgBox(DialogHelper.GetText(StringTable.gv(1524), StringTable.gv(22361)), _
-                                                    547, DialogHelper.GetText(StringTable.gv(1524), StringTable.gv(21128)))
+            Dim ObjResult As MsgBoxResult = MsgBox(DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(22361)), _
+                                                    547, DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(21128)))
 
             If ObjResult = vbCancel Then
                 Exit Sub
@@ -946,7 +946,7 @@ Partial Public NotInheritable Class frmMain
 
             End Try
             ' The tooltip is rebuilt only when a menu item was clicked, to show the chosen mode.
-            tlsMain_OpenFile.ToolTipText = Replace(mnuOpenFile.Text & StringTable.gv(21021) & DirectCast(e, ToolStripMenuItem).Text & StringTable.gv(21026), StringTable.gv(11008), "")
+            tlsMain_OpenFile.ToolTipText = Replace(mnuOpenFile.Text & StringTable.GetString(21021) & DirectCast(e, ToolStripMenuItem).Text & StringTable.GetString(21026), StringTable.GetString(11008), "")
         End If
 
 
