@@ -72,9 +72,6 @@ Public NotInheritable Class clsAppManager
             Call ControlHelper.upgradeMySettings()
         End If
 
-        ' dll for managing various Microsoft "registries"
-        Call DialogHelper.loadFileVersionRegistryInfoDLL()
-
         ' -------------------------------------------------------------------
 
         ' create version string for about box

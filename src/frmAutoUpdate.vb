@@ -15,7 +15,7 @@ Partial Class frmAutoUpdate
 		'	 TOP. SECOND ON TOP IS THE PROGRESS INFO FROM PROCESSING THIS OPTIONAL VERSION
 		'=============================================================================
 		If Me.Tag.ToString.ToLower() = "optupdate" Then
-			DialogHelper.setFormCaption(Me, "")
+			DialogHelper.TranslateForm(Me, "")
 			ControlHelper.setUIEnabledState(True, cmdCancel, lblProgress1, lblProgress2)
 
 			cmdCancel.Top = 100
@@ -30,7 +30,7 @@ Partial Class frmAutoUpdate
 			' NON-OPTIONAL UPDATE
 			'=============================================================================
 		ElseIf Me.Tag.ToString.ToLower() = "update" Then
-			DialogHelper.setFormCaption(Me, "Caption")
+			DialogHelper.TranslateForm(Me, "Caption")
 
 			ControlHelper.setUIEnabledState(True, cmdCancel, lblProgress1, lblProgress2)
 
@@ -72,7 +72,7 @@ Partial Class frmAutoUpdate
 			Me.Height = (cmdCancel.Top + cmdCancel.Height) + (Me.Height - Me.ClientSize.Height) + 10
 
 		ElseIf Me.Tag.ToString.ToLower() = "download" Then
-			DialogHelper.setFormCaption(Me, "Download in Progress...")
+			DialogHelper.TranslateForm(Me, "Download in Progress...")
 
 			ControlHelper.setUIEnabledState(True, lblProgress1, pgbMain)
 
@@ -104,8 +104,8 @@ Partial Class frmAutoUpdate
 		StatusReporter.downloadFile(BtnCaption, FolderPath & "\setup.exe", pgbMain)
 
 		If New System.IO.FileInfo(FolderPath & "\setup.exe").Length > 100 Then
-			Dim msg As String = DialogHelper.getString("2004", "2005")
-			Dim response As MsgBoxResult = MsgBox(msg, MsgBoxStyle.Information, DialogHelper.getString("2004", "2006"))
+			Dim msg As String = DialogHelper.GetText("2004", "2005")
+			Dim response As MsgBoxResult = MsgBox(msg, MsgBoxStyle.Information, DialogHelper.GetText("2004", "2006"))
 			Process.Start(FolderPath & "\setup.exe")
 			End
 		End If

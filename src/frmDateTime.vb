@@ -32,11 +32,11 @@ Public NotInheritable Class frmDateTime
 
         'Place new choices into Combobox
         With cmbType
-            .Items.Add(DialogHelper.GetTranslatedString(Me.Name, StringTable.GetString(1983)))
-            .Items.Add(DialogHelper.GetTranslatedString(Me.Name, StringTable.GetString(2002)) & StringTable.GetString(2021))
-            .Items.Add(DialogHelper.GetTranslatedString(Me.Name, StringTable.GetString(2002)) & StringTable.GetString(2030))
-            .Items.Add(DialogHelper.GetTranslatedString(Me.Name, StringTable.GetString(1983)) & StringTable.GetString(2043) & DialogHelper.GetTranslatedString(Me.Name, StringTable.GetString(2002)))
-            .Items.Add(DialogHelper.GetTranslatedString(Me.Name, StringTable.GetString(2046)))
+            .Items.Add(DialogHelper.GetText(Me.Name, StringTable.GetString(1983)))
+            .Items.Add(DialogHelper.GetText(Me.Name, StringTable.GetString(2002)) & StringTable.GetString(2021))
+            .Items.Add(DialogHelper.GetText(Me.Name, StringTable.GetString(2002)) & StringTable.GetString(2030))
+            .Items.Add(DialogHelper.GetText(Me.Name, StringTable.GetString(1983)) & StringTable.GetString(2043) & DialogHelper.GetText(Me.Name, StringTable.GetString(2002)))
+            .Items.Add(DialogHelper.GetText(Me.Name, StringTable.GetString(2046)))
             'Make the first choice the default selection.
             .SelectedIndex = 0
         End With
@@ -80,11 +80,11 @@ Public NotInheritable Class frmDateTime
         ' with an empty value. With 3 operations, entries 1 to 3 get the list items and entry 4
         ' gets "". With 0 operations, only entry 1 is written.
         For intLoopCounter = 1 To AppState.OperationLists(4).Count
-            PathTracker.setNewFolderAndFileNames(StringTable.GetString(2075), StringTable.GetString(2094) & intLoopCounter.ToString(), AppState.OperationLists(4).Item(intLoopCounter).ToString, AppState.SearchPattern)
+            PathTracker.SaveValue(StringTable.GetString(2075), StringTable.GetString(2094) & intLoopCounter.ToString(), AppState.OperationLists(4).Item(intLoopCounter).ToString, AppState.SearchPattern)
         Next intLoopCounter
 
         'call setting functions
-        PathTracker.setNewFolderAndFileNames(StringTable.GetString(2075), StringTable.GetString(2094) & intLoopCounter.ToString(), "", AppState.SearchPattern)
+        PathTracker.SaveValue(StringTable.GetString(2075), StringTable.GetString(2094) & intLoopCounter.ToString(), "", AppState.SearchPattern)
 
         ' filetype is 1 for prefix and 2 for suffix. It stays 0 if neither option is checked.
         If optPrefix.Checked Then
@@ -167,7 +167,7 @@ Public NotInheritable Class frmDateTime
 
         Select Case FormatOptions.Columns
             Case 1, 2
-                Me.Text = DialogHelper.GetTranslatedString(StringTable.GetString(2100), StringTable.GetString(2119)) & " " & Me.Text
+                Me.Text = DialogHelper.GetText(StringTable.GetString(2100), StringTable.GetString(2119)) & " " & Me.Text
                 cmdOK.Focus()
 
                 If FormatOptions.Columns = 1 Then
@@ -195,7 +195,7 @@ Public NotInheritable Class frmDateTime
 
 
     Private Sub frmDateTime_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        Call DialogHelper.SetFontForMainForm(Me, "")
+        Call DialogHelper.TranslateForm(Me, "")
 
         AddChoicesTocmbType()
 
@@ -203,7 +203,7 @@ Public NotInheritable Class frmDateTime
                         cmdSelFormat)
 
         ToolTipHelper.InitializeBackColorForVisibleControls(Me, -1, -1)
-        Call ControlHelper.FillComboBox(CObj(cmbIntChr), StringTable.GetString(2172) & DialogHelper.GetTranslatedString("Replace", StringTable.GetString(2175)) & StringTable.GetString(2192), 1)
+        Call ControlHelper.FillComboBox(CObj(cmbIntChr), StringTable.GetString(2172) & DialogHelper.GetText("Replace", StringTable.GetString(2175)) & StringTable.GetString(2192), 1)
 
         ' The list is saved under the form name with mode 1 for Columns = 0, and under Priority
         ' with mode 2 for Columns 1 or 2.

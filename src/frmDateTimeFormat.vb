@@ -150,7 +150,7 @@ Public NotInheritable Class frmDateTimeFormat
 
     Private Sub frmDateTimeFormat_Load(ByVal sender As Object, ByVal eventArgs As EventArgs) Handles MyBase.Load
         'Prepare form
-        App.DialogHelper.PrepareForm(Me, "")
+        App.DialogHelper.TranslateForm(Me, "")
 
         'Load types
         LoadTypes()

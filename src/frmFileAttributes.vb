@@ -162,7 +162,7 @@ Public Class frmFileAttributes
         ' the arrays.
         Call loadcmbDate()
         'Set form formatting
-        Call App.DialogHelper.LoadCaptions(Me, "")
+        Call App.DialogHelper.TranslateForm(Me, "")
         Call App.ToolTipHelper.SetToolTips(ToolTip1, cmdCancel, cmdHelp, cmdOK)
         Call App.ToolTipHelper.ApplyLayout(Me, -1, -1)
         ' dateNow was captured when the form was constructed, not when it loaded.

@@ -53,7 +53,7 @@ Public NotInheritable Class frmFileExtension
     Private Sub frmFileExtension_Activated(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
         Select Case FormatOptions.Columns
             Case 1, 2
-                Me.Text = DialogHelper.LoadResString("452", "Rename to") & " " & Me.Text
+                Me.Text = DialogHelper.GetText(StringTable.GetString(2100), StringTable.GetString(2119)) & " " & Me.Text
                 cmdOK.Focus()
                 If FormatOptions.Columns = 1 Then
                     ' When Columns is 1 the dialog applies and closes itself on activation,
@@ -69,7 +69,7 @@ Public NotInheritable Class frmFileExtension
         End Select
     End Sub
     Private Sub frmFileExtension_Load(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        DialogHelper.FormPosition(Me, "")
+        DialogHelper.TranslateForm(Me, "")
         ToolTipHelper.ToolTips(ToolTip1, cmdApply, cmdCancel, cmdHelp, cmdOK)
         ToolTipHelper.FormSize(Me, -1, -1)
         Select Case FormatOptions.Columns

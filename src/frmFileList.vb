@@ -110,7 +110,7 @@ Public Class frmFileList
 
         ' The dialog closes before the confirmation, so the message shows over the main window.
         Me.Close()
-        MsgBox(DialogHelper.getLanguageString(Main.strLANGSECTION_MSGBOX, Main.MsgBoxCopy2Clipboard_Text, AppState.MainForm.tlsMain_lstApplyTo.Text), 64, DialogHelper.getLanguageString(Main.strLANGSECTION_MSGBOX, Main.MsgBoxCopy2Clipboard_Title))
+        MsgBox(DialogHelper.GetText(Main.strLANGSECTION_MSGBOX, Main.MsgBoxCopy2Clipboard_Text, AppState.MainForm.tlsMain_lstApplyTo.Text), 64, DialogHelper.GetText(Main.strLANGSECTION_MSGBOX, Main.MsgBoxCopy2Clipboard_Title))
 
     End Sub
 	Private Sub cmdDown_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdDown.Click
@@ -145,13 +145,13 @@ Public Class frmFileList
                     ' Element names are joined in list order. vAudioInfos gets one character per
                     ' item, and Activated reads it back one character at a time.
                     vOptions = vOptions & .Item(i).Name & Main.strKEY_SEPARATOR
-                    vAudioInfos = vAudioInfos & CheckStateConverter.BoolToInt(.Item(i).Checked)
+                    vAudioInfos = vAudioInfos & CheckStateConverter.ToCheckState(.Item(i).Checked)
                 Next i
                 ' Trimming one character assumes strKEY_SEPARATOR is a single character, the same
                 ' separator Split uses when reading it back.
                 If vOptions.Length > 0 Then vOptions = Microsoft.VisualBasic.Left(vOptions, vOptions.Length - 1)
-                PathTracker.saveStringIntoINI(Me.Tag.ToString, Main.MP3INFO_KEY_OPTORDER, vOptions, AppState.SearchPattern)
-                PathTracker.saveStringIntoINI(Me.Tag.ToString, Main.MP3INFO_KEY_OPTINFO, vAudioInfos, AppState.SearchPattern)
+                PathTracker.SaveValue(Me.Tag.ToString, Main.MP3INFO_KEY_OPTORDER, vOptions, AppState.SearchPattern)
+                PathTracker.SaveValue(Me.Tag.ToString, Main.MP3INFO_KEY_OPTINFO, vAudioInfos, AppState.SearchPattern)
             End With
         End If
         oCollection = Nothing
@@ -199,7 +199,7 @@ Public Class frmFileList
         Next iFile
 
         If oCollection.Count = 0 Then
-            MsgBox(DialogHelper.getLanguageString(Main.strLANGSECTION_MSGBOX, Main.MsgBoxExportNoElement_Text, Main.MsgBoxExport2File_Param), 48, DialogHelper.getLanguageString(Main.strLANGSECTION_MSGBOX, Main.strMsgBoxExport2FileNoFilename_Title))
+            MsgBox(DialogHelper.GetText(Main.strLANGSECTION_MSGBOX, Main.MsgBoxExportNoElement_Text, Main.MsgBoxExport2File_Param), 48, DialogHelper.GetText(Main.strLANGSECTION_MSGBOX, Main.strMsgBoxExport2FileNoFilename_Title))
             ' Reruns initialization so the list is reloaded from the language file and saved
             ' settings, restoring the removed items.
             bIsInit = True
@@ -213,7 +213,7 @@ Public Class frmFileList
             Next iFile
 
             'Get export file name
-            vFilePath = PathTracker.getStringFromINI(Me.Tag.ToString, Main.EXPORTTABLE_KEY_FILENAME, AppState.SearchPattern)
+            vFilePath = PathTracker.fstrGetProfileString(Me.Tag.ToString, Main.EXPORTTABLE_KEY_FILENAME, AppState.SearchPattern)
             If vFilePath = "" Then vFilePath = Main.strEXPORT_FILENAME_TABLES & Main.strEXPORT_EXTENSION_TABLE
 
             'Asking file name
@@ -227,7 +227,7 @@ Public Class frmFileList
                 End If
             End With
             If vFilePath = "" Then 'Cancelling if user pressed Cancel
-                MsgBox(DialogHelper.getLanguageString(Main.strLANGSECTION_MSGBOX, Main.strMsgBoxExport2FileNoFilename_Text, Main.MsgBoxExport2File_Param), 48, DialogHelper.getLanguageString(Main.strLANGSECTION_MSGBOX, Main.strMsgBoxExport2FileNoFilename_Title))
+                MsgBox(DialogHelper.GetText(Main.strLANGSECTION_MSGBOX, Main.strMsgBoxExport2FileNoFilename_Text, Main.MsgBoxExport2File_Param), 48, DialogHelper.GetText(Main.strLANGSECTION_MSGBOX, Main.strMsgBoxExport2FileNoFilename_Title))
                 bIsInit = True
                 frmFileList_Activated(Me, New System.EventArgs())
             Else
@@ -321,7 +321,7 @@ Public Class frmFileList
                 oCollection = Nothing
 
                 'Saving settings
-                PathTracker.saveStringIntoINI(Me.Tag.ToString, Main.EXPORTTABLE_KEY_FILENAME, vFilePath, AppState.SearchPattern)
+                PathTracker.SaveValue(Me.Tag.ToString, Main.EXPORTTABLE_KEY_FILENAME, vFilePath, AppState.SearchPattern)
 
                 'Updating UI
                 AppState.MainForm.refreshPreview()
@@ -353,7 +353,7 @@ Public Class frmFileList
         If bIsInit Then
 
             'Display right title
-            DialogHelper.setTitleForForm(Me, Me.Tag.ToString)
+            DialogHelper.TranslateForm(Me, Me.Tag.ToString)
 
             'Then, center form on main window
             ToolTipHelper.centerFormOnMain(Me, -1, -1)
@@ -370,7 +370,7 @@ Public Class frmFileList
             ' numbering hides the later fields.
             Do
                 vFldKey = My.Resources.KEYNAME_FIELD_ & vIndex.ToString
-                vData = DialogHelper.getLanguageString(My.Resources.KEYNAME_FIELD, vFldKey)
+                vData = DialogHelper.GetText(My.Resources.KEYNAME_FIELD, vFldKey)
                 If vData <> "" Then
                     ' An entry has the form key, separator, caption; the key becomes the item Name
                     ' used for ordering and lookup. An entry without the separator makes Left get
@@ -400,7 +400,7 @@ Public Class frmFileList
                     ' Unlike the loop above, gaps are skipped here; up to 200 keys are tried.
                     For vIndex = 1 To 200
                         vFldKey = Main.MP3INFO_KEY & vIndex.ToString
-                        vData = DialogHelper.getLanguageString(My.Resources.KEYNAME_FIELD, vFldKey)
+                        vData = DialogHelper.GetText(My.Resources.KEYNAME_FIELD, vFldKey)
                         If vData <> "" Then
                             oItem = oCollection.Add(Microsoft.VisualBasic.Left(vData, InStr(vData, Main.strKEY_SEPARATOR) - 1), Microsoft.VisualBasic.Mid(vData, InStr(vData, Main.strKEY_SEPARATOR) + 1), "")
                         End If
@@ -416,7 +416,7 @@ Public Class frmFileList
                     ControlHelper.enableControlsInFrame(True, fraFileInfos)
                     For vIndex = 1 To 200
                         vFldKey = Main.EXIFINFO_KEY & vIndex.ToString
-                        vData = DialogHelper.getLanguageString(My.Resources.KEYNAME_FIELD, vFldKey)
+                        vData = DialogHelper.GetText(My.Resources.KEYNAME_FIELD, vFldKey)
                         If vData <> "" Then
                             oItem = oCollection.Add(Microsoft.VisualBasic.Left(vData, InStr(vData, Main.strKEY_SEPARATOR) - 1), Microsoft.VisualBasic.Mid(vData, InStr(vData, Main.strKEY_SEPARATOR) + 1), "")
                         End If
@@ -428,7 +428,7 @@ Public Class frmFileList
 
             'Retrieving MP3/Exif columns order if needed
             If Me.Tag.ToString = Main.strSECTION_MP3INFO Or Me.Tag.ToString = Main.strSECTION_EXIFINFO Then
-                vData = PathTracker.getStringFromINI(Me.Tag.ToString, Main.MP3INFO_KEY_OPTORDER, AppState.SearchPattern)
+                vData = PathTracker.fstrGetProfileString(Me.Tag.ToString, Main.MP3INFO_KEY_OPTORDER, AppState.SearchPattern)
                 vArrSettings = Microsoft.VisualBasic.Split(vData, Main.strKEY_SEPARATOR)
                 For vIndex = 0 To UBound(vArrSettings)
                     ' A saved name that no longer matches an item is ignored; each found item
@@ -436,11 +436,11 @@ Public Class frmFileList
                     Try : ListViewHelper.moveItemundeordered(lstElements, lstElements.Items.Item(vArrSettings(vIndex)), vIndex)
                     Catch ex As System.Exception : End Try
                 Next vIndex
-                vData = PathTracker.getStringFromINI(Me.Tag.ToString, Main.MP3INFO_KEY_OPTINFO, AppState.SearchPattern)
+                vData = PathTracker.fstrGetProfileString(Me.Tag.ToString, Main.MP3INFO_KEY_OPTINFO, AppState.SearchPattern)
                 For vIndex = 1 To vData.Length
                     ' Characters beyond the number of items are ignored, and items beyond the
                     ' saved string keep their default check state.
-                    If vIndex <= oCollection.Count Then oCollection.Item(vIndex - 1).Checked = CheckStateConverter.IntToBool(CInt(Microsoft.VisualBasic.Mid(vData, vIndex, 1)), False)
+                    If vIndex <= oCollection.Count Then oCollection.Item(vIndex - 1).Checked = CheckStateConverter.ToBoolean(CInt(Microsoft.VisualBasic.Mid(vData, vIndex, 1)), False)
                 Next vIndex
             End If
 

@@ -95,7 +95,7 @@ Public Class frmFindDuplications
         ' if code arrives here, all identical files have been moved to collection
         Dim re As String = Me.Name
         Dim fmt As String = Messages.frmFindDuplications_vbLf_1
-        Dim msgBoxFormat As String = DialogHelper.Format(re, fmt)
+        Dim msgBoxFormat As String = DialogHelper.GetText(re, fmt)
         Me.Name = re
 
         Dim prefix As String = msgBoxFormat
@@ -128,9 +128,9 @@ Public Class frmFindDuplications
         Else
             Dim sMsg As String
 
-            sMsg = DialogHelper.Format(Messages.frmFindDuplications_vbNullString2, Messages.frmFindDuplications_P_6)
+            sMsg = DialogHelper.GetText(Messages.frmFindDuplications_vbNullString2, Messages.frmFindDuplications_P_6)
 
-            MsgBox(sMsg, MsgBoxStyle.Information, DialogHelper.Format(Messages.frmFindDuplications_vbNullString2, Messages.frmFindDuplications_P_7))
+            MsgBox(sMsg, MsgBoxStyle.Information, DialogHelper.GetText(Messages.frmFindDuplications_vbNullString2, Messages.frmFindDuplications_P_7))
             Me.Close()
         End If
     End Sub
@@ -212,7 +212,7 @@ Public Class frmFindDuplications
     End Sub
 
     Private Sub frmFindDuplications_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        DialogHelper.InitStyle(Me, "")
+        DialogHelper.TranslateForm(Me, "")
         ToolTipHelper.createToolTips(ToolTip1, Me.cmdCancel, Me.cmdHelp, Me.cmdOK)
         ToolTipHelper.attachToForm(Me, -1, -1)
 

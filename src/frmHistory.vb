@@ -143,9 +143,9 @@ Public Class frmHistory
     End Sub
 
     Private Sub cmdDeleteHistory_Click(sender As System.Object, e As System.EventArgs) Handles cmdDeleteHistory.Click
-        Dim strText As String = DialogHelper.Translate("Messages", "Are you sure you want to delete the history file?")
+        Dim strText As String = DialogHelper.GetText("Messages", "Are you sure you want to delete the history file?")
         Dim strMessage As String = ControlHelper.FormatText(strText, "Title")
-        Dim objAnswer As MsgBoxResult = MsgBox(strMessage, vbExclamation + vbYesNo + vbDefaultButton2, DialogHelper.Translate("Messages", "Title"))
+        Dim objAnswer As MsgBoxResult = MsgBox(strMessage, vbExclamation + vbYesNo + vbDefaultButton2, DialogHelper.GetText("Messages", "Title"))
         If objAnswer = vbYes Then
             lstFiles.Items.Clear()
             DeleteHistoryFile()
@@ -162,9 +162,9 @@ Public Class frmHistory
         ' A count of -1 means no preset has been chosen, and undo is refused.
         If SessionState.ProcessedCount = -1 Then
             MsgBox(
-                DialogHelper.Translate("Messages", "Please select a preset first!"),
+                DialogHelper.GetText("Messages", "Please select a preset first!"),
                 vbInformation,
-                DialogHelper.Translate("Messages", "Title")
+                DialogHelper.GetText("Messages", "Title")
             )
             Exit Sub
         End If
@@ -172,8 +172,8 @@ Public Class frmHistory
         Dim blnAlreadyMessageShown As Boolean = False
         If MsgBox(
             ControlHelper.FormatText(
-                DialogHelper.Translate("Messages", "Undo renaming by renaming the files back to the original names (like they were before scanning)?"), "Title"
-            ), vbExclamation + vbYesNo + vbDefaultButton2, DialogHelper.Translate("Messages", "Title")) = vbYes Then
+                DialogHelper.GetText("Messages", "Undo renaming by renaming the files back to the original names (like they were before scanning)?"), "Title"
+            ), vbExclamation + vbYesNo + vbDefaultButton2, DialogHelper.GetText("Messages", "Title")) = vbYes Then
             On Error GoTo ErrorMessage
             With lstFiles.Items
                 'Loop through all items and undo renaming
@@ -216,11 +216,11 @@ Public Class frmHistory
 ErrorMessage:
         Select Case Err.Number
             Case 58
-                strText = DialogHelper.Translate("Messages", "Error: Target file already exists.")
+                strText = DialogHelper.GetText("Messages", "Error: Target file already exists.")
             Case 75
-                strText = DialogHelper.Translate("Messages", "Error: This file can not be accessed by the system.")
+                strText = DialogHelper.GetText("Messages", "Error: This file can not be accessed by the system.")
             Case Else
-                strText = DialogHelper.Translate("Messages", "Error while renaming:") & vbCrLf & Err.Description
+                strText = DialogHelper.GetText("Messages", "Error while renaming:") & vbCrLf & Err.Description
         End Select
         strText = ControlHelper.FormatText(strText, Chr(9) & strOriginalPath & Chr(9), Chr(9) & strNewPath & Chr(9))
         MsgBox(strText, vbExclamation)
@@ -236,7 +236,7 @@ ErrorMessage:
         Me.Left = AppState.MainForm.Left
         Me.Height = AppState.MainForm.Height
         Me.Top = AppState.MainForm.Top
-        DialogHelper.ApplyLanguage(Me, "")
+        DialogHelper.TranslateForm(Me, "")
 
         'Display history file in listview
         Call DisplayHistoryFile()

@@ -193,10 +193,10 @@ Partial Public NotInheritable Class frmID3Data
 			
 			strPromptLabel = StringTable.GetString(1524)
 			strPrompt = StringTable.GetString(10525)
-			strReturnCode = DialogHelper.FormatStringForReturnCode(strPromptLabel, strPrompt)
+			strReturnCode = DialogHelper.GetText(strPromptLabel, strPrompt)
 			strTitleLabel = StringTable.GetString(1524)
 			strTitle = StringTable.GetString(6318)
-			intResult = MsgBox(strReturnCode, MsgBoxStyle.Question + MsgBoxStyle.YesNo, DialogHelper.FormatStringForReturnCode(strTitleLabel, strTitle))
+			intResult = MsgBox(strReturnCode, MsgBoxStyle.Question + MsgBoxStyle.YesNo, DialogHelper.GetText(strTitleLabel, strTitle))
 			If intResult = MsgBoxResult.Yes Then
 				
 				Call ApplyTagChanges(cmdUpdate, New System.EventArgs())

@@ -31,7 +31,7 @@ Partial Public NotInheritable Class frmID3Data
             ' file's values.
             ControlHelper.ResetControls(Me.cmbGenre_1, Me.txtAlbum_1, Me.txtArtist_1, Me.txtComment_1, Me.txtSongTitle_1, Me.txtTrack_1, Me.txtYear_1)
 
-            Me.chkID3v1.CheckState = CheckStateConverter.FromBoolean(_mp3Infos.blnID3v1)
+            Me.chkID3v1.CheckState = CheckStateConverter.ToCheckState(_mp3Infos.blnID3v1)
 
             If _mp3Infos.blnID3v1 = True Then
                 Me.txtAlbum_1.Text = _mp3Infos.ID3_Album_v1
@@ -59,7 +59,7 @@ Partial Public NotInheritable Class frmID3Data
             Call ApplyID3v1State(Me.chkID3v1, New System.EventArgs)
 
             ControlHelper.ResetControls(Me.cmbGenre_2, Me.txtAlbum_2, Me.txtArtist_2, Me.txtComment_2, Me.txtComposer_2, Me.txtCopyright_2, Me.txtLyricist_2, Me.txtOrgAlbum_2, Me.txtOrgArtist_2, Me.txtSongTitle_2, Me.txtTrack_2, Me.txtYear_2)
-            Me.chkID3v2.CheckState = CheckStateConverter.FromBoolean(_mp3Infos.blnID3v2)
+            Me.chkID3v2.CheckState = CheckStateConverter.ToCheckState(_mp3Infos.blnID3v2)
 
             If _mp3Infos.blnID3v2 = True Then
                 Me.txtAlbum_2.Text = _mp3Infos(clsMP3Infos.ID3v2_Elements.v2_Album)
@@ -87,24 +87,24 @@ Partial Public NotInheritable Class frmID3Data
             Call ApplyID3v2State(Me.chkID3v2, New System.EventArgs)
 
             Me.lstAI.Items.Clear()
-            AddInfoRow(DialogHelper.GetLocalizedText(StringTable.GetString(10590), StringTable.GetString(10605)), Format(_mp3Infos.FileSize, StringTable.GetString(10630)))
-            AddInfoRow(DialogHelper.GetLocalizedText(Me.Name, StringTable.GetString(10653)), Format(_mp3Infos.FileSizeRaw, StringTable.GetString(10630)))
-            AddInfoRow(DialogHelper.GetLocalizedText(Me.Name, StringTable.GetString(10676)), _mp3Infos.MP3_Length & StringTable.GetString(10691))
-            AddInfoRow(DialogHelper.GetLocalizedText(Me.Name, StringTable.GetString(10696)), _mp3Infos.VersionText & StringTable.GetString(6211) & _mp3Infos.LayerText)
-            AddInfoRow(DialogHelper.GetLocalizedText(Me.Name, StringTable.GetString(10727)), Format(_mp3Infos.SamplingFrequency, StringTable.GetString(10754)) & StringTable.GetString(10765) & _mp3Infos.ChannelModeText)
-            AddInfoRow(DialogHelper.GetLocalizedText(Me.Name, StringTable.GetString(10776)), _mp3Infos.BitrateKB.ToString() & StringTable.GetString(10799))
+            AddInfoRow(DialogHelper.GetText(StringTable.GetString(10590), StringTable.GetString(10605)), Format(_mp3Infos.FileSize, StringTable.GetString(10630)))
+            AddInfoRow(DialogHelper.GetText(Me.Name, StringTable.GetString(10653)), Format(_mp3Infos.FileSizeRaw, StringTable.GetString(10630)))
+            AddInfoRow(DialogHelper.GetText(Me.Name, StringTable.GetString(10676)), _mp3Infos.MP3_Length & StringTable.GetString(10691))
+            AddInfoRow(DialogHelper.GetText(Me.Name, StringTable.GetString(10696)), _mp3Infos.VersionText & StringTable.GetString(6211) & _mp3Infos.LayerText)
+            AddInfoRow(DialogHelper.GetText(Me.Name, StringTable.GetString(10727)), Format(_mp3Infos.SamplingFrequency, StringTable.GetString(10754)) & StringTable.GetString(10765) & _mp3Infos.ChannelModeText)
+            AddInfoRow(DialogHelper.GetText(Me.Name, StringTable.GetString(10776)), _mp3Infos.BitrateKB.ToString() & StringTable.GetString(10799))
 
-            AddInfoRow(DialogHelper.GetLocalizedText(Me.Name, StringTable.GetString(10810)), IIf(_mp3Infos.BitrateVBR = True, StringTable.GetString(10825), StringTable.GetString(10828)).ToString)
+            AddInfoRow(DialogHelper.GetText(Me.Name, StringTable.GetString(10810)), IIf(_mp3Infos.BitrateVBR = True, StringTable.GetString(10825), StringTable.GetString(10828)).ToString)
 
-            AddInfoRow(DialogHelper.GetLocalizedText(Me.Name, StringTable.GetString(10831)), IIf(_mp3Infos.Copyright = True, StringTable.GetString(10825), StringTable.GetString(10828)).ToString)
+            AddInfoRow(DialogHelper.GetText(Me.Name, StringTable.GetString(10831)), IIf(_mp3Infos.Copyright = True, StringTable.GetString(10825), StringTable.GetString(10828)).ToString)
 
 
-            AddInfoRow(DialogHelper.GetLocalizedText(Me.Name, StringTable.GetString(10858)), IIf(_mp3Infos.CRCProtected = True, StringTable.GetString(10825), StringTable.GetString(10828)).ToString)
+            AddInfoRow(DialogHelper.GetText(Me.Name, StringTable.GetString(10858)), IIf(_mp3Infos.CRCProtected = True, StringTable.GetString(10825), StringTable.GetString(10828)).ToString)
 
-            AddInfoRow(DialogHelper.GetLocalizedText(Me.Name, StringTable.GetString(10885)), _mp3Infos.EmphasisText)
+            AddInfoRow(DialogHelper.GetText(Me.Name, StringTable.GetString(10885)), _mp3Infos.EmphasisText)
 
             ' Adding an empty row between header and data
-            AddInfoRow(DialogHelper.GetLocalizedText(Me.Name, ""), "")
+            AddInfoRow(DialogHelper.GetText(Me.Name, ""), "")
 
             ' Get Initial MP3 Data
             If intMode = 0 Then

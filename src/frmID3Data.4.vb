@@ -155,7 +155,7 @@ Partial Public Class frmID3Data
         Dim strSetting As String
         Dim mnuItem1, mnuItem2 As System.Windows.Forms.ToolStripMenuItem
 
-        DialogHelper.LoadFormText(Me, "", New Object() {mnuContextButtons})
+        DialogHelper.TranslateForm(Me, "", New Object() {mnuContextButtons})
 
         'Tooltips     
         ToolTipHelper.SetToolTips(ToolTip1, New System.Windows.Forms.Control() {cmdApply, cmdCancel, cmdHelp})

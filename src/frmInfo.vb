@@ -49,7 +49,7 @@ Public NotInheritable Class frmInfo
 
                     MsgBox(DialogHelper.GetText("", ""), vbInformation)
                     ' The stored code lets cmdLicSV refill the box later in FREE_LICENCE mode.
-                    PathTracker.WriteValue("", "", strLicense, AppState.SearchPattern)
+                    PathTracker.SaveValue("", "", strLicense, AppState.SearchPattern)
 
                     cmdCancel_Click(Nothing, Nothing)
                     ' Re-running Activated refreshes the title, labels and panels for the new
@@ -92,7 +92,7 @@ Public NotInheritable Class frmInfo
         Me.panInfo.Visible = False
         Me.panLicense.Visible = True
         If SessionState.Mode = SessionState.SessionMode.FREE_LICENCE Then
-            Me.txtLicenseString.Text = "" & PathTracker.ReadValue("", "", AppState.SearchPattern) & ""
+            Me.txtLicenseString.Text = "" & PathTracker.fstrGetProfileString("", "", AppState.SearchPattern) & ""
         ElseIf (SessionState.Mode = SessionState.SessionMode.EVALUATION_LICENCE) And (SessionState.ProcessedCount = 25) Then
             MsgBox(DialogHelper.GetText("", ""), vbInformation, DialogHelper.GetText("", ""))
             Me.txtLicenseString.Text = "PASTE LICENCE INTO HERE"
@@ -177,7 +177,7 @@ Public NotInheritable Class frmInfo
     End Sub
 
     Private Sub frmInfo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        DialogHelper.SetFormTitle(Me, "")
+        DialogHelper.TranslateForm(Me, "")
         ControlHelper.SetFormColors(Me, RGB(255, 255, 0), &HFFFFFF)
     End Sub
 

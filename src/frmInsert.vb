@@ -34,11 +34,11 @@ Public Class frmInsert
 
         Call cmbType.Items.Clear()
         With cmbType.Items
-            .Add(DialogHelper.WFR_GetPrivateProfileString(g_strStandard, "FileModifiedDate"))
-            .Add(DialogHelper.WFR_GetPrivateProfileString(g_strStandard, "ModifiedDateTime") & " - Root Folder")
-            .Add(DialogHelper.WFR_GetPrivateProfileString(g_strStandard, "ModifiedDateTime") & " - Renamed")
-            .Add(DialogHelper.WFR_GetPrivateProfileString(g_strStandard, "FileModifiedDate") & " - " & DialogHelper.WFR_GetPrivateProfileString(g_strStandard, "ModifiedDateTime"))
-            .Add(DialogHelper.WFR_GetPrivateProfileString(g_strStandard, "DateTime"))
+            .Add(DialogHelper.GetText(g_strStandard, "FileModifiedDate"))
+            .Add(DialogHelper.GetText(g_strStandard, "ModifiedDateTime") & " - Root Folder")
+            .Add(DialogHelper.GetText(g_strStandard, "ModifiedDateTime") & " - Renamed")
+            .Add(DialogHelper.GetText(g_strStandard, "FileModifiedDate") & " - " & DialogHelper.GetText(g_strStandard, "ModifiedDateTime"))
+            .Add(DialogHelper.GetText(g_strStandard, "DateTime"))
         End With
         cmbType.SelectedIndex = 0 'default
 
@@ -55,7 +55,7 @@ Public Class frmInsert
         ' scan, so gaps in the numbering are allowed.
         Do
             ' EXIF...
-            strEntry = DialogHelper.WFR_GetPrivateProfileString(g_strAdvanced, "EXIFname" & ndx.ToString)
+            strEntry = DialogHelper.GetText(g_strAdvanced, "EXIFname" & ndx.ToString)
             If strEntry.Trim() <> "" Then
                 ' Split EXIFname<n> entry (ext:name) into its components
                 straTags = Split(strEntry, ":")
@@ -63,7 +63,7 @@ Public Class frmInsert
             End If
 
             ' MP3...
-            strEntry = DialogHelper.WFR_GetPrivateProfileString(g_strAdvanced, "MP3TAGname" & ndx.ToString)
+            strEntry = DialogHelper.GetText(g_strAdvanced, "MP3TAGname" & ndx.ToString)
             If strEntry.Trim() <> "" Then
                 ' Split MP3TAGname<n> entry (tag:name) into its components
                 straTags = Split(strEntry, ":")
@@ -107,7 +107,7 @@ Public Class frmInsert
         Select Case intOptIndexCurrent
             Case 1
                 If txtIns.Text = "" Then
-                    Dim x = MsgBox(DialogHelper.WFR_GetPrivateProfileString("Messages", "lng_FRM_INSERT_VALIDATION487raxu"), vbInformation + vbOKOnly, DialogHelper.WFR_GetPrivateProfileString("Messages", "lng_ERROR"))
+                    Dim x = MsgBox(DialogHelper.GetText("Messages", "lng_FRM_INSERT_VALIDATION487raxu"), vbInformation + vbOKOnly, DialogHelper.GetText("Messages", "lng_ERROR"))
                     ' This flag tells cmdOK_Click not to close the form after a failed check. The
                     ' form is shown again because OK hid it before calling this routine.
                     blnOKClicked = True
@@ -235,7 +235,7 @@ Public Class frmInsert
 
                 Case 1, 2
                     Call ControlHelper.subSetFormIconFromImages(Me, CStr(FormatOptions.Priority), 2)
-                    Me.Text = DialogHelper.WFR_GetPrivateProfileString("Captions", "ShowChangeCommand") & g_strDashChar & Me.Text
+                    Me.Text = DialogHelper.GetText("Captions", "ShowChangeCommand") & g_strDashChar & Me.Text
                     Call cmdOK.Focus()
                     If FormatOptions.Columns = 1 Then
                         ' When Columns is 1, the step is applied and the form closed straight away
@@ -262,8 +262,8 @@ Public Class frmInsert
     Private Sub frmInsert_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 
         ' set caption bar to match main form
-        Call DialogHelper.subSetFormCaption(Me, "")
-        Call DialogHelper.subSetFormCaption(Me, "Insert", mnuContextButtons)
+        Call DialogHelper.TranslateForm(Me, "")
+        Call DialogHelper.TranslateForm(Me, "Insert", mnuContextButtons)
 
         ' set contents of Date/Time type combo box for formatting...
         Call subSetupOptionDefaults()
@@ -273,7 +273,7 @@ Public Class frmInsert
 
         Call ToolTipHelper.subSetCursorStartPosition(Me, -1, -1)
 
-        Call ControlHelper.subSetUpThumbWheelCombo(cmbIntChr, "|" & DialogHelper.WFR_GetPrivateProfileString("Insert", "lng_FRM_INSERT_VALIDATIONr1l93") & "|", 1)
+        Call ControlHelper.subSetUpThumbWheelCombo(cmbIntChr, "|" & DialogHelper.GetText("Insert", "lng_FRM_INSERT_VALIDATIONr1l93") & "|", 1)
 
         ' make sure controls disabled (OnOff option) are properly set...
         Call opt1_CheckedChanged(opt1_1, New EventArgs())

@@ -70,7 +70,7 @@ Partial Public Class frmMain
                     .Text = strTMP
                     .Checked = False
                     ' The size whose index matches the stored default is applied at once.
-                    If i = PathTracker.ReadSetting(StringTable.GetString(12017), "ListView.IconSize.Default", AppState.SearchPattern) Then SetIconSize(Me.mnuViewIconSizeMain.DropDownItems.Item(Me.mnuViewIconSizeMain.DropDownItems.Count - 1), New EventArgs)
+                    If i = PathTracker.ReadIntKey(StringTable.GetString(12017), "ListView.IconSize.Default", AppState.SearchPattern) Then SetIconSize(Me.mnuViewIconSizeMain.DropDownItems.Item(Me.mnuViewIconSizeMain.DropDownItems.Count - 1), New EventArgs)
                 End With
 
                 k += 1

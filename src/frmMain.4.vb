@@ -19,7 +19,7 @@ Partial Public NotInheritable Class frmMain
 
         HideExtraColumns()
 
-        Me.stbMain.Items(GetString(6457)).Text = App.DialogHelper.cjv(GetString(10590), GetString(21196))
+        Me.stbMain.Items(GetString(6457)).Text = App.DialogHelper.GetText(GetString(10590), GetString(21196))
         Me.stbMain.Refresh()
 
         'enable/disable the most important menu items and toolbar buttons based on the list content
@@ -384,13 +384,13 @@ Partial Public NotInheritable Class frmMain
 
     Public Sub takeChanges()
 
-        Me.tlsMain_TakeChanges.ToolTipText = Replace(Me.mnuTakeChanges.Text & GetString(21021) & App.DialogHelper.cjv(GetString(10590), Me.tlsMain_TakeChanges.Tag.ToString) & GetString(21026), GetString(11008), "")
+        Me.tlsMain_TakeChanges.ToolTipText = Replace(Me.mnuTakeChanges.Text & GetString(21021) & App.DialogHelper.GetText(GetString(10590), Me.tlsMain_TakeChanges.Tag.ToString) & GetString(21026), GetString(11008), "")
         Select Case Me.tlsMain_TakeChanges.Tag.ToString
             Case GetString(14088) 'rename files in the list
                 ' When panel 2 is visible the user must confirm first. Answering No leaves the
                 ' names and the list unchanged.
                 If App.AppState.PanelVisibility(2) Then
-                    If MsgBox(App.DialogHelper.cjv(GetString(1524), GetString(21238)), MsgBoxStyle.Question + MsgBoxStyle.YesNo, App.DialogHelper.cjv(GetString(1524), GetString(21128))) = MsgBoxResult.Yes Then
+                    If MsgBox(App.DialogHelper.GetText(GetString(1524), GetString(21238)), MsgBoxStyle.Question + MsgBoxStyle.YesNo, App.DialogHelper.GetText(GetString(1524), GetString(21128))) = MsgBoxResult.Yes Then
                         ' The list is refreshed after applying, so colours, counts and menus match
                         ' the new names.
                         App.ChangeHistory.clc(-1)

@@ -107,7 +107,7 @@ Partial Public NotInheritable Class frmMain
             'save view of gridlines
             strSection = StringTable.GetString(12017)
             strKey = StringTable.GetString(21445)
-            strValue = CheckStateConverter.ToFlag(mnuGridLines.Checked).ToString
+            strValue = CheckStateConverter.ToCheckState(mnuGridLines.Checked).ToString
             Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SearchPattern)
 
             ' lngCounter still holds 9 from the column loop, so when this question is not
@@ -170,19 +170,19 @@ Partial Public NotInheritable Class frmMain
             'view of splash-screen
             strSection = StringTable.GetString(12017)
             strKey = StringTable.GetString(21556)
-            strValue = CStr(CheckStateConverter.ToFlag(mnuShowSplash.Checked))
+            strValue = CStr(CheckStateConverter.ToCheckState(mnuShowSplash.Checked))
             Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SearchPattern)
 
             'View of Main Toolbar
             strSection = StringTable.GetString(12017)
             strKey = StringTable.GetString(17712)
-            strValue = CStr(CheckStateConverter.ToFlag(mnuShowTLSMain.Checked))
+            strValue = CStr(CheckStateConverter.ToCheckState(mnuShowTLSMain.Checked))
             Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SearchPattern)
 
             'view of Script Recording Toolbar
             strSection = StringTable.GetString(12017)
             strKey = StringTable.GetString(21569)
-            strValue = CheckStateConverter.ToFlag(mnuShowTLSScript.Checked).ToString
+            strValue = CheckStateConverter.ToCheckState(mnuShowTLSScript.Checked).ToString
             Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SearchPattern)
 
             'Ansichtsgroesse der Liste sichern
@@ -262,17 +262,17 @@ Partial Public NotInheritable Class frmMain
             'save undo and confirmation settings
             strSection = StringTable.GetString(12017)
             strKey = StringTable.GetString(21761)
-            strValue = CheckStateConverter.ToFlag(AppState.UndoEnabled).ToString
+            strValue = CheckStateConverter.ToCheckState(AppState.UndoEnabled).ToString
             Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SearchPattern)
             strSection = StringTable.GetString(12017)
             strKey = StringTable.GetString(21788)
-            strValue = CheckStateConverter.ToFlag(AppState.ConfirmBeforeRename).ToString
+            strValue = CheckStateConverter.ToCheckState(AppState.ConfirmBeforeRename).ToString
             Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SearchPattern)
 
             'save autostart setting
             strSection = StringTable.GetString(7429)
             strKey = StringTable.GetString(21817)
-            strValue = CheckStateConverter.ToFlag(AppState.AutoStart).ToString
+            strValue = CheckStateConverter.ToCheckState(AppState.AutoStart).ToString
             Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SearchPattern)
 
             'save current status

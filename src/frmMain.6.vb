@@ -40,7 +40,7 @@ Partial Public NotInheritable Class frmMain
         Dim sectYukonMode As String = StringTable.GetString(3309)
         Dim sYukonMode As String = StringTable.GetString(21292)
 
-        AppState.CaseFormat = PathTracker.ReadKey(sectYukonMode, sYukonMode, AppState.SearchPattern)
+        AppState.CaseFormat = PathTracker.fstrGetProfileString(sectYukonMode, sYukonMode, AppState.SearchPattern)
         If AppState.CaseFormat = "" Then AppState.CaseFormat = StringTable.GetString(182)
         sectYukonMode = StringTable.GetString(3309)
         sYukonMode = StringTable.GetString(21309)
@@ -126,7 +126,7 @@ Partial Public NotInheritable Class frmMain
         Next
 
         With Me
-            DialogHelper.SetMenuChecks(Me, .Name, .mnuContext)
+            DialogHelper.TranslateForm(Me, .Name, .mnuContext)
         End With
 
         SessionState.ProcessedCount = SessionState.CheckRegistration()
@@ -135,16 +135,16 @@ Partial Public NotInheritable Class frmMain
 
             Case -2 'expired
 
-                MsgBox(DialogHelper.Translation(StringTable.GetString(1524) _
+                MsgBox(DialogHelper.GetText(StringTable.GetString(1524) _
                                 , StringTable.GetString(21848)) _
                                 , MsgBoxStyle.Critical _
-                                , DialogHelper.Translation(StringTable.GetString(1524) _
+                                , DialogHelper.GetText(StringTable.GetString(1524) _
                                 , StringTable.GetString(21893)))
             Case 0 'expires today
-                MsgBox(DialogHelper.Translation(StringTable.GetString(1524) _
+                MsgBox(DialogHelper.GetText(StringTable.GetString(1524) _
                                 , StringTable.GetString(11918)) _
                                 , MsgBoxStyle.Critical _
-                                , DialogHelper.Translation(StringTable.GetString(1524) _
+                                , DialogHelper.GetText(StringTable.GetString(1524) _
                                 , StringTable.GetString(21893)))
 
                 frmDialog = New frmInfo()
@@ -169,10 +169,10 @@ Partial Public NotInheritable Class frmMain
         ChangedNameCount = 0
         _listIndex = 2
 
-        mnuShowTLSMain.Checked = CheckStateConverter.Evaluate(PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(17712), AppState.SearchPattern), True)
+        mnuShowTLSMain.Checked = CheckStateConverter.ToBoolean(PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(17712), AppState.SearchPattern), True)
         tlsMain.Visible = mnuShowTLSMain.Checked
 
-        mnuShowTLSScript.Checked = CheckStateConverter.Evaluate(PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21569), AppState.SearchPattern), True)
+        mnuShowTLSScript.Checked = CheckStateConverter.ToBoolean(PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21569), AppState.SearchPattern), True)
         tlsScript.Visible = mnuShowTLSScript.Checked
 
         FormState = PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21594), AppState.SearchPattern)
@@ -184,11 +184,11 @@ Partial Public NotInheritable Class frmMain
 
         FormatOptions.UpdateMRUlists()
 
-        Me.tlsMain_OpenFile.Tag = PathTracker.ReadKey(StringTable.GetString(12017), StringTable.GetString(17727), AppState.SearchPattern)
+        Me.tlsMain_OpenFile.Tag = PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(17727), AppState.SearchPattern)
         If Me.tlsMain_OpenFile.Tag.ToString = "" Then Me.tlsMain_OpenFile.Tag = StringTable.GetString(17820)
-        Me.tlsMain_DelList.Tag = PathTracker.ReadKey(StringTable.GetString(12017), StringTable.GetString(17915), AppState.SearchPattern)
+        Me.tlsMain_DelList.Tag = PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(17915), AppState.SearchPattern)
         If Me.tlsMain_DelList.Tag.ToString = "" Then Me.tlsMain_DelList.Tag = StringTable.GetString(13500)
-        Me.tlsMain_TakeChanges.Tag = PathTracker.ReadKey(StringTable.GetString(12017), StringTable.GetString(18222), AppState.SearchPattern)
+        Me.tlsMain_TakeChanges.Tag = PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(18222), AppState.SearchPattern)
         If Me.tlsMain_TakeChanges.Tag.ToString = "" Then Me.tlsMain_TakeChanges.Tag = StringTable.GetString(14088)
 
         i = PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21635), AppState.SearchPattern)
@@ -204,7 +204,7 @@ Partial Public NotInheritable Class frmMain
         End Try
 
         Dim sView As String
-        sView = PathTracker.ReadKey(StringTable.GetString(12017), StringTable.GetString(21369), AppState.SearchPattern)
+        sView = PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(21369), AppState.SearchPattern)
 
         ' An empty value selects the details view. An unrecognised value leaves the view
         ' unchanged.
@@ -220,11 +220,11 @@ Partial Public NotInheritable Class frmMain
         UpdatePreviewImages()
 
         'Check to show grid lines
-        mnuGridLines.Checked = CheckStateConverter.Evaluate(PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21445), AppState.SearchPattern), False)
+        mnuGridLines.Checked = CheckStateConverter.ToBoolean(PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21445), AppState.SearchPattern), False)
         lstFiles.GridLines = mnuGridLines.Checked
 
-        AppState.IncludeSubfolders = CheckStateConverter.Evaluate(CShort(PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21932), AppState.SearchPattern)), False)
-        AppState.KeepExtension = CheckStateConverter.Evaluate(CShort(PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21945), AppState.SearchPattern)), False)
+        AppState.IncludeSubfolders = CheckStateConverter.ToBoolean(CShort(PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21932), AppState.SearchPattern)), False)
+        AppState.KeepExtension = CheckStateConverter.ToBoolean(CShort(PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21945), AppState.SearchPattern)), False)
 
         ' Opening in Append mode and closing at once creates the file if it is missing and leaves
         ' existing content untouched.
@@ -237,11 +237,11 @@ Partial Public NotInheritable Class frmMain
         ' Settings are read from index 1 onward. Element 0 is not set from stored values.
         For i = 1 To UBound(AppState.PanelVisibility)
 
-            AppState.PanelVisibility(i) = CheckStateConverter.Evaluate(CShort(PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21985) & i.ToString, AppState.SearchPattern)), False)
+            AppState.PanelVisibility(i) = CheckStateConverter.ToBoolean(CShort(PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21985) & i.ToString, AppState.SearchPattern)), False)
 
         Next
 
-        AppState.PreviewEnabled = CheckStateConverter.Evaluate(CShort(PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21735), AppState.SearchPattern)), False)
+        AppState.PreviewEnabled = (PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(21735), AppState.SearchPattern) = StringTable.GetString(220))
         setExpertMode()
 
         AppState.CounterStep = PathTracker.ReadIntKey(StringTable.GetString(21682) _
@@ -253,14 +253,14 @@ Partial Public NotInheritable Class frmMain
                                                       , AppState.SearchPattern)
         If AppState.CounterDigits = -1 Then AppState.CounterDigits = 0
 
-        AppState.ConfirmBeforeRename = CheckStateConverter.Evaluate(CShort(PathTracker.ReadIntKey(StringTable.GetString(12017) _
+        AppState.ConfirmBeforeRename = CheckStateConverter.ToBoolean(CShort(PathTracker.ReadIntKey(StringTable.GetString(12017) _
                                                               , StringTable.GetString(21788) _
                                                               , AppState.SearchPattern)), False)
-        AppState.UndoEnabled = CheckStateConverter.Evaluate(CShort(PathTracker.ReadIntKey(StringTable.GetString(12017) _
+        AppState.UndoEnabled = CheckStateConverter.ToBoolean(CShort(PathTracker.ReadIntKey(StringTable.GetString(12017) _
                                                             , StringTable.GetString(21761) _
                                                             , AppState.SearchPattern)), True)
 
-        AppState.AutoStart = CheckStateConverter.Evaluate(PathTracker.ReadIntKey(StringTable.GetString(7429) _
+        AppState.AutoStart = CheckStateConverter.ToBoolean(PathTracker.ReadIntKey(StringTable.GetString(7429) _
                                                        , StringTable.GetString(21817) _
                                                        , AppState.SearchPattern), False)
 
@@ -299,7 +299,7 @@ Partial Public NotInheritable Class frmMain
                 Call PathTracker.DeleteKey(StringTable.GetString(12017), StringTable.GetString(22011) _
                                                 , AppState.SearchPattern)
 
-                Call PathTracker.WriteKey(StringTable.GetString(12017), StringTable.GetString(22020) _
+                Call PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(22020) _
                                                 , StringTable.GetString(21350), AppState.SearchPattern)
 
                 Call ControlHelper.ShowMenus(False, Me.mnuRegistration, mnuLineRegistration)
@@ -313,10 +313,10 @@ Partial Public NotInheritable Class frmMain
 
         If SessionState.ProcessedCount = -1 Then
             'enterprise show our notices:
-            Dim sExpiryDate As String = PathTracker.ReadKey(StringTable.GetString(12017), StringTable.GetString(22011) _
+            Dim sExpiryDate As String = PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(22011) _
                                                              , AppState.SearchPattern)
 
-            Dim sInstall As String = PathTracker.ReadKey(StringTable.GetString(12017), StringTable.GetString(22002) _
+            Dim sInstall As String = PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(22002) _
                                                       , AppState.SearchPattern)
             Dim LastCheckDate As Long
             Dim BuildNumber As Int32
@@ -337,11 +337,11 @@ Partial Public NotInheritable Class frmMain
 
                 ' The period is stamped from today when no expiry is stored, or when the stored
                 ' install value plus 100 is below the current build number.
-                Call PathTracker.WriteKey(StringTable.GetString(12017) _
+                Call PathTracker.SaveValue(StringTable.GetString(12017) _
                                              , StringTable.GetString(22011), 270879 - CLng(Now.ToOADate) _
                                              , AppState.SearchPattern)
 
-                Call PathTracker.WriteKey(StringTable.GetString(12017) _
+                Call PathTracker.SaveValue(StringTable.GetString(12017) _
                                              , StringTable.GetString(22002) _
                                              , AppHost.AssemblyInfo.Info.Version.Major - 1 & StringTable.GetString(21350) _
                                              & AppHost.AssemblyInfo.Info.Version.Revision.ToString _
@@ -365,7 +365,7 @@ Partial Public NotInheritable Class frmMain
 
                 ' If today is before the stored start day, the start is rewritten as 20 days ago.
                 ' A restart on the same day then sees 20 elapsed days, leaving 10 of the 30.
-                If (CLng(Now.ToOADate) - LastCheckDate) < 0 Then Call PathTracker.WriteKey(StringTable.GetString(12017) _
+                If (CLng(Now.ToOADate) - LastCheckDate) < 0 Then Call PathTracker.SaveValue(StringTable.GetString(12017) _
                                             , StringTable.GetString(22011), 270879 - CLng(Now.ToOADate) + 20, AppState.SearchPattern)
                 Me.Show()
 
@@ -378,7 +378,7 @@ Partial Public NotInheritable Class frmMain
                 ' dialogs are shown.
                 If LastCheckDate > 0 Then
 
-                    Call PathTracker.WriteKey(StringTable.GetString(12017), StringTable.GetString(22011) _
+                    Call PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(22011) _
                                                 , StringTable.GetString(22030), AppState.SearchPattern)
 
                 End If
@@ -439,7 +439,7 @@ Partial Public NotInheritable Class frmMain
 
         'Load my assistant
 
-        Me.mnuShowAssistant.Checked = Not CheckStateConverter.Evaluate(PathTracker.ReadIntKey(StringTable.GetString(885), StringTable.GetString(21664), AppState.SearchPattern), True)
+        Me.mnuShowAssistant.Checked = (PathTracker.fstrGetProfileString(StringTable.GetString(885), StringTable.GetString(21664), AppState.SearchPattern) = StringTable.GetString(21679))
         Call ToggleAssistant(Me.mnuShowAssistant, New System.EventArgs)
 
         ' The flag is cleared before the last resizeForm so that later Resize events are handled

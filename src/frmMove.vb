@@ -155,7 +155,7 @@ Public NotInheritable Class frmMove
         VScrollFile_ValueChanged(VScrollFile, Nothing)
         Select Case FormatOptions.Columns
             Case 1, 2
-                Text = DialogHelper.GetLocalizedText(StringTable.GetString(2100), StringTable.GetString(2119)) & "s :" & Text
+                Text = DialogHelper.GetText(StringTable.GetString(2100), StringTable.GetString(2119)) & "s :" & Text
                 'Give the default command button to the most bassic button on the form
                 Dim DummyAsix As Boolean = cmdOK.Focus()
                 If FormatOptions.Columns = 1 Then
@@ -172,7 +172,7 @@ Public NotInheritable Class frmMove
 
     End Sub
     Private Sub frmMove_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        DialogHelper.SetFonts(Me, "")
+        DialogHelper.TranslateForm(Me, "")
 
         'System Controls
         ToolTipHelper.AssignToolTips(ToolTip1, cmdApply, cmdCancel, cmdHelp, cmdOK)

@@ -46,7 +46,7 @@ Public NotInheritable Class frmNameStructure
         Dim s1 As String
 
         ' Set Dialog Title to Control Text
-        App.DialogHelper.SetTitle(Me, "")
+        App.DialogHelper.TranslateForm(Me, "")
 
         ' Set fix text
         lblName.Text = lblName.Text & MyConsts.CONTROL_TEXT_FIX
@@ -87,7 +87,7 @@ Public NotInheritable Class frmNameStructure
                 ' Create key
                 s1 = MyConsts.FUNCTION_FILE_CONTENT & i.ToString
                 ' Get value of ini
-                s1 = App.DialogHelper.GetString(MyConsts.LANGUAGE_SECTION_ELEMENTS, s1)
+                s1 = App.DialogHelper.GetText(MyConsts.LANGUAGE_SECTION_ELEMENTS, s1)
 
                 ' Increment counter
                 i = i + 1
@@ -109,7 +109,7 @@ Public NotInheritable Class frmNameStructure
                 ' Create key
                 s1 = MyConsts.FUNCTION_FILE_ATTRIBUTES & i.ToString
                 ' Get value of ini
-                s1 = App.DialogHelper.GetString(MyConsts.LANGUAGE_SECTION_ELEMENTS, s1)
+                s1 = App.DialogHelper.GetText(MyConsts.LANGUAGE_SECTION_ELEMENTS, s1)
 
                 ' Increment counter
                 i = i + 1
@@ -129,7 +129,7 @@ Public NotInheritable Class frmNameStructure
                 ' Create key
                 s1 = MyConsts.FUNCTION_FILE_NAME & i.ToString
                 ' Get value of ini
-                s1 = App.DialogHelper.GetString(MyConsts.LANGUAGE_SECTION_ELEMENTS, s1)
+                s1 = App.DialogHelper.GetText(MyConsts.LANGUAGE_SECTION_ELEMENTS, s1)
 
                 ' Increment counter
                 i = i + 1
@@ -149,7 +149,7 @@ Public NotInheritable Class frmNameStructure
                 ' Create key
                 s1 = MyConsts.FUNCTION_FILE_DATE_TIME & i.ToString
                 ' Get value of ini
-                s1 = App.DialogHelper.GetString(MyConsts.LANGUAGE_SECTION_ELEMENTS, s1)
+                s1 = App.DialogHelper.GetText(MyConsts.LANGUAGE_SECTION_ELEMENTS, s1)
 
                 ' Increment counter
                 i = i + 1
@@ -178,7 +178,7 @@ Public NotInheritable Class frmNameStructure
                 ' Create key
                 s1 = MyConsts.FUNCTION_DATE_TIME & i.ToString
                 ' Get value of ini
-                s1 = App.DialogHelper.GetString(MyConsts.LANGUAGE_SECTION_ELEMENTS, s1)
+                s1 = App.DialogHelper.GetText(MyConsts.LANGUAGE_SECTION_ELEMENTS, s1)
 
                 ' Increment counter
                 i = i + 1
@@ -232,7 +232,7 @@ Public NotInheritable Class frmNameStructure
         ' Check Result
         If Not blnReturn Then
             ' There is a bracket missing
-            MsgBox(App.DialogHelper.GetString(MyConsts.LANGUAGE_SECTION_MESSAGES, MyConsts.MESSAGE_CHECK_BRACKET, intPosInStructure.ToString, App.DialogHelper.GetString(MyConsts.LANGUAGE_SECTION_MESSAGES, MyConsts.BRACKET_OPEN)), MsgBoxStyle.Exclamation, App.DialogHelper.GetString(MyConsts.LANGUAGE_SECTION_MESSAGES, MyConsts.MESSAGE_CAPTION_ERROR))
+            MsgBox(App.DialogHelper.GetText(MyConsts.LANGUAGE_SECTION_MESSAGES, MyConsts.MESSAGE_CHECK_BRACKET, intPosInStructure.ToString, App.DialogHelper.GetText(MyConsts.LANGUAGE_SECTION_MESSAGES, MyConsts.BRACKET_OPEN)), MsgBoxStyle.Exclamation, App.DialogHelper.GetText(MyConsts.LANGUAGE_SECTION_MESSAGES, MyConsts.MESSAGE_CAPTION_ERROR))
             ' The loop position is 1-based and SelectionStart is 0-based, so 1 is subtracted to
             ' highlight the offending bracket.
             txtStructure.SelectionStart = intPosInStructure - 1
@@ -243,7 +243,7 @@ Public NotInheritable Class frmNameStructure
                 blnReturn = False
                 ' Only one bracket can be open at this point, so the last "(" is the unclosed one.
                 intPosInStructure = InStrRev(txtStructure.Text, "(")
-                MsgBox(App.DialogHelper.GetString(MyConsts.LANGUAGE_SECTION_MESSAGES, MyConsts.MESSAGE_CHECK_BRACKET_MISSING, Mid(txtStructure.Text, intPosInStructure), App.DialogHelper.GetString(MyConsts.LANGUAGE_SECTION_MESSAGES, MyConsts.BRACKET_OPEN)), MsgBoxStyle.Exclamation, App.DialogHelper.GetString(MyConsts.LANGUAGE_SECTION_MESSAGES, MyConsts.MESSAGE_CAPTION_ERROR))
+                MsgBox(App.DialogHelper.GetText(MyConsts.LANGUAGE_SECTION_MESSAGES, MyConsts.MESSAGE_CHECK_BRACKET_MISSING, Mid(txtStructure.Text, intPosInStructure), App.DialogHelper.GetText(MyConsts.LANGUAGE_SECTION_MESSAGES, MyConsts.BRACKET_OPEN)), MsgBoxStyle.Exclamation, App.DialogHelper.GetText(MyConsts.LANGUAGE_SECTION_MESSAGES, MyConsts.MESSAGE_CAPTION_ERROR))
             Else
                 ' Check if the elements are used in pairs
                 If Not CheckElements(txtStructure.Text, MyConsts.FUNCTION_COUNTER) _
@@ -263,7 +263,7 @@ Public NotInheritable Class frmNameStructure
                     ' Check if a bracket is used in value of structure element. NOT VALID USE!
                     If InStr(strTemp, "(") > 0 Or InStr(strTemp, ")") > 0 Then
                         blnReturn = False
-                        MsgBox(App.DialogHelper.GetString(MyConsts.LANGUAGE_SECTION_MESSAGES, MyConsts.MESSAGE_CHECK_BRACKET_USAGE_FORMAT, App.DialogHelper.GetString(MyConsts.LANGUAGE_SECTION_MESSAGES, MyConsts.BRACKET_OPEN) & vbCrLf & App.DialogHelper.GetString(MyConsts.LANGUAGE_SECTION_MESSAGES, MyConsts.BRACKET_CLOSE)), MsgBoxStyle.Exclamation, App.DialogHelper.GetString(MyConsts.LANGUAGE_SECTION_MESSAGES, MyConsts.MESSAGE_CAPTION_ERROR))
+                        MsgBox(App.DialogHelper.GetText(MyConsts.LANGUAGE_SECTION_MESSAGES, MyConsts.MESSAGE_CHECK_BRACKET_USAGE_FORMAT, App.DialogHelper.GetText(MyConsts.LANGUAGE_SECTION_MESSAGES, MyConsts.BRACKET_OPEN) & vbCrLf & App.DialogHelper.GetText(MyConsts.LANGUAGE_SECTION_MESSAGES, MyConsts.BRACKET_CLOSE)), MsgBoxStyle.Exclamation, App.DialogHelper.GetText(MyConsts.LANGUAGE_SECTION_MESSAGES, MyConsts.MESSAGE_CAPTION_ERROR))
                     End If
                 End If
             End If
@@ -334,7 +334,7 @@ Public NotInheritable Class frmNameStructure
             End If
 
             If Not blnReturn Then
-                MsgBox(App.DialogHelper.GetString(MyConsts.LANGUAGE_SECTION_MESSAGES, MyConsts.MESSAGE_CHECK_NUMBER_FORMAT, "(" & Element & ")", MyConsts.FUNCTION_TOGGLE & Element & ")", vbCrLf & App.DialogHelper.GetString(MyConsts.LANGUAGE_SECTION_MESSAGES, MyConsts.BRACKET_CLOSE)), MsgBoxStyle.Exclamation, App.DialogHelper.GetString(MyConsts.LANGUAGE_SECTION_MESSAGES, MyConsts.MESSAGE_CAPTION_ERROR))
+                MsgBox(App.DialogHelper.GetText(MyConsts.LANGUAGE_SECTION_MESSAGES, MyConsts.MESSAGE_CHECK_NUMBER_FORMAT, "(" & Element & ")", MyConsts.FUNCTION_TOGGLE & Element & ")", vbCrLf & App.DialogHelper.GetText(MyConsts.LANGUAGE_SECTION_MESSAGES, MyConsts.BRACKET_CLOSE)), MsgBoxStyle.Exclamation, App.DialogHelper.GetText(MyConsts.LANGUAGE_SECTION_MESSAGES, MyConsts.MESSAGE_CAPTION_ERROR))
             End If
         End If
 
@@ -549,7 +549,7 @@ Public NotInheritable Class frmNameStructure
     Private Sub cmdEditElementRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdStructureRemove.Click
         Dim iResult As Integer
 
-        iResult = MsgBox(App.DialogHelper.GetString(MyConsts.LANGUAGE_SECTION_MESSAGES, MyConsts.QUESTION_STRUCTURE_DELETE), MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, App.DialogHelper.GetString(MyConsts.LANGUAGE_SECTION_MESSAGES, MyConsts.MESSAGE_CAPTION_QUESTION_BEFORE_DELETE))
+        iResult = MsgBox(App.DialogHelper.GetText(MyConsts.LANGUAGE_SECTION_MESSAGES, MyConsts.QUESTION_STRUCTURE_DELETE), MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, App.DialogHelper.GetText(MyConsts.LANGUAGE_SECTION_MESSAGES, MyConsts.MESSAGE_CAPTION_QUESTION_BEFORE_DELETE))
         If iResult = MsgBoxResult.Yes Then
             ' After removal, the click handler picks a new focused row, or disables Edit and
             ' Remove if the list is now empty.

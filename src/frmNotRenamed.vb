@@ -21,7 +21,7 @@ Public NotInheritable Class frmNotRenamed
     End Sub
 
     Private Sub frmNotRenamed_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        DialogHelper.SetFormTitle(Me, "")
+        DialogHelper.TranslateForm(Me, "")
         ToolTipHelper.SetToolTips(ToolTip1, New Control() {cmdCancel, cmdOK})
         ToolTipHelper.CenterForm(Me, -1, -1)
         ControlHelper.ReadFormLastAction(Me, Me.Name, 1)

@@ -142,7 +142,7 @@ Public NotInheritable Class frmNumber
                     If AppState.IncludeSubfolders Or AppState.CounterStart <> -1 Then ControlHelper.ReadHistory(Me, Me.Name, 1)
                 Case 1, 2
                     ControlHelper.ReadHistory(Me, CStr(FormatOptions.Priority), 2)
-                    Me.Text = DialogHelper.FCaption(HistCaptionP, HistCaptionS) & " - " & Me.Text
+                    Me.Text = DialogHelper.GetText(HistCaptionP, HistCaptionS) & " - " & Me.Text
                     cmdOK.Focus()
 
                     If FormatOptions.Columns = 1 Then
@@ -160,9 +160,9 @@ Public NotInheritable Class frmNumber
 
     Private Sub frmNumber_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         '-Standardwerte eintragen
-        ControlHelper.MYCbo(cmbIChr, ChrW(45) & ", " & ChrW(46) & ", " & ChrW(95) & ", " & ChrW(35) & ", " & ChrW(36) & ", " & ChrW(37) & ", " & ChrW(38) & ", " & ChrW(39) & ", " & ChrW(40) & ", " & ChrW(41) & ", " & ChrW(43) & ", " & ChrW(44) & ", " & ChrW(59) & ", " & ChrW(61) & ", " & ChrW(64) & ", " & ChrW(91) & ", " & ChrW(93) & ", " & ChrW(94) & ", " & ChrW(96) & ", " & ChrW(123) & ", " & ChrW(125) & ", " & ChrW(126) & ", " & ChrW(160) & ", " & ChrW(171) & " " & DialogHelper.FCaption("frmNumber", "und") & ChrW(187), 1)
+        ControlHelper.MYCbo(cmbIChr, ChrW(45) & ", " & ChrW(46) & ", " & ChrW(95) & ", " & ChrW(35) & ", " & ChrW(36) & ", " & ChrW(37) & ", " & ChrW(38) & ", " & ChrW(39) & ", " & ChrW(40) & ", " & ChrW(41) & ", " & ChrW(43) & ", " & ChrW(44) & ", " & ChrW(59) & ", " & ChrW(61) & ", " & ChrW(64) & ", " & ChrW(91) & ", " & ChrW(93) & ", " & ChrW(94) & ", " & ChrW(96) & ", " & ChrW(123) & ", " & ChrW(125) & ", " & ChrW(126) & ", " & ChrW(160) & ", " & ChrW(171) & " " & DialogHelper.GetText("frmNumber", "und") & ChrW(187), 1)
         ControlHelper.MYCbo(cmbAnz, getstring(25067), 1)
-        DialogHelper.Set_FormText(Me, "")
+        DialogHelper.TranslateForm(Me, "")
         ' After this removal, every item past the second in cmbSource moves down one index.
         cmbSource.Items.RemoveAt(2)
         ToolTipHelper.Set_ToolTips(ToolTip1, cmdApply, cmdCancel, cmdHelp, cmdOK)

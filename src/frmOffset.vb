@@ -37,7 +37,7 @@ Public NotInheritable Class frmOffset
 		If blnInit Then
 			'CREATE CONTROL ARRAY FOR ALL NUMERIC UP DOWN CONTROLS
 			nudOffset = clsControlArrays.getControlArray(Me, "nudOffset")
-			DialogHelper.SetLanguage(Me, "")
+			DialogHelper.TranslateForm(Me, "")
 			ControlHelper.SetWinColor(Me, 12936202, 16777215)
 			ControlHelper.SetTextboxColors(Me.cmbPlusMinus, StringTable.GetString(25607), 1)
 			blnInit = False

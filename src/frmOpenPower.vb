@@ -146,7 +146,7 @@ Public NotInheritable Class frmOpenPower
             intIncr = intIncr + 1
             strFilter = "Filters"
             strFilterSetting = "Filter" & intIncr.ToString
-            strFilterSetting = PathTracker.GetSetting(strFilter, strFilterSetting, AppState.SearchPattern)
+            strFilterSetting = PathTracker.fstrGetProfileString(strFilter, strFilterSetting, AppState.SearchPattern)
 
             If strFilterSetting <> "" Then
                 Me.lstFilters.Items.Add(Mid(strFilterSetting, 2))
@@ -543,23 +543,23 @@ Public NotInheritable Class frmOpenPower
                 strLoopFilter = "0"
             End If
             strLoopFilter += Me.lstFilters.Items(intIncr).ToString
-            PathTracker.SaveSetting("Filters", _
+            PathTracker.SaveValue("Filters", _
                 "Filter" & (intIncr + 1), _
                 strLoopFilter, AppState.SearchPattern)
         Next
 
         ' On met un marquant pour qu'il arrete de lire.
         strLoopFilter = ""
-        PathTracker.SaveSetting("Filters", _
+        PathTracker.SaveValue("Filters", _
             "Filter" & (intIncr + 1), strLoopFilter, AppState.SearchPattern)
 
         ' **************************************************************
         ' SAUVEGARDE DES SELECTIONS OPTIONS (M2066)
         ' **************************************************************
-        PathTracker.SaveSetting("OpenPower", "AllFiles", _
+        PathTracker.SaveValue("OpenPower", "AllFiles", _
             CStr(CInt(chkAllFiles.CheckState)), AppState.SearchPattern)
 
-        PathTracker.SaveSetting("OpenPower", "SubFolders", _
+        PathTracker.SaveValue("OpenPower", "SubFolders", _
             CStr(CInt(chkSubFolders.CheckState)), AppState.SearchPattern)
 
         '****************************************************************
@@ -568,7 +568,7 @@ Public NotInheritable Class frmOpenPower
         If AppState.MainForm.lstFichiers.Items.Count > 0 Then
 
             ' The folder is only remembered when at least one file was collected.
-            PathTracker.SaveSetting("OpenPower", _
+            PathTracker.SaveValue("OpenPower", _
                 "LastFolder", Me.mstrSelRepDefault, AppState.SearchPattern)
 
         End If
@@ -605,10 +605,10 @@ Public NotInheritable Class frmOpenPower
 
         ' Load Settings
         ' SELECTION DES OPTION (M2066)
-        intResult = PathTracker.GetSettingNumber("OpenPower", "AllFiles", AppState.SearchPattern)
+        intResult = PathTracker.ReadIntKey("OpenPower", "AllFiles", AppState.SearchPattern)
         ' -1 means no stored value, so the designer default stays.
         If intResult <> -1 Then Me.chkAllFiles.CheckState = CType(intResult, CheckState)
-        intResult = PathTracker.GetSettingNumber("OpenPower", "SubFolders", AppState.SearchPattern)
+        intResult = PathTracker.ReadIntKey("OpenPower", "SubFolders", AppState.SearchPattern)
         If intResult <> -1 Then Me.chkSubFolders.CheckState = CType(intResult, CheckState)
 
         ' On installe les filtres
@@ -616,7 +616,7 @@ Public NotInheritable Class frmOpenPower
 
         ' Populate the PathSel Combo
         ' LECTURE DU REPERTOIRE D'ENTREE
-        strResult = PathTracker.GetSetting("OpenPower", "LastFolder", AppState.SearchPattern)
+        strResult = PathTracker.fstrGetProfileString("OpenPower", "LastFolder", AppState.SearchPattern)
         FillCmbPathSel(strResult)
 
     End Sub

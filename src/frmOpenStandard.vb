@@ -7,7 +7,7 @@ Public NotInheritable Class frmOpenStandard
     Private b31StartUp As Boolean
 
     Public Sub New()
-        s64AllFiles = DialogHelper.LoadString(DialogHelper.sRegTexts, "s32AllFiles")
+        s64AllFiles = DialogHelper.GetText(DialogHelper.sRegTexts, "s32AllFiles")
         b31StartUp = True
 
         ' This call is required by the Windows Form Designer.
@@ -43,21 +43,21 @@ Public NotInheritable Class frmOpenStandard
     End Sub
 
     Private Sub frmOpenStandard_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        chkAllFiles.Text = LoadString(sRegTexts, "chkAllFiles")
-        chkSubFolders.Text = LoadString(sRegTexts, "chkSubFolders")
-        DlgCmdCancelCaption = LoadString(Resource_Labels, "DlgCmdCancelCaption")
-        DlgCmdOkCaption = LoadString(Resource_Labels, "DlgCmdOkCaption")
-        DlgLblFileNameCaption = LoadString(sRegTexts, "DlgLblFileNameCaption")
-        DlgLblFileTypeCaption = LoadString(sRegTexts, "DlgLblFileTypeCaption")
-        DlgLblLookInCaption = LoadString(sRegTexts, "DlgLblLookInCaption")
+        chkAllFiles.Text = DialogHelper.GetText(sRegTexts, "chkAllFiles")
+        chkSubFolders.Text = DialogHelper.GetText(sRegTexts, "chkSubFolders")
+        DlgCmdCancelCaption = DialogHelper.GetText(Resource_Labels, "DlgCmdCancelCaption")
+        DlgCmdOkCaption = DialogHelper.GetText(Resource_Labels, "DlgCmdOkCaption")
+        DlgLblFileNameCaption = DialogHelper.GetText(sRegTexts, "DlgLblFileNameCaption")
+        DlgLblFileTypeCaption = DialogHelper.GetText(sRegTexts, "DlgLblFileTypeCaption")
+        DlgLblLookInCaption = DialogHelper.GetText(sRegTexts, "DlgLblLookInCaption")
 
         Dim s32Ap_Temp As Integer
-        s32Ap_Temp = GetSettingInteger(sRegTexts, "b16ChkAllFiles",
+        s32Ap_Temp = PathTracker.ReadIntKey(sRegTexts, "b16ChkAllFiles",
                                     AppState.SearchPattern)
         ' -1 means nothing stored; a stored value is used as a CheckState and runs
         ' chkAllFiles_Routine when it differs.
         If s32Ap_Temp <> -1 Then chkAllFiles.CheckState = s32Ap_Temp
-        s32Ap_Temp = GetSettingInteger(sRegTexts, "b16ChkSubDlgState",
+        s32Ap_Temp = PathTracker.ReadIntKey(sRegTexts, "b16ChkSubDlgState",
                                     AppState.SearchPattern)
         If s32Ap_Temp <> -1 Then chkSubFolders.CheckState = s32Ap_Temp
 

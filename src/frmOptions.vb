@@ -23,7 +23,7 @@ Public NotInheritable Class frmOptions
         ' Load sets loaded to True while it fills the check boxes, so this warning appears only
         ' when the user ticks the box, not when the saved state is loaded.
         If chkExperts.CheckState = CheckState.Checked And Not loaded Then
-            MsgBox(DialogHelper.GetMessageText(StringTable.GetString(1524), StringTable.GetString(22072)), MsgBoxStyle.Exclamation, DialogHelper.GetMessageText(StringTable.GetString(1524), StringTable.GetString(6318)))
+            MsgBox(DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(22072)), MsgBoxStyle.Exclamation, DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(6318)))
         End If
     End Sub
 
@@ -39,7 +39,7 @@ Public NotInheritable Class frmOptions
         ' A new language is saved and applied as soon as it is chosen. This also runs from Load
         ' when the current language is preselected. Cancel writes the language from load time
         ' back.
-        PathTracker.SaveSetting(StringTable.GetString(12017), StringTable.GetString(27494), Strings.Left(Me.cmbLngSel.Text, 100).Trim, AppState.SearchPattern)
+        PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(27494), Strings.Left(Me.cmbLngSel.Text, 100).Trim, AppState.SearchPattern)
         DialogHelper.LanguageFile = Mid(Me.cmbLngSel.Text, 100).Trim
 
         ' Translate form
@@ -57,7 +57,8 @@ Public NotInheritable Class frmOptions
     End Sub
 
     Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
-        PathTracker.SaveSetting(StringTable.GetString(12017), StringTable.GetString(27494), Strings.Left(updPrgLng, 100).Trim, AppState.SearchPattern)
+        PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(27494), Strings.Left(updPrgLng, 100).Trim, AppState.SearchPattern)
+        If updPrgLng <> "" Then DialogHelper.LanguageFile = Mid(updPrgLng, 100).Trim
 
         Me.Close()
     End Sub
@@ -70,13 +71,13 @@ Public NotInheritable Class frmOptions
         Dim x As Integer
 
         ' Einstellungen sichern
-        PathTracker.SaveSetting(StringTable.GetString(12017), StringTable.GetString(21932), CStr(chkSaveSettings.CheckState), AppState.SearchPattern)
+        PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(21932), CStr(chkSaveSettings.CheckState), AppState.SearchPattern)
 
         AppState.IncludeSubfolders = CheckStateConverter.ToBoolean(chkSaveSettings.CheckState, False)
 
         ' Autocomplete
         AppState.CounterStart = CInt(IIf(chkAutoComplete.CheckState = CheckState.Checked, 100, -1))
-        PathTracker.SaveSetting(StringTable.GetString(12017), StringTable.GetString(21960), AppState.CounterStart.ToString, AppState.SearchPattern)
+        PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(21960), AppState.CounterStart.ToString, AppState.SearchPattern)
 
         ' Experts
         AppState.PreviewEnabled = CheckStateConverter.ToBoolean(chkExperts.CheckState, False)
@@ -88,7 +89,7 @@ Public NotInheritable Class frmOptions
         AppState.CounterDigits = System.Drawing.ColorTranslator.ToOle(picColor_1.BackColor)
 
         ' Protocol Renames
-        PathTracker.SaveSetting(StringTable.GetString(12017), StringTable.GetString(21945), CStr(chkProtocolRen.CheckState), AppState.SearchPattern)
+        PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(21945), CStr(chkProtocolRen.CheckState), AppState.SearchPattern)
 
         AppState.KeepExtension = CheckStateConverter.ToBoolean(chkProtocolRen.CheckState, False)
 
@@ -96,7 +97,7 @@ Public NotInheritable Class frmOptions
         For x = 1 To UBound(AppState.PanelVisibility)
             ' Entries beyond the list length keep their previous value but are still saved.
             If x <= Me.lstSecQuest.Items.Count Then AppState.PanelVisibility(x) = Me.lstSecQuest.GetItemChecked(x - 1)
-            PathTracker.SaveSetting(StringTable.GetString(12017), StringTable.GetString(21985) & x.ToString, CheckStateConverter.ToCheckState(AppState.PanelVisibility(x)).ToString, AppState.SearchPattern)
+            PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(21985) & x.ToString, CheckStateConverter.ToCheckState(AppState.PanelVisibility(x)).ToString, AppState.SearchPattern)
         Next
 
         If optStandard.Checked Then
@@ -192,22 +193,22 @@ Public NotInheritable Class frmOptions
         Dim lstIndex As Integer
         Dim acklngid, strFile As String
 
-        acklngid = PathTracker.ReadSetting(StringTable.GetString(12017), StringTable.GetString(27494), AppState.SearchPattern)
+        acklngid = PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(27494), AppState.SearchPattern)
 
         Me.cmbLngSel.Items.Clear()
         Dim strtmp As String
         Dim files As String()
         files = Directory.GetFiles(AppState.FileExtension, "*.lng")
         For Each strFile In files
-            lstIndex = PathTracker.ReadSettingInt(StringTable.GetString(3309), StringTable.GetString(27565), strFile)
+            lstIndex = PathTracker.ReadIntKey(StringTable.GetString(3309), StringTable.GetString(27565), strFile)
             If lstIndex < 0 Then lstIndex = 0
             ' Each item's text is the language name, 100 spaces, then the file path. Left(…, 100)
             ' recovers the name and Mid(…, 100) recovers the path, which works only while the name
             ' is shorter than 100 characters.
-            Me.cmbLngSel.Items.Add(New clsListWithItemData(PathTracker.ReadSetting(StringTable.GetString(3309), StringTable.GetString(27580), strFile) & Space(100) & strFile, lstIndex))
+            Me.cmbLngSel.Items.Add(New clsListWithItemData(PathTracker.fstrGetProfileString(StringTable.GetString(3309), StringTable.GetString(27580), strFile) & Space(100) & strFile, lstIndex))
             ' This holds the full text of the item whose name matches the saved language. The list
             ' is sorted afterwards, so the item is found again by text, not by position.
-            If PathTracker.ReadSetting(StringTable.GetString(3309), StringTable.GetString(27580), strFile) = acklngid Then updPrgLng = Me.cmbLngSel.Items(Me.cmbLngSel.Items.Count - 1).ToString
+            If PathTracker.fstrGetProfileString(StringTable.GetString(3309), StringTable.GetString(27580), strFile) = acklngid Then updPrgLng = Me.cmbLngSel.Items(Me.cmbLngSel.Items.Count - 1).ToString
         Next
 
         ' Sortieren

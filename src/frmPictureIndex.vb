@@ -34,7 +34,7 @@ Public Class frmPictureIndex
     Private Sub init_objPDFDoc()
         m_objPDFDoc = New clsPDF
         m_objPDFDoc.PDFFileName = AppState.FolderPath & PDF_TEMP_DIR & PDF_TEMP_FILE
-        m_objPDFDoc.PDFTitle = RemamerMode & ": " & DialogHelper.LoadResString(Me.Name, "564")
+        m_objPDFDoc.PDFTitle = RemamerMode & ": " & DialogHelper.GetText(Me.Name, "564")
         m_objPDFDoc.PDFAuthor = Environment.MachineName & " / " & Environment.UserName & " - " & SessionState.OutputFolder
         m_objPDFDoc.PDFCreator = "BraviNia PDF"
         m_objPDFDoc.PDFSubject = m_objPDFDoc.PDFTitle
@@ -49,11 +49,11 @@ Public Class frmPictureIndex
 
         cmbProfile.Items.Clear()
         ' The static entry sits at index 0, so profile i is at index i + 1.
-        intIdx = cmbProfile.Items.Add(New clsListWithItemData(DialogHelper.LoadResString(Me.Name, "581"), ITEM_TAG_STATIC))
+        intIdx = cmbProfile.Items.Add(New clsListWithItemData(DialogHelper.GetText(Me.Name, "581"), ITEM_TAG_STATIC))
         For i = 0 To m_strProfiles.Count - 1
-            strTmp = PathTracker.readStringFromProfile(m_strProfiles(i), KEY_XMLNAME & AppState.NameSuffix, m_strProfDir)
+            strTmp = PathTracker.fstrGetProfileString(m_strProfiles(i), KEY_XMLNAME & AppState.NameSuffix, m_strProfDir)
             ' Falls back from the language-specific name to the plain name.
-            If strTmp = "" Then strTmp = PathTracker.readStringFromProfile(m_strProfiles(i), KEY_NAME, m_strProfDir)
+            If strTmp = "" Then strTmp = PathTracker.fstrGetProfileString(m_strProfiles(i), KEY_NAME, m_strProfDir)
             intIdx = cmbProfile.Items.Add(New clsListWithItemData(strTmp, m_strProfiles(i)))
             ' For handling the default selection
             If strSel = m_strProfiles(i) Then cmbProfile.SelectedIndex = i + 1 ' Add one for the static entries
@@ -81,15 +81,15 @@ Public Class frmPictureIndex
         panEdit.Tag = "NEW"
         ' The timestamp becomes the section name, so it is unique per second.
         txtProfileName.Tag = Format(Now, "yyyy-MM-dd o THH-mm-ss")
-        txtProfileName.Text = DialogHelper.LoadResString(Me.Name, "584") & " " & txtProfileName.Tag.ToString
+        txtProfileName.Text = DialogHelper.GetText(Me.Name, "584") & " " & txtProfileName.Tag.ToString
     End Sub
     Private Sub btnProfileDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProfileDel.Click
-        If MsgBox(DialogHelper.LoadResString("Messages", "587"), MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, DialogHelper.LoadResString("Messages", "588")) = MsgBoxResult.Yes Then
+        If MsgBox(DialogHelper.GetText("Messages", "587"), MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, DialogHelper.GetText("Messages", "588")) = MsgBoxResult.Yes Then
             ' The delete button is disabled on the static entry (1033), so a saved profile is
             ' selected here. Reselecting index 0 restores the defaults.
             Dim objItm As clsListWithItemData = cmbProfile.SelectedItem
             PathTracker.ClearProfileSection(objItm.ItemTag, m_strProfDir)
-            PathTracker.writeBufferToProfileFile(m_strProfDir)
+            PathTracker.Flush(m_strProfDir)
             cmbProfile.Items.Remove(cmbProfile.SelectedItem)
             cmbProfile.SelectedIndex = 0
         End If
@@ -115,25 +115,25 @@ Public Class frmPictureIndex
         ' name, so editing rewrites the same section. Characters matching WRONG_XML_NAMECHAR are
         ' stripped.
         strProfSection = Regex.Replace(txtProfileName.Tag.ToString, WRONG_XML_NAMECHAR, "")
-        PathTracker.writeValueToProfile(strProfSection, KEY_NAME, txtProfileName.Text, m_strProfDir)
-        PathTracker.writeValueToProfile(strProfSection, KEY_XMLNAME & AppState.NameSuffix, txtProfileName.Text, m_strProfDir)
+        PathTracker.SaveValue(strProfSection, KEY_NAME, txtProfileName.Text, m_strProfDir)
+        PathTracker.SaveValue(strProfSection, KEY_XMLNAME & AppState.NameSuffix, txtProfileName.Text, m_strProfDir)
         ' Profile keys reuse rename-mode names. KEY_RENMODE is the paper code; KEY_RENMODE2 and 3
         ' are width and height; KEY_RENMODE4 is the landscape flag. KEY_RENMODE_P and _S are the
         ' top and bottom margins; KEY_RENMODE2_P and _S are the left and right margins.
-        PathTracker.writeValueToProfile(strProfSection, KEY_RENMODE, CType(cmbPaperFormat.SelectedItem, clsListWithItemData).ItemData.ToString, m_strProfDir)
-        PathTracker.writeValueToProfile(strProfSection, KEY_RENMODE2, nudPaperWidth.Value.ToString, m_strProfDir)
-        PathTracker.writeValueToProfile(strProfSection, KEY_RENMODE3, nudPaperHeight.Value.ToString, m_strProfDir)
+        PathTracker.SaveValue(strProfSection, KEY_RENMODE, CType(cmbPaperFormat.SelectedItem, clsListWithItemData).ItemData.ToString, m_strProfDir)
+        PathTracker.SaveValue(strProfSection, KEY_RENMODE2, nudPaperWidth.Value.ToString, m_strProfDir)
+        PathTracker.SaveValue(strProfSection, KEY_RENMODE3, nudPaperHeight.Value.ToString, m_strProfDir)
         ' Read back at 1070, where a value of 1 means landscape.
-        PathTracker.writeValueToProfile(strProfSection, KEY_RENMODE4, IIf(optLandscape.Checked, VALUE_TRUE, VALUE_FALSE).ToString, m_strProfDir)
-        PathTracker.writeValueToProfile(strProfSection, KEY_RENMODE_P, nudMarginTop.Value.ToString, m_strProfDir)
-        PathTracker.writeValueToProfile(strProfSection, KEY_RENMODE_S, nudMarginBottom.Value.ToString, m_strProfDir)
-        PathTracker.writeValueToProfile(strProfSection, KEY_RENMODE2_P, nudMarginLeft.Value.ToString, m_strProfDir)
-        PathTracker.writeValueToProfile(strProfSection, KEY_RENMODE2_S, nudMarginRight.Value.ToString, m_strProfDir)
-        PathTracker.writeValueToProfile(strProfSection, KEY_PIC_NUMHORIZ, nudPicsHorizontal.Value.ToString, m_strProfDir)
-        PathTracker.writeValueToProfile(strProfSection, KEY_PIC_NUMVERT, nudPicsVertical.Value.ToString, m_strProfDir)
-        PathTracker.writeValueToProfile(strProfSection, KEY_PIC_MINDIST_X, nudMinDistanceX.Value.ToString, m_strProfDir)
-        PathTracker.writeValueToProfile(strProfSection, KEY_PIC_MINDIST_Y, nudMinDistanceY.Value.ToString, m_strProfDir)
-        PathTracker.writeBufferToProfileFile(m_strProfDir)
+        PathTracker.SaveValue(strProfSection, KEY_RENMODE4, IIf(optLandscape.Checked, VALUE_TRUE, VALUE_FALSE).ToString, m_strProfDir)
+        PathTracker.SaveValue(strProfSection, KEY_RENMODE_P, nudMarginTop.Value.ToString, m_strProfDir)
+        PathTracker.SaveValue(strProfSection, KEY_RENMODE_S, nudMarginBottom.Value.ToString, m_strProfDir)
+        PathTracker.SaveValue(strProfSection, KEY_RENMODE2_P, nudMarginLeft.Value.ToString, m_strProfDir)
+        PathTracker.SaveValue(strProfSection, KEY_RENMODE2_S, nudMarginRight.Value.ToString, m_strProfDir)
+        PathTracker.SaveValue(strProfSection, KEY_PIC_NUMHORIZ, nudPicsHorizontal.Value.ToString, m_strProfDir)
+        PathTracker.SaveValue(strProfSection, KEY_PIC_NUMVERT, nudPicsVertical.Value.ToString, m_strProfDir)
+        PathTracker.SaveValue(strProfSection, KEY_PIC_MINDIST_X, nudMinDistanceX.Value.ToString, m_strProfDir)
+        PathTracker.SaveValue(strProfSection, KEY_PIC_MINDIST_Y, nudMinDistanceY.Value.ToString, m_strProfDir)
+        PathTracker.Flush(m_strProfDir)
 
         If panEdit.Tag.ToString = "NEW" Then
             Dim intItemIdx As Integer = cmbProfile.Items.Add(New clsListWithItemData(txtProfileName.Text, strProfSection))
@@ -174,7 +174,7 @@ Public Class frmPictureIndex
             nudMinDistanceY.Value = 10
         Else
             Dim intCount As Integer
-            intTmp = PathTracker.readValueFromProfile(strSection, KEY_RENMODE, m_strProfDir)
+            intTmp = PathTracker.ReadIntKey(strSection, KEY_RENMODE, m_strProfDir)
             For intCount = 0 To cmbPaperFormat.Items.Count - 1
                 If CType(cmbPaperFormat.Items(intCount), clsListWithItemData).ItemData = intTmp Then
                     ' Changing the selection runs cmbPaperFormat_SelectedIndexChanged, which fills
@@ -186,34 +186,34 @@ Public Class frmPictureIndex
             ' The stored code is -1 or matches no format. Only then are the stored width and
             ' height used; otherwise the format selection above supplies them.
             If intTmp = -1 Or intCount = cmbPaperFormat.Items.Count Then ' User format
-                intTmp = PathTracker.readValueFromProfile(strSection, KEY_RENMODE2, m_strProfDir)
+                intTmp = PathTracker.ReadIntKey(strSection, KEY_RENMODE2, m_strProfDir)
                 If intTmp >= nudPaperWidth.Minimum And intTmp <= nudPaperWidth.Maximum Then nudPaperWidth.Value = intTmp
-                intTmp = PathTracker.readValueFromProfile(strSection, KEY_RENMODE3, m_strProfDir)
+                intTmp = PathTracker.ReadIntKey(strSection, KEY_RENMODE3, m_strProfDir)
                 If intTmp >= nudPaperHeight.Minimum And intTmp <= nudPaperHeight.Maximum Then nudPaperHeight.Value = intTmp
             End If
 
-            intTmp = PathTracker.readValueFromProfile(strSection, KEY_RENMODE4, m_strProfDir)
+            intTmp = PathTracker.ReadIntKey(strSection, KEY_RENMODE4, m_strProfDir)
             If intTmp = 1 Then optLandscape.Checked = True Else optPortrait.Checked = True
 
             ' Each stored value is applied only inside the control's range, because setting a
             ' NumericUpDown outside it throws. A missing or out-of-range value leaves the current
             ' one.
-            intTmp = PathTracker.readValueFromProfile(strSection, KEY_RENMODE_P, m_strProfDir)
+            intTmp = PathTracker.ReadIntKey(strSection, KEY_RENMODE_P, m_strProfDir)
             If intTmp >= nudMarginTop.Minimum And intTmp <= nudMarginTop.Maximum Then nudMarginTop.Value = intTmp
-            intTmp = PathTracker.readValueFromProfile(strSection, KEY_RENMODE_S, m_strProfDir)
+            intTmp = PathTracker.ReadIntKey(strSection, KEY_RENMODE_S, m_strProfDir)
             If intTmp >= nudMarginBottom.Minimum And intTmp <= nudMarginBottom.Maximum Then nudMarginBottom.Value = intTmp
-            intTmp = PathTracker.readValueFromProfile(strSection, KEY_RENMODE2_P, m_strProfDir)
+            intTmp = PathTracker.ReadIntKey(strSection, KEY_RENMODE2_P, m_strProfDir)
             If intTmp >= nudMarginLeft.Minimum And intTmp <= nudMarginLeft.Maximum Then nudMarginLeft.Value = intTmp
-            intTmp = PathTracker.readValueFromProfile(strSection, KEY_RENMODE2_S, m_strProfDir)
+            intTmp = PathTracker.ReadIntKey(strSection, KEY_RENMODE2_S, m_strProfDir)
             If intTmp >= nudMarginRight.Minimum And intTmp <= nudMarginRight.Maximum Then nudMarginRight.Value = intTmp
 
-            intTmp = PathTracker.readValueFromProfile(strSection, KEY_PIC_NUMHORIZ, m_strProfDir)
+            intTmp = PathTracker.ReadIntKey(strSection, KEY_PIC_NUMHORIZ, m_strProfDir)
             If intTmp >= nudPicsHorizontal.Minimum And intTmp <= nudPicsHorizontal.Maximum Then nudPicsHorizontal.Value = intTmp
-            intTmp = PathTracker.readValueFromProfile(strSection, KEY_PIC_NUMVERT, m_strProfDir)
+            intTmp = PathTracker.ReadIntKey(strSection, KEY_PIC_NUMVERT, m_strProfDir)
             If intTmp >= nudPicsVertical.Minimum And intTmp <= nudPicsVertical.Maximum Then nudPicsVertical.Value = intTmp
-            intTmp = PathTracker.readValueFromProfile(strSection, KEY_PIC_MINDIST_X, m_strProfDir)
+            intTmp = PathTracker.ReadIntKey(strSection, KEY_PIC_MINDIST_X, m_strProfDir)
             If intTmp >= nudMinDistanceX.Minimum And intTmp <= nudMinDistanceX.Maximum Then nudMinDistanceX.Value = intTmp
-            intTmp = PathTracker.readValueFromProfile(strSection, KEY_PIC_MINDIST_Y, m_strProfDir)
+            intTmp = PathTracker.ReadIntKey(strSection, KEY_PIC_MINDIST_Y, m_strProfDir)
             If intTmp >= nudMinDistanceY.Minimum And intTmp <= nudMinDistanceY.Maximum Then nudMinDistanceY.Value = intTmp
         End If
 
@@ -246,10 +246,10 @@ Public Class frmPictureIndex
         ' Both cell sizes must be at least 10 mm. Otherwise the user sees the computed sizes and
         ' nothing is built.
         If m_intHorizontalPics < 10 Or m_intVerticalPics < 10 Then
-            MsgBox(DialogHelper.LoadResString("Messages", "589", m_intHorizontalPics.ToString, m_intVerticalPics.ToString), MsgBoxStyle.Exclamation, DialogHelper.LoadResString("Messages", "592"))
+            MsgBox(DialogHelper.GetText("Messages", "589", m_intHorizontalPics.ToString, m_intVerticalPics.ToString), MsgBoxStyle.Exclamation, DialogHelper.GetText("Messages", "592"))
         Else
             ' Selection Window for the targetfile
-            Dim strTempFile As String = PathTracker.readStringFromProfile(Me.Name, "LastPdfFile", AppState.SearchPattern)
+            Dim strTempFile As String = PathTracker.fstrGetProfileString(Me.Name, "LastPdfFile", AppState.SearchPattern)
             If strTempFile = "" Then strTempFile = "PictureIndex.pdf"
 
             With AppState.MainForm.dlgSave
@@ -264,7 +264,7 @@ Public Class frmPictureIndex
 
             ' Cancelling the save dialog returns before the form is disabled.
             If strTempFile = "" Then
-                MsgBox(DialogHelper.LoadResString("Messages", "595", PDF_FILE_EXT), MsgBoxStyle.Exclamation, DialogHelper.LoadResString("Messages", "592"))
+                MsgBox(DialogHelper.GetText("Messages", "595", PDF_FILE_EXT), MsgBoxStyle.Exclamation, DialogHelper.GetText("Messages", "592"))
                 Return
             End If
             ' The form stays disabled while building, since DoEvents at 1173 would otherwise let
@@ -301,7 +301,7 @@ Public Class frmPictureIndex
             Dim i, intPageCntPics, intPageCntRows As Integer
             intPageCntPics = 1 ' = Consecutive Number of Pics in the row
             intPageCntRows = 1 ' = Consecutive Number of Rows on the page
-            Dim strFilename As String = DialogHelper.LoadResString(Me.Name, "596")
+            Dim strFilename As String = DialogHelper.GetText(Me.Name, "596")
             Dim strLowResPdfName As String = ""
 
             AppState.MainForm.fillFilesSelected(-1)
@@ -413,7 +413,7 @@ Public Class frmPictureIndex
             m_objPDFDoc.endDoc()
             m_objPDFDoc.Dispose()
 
-            PathTracker.writeValueToProfile(Me.Name, "LastPdfFile", strTempFile, AppState.SearchPattern)
+            PathTracker.SaveValue(Me.Name, "LastPdfFile", strTempFile, AppState.SearchPattern)
             Me.Cursor = Cursors.Default
 
             ' The PDF is built in the temp file and then moved. An existing target is deleted
@@ -426,7 +426,7 @@ Public Class frmPictureIndex
                 Process.Start(strTempFile) ' Open PDF in PDF-Viewer
                 Me.Close()
             Catch ex As Exception
-                MsgBox(DialogHelper.LoadResString("Messages", "599", AppState.FolderPath & PDF_TEMP_DIR & PDF_TEMP_FILE, strTempFile), MsgBoxStyle.Exclamation, DialogHelper.LoadResString("Messages", "592"))
+                MsgBox(DialogHelper.GetText("Messages", "599", AppState.FolderPath & PDF_TEMP_DIR & PDF_TEMP_FILE, strTempFile), MsgBoxStyle.Exclamation, DialogHelper.GetText("Messages", "592"))
                 ' The document object was disposed above, so a new one is needed before another
                 ' attempt. The form is re-enabled only on this path, because success closes it.
                 init_objPDFDoc()
@@ -442,7 +442,7 @@ Public Class frmPictureIndex
     End Sub
 
     Private Sub frmPictureIndex_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        DialogHelper.showFormAndSetLanguage(Me, "")
+        DialogHelper.TranslateForm(Me, "")
 
         loadPaperFormats()
         init_objPDFDoc()

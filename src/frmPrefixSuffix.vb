@@ -42,7 +42,7 @@ Partial Public NotInheritable Class frmPrefixSuffix
         Handles Me.Activated
         Select Case App.FormatOptions.Columns
             Case 1, 2
-                Me.Text = App.DialogHelper.DefineFilenamePage("", "", New String() {}) & "" & Text
+                Me.Text = App.DialogHelper.GetText("", "", New String() {}) & "" & Text
                 Dim blnFocused As Boolean = cmdOK.Focus()
                 ' When Columns is 1, activating the form applies and closes it at once, with
                 ' no input from the user.
@@ -60,7 +60,7 @@ Partial Public NotInheritable Class frmPrefixSuffix
     End Sub
 
     Private Sub frmPrefixSuffix_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        Call App.DialogHelper.InitializeMasterForms(Me, "")
+        Call App.DialogHelper.TranslateForm(Me, "")
         'change the text ot be friendlier
         lblPrefix.Text = Strings.Left(Text, InStr(Text, "") - 1) + " :"
         lblSuffix.Text = Mid(Text, InStr(Text, "") + 1, InStr(Text, "") - InStr(Text, "") - 1) + " :"

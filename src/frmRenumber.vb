@@ -85,7 +85,7 @@ Public NotInheritable Class frmRenumber
         ' places must use the same string ids. When the placeholder item is selected, no case
         ' matches and both lists stay empty.
         Select Case cmbAvailableNumbering.Text
-            Case DialogHelper.GetLocalized(StringTable.GetString(30389), StringTable.GetString(30433))
+            Case DialogHelper.GetText(StringTable.GetString(30389), StringTable.GetString(30433))
                 lstTemp.Visible = True
                 ' Rows are sorted by column 9 so that the ordered list starts in that order. Rows
                 ' without a prefix go to the unassigned list.
@@ -101,7 +101,7 @@ Public NotInheritable Class frmRenumber
                     End If
                 Next cpt
                 SetNextPrefix()
-            Case DialogHelper.GetLocalized(StringTable.GetString(30389), StringTable.GetString(30452))
+            Case DialogHelper.GetText(StringTable.GetString(30389), StringTable.GetString(30452))
                 lstTemp.Visible = True
                 lstTemp.ListViewItemSorter = New clsListViewSorter(10, System.Windows.Forms.SortOrder.Ascending)
                 lstTemp.Sort()
@@ -253,7 +253,7 @@ Public NotInheritable Class frmRenumber
         Else
             Select Case FormatOptions.Columns
                 Case 1, 2
-                    Me.Text = DialogHelper.GetLocalized(StringTable.GetString(30482), StringTable.GetString(30501)) & StringTable.GetString(2146) & Me.Text
+                    Me.Text = DialogHelper.GetText(StringTable.GetString(30482), StringTable.GetString(30501)) & StringTable.GetString(2146) & Me.Text
                     cmdOK.Focus()
                     ' With Columns 1, the dialog confirms itself without user input.
                     If FormatOptions.Columns = 1 Then cmdOK_Click(cmdOK, New EventArgs)
@@ -270,7 +270,7 @@ Public NotInheritable Class frmRenumber
         Dim tempString As String
         Dim somethingLeft As Boolean
 
-        DialogHelper.RestoreWindowPos(Me, "")
+        DialogHelper.TranslateForm(Me, "")
         'set button tips
         ToolTipHelper.SetToolTips(ToolTip1, cmdCancel, cmdHelp, cmdOK)
 
@@ -362,13 +362,13 @@ Public NotInheritable Class frmRenumber
         ' digits. CInt rounds halves to even, so 5 rows need 2 and 7 rows need 4. Two rows are
         ' required because the step is taken from the last two rows.
         If lstPrefix.Items.Count >= CInt(lstTemp.Items.Count / 2) And lstPrefix.Items.Count >= 2 Then
-            cmbAvailableNumbering.Items.Add(DialogHelper.GetLocalized(StringTable.GetString(30389), StringTable.GetString(30433)))
+            cmbAvailableNumbering.Items.Add(DialogHelper.GetText(StringTable.GetString(30389), StringTable.GetString(30433)))
         End If
         If lstSuffix.Items.Count >= CInt(lstTemp.Items.Count / 2) And lstSuffix.Items.Count >= 2 Then
-            cmbAvailableNumbering.Items.Add(DialogHelper.GetLocalized(StringTable.GetString(30389), StringTable.GetString(30452)))
+            cmbAvailableNumbering.Items.Add(DialogHelper.GetText(StringTable.GetString(30389), StringTable.GetString(30452)))
         End If
         If cmbAvailableNumbering.Items.Count = 0 Then
-            MsgBox(DialogHelper.GetLocalized(StringTable.GetString(1524), StringTable.GetString(30545)), MsgBoxStyle.Exclamation, DialogHelper.GetLocalized(StringTable.GetString(1524), StringTable.GetString(6318)))
+            MsgBox(DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(30545)), MsgBoxStyle.Exclamation, DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(6318)))
             cmbAvailableNumbering.Items.Add(StringTable.GetString(30471)) 'no items for renumbering
         End If
         ' Selecting index 0 raises SelectedIndexChanged, which fills both file lists and the

@@ -101,13 +101,13 @@ Public Class frmReplace
         bApplied = True
 
         If iFromCharType = 1 And txtToRep.Text = "" Then
-            MsgBox(DialogHelper.GetLangString(StringTable.GetString(1524), StringTable.GetString(31074)), MsgBoxStyle.Information, DialogHelper.GetLangString(StringTable.GetString(1524), StringTable.GetString(13139)))
+            MsgBox(DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(31074)), MsgBoxStyle.Information, DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(13139)))
             ' The message can come while the form is hidden, and focus can only move to a visible
             ' control.
             If Not Me.Visible Then Me.Show()
             txtToRep.Focus()
         ElseIf iRemType = 1 And txtRepBy.Text = "" Then
-            MsgBox(DialogHelper.GetLangString(StringTable.GetString(1524), StringTable.GetString(31105)), MsgBoxStyle.Information, DialogHelper.GetLangString(StringTable.GetString(1524), StringTable.GetString(13139)))
+            MsgBox(DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(31105)), MsgBoxStyle.Information, DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(13139)))
             If Not Me.Visible Then Me.Show()
             txtRepBy.Focus()
         Else
@@ -243,7 +243,7 @@ Public Class frmReplace
         ' without user input.
         Select Case FormatOptions.Columns
             Case 1, 2
-                Me.Text = DialogHelper.GetLangString(StringTable.GetString(2100), StringTable.GetString(2119)) & StringTable.GetString(2146) & Me.Text
+                Me.Text = DialogHelper.GetText(StringTable.GetString(2100), StringTable.GetString(2119)) & StringTable.GetString(2146) & Me.Text
                 cmdOK.Focus()
                 If FormatOptions.Columns = 1 Then cmdOK_Click(cmdOK, New System.EventArgs)
         End Select
@@ -259,10 +259,10 @@ Public Class frmReplace
 
         Dim iHelp As Integer
 
-        DialogHelper.SetControlCaption(Me, "")
+        DialogHelper.TranslateForm(Me, "")
 
-        DialogHelper.SetControlCaption(Me, StringTable.GetString(13262), mnuContextButtons)
-        mnuContextBlank.Text = DialogHelper.GetLangString(StringTable.GetString(31425), "mnuContextBlank")
+        DialogHelper.TranslateForm(Me, StringTable.GetString(13262), mnuContextButtons)
+        mnuContextBlank.Text = DialogHelper.GetText(StringTable.GetString(31425), "mnuContextBlank")
 
         ' set tooltip item
         ToolTipHelper.SetToolTip(ToolTip1, cmdApply, cmdCancel, cmdHelp, cmdOK)
@@ -274,7 +274,7 @@ Public Class frmReplace
         cmbRemove.Items.Clear()
         ' ItemData 1 to 3 matches the cases in cmdApply_Click.
         For iHelp = 1 To 3
-            cmbRemove.Items.Add(New clsListWithItemData(DialogHelper.GetLangString(Me.Name, "cmbRemove" & iHelp.ToString()), iHelp))
+            cmbRemove.Items.Add(New clsListWithItemData(DialogHelper.GetText(Me.Name, "cmbRemove" & iHelp.ToString()), iHelp))
         Next iHelp
         cmbRemove.SelectedIndex = 0
 

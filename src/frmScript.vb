@@ -13,9 +13,9 @@ Public Class frmScript
         Dim mstrFile As String
 		
 		If optDelete.Checked Then
-            mstrFile = DialogHelper.ShowCaption("Delete", "frmScript_1", New String() {lstScript.Text})
+            mstrFile = DialogHelper.GetText("Delete", "frmScript_1", New String() {lstScript.Text})
             ' 292 is YesNo + Question + DefaultButton2, so No is the default answer.
-            If MsgBox(mstrFile, 292, DialogHelper.ShowCaption("Delete", "frmScript_2", New String() {})) = MsgBoxResult.Yes Then
+            If MsgBox(mstrFile, 292, DialogHelper.GetText("Delete", "frmScript_2", New String() {})) = MsgBoxResult.Yes Then
                 ' Read the selected item's path before RemoveAt, which changes the selection.
                 File.Delete(CType(lstScript.SelectedItem, clsListWithItemData).ItemTag)
                 lstScript.Items.RemoveAt(lstScript.SelectedIndex)
@@ -36,7 +36,7 @@ Public Class frmScript
     End Sub
 
     Private Sub frmScript_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Load
-        DialogHelper.Startup_Form(Me, "")
+        DialogHelper.TranslateForm(Me, "")
         Call ToolTipHelper.FillToolTips(ToolTip1, New System.Windows.Forms.Control() {cmdCancel, cmdStart})
         Call ToolTipHelper.aFormSensitivity(Me, -1, -1)
 

@@ -46,7 +46,7 @@ Public NotInheritable Class frmSelNamePart
     Private Sub frmSelNamePart_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Dim args(0) As String
 
-        DialogHelper.SetHelpLanguage(Me, "")
+        DialogHelper.TranslateForm(Me, "")
         ControlHelper.SetBackGround(Me, 12936202, 16777215)
         ControlHelper.SetComboEnabled((Me.cmbPartCount), "", 1)
         ' With LargeChange 1 the highest value a scroll can reach is Maximum - LargeChange + 1, so
@@ -89,7 +89,7 @@ Public NotInheritable Class frmSelNamePart
             txtResult.Text = ""
         Else
             cmdOK.Enabled = True
-            txtResult.Text = FileRenamer.SelNamePart(FileRenamer.SplitFileNameExt((txtFileName.Text)), txtSeparator.Text, CInt(cmbPartCount.Text), CheckStateConverter.GetBoolean(CType(chkRemoveBlanks.CheckState, Integer), False))
+            txtResult.Text = FileRenamer.SelNamePart(FileRenamer.SplitFileNameExt((txtFileName.Text)), txtSeparator.Text, CInt(cmbPartCount.Text), CheckStateConverter.ToBoolean(CType(chkRemoveBlanks.CheckState, Integer), False))
         End If
     End Sub
 

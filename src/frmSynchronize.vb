@@ -41,12 +41,12 @@ Public Class frmSynchronize
 
         DirCollection = CType(clsControlArrays.getControlArray(Me, "txtPath_"), TextBox())
 
-        DialogHelper.translateForm(Me, "")
+        DialogHelper.TranslateForm(Me, "")
 
         ToolTipHelper.setAcceleratorForGUIObjects(ToolTip1, cmdBack, cmdCancel, cmdHelp, cmdNext)
         ToolTipHelper.setFormSize(Me, -1, -1)
 
-        lstResult.Columns.Item(1).Text = DialogHelper.translate_fct(Me.Name, StringTable.GetString(33313))
+        lstResult.Columns.Item(1).Text = DialogHelper.GetText(Me.Name, StringTable.GetString(33313))
 
         '--- Antextung vervollständigen
         mnuCopyL2R.Text = Replace(actionCopy.Text, StringTable.GetString(7133), StringTable.GetString(33338))
@@ -115,12 +115,12 @@ Public Class frmSynchronize
 
         Dim tmpFilename2 As String
 
-        stbMain.Items.Item("Process1").Text = DialogHelper.translate_fct(StringTable.GetString(1524), StringTable.GetString(33033), lblDir_1.Text)
+        stbMain.Items.Item("Process1").Text = DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(33033), lblDir_1.Text)
 
         FolderScanner.GetDirInfo(Dir(0), DirCollection(0).Text, CheckStateConverter.ToBoolean(chkIncludeSubFolders.CheckState, False), StringTable.GetString(33052), stbMain.Items.Item("Process2"), OpCanceled)
         If OpCanceled Then Exit Sub
 
-        stbMain.Items.Item("Process1").Text = DialogHelper.translate_fct(StringTable.GetString(1524), StringTable.GetString(33033), lblDir_2.Text)
+        stbMain.Items.Item("Process1").Text = DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(33033), lblDir_2.Text)
         FolderScanner.GetDirInfo(Dir(1), DirCollection(1).Text, CheckStateConverter.ToBoolean(chkIncludeSubFolders.CheckState, False), StringTable.GetString(33052), stbMain.Items.Item("Process2"), OpCanceled)
         If OpCanceled Then Exit Sub
 
@@ -135,9 +135,9 @@ Public Class frmSynchronize
             DiffDateLenSmaller(i) = New SortedList(Of String, FileInfo)
         Next
 
-        stbMain.Items.Item("Process1").Text = DialogHelper.translate_fct(StringTable.GetString(1524), StringTable.GetString(33059))
+        stbMain.Items.Item("Process1").Text = DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(33059))
 
-        tmpFilename2 = DialogHelper.translate_fct(StringTable.GetString(1524), StringTable.GetString(33078))
+        tmpFilename2 = DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(33078))
 
         '--- Dir(0) auswerten (von hinten nach vorne)
 
@@ -238,8 +238,8 @@ Public Class frmSynchronize
         ' This returns when the scan was cancelled, so a partial scan never fills the list.
         If OpCanceled Then Exit Sub
 
-        stbMain.Items.Item("Process1").Text = DialogHelper.translate_fct(StringTable.GetString(1524), StringTable.GetString(33097))
-        tmpTranslatedText = DialogHelper.translate_fct(StringTable.GetString(1524), StringTable.GetString(33116))
+        stbMain.Items.Item("Process1").Text = DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(33097))
+        tmpTranslatedText = DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(33116))
 
         '------------------------------------------------------------------
         '--- Dateien, die nur in Verzeichnis 1 existieren
@@ -530,7 +530,7 @@ Public Class frmSynchronize
     '--- Die eigentlich Synchronisieren
     '------------------------------------------------------------------
     Private Sub Step_3()
-        stbMain.Items.Item("Process1").Text = DialogHelper.translate_fct(StringTable.GetString(1524), StringTable.GetString(33196))
+        stbMain.Items.Item("Process1").Text = DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(33196))
 
         Dim i As Integer
 
@@ -564,7 +564,7 @@ Public Class frmSynchronize
             End With
         Next i
 
-        tmpFile = DialogHelper.translate_fct(StringTable.GetString(1524), StringTable.GetString(33078))
+        tmpFile = DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(33078))
         If tmpCount > 0 Then
 
             For i = 0 To tmpCount - 1
@@ -591,13 +591,13 @@ Public Class frmSynchronize
         stbMain.Items.Item("Process2").Text = ""
         ' After copying, the Cancel button gets a new caption; Next stays disabled, so the same
         ' list cannot be copied twice without going back.
-        cmdCancel.Text = DialogHelper.translate_fct(StringTable.GetString(11042), StringTable.GetString(7749))
+        cmdCancel.Text = DialogHelper.GetText(StringTable.GetString(11042), StringTable.GetString(7749))
 
     End Sub
 
     Private Sub cmdBack_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdBack.Click
         cmdBack.Enabled = False
-        cmdCancel.Text = DialogHelper.translate_fct(StringTable.GetString(11042), "cmdCancel")
+        cmdCancel.Text = DialogHelper.GetText(StringTable.GetString(11042), "cmdCancel")
 
         ControlHelper.SetVisible(False, fraResults, lblPleaseWait)
 
@@ -627,7 +627,7 @@ Public Class frmSynchronize
             '--- Pfadauswahl -> Generieren von Einträgen
             Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 
-            lblPleaseWait.Text = DialogHelper.translate_fct(Me.Name, StringTable.GetString(33215))
+            lblPleaseWait.Text = DialogHelper.GetText(Me.Name, StringTable.GetString(33215))
 
             lblPleaseWait.Visible = True
             fraFolderSelect.Visible = False
@@ -652,7 +652,7 @@ Public Class frmSynchronize
             '--- Liste wird abgearbeitet
             Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 
-            lblPleaseWait.Text = DialogHelper.translate_fct(Me.Name, StringTable.GetString(33244))
+            lblPleaseWait.Text = DialogHelper.GetText(Me.Name, StringTable.GetString(33244))
 
             lblPleaseWait.Visible = True
             fraResults.Visible = False
@@ -668,7 +668,7 @@ Public Class frmSynchronize
 
             Step_3()
 
-            lblPleaseWait.Text = DialogHelper.translate_fct(Me.Name, StringTable.GetString(33273))
+            lblPleaseWait.Text = DialogHelper.GetText(Me.Name, StringTable.GetString(33273))
             Me.Cursor = System.Windows.Forms.Cursors.Default
         End If
     End Sub

@@ -117,7 +117,7 @@ Public Class frmTrim
 
         Select Case FormatOptions.Columns
             Case 1, 2
-                Me.Text = DialogHelper.lng("Обрезка") & " | " & Me.Text
+                Me.Text = DialogHelper.GetText(StringTable.GetString(2100), StringTable.GetString(2119)) & " | " & Me.Text
                 Dim Temp As Boolean = cmdOK.Focus()
                 ' With Columns = 1 the dialog applies the trim and closes without user input.
                 If FormatOptions.Columns = 1 Then
@@ -140,7 +140,7 @@ Public Class frmTrim
         ByVal sender As Object,
         ByVal e As EventArgs) Handles Me.Load
 
-        DialogHelper.SetControlDefault(Me, "")
+        DialogHelper.TranslateForm(Me, "")
         ToolTipHelper.SetToolTip(ToolTip1, cmdApply, cmdCancel, cmdHelp, cmdOK)
         ToolTipHelper.SetControlMaxWidth(Me, -1, -1)
 

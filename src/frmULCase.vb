@@ -92,7 +92,7 @@ Public NotInheritable Class frmULCase
                 Case 1, 2
                     Call ControlHelper.setStatusForm(Me, CStr(FormatOptions.Priority), 2)
                     ' The localized prefix is added in front of the existing title.
-                    Me.Text = DialogHelper.GetLocalizedString(StringTable.GetString(2100), StringTable.GetString(2119)) & StringTable.GetString(2146) & Me.Text
+                    Me.Text = DialogHelper.GetText(StringTable.GetString(2100), StringTable.GetString(2119)) & StringTable.GetString(2146) & Me.Text
                     Call cmdOK.Focus()
                     If FormatOptions.Columns = 1 Then
                         ' With Columns = 1 the dialog applies the command and closes on its first
@@ -116,7 +116,7 @@ Public NotInheritable Class frmULCase
         rdoOption = clsControlArrays.getControlArray(Me, "optOption")
         rdoApplyTo = clsControlArrays.getControlArray(Me, "optApplyTo")
 
-        Call DialogHelper.FormResourceString(Me, "")
+        Call DialogHelper.TranslateForm(Me, "")
         Call ToolTipHelper.AddToolTipToControl(Me.ToolTip1, cmdApply, cmdCancel, cmdHelp, cmdOK)
         Call ToolTipHelper.SetFormSize(Me, -1, -1)
     End Sub

@@ -366,7 +366,7 @@ Partial Public NotInheritable Class frmMain
 
         ControlHelper.writeHistory(Me, AppState.NameSuffix & StringTable.GetString(22171))
 
-        Dim strReply As String = PathTracker.readSetting(StringTable.GetString(3309), StringTable.GetString(3318), AppState.SearchPattern)
+        Dim strReply As String = PathTracker.fstrGetProfileString(StringTable.GetString(3309), StringTable.GetString(3318), AppState.SearchPattern)
         ' Only the first four characters of NamePrefix go into the address, or fewer if it is
         ' shorter.
         Dim objProcess As Process = System.Diagnostics.Process.Start(StringTable.GetString(3351) & Strings.Left(AppState.NamePrefix, 4) & StringTable.GetString(3469) & strReply)
@@ -807,7 +807,7 @@ Partial Public NotInheritable Class frmMain
         UpdatePreviewImages()
 
         LastIconSize = intTemp
-        PathTracker.writeSetting(StringTable.GetString(12017), StringTable.GetString(20957), CStr(intTemp), AppState.SearchPattern)
+        PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(20957), CStr(intTemp), AppState.SearchPattern)
 
     End Sub
 

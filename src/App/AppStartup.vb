@@ -1,0 +1,34 @@
+Imports CydeDor
+Imports System.IO
+Namespace Global.App
+    Friend Module AppStartup
+        ''' <summary>The language file shipped in the application folder, used when no other is chosen.</summary>
+        Private Const DefaultLanguageFile As String = "English.lng"
+
+        ''' <summary>
+        ''' Runs after clsAppManager.AppInit: loads the language whose name frmOptions stored in
+        ''' [key 12017] key 27494, found by the name in [key 3309] key 27580 of each "*.lng" in the
+        ''' application folder, and sets the help-file prefix.
+        ''' </summary>
+        Friend Sub Initialize()
+            Dim languageName As String = PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(27494), AppState.SearchPattern)
+
+            DialogHelper.LanguageFile = Path.Combine(AppState.FileExtension, DefaultLanguageFile)
+            If languageName <> "" Then
+                For Each strFile As String In Directory.GetFiles(AppState.FileExtension, "*.lng")
+                    If PathTracker.fstrGetProfileString(StringTable.GetString(3309), StringTable.GetString(27580), strFile) = languageName Then
+                        DialogHelper.LanguageFile = strFile
+                        Exit For
+                    End If
+                Next
+            Else
+                ' Stored, so that frmOptions finds and shows the language in use.
+                PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(27494), PathTracker.fstrGetProfileString(StringTable.GetString(3309), StringTable.GetString(27580), DialogHelper.LanguageFile), AppState.SearchPattern)
+            End If
+
+            ' Help references are built as NameSuffix & file, so help files are looked for in the
+            ' application folder.
+            AppState.NameSuffix = AppState.FileExtension
+        End Sub
+    End Module
+End Namespace
