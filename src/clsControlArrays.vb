@@ -102,10 +102,9 @@ Public NotInheritable Class clsControlArrays
 
         ' include child controls from panels and tab controls and any other controls that implement "Controls" property
         Try
-            ' Children are walked only when CanSelect is True. Objects lacking CanSelect or
-            ' Controls raise an error that the empty Catch swallows, so only the menu branches
-            ' below can add their children.
-            If CBool(CtrlStart.CanSelect) Then
+            ' Every control with children is walked (GroupBox, Panel, TabPage, and a form not
+            ' shown yet); menu items are not Controls and are walked by the branches below.
+            If TypeOf CtrlStart Is Control AndAlso CType(CtrlStart, Control).HasChildren Then
                 For Each ctl In CType(CtrlStart.Controls, IEnumerable)
                     directChilds = clsControlArrays.gatherAllControls(ctl)
                     comCtrls.AddRange(directChilds)

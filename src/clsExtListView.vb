@@ -38,23 +38,31 @@ Public NotInheritable Class clsExtListView
     Protected Overrides Sub WndProc(ByRef m As Message)
         MyBase.WndProc(m)
         Dim iBounds As Drawing.Rectangle
+        Dim blnMarked As Boolean = False
+        Dim lngLineY As Int32
         If m.Msg = WM_PAINT Then
             If LineBefore >= 0 And LineBefore < Items.Count Then
                 iBounds = Items(LineBefore).GetBounds(ItemBoundsPortion.Entire)
+                lngLineY = iBounds.Top
+                blnMarked = True
             End If
             ' When both indices are in range, LineAfter wins, because its bounds overwrite those
             ' taken from LineBefore.
             If LineAfter >= 0 And LineAfter < Items.Count Then
                 iBounds = Items(LineAfter).GetBounds(ItemBoundsPortion.Entire)
+                lngLineY = iBounds.Bottom
+                blnMarked = True
             End If
-            DrawDropLine(iBounds.Left, iBounds.Right, iBounds.Bottom)
+            ' With no marker in range no line is drawn.
+            If blnMarked Then DrawDropLine(iBounds.Left, iBounds.Right, lngLineY)
         End If
     End Sub
     Private Sub DrawDropLine(ByVal intLeft As Int32, ByVal intRight As Int32, ByVal lngTop As Int32)
-        Dim GETBOUNDS As Drawing.Graphics
-        GETBOUNDS = CreateGraphics()
-        ' The line runs along the row's bottom edge. Right is exclusive, hence the -1.
-        GETBOUNDS.DrawLine(Drawing.Pens.Blue, intLeft, lngTop, intRight - 1, lngTop)
+        Using GETBOUNDS As Drawing.Graphics = CreateGraphics()
+            ' The line runs along the row's top (LineBefore) or bottom (LineAfter) edge. Right is
+            ' exclusive, hence the -1.
+            GETBOUNDS.DrawLine(Drawing.Pens.Blue, intLeft, lngTop, intRight - 1, lngTop)
+        End Using
     End Sub
 
 End Class

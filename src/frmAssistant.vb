@@ -26,14 +26,14 @@ Public NotInheritable Class frmAssistant
 #If Not MONO Then
         ' All step controls are disabled first and then only the current step's controls are
         ' re-enabled. Under MONO only the step highlighting changes.
-        ControlHelper.EnableControls(False, cmbAction, cmdBack, cmdNext, cmdOK, lblOpenFiles, imgRejectChanges, imgTakeChanges, lblRejectChanges, lblRenamingAction, lblTakeChanges)
+        ControlHelper.SetEnabled(False, cmbAction, cmdBack, cmdNext, cmdOK, lblOpenFiles, imgRejectChanges, imgTakeChanges, lblRejectChanges, lblRenamingAction, lblTakeChanges)
         Select Case intStep
             Case 1 ' open some files
-                ControlHelper.EnableControls(True, cmdNext, lblOpenFiles)
+                ControlHelper.SetEnabled(True, cmdNext, lblOpenFiles)
                 ' Step 1 can only advance once the main form has at least one file listed.
                 cmdNext.Enabled = CBool(IIf(AppState.MainForm.lstFiles.Items.Count > 0, True, False))
             Case 2 ' choose a renaming action
-                ControlHelper.EnableControls(True, cmbAction, cmdBack, cmdNext, cmdOK, lblRenamingAction)
+                ControlHelper.SetEnabled(True, cmbAction, cmdBack, cmdNext, cmdOK, lblRenamingAction)
                 ' Step 2 can only advance while the main form's take-changes menu item is enabled.
                 cmdNext.Enabled = AppState.MainForm.mnuTakeChanges.Enabled
                 Try
@@ -41,10 +41,10 @@ Public NotInheritable Class frmAssistant
                 Catch ex As System.Exception
                 End Try
             Case 3 ' review renaming actions
-                ControlHelper.EnableControls(True, cmdBack, imgRejectChanges, imgTakeChanges, lblRejectChanges, lblTakeChanges)
+                ControlHelper.SetEnabled(True, cmdBack, imgRejectChanges, imgTakeChanges, lblRejectChanges, lblTakeChanges)
                 ' The take and reject controls are shown only while the main form's take-changes
                 ' menu item is enabled.
-                ControlHelper.ShowControls(AppState.MainForm.mnuTakeChanges.Enabled, imgRejectChanges, imgTakeChanges, lblRejectChanges, lblTakeChanges)
+                ControlHelper.SetVisible(AppState.MainForm.mnuTakeChanges.Enabled, imgRejectChanges, imgTakeChanges, lblRejectChanges, lblTakeChanges)
         End Select
 #End If
         ' Back is only enabled in steps 2 and 3, and Next only in steps 1 and 2, so adding or
@@ -70,7 +70,7 @@ Public NotInheritable Class frmAssistant
     End Sub
 
     Private Sub cmdHelp_Click(ByVal eventsender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdHelp.Click
-        ControlHelper.ShowHelpWindow(Me, _HelpFileName)
+        ControlHelper.ShowHelp(Me, _HelpFileName)
     End Sub
 
     Private Sub cmdNext_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdNext.Click
@@ -141,7 +141,7 @@ Public NotInheritable Class frmAssistant
     ''' </summary>
     Private Sub frmAssistant_KeyUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         If (eventArgs.KeyData = Keys.F1) Then
-            ControlHelper.ShowHelpWindow(Me, _HelpFileName)
+            ControlHelper.ShowHelp(Me, _HelpFileName)
         End If
     End Sub
 
@@ -157,9 +157,9 @@ Public NotInheritable Class frmAssistant
 
         ' translate the screen and the tooltips
         DialogHelper.TranslateForm(Me, "")
-        ToolTipHelper.TranslateToolTips(ToolTip1, cmdBack, cmdHelp, cmdNext)
+        ToolTipHelper.SetToolTips(ToolTip1, cmdBack, cmdHelp, cmdNext)
         ' make the screen light yellow
-        ControlHelper.ChangeColors(Me, RGB(255, 255, 128), 16777215)
+        ControlHelper.SetFormColors(Me, RGB(255, 255, 128), 16777215)
 
         ' choose the starting step
         If AppState.MainForm.lstFiles.Items.Count = 0 Then setStep(1) Else setStep(2)
@@ -177,12 +177,12 @@ Public NotInheritable Class frmAssistant
     Private Sub lblRejectChanges_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles imgRejectChanges.Click, lblRejectChanges.Click
         AppState.MainForm.mnuRejectChanges_Click(Nothing, New System.EventArgs())
         ' Rejecting may disable take-changes, which hides these controls.
-        ControlHelper.ShowControls(AppState.MainForm.mnuTakeChanges.Enabled, imgRejectChanges, imgTakeChanges, lblRejectChanges, lblTakeChanges)
+        ControlHelper.SetVisible(AppState.MainForm.mnuTakeChanges.Enabled, imgRejectChanges, imgTakeChanges, lblRejectChanges, lblTakeChanges)
     End Sub
 
     Private Sub lblTakeChanges_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles imgTakeChanges.Click, lblTakeChanges.Click
         AppState.MainForm.takeChanges()
-        ControlHelper.ShowControls(AppState.MainForm.mnuTakeChanges.Enabled, imgRejectChanges, imgTakeChanges, lblRejectChanges, lblTakeChanges)
+        ControlHelper.SetVisible(AppState.MainForm.mnuTakeChanges.Enabled, imgRejectChanges, imgTakeChanges, lblRejectChanges, lblTakeChanges)
     End Sub
 #End Region
 End Class

@@ -7,7 +7,7 @@ Partial Class frmAutoUpdate
 		Dim yPos As Integer
 
 		FormIsInMode = False
-		ControlHelper.setUIEnabledState(False, cmdCancel, cmdOptUpdate, cmdUpdate, lblOptUpdateInfo, lblProgress1, lblProgress2, lblUpdateInfo, pgbMain)
+		ControlHelper.SetVisible(False, cmdCancel, cmdOptUpdate, cmdUpdate, lblOptUpdateInfo, lblProgress1, lblProgress2, lblUpdateInfo, pgbMain)
 
 
 		'=============================================================================
@@ -16,7 +16,7 @@ Partial Class frmAutoUpdate
 		'=============================================================================
 		If Me.Tag.ToString.ToLower() = "optupdate" Then
 			DialogHelper.setFormCaption(Me, "")
-			ControlHelper.setUIEnabledState(True, cmdCancel, lblProgress1, lblProgress2)
+			ControlHelper.SetVisible(True, cmdCancel, lblProgress1, lblProgress2)
 
 			cmdCancel.Top = 100
 			Me.Height = 170
@@ -32,7 +32,7 @@ Partial Class frmAutoUpdate
 		ElseIf Me.Tag.ToString.ToLower() = "update" Then
 			DialogHelper.setFormCaption(Me, "Caption")
 
-			ControlHelper.setUIEnabledState(True, cmdCancel, lblProgress1, lblProgress2)
+			ControlHelper.SetVisible(True, cmdCancel, lblProgress1, lblProgress2)
 
 			yPos = lblProgress1.Top + lblProgress1.Height + 15
 
@@ -74,7 +74,7 @@ Partial Class frmAutoUpdate
 		ElseIf Me.Tag.ToString.ToLower() = "download" Then
 			DialogHelper.setFormCaption(Me, "Download in Progress...")
 
-			ControlHelper.setUIEnabledState(True, lblProgress1, pgbMain)
+			ControlHelper.SetVisible(True, lblProgress1, pgbMain)
 
 			pgbMain.Top = lblProgress1.Top + lblProgress1.Height + 15
 			Me.Height = (pgbMain.Top + pgbMain.Height) + (Me.Height - Me.ClientSize.Height) + 10

@@ -61,18 +61,16 @@ Public NotInheritable Class frmDateTime
         Dim rplto As String = "File.fr"
         Dim intLoopCounter As Integer
 
-        ' This uses the same condition under which Load saved the list with mode 1 for Columns =
-        ' 0, so the list is restored before a new stamp is applied.
+        ' The dialog state is saved under the same condition under which Load reads it back.
         If (AppState.IncludeSubfolders Or AppState.CounterStart <> -1) And FormatOptions.Columns = 0 Then
 
-            'restore file list
-            Call ControlHelper.recreatePreviewFromFileList(Me, Me.Name, 1)
+            Call ControlHelper.SaveDialogState(Me, Me.Name, 1)
         End If
 
 
         If FormatOptions.Width = 1 Then
 
-            Call ControlHelper.recreatePreviewFromFileList(Me, StringTable.GetString(2072), 2)
+            Call ControlHelper.SaveDialogState(Me, Me.Name, 2)
 
         End If
 
@@ -117,13 +115,13 @@ Public NotInheritable Class frmDateTime
 
         ' Apply and OK stay disabled while the rename runs, so a second click cannot start another
         ' pass.
-        ControlHelper.setButtonStateWithoutUpdate(False, cmdApply, cmdOK)
+        ControlHelper.SetEnabled(False, cmdApply, cmdOK)
 
 
         'Call the Apply Date/Time Routine
         FileRenamer.Apply_DateTime_Date(cmbSource.SelectedIndex, txtFormat.Text, filetype, intchr, rplto)
 
-        ControlHelper.setButtonStateWithoutUpdate(True, cmdApply, cmdOK)
+        ControlHelper.SetEnabled(True, cmdApply, cmdOK)
 
         Me.Cursor = Cursors.Default
 
@@ -199,23 +197,23 @@ Public NotInheritable Class frmDateTime
 
         AddChoicesTocmbType()
 
-        ToolTipHelper.setControlForms(ToolTip1, cmdApply, cmdCancel, cmdHelp, cmdOK, _
+        ToolTipHelper.SetToolTips(ToolTip1, cmdApply, cmdCancel, cmdHelp, cmdOK, _
                         cmdSelFormat)
 
-        ToolTipHelper.InitializeBackColorForVisibleControls(Me, -1, -1)
+        ToolTipHelper.PositionForm(Me, -1, -1)
         Call ControlHelper.FillComboBox(CObj(cmbIntChr), StringTable.GetString(2172) & DialogHelper.GetTranslatedString("Replace", StringTable.GetString(2175)) & StringTable.GetString(2192), 1)
 
-        ' The list is saved under the form name with mode 1 for Columns = 0, and under Priority
-        ' with mode 2 for Columns 1 or 2.
+        ' The dialog state is loaded from the form name's section with mode 1 for Columns = 0,
+        ' and from the script step Priority with mode 2 for Columns 1 or 2.
         Select Case FormatOptions.Columns
             Case 0
                 If (AppState.IncludeSubfolders Or AppState.CounterStart <> -1) Then
 
-                    Call ControlHelper.SaveFileList(Me, Me.Name, 1)
+                    Call ControlHelper.LoadDialogState(Me, Me.Name, 1)
                 End If
             Case Is = 1, 2
 
-                Call ControlHelper.SaveFileList(Me, CStr(FormatOptions.Priority), 2)
+                Call ControlHelper.LoadDialogState(Me, CStr(FormatOptions.Priority), 2)
         End Select
 
 

@@ -159,7 +159,7 @@ Public NotInheritable Class frmDateTimeFormat
         Call App.ToolTipHelper.SetToolTips(Me.ToolTip1, cmdCancel, cmdHelp, cmdOK)
 
         'Set position
-        Call App.ToolTipHelper.SetPosition(Me, -1, -1)
+        Call App.ToolTipHelper.PositionForm(Me, -1, -1)
 
     End Sub
     
@@ -168,7 +168,7 @@ Public NotInheritable Class frmDateTimeFormat
         If lstFormat.SelectedIndex > -1 Then txtFormat.Text = App.AppState.OperationLists(cmbType.SelectedIndex).Item(lstFormat.SelectedIndex + 1).ToString()
 
         'Enable buttons
-        App.ControlHelper.EnableControls(lstFormat.Text <> "", cmdOK, cmdFormatEdit, cmdFormatDel)
+        App.ControlHelper.SetEnabled(lstFormat.Text <> "", cmdOK, cmdFormatEdit, cmdFormatDel)
 
     End Sub
 

@@ -151,20 +151,20 @@ Public Class frmFileAttributes
         Next
     End Sub
     Private Sub frmFileAttributes_Load(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        chkDate = clsControlArrays.getControlArray(Me, "chkDate")
-        chkOffset = clsControlArrays.getControlArray(Me, "chkOffset")
-        cmbDate = clsControlArrays.getControlArray(Me, "cmbDate")
-        cmdOffset = clsControlArrays.getControlArray(Me, "cmdOffsetSel")
-        dtp = clsControlArrays.getControlArray(Me, "dtp")
-        lblOffset = clsControlArrays.getControlArray(Me, "lblOffset")
-        panOffset = clsControlArrays.getControlArray(Me, "panOffset")
+        chkDate = clsControlArrays.getControlArray(Me, "chkDate_")
+        chkOffset = clsControlArrays.getControlArray(Me, "chkOffset_")
+        cmbDate = clsControlArrays.getControlArray(Me, "cmbDate_")
+        cmdOffset = clsControlArrays.getControlArray(Me, "cmdOffsetSel_")
+        dtp = clsControlArrays.getControlArray(Me, "dtp_")
+        lblOffset = clsControlArrays.getControlArray(Me, "lblOffset_")
+        panOffset = clsControlArrays.getControlArray(Me, "panOffset_")
         ' Must follow the getControlArray calls, because selecting item 0 runs handlers that use
         ' the arrays.
         Call loadcmbDate()
         'Set form formatting
         Call App.DialogHelper.LoadCaptions(Me, "")
         Call App.ToolTipHelper.SetToolTips(ToolTip1, cmdCancel, cmdHelp, cmdOK)
-        Call App.ToolTipHelper.ApplyLayout(Me, -1, -1)
+        Call App.ToolTipHelper.PositionForm(Me, -1, -1)
         ' dateNow was captured when the form was constructed, not when it loaded.
         dtp(1).Value = dateNow
         dtp(2).Value = dateNow

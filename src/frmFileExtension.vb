@@ -10,14 +10,14 @@ Public NotInheritable Class frmFileExtension
         ' Columns is 0.
         If AppState.IncludeSubfolders Or AppState.CounterStart <> -1 Then
             If FormatOptions.Columns = 0 Then
-                ControlHelper.ObjectsSetForm(Me, Me.Name, 1)
+                ControlHelper.SaveDialogState(Me, Me.Name, 1)
             End If
         End If
         If FormatOptions.Width = 1 Then
-            ControlHelper.ObjectsSetForm(Me, "frmFileExtension", 2)
+            ControlHelper.SaveDialogState(Me, Me.Name, 2)
         End If
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
-        ControlHelper.ObjectsEnable(False, cmdApply, cmdOK)
+        ControlHelper.SetEnabled(False, cmdApply, cmdOK)
         txtFE.Text = txtFE.Text.Trim()
         ' Typed "*" is blocked in KeyPress, but pasted text can still start with it, and a leading
         ' "*" here would double the separator added below.
@@ -36,7 +36,7 @@ Public NotInheritable Class frmFileExtension
             End If
         End If
         FileRenamer.ChangeRenameFields(strTemp)
-        ControlHelper.ObjectsEnable(True, cmdApply, cmdOK)
+        ControlHelper.SetEnabled(True, cmdApply, cmdOK)
         Me.Cursor = System.Windows.Forms.Cursors.Default
     End Sub
     Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
@@ -70,21 +70,21 @@ Public NotInheritable Class frmFileExtension
     End Sub
     Private Sub frmFileExtension_Load(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         DialogHelper.FormPosition(Me, "")
-        ToolTipHelper.ToolTips(ToolTip1, cmdApply, cmdCancel, cmdHelp, cmdOK)
-        ToolTipHelper.FormSize(Me, -1, -1)
+        ToolTipHelper.SetToolTips(ToolTip1, cmdApply, cmdCancel, cmdHelp, cmdOK)
+        ToolTipHelper.PositionForm(Me, -1, -1)
         Select Case FormatOptions.Columns
             Case 0
                 If AppState.IncludeSubfolders Or AppState.CounterStart <> -1 Then
-                    ControlHelper.ObjectsGetForm(Me, Me.Name, 1)
+                    ControlHelper.LoadDialogState(Me, Me.Name, 1)
                 End If
             Case 1, 2
-                ControlHelper.ObjectsGetForm(Me, CStr(FormatOptions.Priority), 2)
+                ControlHelper.LoadDialogState(Me, CStr(FormatOptions.Priority), 2)
         End Select
 
     End Sub
     Private Sub optNewFE_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles optNewFE.CheckedChanged
         ' Choosing "None" disables the extension inputs.
-        ControlHelper.ObjectsEnable(optNewFE.Checked, chkAddOldFE, txtFE)
+        ControlHelper.SetEnabled(optNewFE.Checked, chkAddOldFE, txtFE)
     End Sub
     Private Sub txtFE_Enter(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles txtFE.Enter
         With txtFE

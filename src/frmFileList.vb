@@ -131,7 +131,7 @@ Public Class frmFileList
         Dim i As Integer
 
         'Save Settings
-        ControlHelper.saveUserControlSettings(Me, Me.Tag.ToString, 1)
+        ControlHelper.SaveDialogState(Me, Me.Tag.ToString, 1)
 
         'Save columns order and widths
         oCollection = lstElements.Items
@@ -241,7 +241,7 @@ Public Class frmFileList
                 For iFile = 0 To colApply.Count - 1
 
                     'Updating status bar
-                    AppState.MainForm.stbMain.Items(Main.MAINFORM_STATUSBAR_S4).Text = ControlHelper.sprintf(AppState.ColumnTitles(6), iFile.ToString, CStr(colApply.Count))
+                    AppState.MainForm.stbMain.Items(Main.MAINFORM_STATUSBAR_S4).Text = ControlHelper.FormatText(AppState.ColumnTitles(6), iFile.ToString, CStr(colApply.Count))
                     AppState.MainForm.Refresh()
                     ' Lets the main window repaint between files during a long export.
                     System.Windows.Forms.Application.DoEvents()
@@ -356,10 +356,10 @@ Public Class frmFileList
             DialogHelper.setTitleForForm(Me, Me.Tag.ToString)
 
             'Then, center form on main window
-            ToolTipHelper.centerFormOnMain(Me, -1, -1)
+            ToolTipHelper.PositionForm(Me, -1, -1)
 
             'Adding tooltips to button
-            ToolTipHelper.addNormalToolTipToControl(Me.ToolTip1, New Control() {cmdCancel, cmdOK})
+            ToolTipHelper.SetToolTips(Me.ToolTip1, New Control() {cmdCancel, cmdOK})
 
             'Initializing fields
             Visible = True
@@ -424,7 +424,7 @@ Public Class frmFileList
             End Select
 
             'Retrieve user initialization settings
-            ControlHelper.loadUserControlSettings(Me, Me.Tag.ToString, 1)
+            ControlHelper.LoadDialogState(Me, Me.Tag.ToString, 1)
 
             'Retrieving MP3/Exif columns order if needed
             If Me.Tag.ToString = Main.strSECTION_MP3INFO Or Me.Tag.ToString = Main.strSECTION_EXIFINFO Then
@@ -487,7 +487,7 @@ Public Class frmFileList
     Private Sub frmFileList_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         ' Makes the first Activated event run the full setup.
         bIsInit = True
-        ControlHelper.instantiateComboBox(cmbSeparator, Main.strSEPARATOR_LISTARRAY, 1)
+        ControlHelper.FillComboBox(cmbSeparator, Main.strSEPARATOR_LISTARRAY, 1)
     End Sub
 
     Private Sub lstElements_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lstElements.Click

@@ -213,8 +213,8 @@ Public Class frmFindDuplications
 
     Private Sub frmFindDuplications_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         DialogHelper.InitStyle(Me, "")
-        ToolTipHelper.createToolTips(ToolTip1, Me.cmdCancel, Me.cmdHelp, Me.cmdOK)
-        ToolTipHelper.attachToForm(Me, -1, -1)
+        ToolTipHelper.SetToolTips(ToolTip1, Me.cmdCancel, Me.cmdHelp, Me.cmdOK)
+        ToolTipHelper.PositionForm(Me, -1, -1)
 
         ' set dimensions
         Me.Height = 140

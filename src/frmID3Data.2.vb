@@ -185,7 +185,7 @@ Partial Public NotInheritable Class frmID3Data
 		End If
 		
 		' The update and refresh buttons follow the result on every call, not only when closing.
-		Call ControlHelper.EnableDisableButtons(blnDataChanged, cmdUpdate, cmdRefresh)
+		Call ControlHelper.SetEnabled(blnDataChanged, cmdUpdate, cmdRefresh)
 		
 		' The prompt appears only on request. Answering No discards nothing here, and the function
 		' still returns True.

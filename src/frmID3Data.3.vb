@@ -18,7 +18,7 @@ Partial Public NotInheritable Class frmID3Data
             cmdFileBack.Enabled = (_entryIndex > 1)
             cmdFileNext.Enabled = (_entryIndex < _entryCollection.Count)
 
-            ControlHelper.SetButtonVisibility(FileRenamer.GetExtension(Me.txtFile.Text, True).ToLower() = StringTable.GetString(10581), Me.cmdUpdate, Me.cmdCopyData_1, Me.cmdCopyData_2, Me.fraAdditionalInfo, Me.fraID3v1, Me.fraID3v2)
+            ControlHelper.SetVisible(FileRenamer.GetExtension(Me.txtFile.Text, True).ToLower() = StringTable.GetString(10581), Me.cmdUpdate, Me.cmdCopyData_1, Me.cmdCopyData_2, Me.fraAdditionalInfo, Me.fraID3v1, Me.fraID3v2)
 
             ' Files whose extension doesn't match are shown by name only, and their tag data is
             ' never read.
@@ -226,7 +226,7 @@ Partial Public NotInheritable Class frmID3Data
 
         ' Set button visibility
 
-        Call ControlHelper.SetButtonVisibility(False, Me.cmdCopyData_1, Me.cmdCopyData_2, Me.cmdApply, Me.cmdUpdate, Me.cmdSettings, Me.cmdRefresh, Me.fraAdditionalInfo, Me.fraCurrentFile, Me.optPrompt_1, Me.optPrompt_2)
+        Call ControlHelper.SetVisible(False, Me.cmdCopyData_1, Me.cmdCopyData_2, Me.cmdApply, Me.cmdUpdate, Me.cmdSettings, Me.cmdRefresh, Me.fraAdditionalInfo, Me.fraCurrentFile, Me.optPrompt_1, Me.optPrompt_2)
         ' Index 0 is never touched. The rest are shown only in mode 2.
         For c As Integer = 1 To _controlArray.Count - 1
             _controlArray(c).Visible = (intMode = 2)
@@ -234,7 +234,7 @@ Partial Public NotInheritable Class frmID3Data
 
         Select Case intMode
             Case 2
-                ControlHelper.SetButtonVisibility(True, Me.cmdApply, Me.optPrompt_1, Me.optPrompt_2)
+                ControlHelper.SetVisible(True, Me.cmdApply, Me.optPrompt_1, Me.optPrompt_2)
                 ' Modes 2 and 0 use the same help name, and mode 1 uses a different one.
                 _currentFileName = AppState.NameSuffix & StringTable.GetString(10910)
 
@@ -253,7 +253,7 @@ Partial Public NotInheritable Class frmID3Data
                 Me.chkID3v2.CheckState = CheckState.Checked
 
             Case 0, 1
-                ControlHelper.SetButtonVisibility(True, Me.cmdCopyData_1, Me.cmdCopyData_2, Me.cmdUpdate, Me.fraAdditionalInfo, Me.fraCurrentFile)
+                ControlHelper.SetVisible(True, Me.cmdCopyData_1, Me.cmdCopyData_2, Me.cmdUpdate, Me.fraAdditionalInfo, Me.fraCurrentFile)
 
                 If intMode = 0 Then
                     Me.cmdSettings.Visible = True
@@ -289,7 +289,7 @@ Partial Public NotInheritable Class frmID3Data
     End Sub
     Private Sub ApplyID3v1State(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkID3v1.CheckStateChanged
         ' This sub handles the ID3v1 fields being enabled/disabled
-        ControlHelper.ToggleControls(CheckStateConverter.ToBoolean(Me.chkID3v1.CheckState, False), Me.cmbGenre_1, Me.cmdCopyData_1, Me.lblAlbum_1, Me.lblArtist_1, Me.lblComment_1, Me.lblGenre_1, Me.lblSongTitle_1, Me.lblTrack_1, Me.lblYear_1, Me.txtAlbum_1, Me.txtArtist_1, Me.txtComment_1, Me.txtSongTitle_1, Me.txtTrack_1, Me.txtYear_1, Me.cmdSelectEntry_1, Me.cmdSelectEntry_2, Me.cmdSelectEntry_3, Me.cmdSelectEntry_4, Me.cmdSelectEntry_5, Me.cmdSelectEntry_6)
+        ControlHelper.SetEnabled(CheckStateConverter.ToBoolean(Me.chkID3v1.CheckState, False), Me.cmbGenre_1, Me.cmdCopyData_1, Me.lblAlbum_1, Me.lblArtist_1, Me.lblComment_1, Me.lblGenre_1, Me.lblSongTitle_1, Me.lblTrack_1, Me.lblYear_1, Me.txtAlbum_1, Me.txtArtist_1, Me.txtComment_1, Me.txtSongTitle_1, Me.txtTrack_1, Me.txtYear_1, Me.cmdSelectEntry_1, Me.cmdSelectEntry_2, Me.cmdSelectEntry_3, Me.cmdSelectEntry_4, Me.cmdSelectEntry_5, Me.cmdSelectEntry_6)
 
         If intMode = 2 Then
             ' In mode 2 a checked box fills every field with the keep text and an unchecked one
@@ -301,7 +301,7 @@ Partial Public NotInheritable Class frmID3Data
     End Sub
     Private Sub ApplyID3v2State(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkID3v2.CheckStateChanged
         ' This sub handles the enabling/disabling of ID3v2 fields
-        ControlHelper.ToggleControls(CheckStateConverter.ToBoolean(Me.chkID3v2.CheckState, False), Me.cmbGenre_2, Me.cmdCopyData_2, Me.lblAlbum_2, Me.lblArtist_2, Me.lblComment_2, Me.lblComposer_2, Me.lblCopyright1, Me.lblCopyright_2, Me.lblGenre_2, Me.lblLyricist_2, Me.lblOrgAlbum_2, Me.lblOrgArtist_2, Me.lblSongTitle_2, Me.lblTrack_2, Me.lblYear_2, Me.txtAlbum_2, Me.txtArtist_2, Me.txtComment_2, Me.txtComposer_2, Me.txtCopyright_2, Me.txtLyricist_2, Me.txtOrgAlbum_2, Me.txtOrgArtist_2, Me.txtSongTitle_2, Me.txtTrack_2, Me.txtYear_2, Me.cmdSelectEntry_7, Me.cmdSelectEntry_8, Me.cmdSelectEntry_9, Me.cmdSelectEntry_10, Me.cmdSelectEntry_11, Me.cmdSelectEntry_12, Me.cmdSelectEntry_13, Me.cmdSelectEntry_14, Me.cmdSelectEntry_15, Me.cmdSelectEntry_16, Me.cmdSelectEntry_17)
+        ControlHelper.SetEnabled(CheckStateConverter.ToBoolean(Me.chkID3v2.CheckState, False), Me.cmbGenre_2, Me.cmdCopyData_2, Me.lblAlbum_2, Me.lblArtist_2, Me.lblComment_2, Me.lblComposer_2, Me.lblCopyright1, Me.lblCopyright_2, Me.lblGenre_2, Me.lblLyricist_2, Me.lblOrgAlbum_2, Me.lblOrgArtist_2, Me.lblSongTitle_2, Me.lblTrack_2, Me.lblYear_2, Me.txtAlbum_2, Me.txtArtist_2, Me.txtComment_2, Me.txtComposer_2, Me.txtCopyright_2, Me.txtLyricist_2, Me.txtOrgAlbum_2, Me.txtOrgArtist_2, Me.txtSongTitle_2, Me.txtTrack_2, Me.txtYear_2, Me.cmdSelectEntry_7, Me.cmdSelectEntry_8, Me.cmdSelectEntry_9, Me.cmdSelectEntry_10, Me.cmdSelectEntry_11, Me.cmdSelectEntry_12, Me.cmdSelectEntry_13, Me.cmdSelectEntry_14, Me.cmdSelectEntry_15, Me.cmdSelectEntry_16, Me.cmdSelectEntry_17)
 
         If intMode = 2 Then
             Dim strValue As String = IIf(chkID3v2.CheckState = CheckState.Checked, StringTable.GetString(2172) & Me.mnuKeep.Text & StringTable.GetString(8360), StringTable.GetString(2172) & Me.mnuDelete.Text & StringTable.GetString(8360)).ToString
@@ -406,7 +406,7 @@ Partial Public NotInheritable Class frmID3Data
         Call LoadCurrentFile()
     End Sub
     Private Sub ShowHelp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHelp.Click
-        ControlHelper.DisplayDocumentation(Me, _currentFileName)
+        ControlHelper.ShowHelp(Me, _currentFileName)
     End Sub
     Private Sub ReloadCurrentFile(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRefresh.Click
         Call LoadCurrentFile()

@@ -135,7 +135,7 @@ Partial Public Class frmID3Data
         '             
         '----------------------------------------------------------------------
         If eventArgs.KeyData = System.Windows.Forms.Keys.F1 Then _
-            ControlHelper.ShowHTMLHelp(Me, _currentFileName)
+            ControlHelper.ShowHelp(Me, _currentFileName)
     End Sub
 
     Private Sub OnFormLoad(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
@@ -169,7 +169,7 @@ Partial Public Class frmID3Data
 
 
         'Position Form.
-        ToolTipHelper.CenterForm(Me, -1, -1)
+        ToolTipHelper.PositionForm(Me, -1, -1)
 
 
         'ID3Data menu

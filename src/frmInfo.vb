@@ -146,8 +146,8 @@ Public NotInheritable Class frmInfo
             Me.timMain.Interval = 1000
         End If
 
-        ControlHelper.SwitchFormView(SessionState.ProcessedCount <> 25, Me.lblSV, Me.panSV)
-        ControlHelper.SwitchFormView(SessionState.ProcessedCount = 25, Me.lblFV, Me.panFV)
+        ControlHelper.SetVisible(SessionState.ProcessedCount <> 25, Me.lblSV, Me.panSV)
+        ControlHelper.SetVisible(SessionState.ProcessedCount = 25, Me.lblFV, Me.panFV)
 
         Me.lblName.Text = SessionState.OutputFolder
         Me.lblSerial.Text = SessionState.LastMessage

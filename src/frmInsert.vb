@@ -96,12 +96,12 @@ Public Class frmInsert
         blnOKClicked = False
 
         If (AppState.IncludeSubfolders Or AppState.CounterStart <> -1) And FormatOptions.Columns = 0 Then
-            Call ControlHelper.subShowErrorMsg(Me, Me.Name, 1)
+            Call ControlHelper.SaveDialogState(Me, Me.Name, 1)
         End If
 
-        ' check if configuration is Read-Only...
+        ' record this step while a script is recorded
         If FormatOptions.Width = 1 Then
-            Call ControlHelper.subShowErrorMsg(Me, "Config_ReadOnly", 2)
+            Call ControlHelper.SaveDialogState(Me, Me.Name, 2)
         End If
 
         Select Case intOptIndexCurrent
@@ -160,13 +160,13 @@ Public Class frmInsert
 
         ' Disable controls to prevent problems if button pressed twice, or OK pressed etc...
         blnOK = False
-        Call ControlHelper.subDisableControls(blnOK, cmdApply, cmdOK)
+        Call ControlHelper.SetEnabled(blnOK, cmdApply, cmdOK)
         ' nudPos is limited to 0 to 200 by the designer, so CInt cannot overflow here.
         Call FileRenamer.subAddChangeCommand_2(intPosOptIndexCurrent, strInsert, strInsCharType, CInt(nudPos.Value), cmbAlign.SelectedIndex, lstBeforeAfter, chkOnlyOnce)
 
         ' Re-enable disabled controls...
         blnOK = True
-        Call ControlHelper.subDisableControls(blnOK, cmdApply, cmdOK)
+        Call ControlHelper.SetEnabled(blnOK, cmdApply, cmdOK)
 
         Me.Cursor = System.Windows.Forms.Cursors.Default
 
@@ -189,7 +189,7 @@ Public Class frmInsert
     End Sub
 
     Private Sub cmdHelp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdHelp.Click
-        Call ControlHelper.subShowHelp(Me, strF1URL)
+        Call ControlHelper.ShowHelp(Me, strF1URL)
     End Sub
 
     Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
@@ -231,10 +231,10 @@ Public Class frmInsert
             Select Case FormatOptions.Columns
 
                 Case 0
-                    If AppState.IncludeSubfolders Then Call ControlHelper.subSetFormIconFromImages(Me, Me.Name, 1)
+                    If AppState.IncludeSubfolders Then Call ControlHelper.LoadDialogState(Me, Me.Name, 1)
 
                 Case 1, 2
-                    Call ControlHelper.subSetFormIconFromImages(Me, CStr(FormatOptions.Priority), 2)
+                    Call ControlHelper.LoadDialogState(Me, CStr(FormatOptions.Priority), 2)
                     Me.Text = DialogHelper.WFR_GetPrivateProfileString("Captions", "ShowChangeCommand") & g_strDashChar & Me.Text
                     Call cmdOK.Focus()
                     If FormatOptions.Columns = 1 Then
@@ -254,7 +254,7 @@ Public Class frmInsert
     Private Sub frmInsert_KeyUp(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
 
         If eventArgs.KeyData = Keys.F1 Then
-            Call ControlHelper.subShowHelp(Me, strF1URL)
+            Call ControlHelper.ShowHelp(Me, strF1URL)
         End If
 
     End Sub
@@ -269,11 +269,11 @@ Public Class frmInsert
         Call subSetupOptionDefaults()
 
         ' set tooltips array
-        Call ToolTipHelper.subSetuptoolTip(ToolTip1, cmdApply, cmdCancel, cmdHelp, cmdOK, cmdSelFormat)
+        Call ToolTipHelper.SetToolTips(ToolTip1, cmdApply, cmdCancel, cmdHelp, cmdOK, cmdSelFormat)
 
-        Call ToolTipHelper.subSetCursorStartPosition(Me, -1, -1)
+        Call ToolTipHelper.PositionForm(Me, -1, -1)
 
-        Call ControlHelper.subSetUpThumbWheelCombo(cmbIntChr, "|" & DialogHelper.WFR_GetPrivateProfileString("Insert", "lng_FRM_INSERT_VALIDATIONr1l93") & "|", 1)
+        Call ControlHelper.FillComboBox(cmbIntChr, "|" & DialogHelper.WFR_GetPrivateProfileString("Insert", "lng_FRM_INSERT_VALIDATIONr1l93") & "|", 1)
 
         ' make sure controls disabled (OnOff option) are properly set...
         Call opt1_CheckedChanged(opt1_1, New EventArgs())
@@ -302,16 +302,16 @@ Public Class frmInsert
 
             ' All position controls are turned off first, and then only the ones the chosen option
             ' needs are turned back on. This way no earlier choice leaves extra controls enabled.
-            Call ControlHelper.subDisableControls(blnClear, chkOnlyOnce, cmbAlign, cmdGetPos, nudPos, lstBeforeAfter)
+            Call ControlHelper.SetEnabled(blnClear, chkOnlyOnce, cmbAlign, cmdGetPos, nudPos, lstBeforeAfter)
 
             Select Case intPosOptIndexCurrent
                 Case 1
                     blnClear = True
-                    Call ControlHelper.subDisableControls(blnClear, cmbAlign, cmdGetPos, nudPos)
+                    Call ControlHelper.SetEnabled(blnClear, cmbAlign, cmdGetPos, nudPos)
 
                 Case 2, 3
                     blnClear = True
-                    Call ControlHelper.subDisableControls(blnClear, chkOnlyOnce, lstBeforeAfter)
+                    Call ControlHelper.SetEnabled(blnClear, chkOnlyOnce, lstBeforeAfter)
 
             End Select
 
@@ -332,25 +332,25 @@ Public Class frmInsert
 
             ' The same reset-then-enable pattern is used for the source controls. Option 2 turns
             ' none back on.
-            Call ControlHelper.subDisableControls(blnClear, txtIns, cmdSelectEntry, cmbEXIF, cmbMP3Tag, cmbSource, txtFormatPreview, cmdSelFormat)
+            Call ControlHelper.SetEnabled(blnClear, txtIns, cmdSelectEntry, cmbEXIF, cmbMP3Tag, cmbSource, txtFormatPreview, cmdSelFormat)
 
             Select Case intOptIndexCurrent
                 Case 1
                     ' String...
                     blnClear = True
-                    Call ControlHelper.subDisableControls(blnClear, txtIns, cmdSelectEntry)
+                    Call ControlHelper.SetEnabled(blnClear, txtIns, cmdSelectEntry)
                 Case 3
                     ' EXIF...
                     blnClear = True
-                    Call ControlHelper.subDisableControls(blnClear, cmbEXIF)
+                    Call ControlHelper.SetEnabled(blnClear, cmbEXIF)
                 Case 4
                     ' MP3 Tag...
                     blnClear = True
-                    Call ControlHelper.subDisableControls(blnClear, cmbMP3Tag)
+                    Call ControlHelper.SetEnabled(blnClear, cmbMP3Tag)
                 Case 5
                     ' Other...
                     blnClear = True
-                    Call ControlHelper.subDisableControls(blnClear, cmbSource, txtFormatPreview, cmdSelFormat)
+                    Call ControlHelper.SetEnabled(blnClear, cmbSource, txtFormatPreview, cmdSelFormat)
             End Select
 
         End If

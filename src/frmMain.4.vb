@@ -31,7 +31,7 @@ Partial Public NotInheritable Class frmMain
 
         bln3 = False
 
-        App.ControlHelper.cfm(bln3, Me.tlsScript_cmbSelected, Me.tlsScript_RunSelected, _
+        App.ControlHelper.SetEnabled(bln3, Me.tlsScript_cmbSelected, Me.tlsScript_RunSelected, _
                        Me.tlsScript_StartRecord, Me.tlsScript_StartRun, Me.tlsMain_lstApplyTo, _
                        Me.mnuDelList, Me.mnuEdit, Me.mnuFindDuplications, Me.mnuSpecial, _
                        Me.mnuRejectChanges, Me.mnuRename, Me.mnuScript, Me.mnuTakeChanges, Me.mnuUndo)
@@ -100,7 +100,7 @@ Partial Public NotInheritable Class frmMain
 
         If Me.ChangedNameCount > 0 Then
             bln3 = True
-            App.ControlHelper.cfm(bln3, Me.mnuTakeChanges, Me.mnuRejectChanges, Me.tlsMain_TakeChanges, Me.tlsMain_RejectChanges)
+            App.ControlHelper.SetEnabled(bln3, Me.mnuTakeChanges, Me.mnuRejectChanges, Me.tlsMain_TakeChanges, Me.tlsMain_RejectChanges)
         End If
 
         If Me.lstFiles.Items.Count > 0 Then
@@ -114,7 +114,7 @@ Partial Public NotInheritable Class frmMain
             End If
 
             bln3 = True
-            App.ControlHelper.cfm(bln3, Me.tlsMain_lstApplyTo, Me.mnuDelList, Me.mnuEdit, Me.mnuFindDuplications, Me.mnuSpecial, Me.mnuScript, Me.mnuRename, Me.tlsScript_cmbSelected, Me.tlsScript_StartRun)
+            App.ControlHelper.SetEnabled(bln3, Me.tlsMain_lstApplyTo, Me.mnuDelList, Me.mnuEdit, Me.mnuFindDuplications, Me.mnuSpecial, Me.mnuScript, Me.mnuRename, Me.tlsScript_cmbSelected, Me.tlsScript_StartRun)
             If App.FormatOptions.Width = 0 Then Me.tlsScript_StartRecord.Enabled = True
             If Me.tlsScript_cmbSelected.SelectedIndex > 0 Then Me.tlsScript_RunSelected.Enabled = True
 
@@ -157,7 +157,7 @@ Partial Public NotInheritable Class frmMain
 
         Me.stbMain.Items(GetString(6457)).Tag = 0
         Me.stbMain.Items(GetString(6457)).Text = App.AppState.ColumnTitles(1)
-        Me.stbMain.Items(GetString(6457)).Text = App.ControlHelper.cfx(Me.stbMain.Items(GetString(6457)).Text, CStr(Me.lstFiles.Items.Count), CStr(Me.FolderCount), CStr(Me.ChangedNameCount))
+        Me.stbMain.Items(GetString(6457)).Text = App.ControlHelper.FormatText(Me.stbMain.Items(GetString(6457)).Text, CStr(Me.lstFiles.Items.Count), CStr(Me.FolderCount), CStr(Me.ChangedNameCount))
 
         ' Activation errors are ignored so the refresh itself still completes.
         Try
@@ -182,7 +182,7 @@ Partial Public NotInheritable Class frmMain
 
     Public Sub setExpertMode()
 
-        App.ControlHelper.cfm(App.AppState.PreviewEnabled, Me.mnuDeleteFiles1, Me.mnuDeleteFiles2, Me.mnuFileAttributes)
+        App.ControlHelper.SetEnabled(App.AppState.PreviewEnabled, Me.mnuDeleteFiles1, Me.mnuDeleteFiles2, Me.mnuFileAttributes)
 
     End Sub
 

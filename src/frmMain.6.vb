@@ -287,8 +287,8 @@ Partial Public NotInheritable Class frmMain
             Case -1
 
                 'Show the hidden info menu
-                Call ControlHelper.ShowMenus(True, Me.mnuRegistration, Me.mnuLineRegistration)
-                Call ControlHelper.ShowMenus(False, Me.mnuShowSplash)
+                Call ControlHelper.SetVisible(True, Me.mnuRegistration, Me.mnuLineRegistration)
+                Call ControlHelper.SetVisible(False, Me.mnuShowSplash)
 
                 Me.mnuShowSplash.Checked = True 'and show the splash screen after info shows
                 AppState.NamePrefix = AppState.NamePrefix & StringTable.GetString(12241)
@@ -302,8 +302,8 @@ Partial Public NotInheritable Class frmMain
                 Call PathTracker.WriteKey(StringTable.GetString(12017), StringTable.GetString(22020) _
                                                 , StringTable.GetString(21350), AppState.SearchPattern)
 
-                Call ControlHelper.ShowMenus(False, Me.mnuRegistration, mnuLineRegistration)
-                Call ControlHelper.ShowMenus(True, Me.mnuShowSplash)
+                Call ControlHelper.SetVisible(False, Me.mnuRegistration, mnuLineRegistration)
+                Call ControlHelper.SetVisible(True, Me.mnuShowSplash)
 
                 AppState.NamePrefix = AppState.NamePrefix & StringTable.GetString(12236)
 
@@ -466,11 +466,11 @@ Partial Public NotInheritable Class frmMain
     Private Sub UpdateLeftToolStrip(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles lbl2_1.TextChanged
 
         If lbl2_1.Text = "" Then
-            ControlHelper.EnableMenus(False, tlsLeft_Del1File, tlsLeft_EditMan, tlsLeft_Properties)
+            ControlHelper.SetEnabled(False, tlsLeft_Del1File, tlsLeft_EditMan, tlsLeft_Properties)
             lbl2_2.Text = ""
             lbl2_3.Text = ""
         Else
-            ControlHelper.EnableMenus(True, tlsLeft_Del1File, tlsLeft_EditMan, tlsLeft_Properties)
+            ControlHelper.SetEnabled(True, tlsLeft_Del1File, tlsLeft_EditMan, tlsLeft_Properties)
         End If
 
     End Sub
@@ -529,7 +529,7 @@ Partial Public NotInheritable Class frmMain
 
                 ' ID3 menus are enabled only when the lowercased extension matches exactly.
                 objHasID3 = (FileRenamer.FileExtensions(.FocusedItem.Name, True).ToLower = StringTable.GetString(10581))
-                ControlHelper.EnableMenus(objHasID3, mnuContext_ID3Data, mnuID3Data1)
+                ControlHelper.SetEnabled(objHasID3, mnuContext_ID3Data, mnuID3Data1)
 
             End If
         End With

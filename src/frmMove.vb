@@ -90,10 +90,10 @@ Public NotInheritable Class frmMove
     End Sub
     Private Sub cmdApply_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdApply.Click
         If (AppState.IncludeSubfolders Or AppState.CounterStart <> -1) And FormatOptions.Columns = 0 Then
-            ControlHelper.FormRename(Me, Me.Name, 1)
+            ControlHelper.SaveDialogState(Me, Me.Name, 1)
         End If
         If FormatOptions.Width = 1 Then
-            ControlHelper.FormRename(Me, StringTable.GetString(22573), 2)
+            ControlHelper.SaveDialogState(Me, Me.Name, 2)
         End If
 
         ' MoveFrom, MoveTo and MoveTo2 are whatever the last preview used, so the applied move
@@ -101,19 +101,19 @@ Public NotInheritable Class frmMove
         If chkAdd2All.CheckState = CheckState.Checked Then
             'Change the icon to inform user of the length of time program will pause
             Cursor = Cursors.WaitCursor
-            ControlHelper.EnableControls(False, cmdApply, cmdOK)
+            ControlHelper.SetEnabled(False, cmdApply, cmdOK)
             ' -1 is passed when every listed file is to be changed. Otherwise the zero-based index
             ' of the shown file is passed.
             FileRenamer.MoveChar(MoveFrom, MoveTo, MoveTo2, -1)
-            ControlHelper.EnableControls(True, cmdApply, cmdOK)
+            ControlHelper.SetEnabled(True, cmdApply, cmdOK)
             'Return the icon back to normal now that all changes are complete
             Cursor = Cursors.Default
         Else
             'Change the icon to inform user of the length of time program will pause
             Cursor = Cursors.WaitCursor
-            ControlHelper.EnableControls(False, cmdApply, cmdOK)
+            ControlHelper.SetEnabled(False, cmdApply, cmdOK)
             FileRenamer.MoveChar(MoveFrom, MoveTo, MoveTo2, VScrollFile.Value - 1)
-            ControlHelper.EnableControls(True, cmdApply, cmdOK)
+            ControlHelper.SetEnabled(True, cmdApply, cmdOK)
             'Return the icon back to normal now that all changes are complete
             Cursor = Cursors.Default
         End If
@@ -123,7 +123,7 @@ Public NotInheritable Class frmMove
         Me.Close()
     End Sub
     Private Sub cmdHelp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdHelp.Click
-        ControlHelper.GrabHelp(Me, OnFullPath)
+        ControlHelper.ShowHelp(Me, OnFullPath)
     End Sub
     Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
         cmdApply_Click(Nothing, Nothing)
@@ -139,11 +139,11 @@ Public NotInheritable Class frmMove
                 Case 0
                     'selection in Preview
                     If AppState.IncludeSubfolders Or AppState.CounterStart <> -1 Then
-                        ControlHelper.FormShow(Me, Me.Name, 1)
+                        ControlHelper.LoadDialogState(Me, Me.Name, 1)
                     End If
                 Case 1, 2
                     'single file skip/ add char(s)
-                    ControlHelper.FormShow(Me, CStr(FormatOptions.Priority), 2)
+                    ControlHelper.LoadDialogState(Me, CStr(FormatOptions.Priority), 2)
             End Select
 
             'this ends initialazation
@@ -168,16 +168,16 @@ Public NotInheritable Class frmMove
 
         ' KeyPreview is set on the form, so F1 is caught here even while a child control has
         ' focus.
-        If eventArgs.KeyData = System.Windows.Forms.Keys.F1 Then ControlHelper.GrabHelp(Me, OnFullPath)
+        If eventArgs.KeyData = System.Windows.Forms.Keys.F1 Then ControlHelper.ShowHelp(Me, OnFullPath)
 
     End Sub
     Private Sub frmMove_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         DialogHelper.SetFonts(Me, "")
 
         'System Controls
-        ToolTipHelper.AssignToolTips(ToolTip1, cmdApply, cmdCancel, cmdHelp, cmdOK)
+        ToolTipHelper.SetToolTips(ToolTip1, cmdApply, cmdCancel, cmdHelp, cmdOK)
 
-        ToolTipHelper.GetSavedPosition(Me, -1, -1)
+        ToolTipHelper.PositionForm(Me, -1, -1)
         ' Same LargeChange adjustment, so the highest reachable value is the file count; the value
         ' is one-based, hence the "- 1" wherever it indexes the list.
         VScrollFile.Maximum = AppState.MainForm.lstFiles.Items.Count + VScrollFile.LargeChange - 1

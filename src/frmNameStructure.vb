@@ -53,10 +53,10 @@ Public NotInheritable Class frmNameStructure
         lblStructure.Text = lblStructure.Text & MyConsts.CONTROL_TEXT_FIX
 
         ' Set Tooltip
-        App.ToolTipHelper.SetToolTip(Me.ToolTip1, cmdApply, cmdCancel, cmdHelp, cmdOK)
+        App.ToolTipHelper.SetToolTips(Me.ToolTip1, cmdApply, cmdCancel, cmdHelp, cmdOK)
 
-        ' Localize the resources of the whole form.
-        App.ToolTipHelper.Localize(Me, -1, -1)
+        ' Place the form.
+        App.ToolTipHelper.PositionForm(Me, -1, -1)
 
         ' Set max value of scroll bar
         VScrollFile.Maximum = App.AppState.MainForm.lstFiles.Items.Count + VScrollFile.LargeChange - 1

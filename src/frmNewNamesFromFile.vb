@@ -49,14 +49,14 @@ Public Class frmNewNamesFromFile
                 cboNewFileNames(intI).Enabled = False
                 lblNewFNopt(intI).Enabled = False
             Next intI
-            ControlHelper.ControlsEnabled(False, lblOldFN, cmbOldFN, lblNewFN, cmbNewFN)
+            ControlHelper.SetEnabled(False, lblOldFN, cmbOldFN, lblNewFN, cmbNewFN)
         Else
             For intI = 1 To cboNewFileNames.GetUpperBound(0)
                 cboNewFileNames(intI).Items.Clear()
                 cboNewFileNames(intI).Enabled = True
                 lblNewFNopt(intI).Enabled = True
             Next intI
-            ControlHelper.ControlsEnabled(True, lblOldFN, cmbOldFN, lblNewFN, cmbNewFN)
+            ControlHelper.SetEnabled(True, lblOldFN, cmbOldFN, lblNewFN, cmbNewFN)
 
             'List items
             If colNewFiles.Items.Count > 0 Then
@@ -103,7 +103,7 @@ Public Class frmNewNamesFromFile
         Next intI
 
         For intI = 0 To AppState.MainForm.lstFiles.Items.Count - 1
-            AppState.MainForm.stbMain.Items("stbStatus").Text = ControlHelper.StringFormat(AppState.ColumnTitles(6), intI.ToString, CStr(AppState.MainForm.lstFiles.Items.Count))
+            AppState.MainForm.stbMain.Items("stbStatus").Text = ControlHelper.FormatText(AppState.ColumnTitles(6), intI.ToString, CStr(AppState.MainForm.lstFiles.Items.Count))
 #Region "Update matching files"
             ' Apply-to index 0 means every file, 1 only selected files, and 2 only unselected
             ' files.
@@ -162,7 +162,7 @@ Public Class frmNewNamesFromFile
 
     Private Sub cmdOK_enable(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbOldFN.SelectedIndexChanged, cmbNewFN.SelectedIndexChanged
         ' OK stays disabled until both an old-name column and a new-name column are chosen.
-        ControlHelper.ControlsEnabled(cmbNewFN.Text <> "" And cmbOldFN.Text <> "", cmdOK)
+        ControlHelper.SetEnabled(cmbNewFN.Text <> "" And cmbOldFN.Text <> "", cmdOK)
     End Sub
 
     Private Sub cmbSeparator_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbSeparator.SelectedIndexChanged
@@ -183,14 +183,14 @@ Public Class frmNewNamesFromFile
     End Sub
 
     Private Sub cmdHelp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdHelp.Click
-        Call ControlHelper.OpenHelpFile(Me, strFormHelpfile)
+        Call ControlHelper.ShowHelp(Me, strFormHelpfile)
     End Sub
 
     Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
         'GO!
         Call updateTheFormsNewFileName()
         ' Settings are saved only when OK is pressed, not on Cancel.
-        Call ControlHelper.saveWindowToINI(Me, Me.Name, 1)
+        Call ControlHelper.SaveDialogState(Me, Me.Name, 1)
         Me.Close()
     End Sub
 
@@ -203,7 +203,7 @@ Public Class frmNewNamesFromFile
 
     Private Sub frmNewNamesFromFile_KeyUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
         If eventArgs.KeyData = System.Windows.Forms.Keys.F1 Then
-            ControlHelper.OpenHelpFile(Me, strFormHelpfile)
+            ControlHelper.ShowHelp(Me, strFormHelpfile)
         End If
     End Sub
 
@@ -212,7 +212,7 @@ Public Class frmNewNamesFromFile
         cboNewFileNames = clsControlArrays.getControlArray(Me, "cmbNewFNopt_")
         lblNewFNopt = clsControlArrays.getControlArray(Me, "lblNewFNopt_")
 
-        ControlHelper.setComboBoxSelection(cmbSeparator, "", -1)
+        ControlHelper.FillComboBox(cmbSeparator, "", -1)
 
         Dim i As Integer
         Dim intTemp As Integer
@@ -221,7 +221,7 @@ Public Class frmNewNamesFromFile
 
         ToolTipHelper.SetToolTips(ToolTip1, New Control() {cmdCancel, cmdHelp, cmdOK, cmdSelFile})
 
-        ToolTipHelper.centreFormOnForm(Me, -1, -1)
+        ToolTipHelper.PositionForm(Me, -1, -1)
 
         For i = 1 To lblNewFNopt.GetUpperBound(0)
             lblNewFNopt(i).Text = Replace(lblNewFNopt(i).Text, "", CStr(i + 1))
@@ -268,7 +268,7 @@ Public Class frmNewNamesFromFile
     End Sub
 
     Private Sub txtFile_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtFile.TextChanged
-        ControlHelper.ControlsEnabled(txtFile.Text.Trim <> "", cmbSeparator, lblSeparator)
+        ControlHelper.SetEnabled(txtFile.Text.Trim <> "", cmbSeparator, lblSeparator)
     End Sub
 
 

@@ -16,15 +16,15 @@ Public NotInheritable Class frmNotRenamed
                 AppState.MainForm.lstFiles.Items.RemoveByKey(lstRenamed.Items(i).ToString)
             Next
         End If
-        ControlHelper.WriteFormLastAction(Me, Me.Name, 1)
+        ControlHelper.SaveDialogState(Me, Me.Name, 1)
         Me.Close()
     End Sub
 
     Private Sub frmNotRenamed_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         DialogHelper.SetFormTitle(Me, "")
         ToolTipHelper.SetToolTips(ToolTip1, New Control() {cmdCancel, cmdOK})
-        ToolTipHelper.CenterForm(Me, -1, -1)
-        ControlHelper.ReadFormLastAction(Me, Me.Name, 1)
+        ToolTipHelper.PositionForm(Me, -1, -1)
+        ControlHelper.LoadDialogState(Me, Me.Name, 1)
     End Sub
 
     Private Sub lstNotRenamed_Click(sender As Object, e As EventArgs) Handles lstNotRenamed.Click

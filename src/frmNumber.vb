@@ -46,7 +46,7 @@ Public NotInheritable Class frmNumber
 
     Private Sub cmbIChr_SelectedIndexChanged_Renamed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbNumberWith.SelectedIndexChanged
         '-Meldungsfeld für Numerisches Dateiformat
-        ControlHelper.CtrlVis((cmbNumberWith.SelectedIndex <> 0), lbl1, txtInitFormat)
+        ControlHelper.SetVisible((cmbNumberWith.SelectedIndex <> 0), lbl1, txtInitFormat)
         ' Style 1 allows no negative start value (txtInit_KeyPress also refuses "-" in that
         ' style), so minus signs are stripped before CInt.
         If cmbNumberWith.SelectedIndex = 1 Then
@@ -62,11 +62,11 @@ Public NotInheritable Class frmNumber
     Private Sub cmdApply_Click_Renamed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdApply.Click
         Dim strIChar As String = ""
         If (AppState.IncludeSubfolders Or AppState.CounterStart <> -1) And FormatOptions.Columns = 0 Then
-            ControlHelper.WriteHistory(Me, Me.Name, 1)
+            ControlHelper.SaveDialogState(Me, Me.Name, 1)
         End If
 
         If FormatOptions.Width = 1 Then
-            ControlHelper.WriteHistory(Me, "0", 2)
+            ControlHelper.SaveDialogState(Me, Me.Name, 2)
         End If
 
         ' Prefix and suffix are passed as position 0 with alignment 0 or 1; only "insert at" uses
@@ -88,10 +88,10 @@ Public NotInheritable Class frmNumber
 
         ' Apply and OK stay disabled while the files are numbered, so a second click cannot start
         ' another pass.
-        ControlHelper.CtrlEn(False, cmdApply, cmdOK)
+        ControlHelper.SetEnabled(False, cmdApply, cmdOK)
         ' A restart index of -1 means the numbering never restarts.
         FileRenamer.funcNumber(CInt(txtInit.Text), CInt(txtInc.Text), cmbNumberWith.SelectedIndex, IIf(chkRestartNumbering.CheckState = CheckState.Checked, cmbRestartAt.SelectedIndex, -1), cmbSource.SelectedIndex, cmbAnz.SelectedIndex, chkRandom.CheckState, Convert.ToInt32(nudPos.Value), cmbAlign.SelectedIndex, strIChar, chkReplace.CheckState, txtRepName.Text)
-        ControlHelper.CtrlEn(True, cmdApply, cmdOK)
+        ControlHelper.SetEnabled(True, cmdApply, cmdOK)
 
         Me.Cursor = Cursors.Default
     End Sub
@@ -129,7 +129,7 @@ Public NotInheritable Class frmNumber
 
     Private Sub chkStart_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkRestartNumbering.CheckedChanged
         '-Anmelden bei neuem Startpunkt oder Datentyp
-        ControlHelper.CtrlEn(chkRestartNumbering.CheckState = CheckState.Checked, cmbRestartAt, cmbSource)
+        ControlHelper.SetEnabled(chkRestartNumbering.CheckState = CheckState.Checked, cmbRestartAt, cmbSource)
     End Sub
 
     Private Sub Dialog_Onload(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
@@ -139,9 +139,9 @@ Public NotInheritable Class frmNumber
             ' dialog also applies them and closes at once, with no user input.
             Select Case FormatOptions.Columns
                 Case 0
-                    If AppState.IncludeSubfolders Or AppState.CounterStart <> -1 Then ControlHelper.ReadHistory(Me, Me.Name, 1)
+                    If AppState.IncludeSubfolders Or AppState.CounterStart <> -1 Then ControlHelper.LoadDialogState(Me, Me.Name, 1)
                 Case 1, 2
-                    ControlHelper.ReadHistory(Me, CStr(FormatOptions.Priority), 2)
+                    ControlHelper.LoadDialogState(Me, CStr(FormatOptions.Priority), 2)
                     Me.Text = DialogHelper.FCaption(HistCaptionP, HistCaptionS) & " - " & Me.Text
                     cmdOK.Focus()
 
@@ -160,13 +160,13 @@ Public NotInheritable Class frmNumber
 
     Private Sub frmNumber_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         '-Standardwerte eintragen
-        ControlHelper.MYCbo(cmbIChr, ChrW(45) & ", " & ChrW(46) & ", " & ChrW(95) & ", " & ChrW(35) & ", " & ChrW(36) & ", " & ChrW(37) & ", " & ChrW(38) & ", " & ChrW(39) & ", " & ChrW(40) & ", " & ChrW(41) & ", " & ChrW(43) & ", " & ChrW(44) & ", " & ChrW(59) & ", " & ChrW(61) & ", " & ChrW(64) & ", " & ChrW(91) & ", " & ChrW(93) & ", " & ChrW(94) & ", " & ChrW(96) & ", " & ChrW(123) & ", " & ChrW(125) & ", " & ChrW(126) & ", " & ChrW(160) & ", " & ChrW(171) & " " & DialogHelper.FCaption("frmNumber", "und") & ChrW(187), 1)
-        ControlHelper.MYCbo(cmbAnz, getstring(25067), 1)
+        ControlHelper.FillComboBox(cmbIChr, ", " & ChrW(45) & ", " & ChrW(46) & ", " & ChrW(95) & ", " & ChrW(35) & ", " & ChrW(36) & ", " & ChrW(37) & ", " & ChrW(38) & ", " & ChrW(39) & ", " & ChrW(40) & ", " & ChrW(41) & ", " & ChrW(43) & ", " & ChrW(44) & ", " & ChrW(59) & ", " & ChrW(61) & ", " & ChrW(64) & ", " & ChrW(91) & ", " & ChrW(93) & ", " & ChrW(94) & ", " & ChrW(96) & ", " & ChrW(123) & ", " & ChrW(125) & ", " & ChrW(126) & ", " & ChrW(160) & ", " & ChrW(171) & " " & DialogHelper.FCaption("frmNumber", "und") & ChrW(187), 1)
+        ControlHelper.FillComboBox(cmbAnz, getstring(25067), 1)
         DialogHelper.Set_FormText(Me, "")
         ' After this removal, every item past the second in cmbSource moves down one index.
         cmbSource.Items.RemoveAt(2)
-        ToolTipHelper.Set_ToolTips(ToolTip1, cmdApply, cmdCancel, cmdHelp, cmdOK)
-        ToolTipHelper.optMyCheckBox(Me, -1, -1)
+        ToolTipHelper.SetToolTips(ToolTip1, cmdApply, cmdCancel, cmdHelp, cmdOK)
+        ToolTipHelper.PositionForm(Me, -1, -1)
     End Sub
 
     ''' <summary>
@@ -175,7 +175,7 @@ Public NotInheritable Class frmNumber
     ''' </summary>
     Private Sub optPosition_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles optInsertAt.CheckedChanged
         With optInsertAt
-            ControlHelper.CtrlEn(.Checked, nudPos, cmdGetPos, cmbAlign)
+            ControlHelper.SetEnabled(.Checked, nudPos, cmdGetPos, cmbAlign)
 
             If optInsertAt.Checked Then chkReplace.CheckState = CheckState.Unchecked
             chkReplace.Enabled = Not optInsertAt.Checked

@@ -36,10 +36,10 @@ Public NotInheritable Class frmOffset
 		' setup to a single run.
 		If blnInit Then
 			'CREATE CONTROL ARRAY FOR ALL NUMERIC UP DOWN CONTROLS
-			nudOffset = clsControlArrays.getControlArray(Me, "nudOffset")
+			nudOffset = clsControlArrays.getControlArray(Me, "nudOffset_")
 			DialogHelper.SetLanguage(Me, "")
-			ControlHelper.SetWinColor(Me, 12936202, 16777215)
-			ControlHelper.SetTextboxColors(Me.cmbPlusMinus, StringTable.GetString(25607), 1)
+			ControlHelper.SetFormColors(Me, 12936202, 16777215)
+			ControlHelper.FillComboBox(Me.cmbPlusMinus, StringTable.GetString(25607), 1)
 			blnInit = False
 		End If
 	End Sub

@@ -93,7 +93,7 @@ Public NotInheritable Class frmOpenPower
                     ' The folder key gets a trailing backslash so FillCmbPathSel can split it into
                     ' segments. The display name assumes PathRoot already ends with one.
                     Me.lvwFiles.Items.Add( _
-                    ControlHelper.AddBackslash(strFolder), _
+                    ControlHelper.appendBackslash(strFolder), _
                     Strings.Replace(strFolder, PathRoot, ""), _
                     "folder1.ico")
 
@@ -251,7 +251,7 @@ Public NotInheritable Class frmOpenPower
         End If
 
         ' The trailing backslash is needed so the loop below also finds the last folder segment.
-        If PathSelected <> "" Then PathSelected = ControlHelper.AddBackslash(PathSelected)
+        If PathSelected <> "" Then PathSelected = ControlHelper.appendBackslash(PathSelected)
 
         ' On ajoute le Desktop comme premier dossier du combo.
         Me.cmbPathSel.Items.Clear()
@@ -491,7 +491,7 @@ Public NotInheritable Class frmOpenPower
             ' Once a folder is queued, it is walked with all its subfolders whatever chkSubFolders
             ' says. With none queued, the walk starts at the listed folder.
             If lstTemp.Items.Count = 0 Then
-                lstTemp.Items.Add(ControlHelper.AddBackslash(mstrSelRepDefault))
+                lstTemp.Items.Add(ControlHelper.appendBackslash(mstrSelRepDefault))
             End If
             Dim intPointerB As Integer = 0
             ' lstTemp grows while it is read, so the loop ends only when the pointer catches up
@@ -598,7 +598,7 @@ Public NotInheritable Class frmOpenPower
         ' On remplace les textes
         DialogHelper.TranslateForm(Me, "OpenPower")
 
-        ToolTipHelper.PlaceWindow(Me, -1, -1)
+        ToolTipHelper.PositionForm(Me, -1, -1)
 
         ' On initialise les tooltip des boutons d'options
         ToolTipHelper.SetToolTips(Me.ToolTip1, New Control() {Me.cmdHelp})
@@ -634,7 +634,7 @@ Public NotInheritable Class frmOpenPower
     ''' </summary>
     Private Sub lstFilters_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstFilters.SelectedIndexChanged
         ' Activate edit button only if necessary
-        ControlHelper.EnableControls(Me.lstFilters.SelectedIndex > 0, New Object() {Me.tlsFilter_Edit, Me.tlsFilter_Remove})
+        ControlHelper.SetEnabled(Me.lstFilters.SelectedIndex > 0, New Object() {Me.tlsFilter_Edit, Me.tlsFilter_Remove})
     End Sub
 
     ''' <summary>

@@ -63,7 +63,7 @@ Public NotInheritable Class frmOptions
     End Sub
 
     Private Sub cmdHelp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdHelp.Click
-        ControlHelper.HTMLHelp(Me, strHelpFile)
+        ControlHelper.ShowHelp(Me, strHelpFile)
     End Sub
 
     Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
@@ -148,7 +148,7 @@ Public NotInheritable Class frmOptions
 
         j = -1
         If Not eventSender Is Nothing Then
-            j = clsControlArrays.getIndexOfEventSender(eventSender, "cmdSelColor")
+            j = clsControlArrays.getIndexOfEventSender(eventSender, "_")
         End If
 
         If j <> -1 Then
@@ -186,7 +186,7 @@ Public NotInheritable Class frmOptions
         loaded = True
 
         ' Load all myPicColor's
-        myPicColor = clsControlArrays.getControlArray(Me, "picColor")
+        myPicColor = clsControlArrays.getControlArray(Me, "picColor_")
 
         ' Ermitteln aller Sprachen (Language)
         Dim lstIndex As Integer
@@ -256,7 +256,7 @@ Public NotInheritable Class frmOptions
         Select Case eventArgs.KeyData
             ' F1 reaches the form from any control because KeyPreview is on.
             Case System.Windows.Forms.Keys.F1
-                ControlHelper.HTMLHelp(Me, strHelpFile)
+                ControlHelper.ShowHelp(Me, strHelpFile)
         End Select
     End Sub
 

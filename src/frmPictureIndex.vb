@@ -150,7 +150,7 @@ Public Class frmPictureIndex
         Dim intTmp As Integer
         txtProfileName.Text = cmbProfile.SelectedItem.ToString
 
-        ControlHelper.enableControls(Not (strSection = ITEM_TAG_STATIC), btnProfileDel, btnProfileEdit)
+        ControlHelper.SetEnabled(Not (strSection = ITEM_TAG_STATIC), btnProfileDel, btnProfileEdit)
 
         If strSection = ITEM_TAG_STATIC Then
             ' present values for rename mode == original when Static Item is selected
@@ -312,7 +312,7 @@ Public Class frmPictureIndex
 
             ' Cycle thru all selected Files
             For cnt As Integer = 1 To AppState.MainForm.aodFilesSelected.Count
-                AppState.MainForm.stbMain.Items(tsInfo).Text = ControlHelper.formatInfo(AppState.ColumnTitles(6), cnt.ToString, AppState.MainForm.lstFiles.Items.Count.ToString)
+                AppState.MainForm.stbMain.Items(tsInfo).Text = ControlHelper.FormatText(AppState.ColumnTitles(6), cnt.ToString, AppState.MainForm.lstFiles.Items.Count.ToString)
                 Application.DoEvents()
                 i += 1
                 strtmpFiles(i) = AppState.MainForm.lstFiles.Items(CInt(AppState.MainForm.aodFilesSelected(cnt))).Name
@@ -449,7 +449,7 @@ Public Class frmPictureIndex
 
         ToolTipHelper.setToolTips(ToolTip1, New Control() {cmdCancel, cmdHelp, cmdOK})
 
-        ToolTipHelper.setStartPosition(Me, -1, -1)
+        ToolTipHelper.PositionForm(Me, -1, -1)
         ' Cleared before loadProfiles so that loading the profile reaches
         ' cmbPaperFormat_SelectedIndexChanged and sets the paper size.
         m_bInitializing = False

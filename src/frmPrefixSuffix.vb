@@ -15,8 +15,8 @@ Partial Public NotInheritable Class frmPrefixSuffix
         ' This mirrors the Load condition for Columns 0, so the preview turned on there in
         ' mode 1 is turned off again before applying.
         If (App.AppState.IncludeSubfolders Or App.AppState.CounterStart <> -1) And _
-            App.FormatOptions.Columns = 0 Then App.ControlHelper.TurnOffPreview(Me, Me.Name, 1)
-        If App.FormatOptions.Width = 1 Then App.ControlHelper.TurnOffPreview(Me, "", 2)
+            App.FormatOptions.Columns = 0 Then App.ControlHelper.SaveDialogState(Me, Me.Name, 1)
+        If App.FormatOptions.Width = 1 Then App.ControlHelper.SaveDialogState(Me, Me.Name, 2)
         ' Prefix comes first and suffix second, each followed by "|"; a prefix of "A" and a
         ' suffix of "B" gives "A|B|".
         strNames = txtPrefix.Text & "|" & txtSuffix.Text & "|"
@@ -28,7 +28,7 @@ Partial Public NotInheritable Class frmPrefixSuffix
     End Sub
 
     Private Sub cmdHelp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdHelp.Click
-        App.ControlHelper.DisplayHelp(Me, _MyHelpKey)
+        App.ControlHelper.ShowHelp(Me, _MyHelpKey)
     End Sub
 
     Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
@@ -56,7 +56,7 @@ Partial Public NotInheritable Class frmPrefixSuffix
     Private Sub frmPrefixSuffix_KeyUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) _
             Handles Me.KeyUp
         ' Handler for F1 KeyUp
-        If eventArgs.KeyData = System.Windows.Forms.Keys.F1 Then App.ControlHelper.DisplayHelp(Me, _MyHelpKey)
+        If eventArgs.KeyData = System.Windows.Forms.Keys.F1 Then App.ControlHelper.ShowHelp(Me, _MyHelpKey)
     End Sub
 
     Private Sub frmPrefixSuffix_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
@@ -66,13 +66,13 @@ Partial Public NotInheritable Class frmPrefixSuffix
         lblSuffix.Text = Mid(Text, InStr(Text, "") + 1, InStr(Text, "") - InStr(Text, "") - 1) + " :"
         'set all of the tooltips
         App.ToolTipHelper.SetToolTips(ToolTip1, New System.Windows.Forms.Control() {cmdApply, cmdCancel, cmdHelp, cmdOK})
-        Call App.ToolTipHelper.CenterChildFormOnParent(Me, -1, -1)
+        Call App.ToolTipHelper.PositionForm(Me, -1, -1)
         'set checkbox for Preview Window to ON
         Select Case App.FormatOptions.Columns
             Case 0
-                If App.AppState.IncludeSubfolders Or App.AppState.CounterStart <> -1 Then App.ControlHelper.TurnOnPreview(Me, Me.Name, 1)
+                If App.AppState.IncludeSubfolders Or App.AppState.CounterStart <> -1 Then App.ControlHelper.LoadDialogState(Me, Me.Name, 1)
             Case 1, 2
-                App.ControlHelper.TurnOnPreview(Me, CStr(App.FormatOptions.Priority), 2)
+                App.ControlHelper.LoadDialogState(Me, CStr(App.FormatOptions.Priority), 2)
         End Select
     End Sub
 

@@ -106,7 +106,7 @@ Public NotInheritable Class frmPreview
 
 				.Top = IIf(intAppTop >= 20 - .Height And (intAppTop <> -1) And (intAppTop < Screen.PrimaryScreen.WorkingArea.Height - 20), intAppTop, 0)
 
-				ControlHelper.FillControlItems(CObj(cmbZoom), "", 1)
+				ControlHelper.FillComboBox(CObj(cmbZoom), "", 1)
 
 				Dim intImgScale As Integer = PathTracker.GetSetting(SP_Preview, "imgScale", AppState.SearchPattern)
 

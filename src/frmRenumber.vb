@@ -138,7 +138,7 @@ Public NotInheritable Class frmRenumber
     End Sub
 
     Private Sub cmdHelp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdHelp.Click
-        ControlHelper.DisplayHelp(Me, helpFile)
+        ControlHelper.ShowHelp(Me, helpFile)
     End Sub
 
     Private Sub cmdL2R_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdL2R.Click
@@ -162,7 +162,7 @@ Public NotInheritable Class frmRenumber
         Dim fw As String
 
         If FormatOptions.Width = 1 Then
-            ControlHelper.WriteLogLine(Me, StringTable.GetString(439), 2)
+            ControlHelper.SaveDialogState(Me, Me.Name, 2)
         End If
         lstTemp.Visible = True
         ' Sorting by column 1 puts the rows back in lstFiles order before ItemData, which holds
@@ -262,7 +262,7 @@ Public NotInheritable Class frmRenumber
     End Sub
 
     Private Sub frmRenumber_KeyUp(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
-        If eventArgs.KeyData = Keys.F1 Then ControlHelper.DisplayHelp(Me, helpFile)
+        If eventArgs.KeyData = Keys.F1 Then ControlHelper.ShowHelp(Me, helpFile)
     End Sub
 
     Private Sub frmRenumber_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
@@ -274,14 +274,14 @@ Public NotInheritable Class frmRenumber
         'set button tips
         ToolTipHelper.SetToolTips(ToolTip1, cmdCancel, cmdHelp, cmdOK)
 
-        ToolTipHelper.GetWindowPos(Me, -1, -1)
+        ToolTipHelper.PositionForm(Me, -1, -1)
 
         'empty all controls
         lstTemp.Items.Clear()
         lstPrefix.Items.Clear()
         lstSuffix.Items.Clear()
         cmbAvailableNumbering.Items.Clear()
-        ControlHelper.FillComboWithNumbers(CObj(cmbAnzahl), StringTable.GetString(25067), 1)
+        ControlHelper.FillComboBox(CObj(cmbAnzahl), StringTable.GetString(25067), 1)
         'fill lstTemp with filenames
         For entry As Integer = 0 To AppState.MainForm.lstFiles.Items.Count - 1
             ' Apply-to index 0 takes every row, 1 only selected rows, and 2 only unselected rows.
@@ -377,7 +377,7 @@ Public NotInheritable Class frmRenumber
 
         Select Case FormatOptions.Columns
             Case 1, 2
-                ControlHelper.WriteLogValue(Me, CStr(FormatOptions.Priority), 2)
+                ControlHelper.LoadDialogState(Me, CStr(FormatOptions.Priority), 2)
         End Select
     End Sub
 #End Region

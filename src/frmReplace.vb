@@ -44,21 +44,21 @@ Public Class frmReplace
         Select Case iSet
             Case 1
                 txtToRep.Enabled = iFromCharType = 1
-                ControlHelper.EnableColl(iFromCharType = 2, optChrFirst, optChrLast, optChrFromTo, cmdGetPos)
+                ControlHelper.SetEnabled(iFromCharType = 2, optChrFirst, optChrLast, optChrFromTo, cmdGetPos)
                 If iFromCharType = 3 Or iFromCharType = 4 Then
-                    ControlHelper.EnableColl(True, cmbRemove, chkExceptions)
+                    ControlHelper.SetEnabled(True, cmbRemove, chkExceptions)
                     If chkExceptions.CheckState = System.Windows.Forms.CheckState.Checked Then
                         txtExceptions.Enabled = True
                     End If
                 Else
-                    ControlHelper.EnableColl(False, cmbRemove, chkExceptions, txtExceptions)
+                    ControlHelper.SetEnabled(False, cmbRemove, chkExceptions, txtExceptions)
                 End If
                 ' Cascade so the position controls follow a change of text mode.
                 ControlState(2)
             Case 2
                 ' Disable every position box first, so at most one row is enabled, and only in
                 ' mode 2.
-                ControlHelper.EnableColl(False, nudFrom, nudPos_0, nudPos_1, nudTo)
+                ControlHelper.SetEnabled(False, nudFrom, nudPos_0, nudPos_1, nudTo)
                 ' Moves the button to the active row. For example, iPos 1, 2 and 3 give Top 7, 37
                 ' and 67, the rows of nudPos_0, nudPos_1 and nudFrom.
                 cmdGetPos.Top = (iPos * 30) - 23
@@ -69,11 +69,11 @@ Public Class frmReplace
                         Case 2
                             nudPos_1.Enabled = True
                         Case 3
-                            ControlHelper.EnableColl(True, nudFrom, nudTo)
+                            ControlHelper.SetEnabled(True, nudFrom, nudTo)
                     End Select
                 End If
             Case 3
-                ControlHelper.EnableColl(iRemType = 1, cmdSelectEntry, txtRepBy)
+                ControlHelper.SetEnabled(iRemType = 1, cmdSelectEntry, txtRepBy)
         End Select
 
     End Sub
@@ -114,10 +114,10 @@ Public Class frmReplace
             bApplied = False
 
             If (AppState.IncludeSubfolders Or AppState.CounterStart <> -1) And FormatOptions.Columns = 0 Then
-                ControlHelper.SetControlToFocusCommand(Me, Me.Name, 1)
+                ControlHelper.SaveDialogState(Me, Me.Name, 1)
             End If
             If FormatOptions.Width = 1 Then
-                ControlHelper.SetControlToFocusCommand(Me, StringTable.GetString(31142), 2)
+                ControlHelper.SaveDialogState(Me, Me.Name, 2)
             End If
 
             ' In modes 3 and 4 the characters to replace are built here and overwrite whatever
@@ -157,12 +157,12 @@ Public Class frmReplace
             Me.Cursor = Cursors.WaitCursor
             ' The buttons stay disabled while the rename runs, so Apply and OK cannot start it
             ' again.
-            ControlHelper.EnableColl(False, cmdApply, cmdOK)
+            ControlHelper.SetEnabled(False, cmdApply, cmdOK)
             ' All four position values are passed in every mode, and iFromCharType and iPos decide
             ' which are used.
             FileRenamer.ReplaceWithinString(txtToRep.Text, txtRepBy.Text, iFromCharType, iPos, CInt(nudFrom.Value), CInt(nudTo.Value), CInt(nudPos_0.Value), CInt(nudPos_1.Value))
             ' restore dialog controls
-            ControlHelper.EnableColl(True, cmdApply, cmdOK)
+            ControlHelper.SetEnabled(True, cmdApply, cmdOK)
             Me.Cursor = Cursors.Default
         End If
 
@@ -227,10 +227,10 @@ Public Class frmReplace
             Select Case FormatOptions.Columns
                 Case 0
                     If AppState.IncludeSubfolders Or AppState.CounterStart <> -1 Then
-                        ControlHelper.SetControlToFocus(Me, Me.Name, 1)
+                        ControlHelper.LoadDialogState(Me, Me.Name, 1)
                     End If
                 Case 1, 2
-                    ControlHelper.SetControlToFocus(Me, CStr(FormatOptions.Priority), 2)
+                    ControlHelper.LoadDialogState(Me, CStr(FormatOptions.Priority), 2)
             End Select
             If nudFrom.Value > nudTo.Value Then
                 'Do not start with ‘From > To’ condition
@@ -265,10 +265,10 @@ Public Class frmReplace
         mnuContextBlank.Text = DialogHelper.GetLangString(StringTable.GetString(31425), "mnuContextBlank")
 
         ' set tooltip item
-        ToolTipHelper.SetToolTip(ToolTip1, cmdApply, cmdCancel, cmdHelp, cmdOK)
+        ToolTipHelper.SetToolTips(ToolTip1, cmdApply, cmdCancel, cmdHelp, cmdOK)
 
         ' set form's position
-        ToolTipHelper.SetFormSize(Me, -1, -1)
+        ToolTipHelper.PositionForm(Me, -1, -1)
 
         ' fill remove combo
         cmbRemove.Items.Clear()
@@ -279,9 +279,9 @@ Public Class frmReplace
         cmbRemove.SelectedIndex = 0
 
         ' enable translation buttons
-        ControlHelper.EnableTrans(optChrFirst, nudPos_0)
-        ControlHelper.EnableTrans(optChrLast, nudPos_1)
-        ControlHelper.EnableTrans(optChrFromTo, nudFrom, nudTo)
+        ControlHelper.LinkOption(optChrFirst, nudPos_0)
+        ControlHelper.LinkOption(optChrLast, nudPos_1)
+        ControlHelper.LinkOption(optChrFromTo, nudFrom, nudTo)
 
         ' fill in variables
         iFromCharType = 1

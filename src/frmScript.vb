@@ -23,10 +23,10 @@ Public Class frmScript
                 ' Called directly so Start is disabled once the last script is deleted and nothing
                 ' is left to select.
                 lstScript_SelectedIndexChanged(lstScript, New System.EventArgs())
-                Call FormatOptions.DisableUndo()
+                Call FormatOptions.UpdateMRUlists()
             End If
         Else
-            Call ControlHelper.SaveXMLRecent(Me, Me.Name, 1)
+            Call ControlHelper.SaveDialogState(Me, Me.Name, 1)
             If optRunAll.Checked = True Then FormatOptions.Columns = 1
             If optRunSingleSteps.Checked = True Then FormatOptions.Columns = 2
             ' ItemTag holds the script's full path, not its displayed title.
@@ -36,9 +36,11 @@ Public Class frmScript
     End Sub
 
     Private Sub frmScript_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Load
+        ' startRunScripts runs after every close, so only Start may leave a replay mode set.
+        FormatOptions.Columns = 0
         DialogHelper.Startup_Form(Me, "")
-        Call ToolTipHelper.FillToolTips(ToolTip1, New System.Windows.Forms.Control() {cmdCancel, cmdStart})
-        Call ToolTipHelper.aFormSensitivity(Me, -1, -1)
+        Call ToolTipHelper.SetToolTips(ToolTip1, New System.Windows.Forms.Control() {cmdCancel, cmdStart})
+        Call ToolTipHelper.PositionForm(Me, -1, -1)
 
         Dim filelist1() As String
         Dim i As Integer, sFullName As String, sName As String
@@ -52,7 +54,7 @@ Public Class frmScript
 
             Do While i < filelist1.Length
                 sFullName = filelist1(i)
-                If sFullName Like "*.xml" Then
+                If LCase(sFullName) Like "*.xml" Then
                     ' Files whose title cannot be read are left out of the list without notice.
                     Try
                         sName = PathTracker.GetScriptTitle("frmScript", "lstScript_1", sFullName)
@@ -68,7 +70,8 @@ Public Class frmScript
             bEnabled = True
 
             ' With no scripts, Start and the options stay disabled as set in the designer.
-            Call ControlHelper.DisableFormControls(bEnabled, New Object() {cmdStart, optDelete, optRunAll, optRunSingleSteps})
+            Call ControlHelper.SetEnabled(bEnabled, New Object() {cmdStart, optDelete, optRunAll, optRunSingleSteps})
+            Call ControlHelper.LoadDialogState(Me, Me.Name, 1)
 
         End If
 

@@ -33,7 +33,7 @@ Public Class frmSelAction
         If SessionState.ProcessedCount = -1 And Me.Tag.ToString = StringTable.GetString(21267) Then
             Dim answer As MsgBoxResult = MsgBox(DialogHelper.GetLanguageText(StringTable.GetString(1524), StringTable.GetString(8102)), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, DialogHelper.GetLanguageText(StringTable.GetString(1524), StringTable.GetString(6318)))
             AppState.MainForm.tlsMain_TakeChanges.Tag = StringTable.GetString(14119)
-            ControlHelper.SetButtonMode(Me, Me.Name, 1)
+            ControlHelper.SaveDialogState(Me, Me.Name, 1)
             Me.Close()
             Return
         End If
@@ -63,10 +63,10 @@ Public Class frmSelAction
                         Next iCounter2
                     Next iCounter
                     For iCounter = 0 To .Count - 1
-                        Source(iCounter) = ControlHelper.String_AddBackslash(.Item(iCounter).SubItems(1).Text) & .Item(iCounter).SubItems(2).Text
+                        Source(iCounter) = ControlHelper.appendBackslash(.Item(iCounter).SubItems(1).Text) & .Item(iCounter).SubItems(2).Text
                         ' With optRenOriginal the copy keeps the current name from column 2.
                         ' Otherwise it takes column 3.
-                        Target(iCounter) = ControlHelper.String_AddBackslash(txtTargetPath.Text) & IIf(optRenOriginal.Checked, .Item(iCounter).SubItems(2).Text, .Item(iCounter).SubItems(3).Text).ToString
+                        Target(iCounter) = ControlHelper.appendBackslash(txtTargetPath.Text) & IIf(optRenOriginal.Checked, .Item(iCounter).SubItems(2).Text, .Item(iCounter).SubItems(3).Text).ToString
                     Next iCounter
 
                     'Copy files
@@ -95,7 +95,7 @@ Public Class frmSelAction
                         If optRenOriginal.Checked Then
                             .Item(iCounter).SubItems(3).Text = .Item(iCounter).SubItems(2).Text
                         Else
-                            .Item(iCounter).SubItems(1).Text = ControlHelper.String_AddBackslash(txtTargetPath.Text)
+                            .Item(iCounter).SubItems(1).Text = ControlHelper.appendBackslash(txtTargetPath.Text)
                             .Item(iCounter).SubItems(2).Text = .Item(iCounter).SubItems(3).Text
                         End If
                         ' The item key is rebuilt from the updated folder and name so it keeps
@@ -133,8 +133,8 @@ Public Class frmSelAction
                         If (AppState.MainForm.tlsMain_lstApplyTo.SelectedIndex = 0) Or _
                         (AppState.MainForm.tlsMain_lstApplyTo.SelectedIndex = 1 And .Item(iCounter).Selected) Or _
                         (AppState.MainForm.tlsMain_lstApplyTo.SelectedIndex = 2 And Not .Item(iCounter).Selected) Then
-                            Source(i1) = ControlHelper.String_AddBackslash(.Item(iCounter).SubItems(1).Text) & .Item(iCounter).SubItems(2).Text
-                            Target(i1) = ControlHelper.String_AddBackslash(txtTargetPath.Text) & .Item(iCounter).SubItems(2).Text
+                            Source(i1) = ControlHelper.appendBackslash(.Item(iCounter).SubItems(1).Text) & .Item(iCounter).SubItems(2).Text
+                            Target(i1) = ControlHelper.appendBackslash(txtTargetPath.Text) & .Item(iCounter).SubItems(2).Text
                             i1 = i1 + 1
                         End If
                     Next iCounter
@@ -173,8 +173,8 @@ Public Class frmSelAction
                                 ' Only items whose file now exists in the target folder are
                                 ' repointed. An exception from the key assignment is ignored, and
                                 ' the folder column stays updated.
-                                If System.IO.File.Exists(ControlHelper.String_AddBackslash(txtTargetPath.Text) & .Item(iCounter).SubItems(2).Text) Then
-                                    .Item(iCounter).SubItems(1).Text = ControlHelper.String_AddBackslash(txtTargetPath.Text)
+                                If System.IO.File.Exists(ControlHelper.appendBackslash(txtTargetPath.Text) & .Item(iCounter).SubItems(2).Text) Then
+                                    .Item(iCounter).SubItems(1).Text = ControlHelper.appendBackslash(txtTargetPath.Text)
                                     Try
                                         .Item(iCounter).Name = .Item(iCounter).SubItems(1).Text & .Item(iCounter).SubItems(2).Text
                                     Catch ex As Exception
@@ -192,7 +192,7 @@ Public Class frmSelAction
         Me.Cursor = System.Windows.Forms.Cursors.Default 'Change cursor
 
         AppState.MainForm.refreshPreview()
-        ControlHelper.SetButtonMode(Me, Me.Tag.ToString, 1)
+        ControlHelper.SaveDialogState(Me, Me.Tag.ToString, 1)
         ' Clears the cancel flag so the next opening of the dialog starts clean.
         AppState.SelectedIndex = 0
         Me.Close()
@@ -214,7 +214,7 @@ Public Class frmSelAction
 
             DialogHelper.LoadLanguage(Me, Me.Tag.ToString)
 
-            ControlHelper.InitButtonMode(Me, Me.Tag.ToString, 1)
+            ControlHelper.LoadDialogState(Me, Me.Tag.ToString, 1)
             txtTargetPath_TextChanged(txtTargetPath, New System.EventArgs)
             'Select File Rename Action
             Select Case Me.Tag.ToString
@@ -245,7 +245,7 @@ Public Class frmSelAction
 
     Private Sub frmSelActions_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         ToolTipHelper.SetToolTips(ToolTip1, cmdCancel, cmdOK)
-        ToolTipHelper.Form_Settings(Me, -1, -1)
+        ToolTipHelper.PositionForm(Me, -1, -1)
 
     End Sub
 

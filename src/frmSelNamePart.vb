@@ -47,8 +47,8 @@ Public NotInheritable Class frmSelNamePart
         Dim args(0) As String
 
         DialogHelper.SetHelpLanguage(Me, "")
-        ControlHelper.SetBackGround(Me, 12936202, 16777215)
-        ControlHelper.SetComboEnabled((Me.cmbPartCount), "", 1)
+        ControlHelper.SetFormColors(Me, 12936202, 16777215)
+        ControlHelper.FillComboBox((Me.cmbPartCount), "", 1)
         ' With LargeChange 1 the highest value a scroll can reach is Maximum - LargeChange + 1, so
         ' this caps it at colFiles.Count (e.g. 5 files gives values 1 to 5).
         VScroll1.Maximum = colFiles.Count + VScroll1.LargeChange - 1

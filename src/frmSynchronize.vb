@@ -30,7 +30,7 @@ Public Class frmSynchronize
     Dim DiffDateOlder(1) As SortedList(Of String, FileInfo) 'Key: Relative Dateipfad=gleicher Pfad, ältere Datei
 
     Private Sub frmSynchronize_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        ControlHelper.formFrmSaveLayout(Me, Me.Name, 1)
+        ControlHelper.SaveDialogState(Me, Me.Name, 1)
     End Sub
 
     Private Sub frmSynchronize_KeyUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
@@ -43,8 +43,8 @@ Public Class frmSynchronize
 
         DialogHelper.translateForm(Me, "")
 
-        ToolTipHelper.setAcceleratorForGUIObjects(ToolTip1, cmdBack, cmdCancel, cmdHelp, cmdNext)
-        ToolTipHelper.setFormSize(Me, -1, -1)
+        ToolTipHelper.SetToolTips(ToolTip1, cmdBack, cmdCancel, cmdHelp, cmdNext)
+        ToolTipHelper.PositionForm(Me, -1, -1)
 
         lstResult.Columns.Item(1).Text = DialogHelper.translate_fct(Me.Name, StringTable.GetString(33313))
 
@@ -61,7 +61,7 @@ Public Class frmSynchronize
             .Height = (.fraFolderSelect.Height + .fraFolderSelect.Top + panBottom.Height + stbMain.Height + 40)
         End With
 
-        ControlHelper.formFrmLoadLayout(Me, Me.Name, 1)
+        ControlHelper.LoadDialogState(Me, Me.Name, 1)
 
         '--- Zentrieren des Überschriftentextes für Spalte 2
         lstResult.Columns(1).TextAlign = HorizontalAlignment.Center
@@ -250,13 +250,13 @@ Public Class frmSynchronize
 
             ' Each relative key falls into exactly one group in Step_1, so the key is unique in
             ' the list and Items.Item(siKey) on the next line finds this row.
-            lstResult.Items.Add(siKey, Replace(miFile.FullName, ControlHelper.AppendDirSep(DirCollection(0).Text), "", 1, -1, CompareMethod.Text) & StringTable.GetString(6189) & Format(miFile.LastWriteTime, StringTable.GetString(33135)) & StringTable.GetString(33174) & miFile.Length & StringTable.GetString(33181), "")
+            lstResult.Items.Add(siKey, Replace(miFile.FullName, ControlHelper.appendBackslash(DirCollection(0).Text), "", 1, -1, CompareMethod.Text) & StringTable.GetString(6189) & Format(miFile.LastWriteTime, StringTable.GetString(33135)) & StringTable.GetString(33174) & miFile.Length & StringTable.GetString(33181), "")
 
             lvI = lstResult.Items.Item(siKey)
             ' The Tag is the full path with every occurrence of the folder prefix removed,
             ' case-insensitively. If the prefix is C:\A\, the file C:\A\sub\x.txt gives sub\x.txt.
             ' Step_3 rebuilds both paths from it.
-            lvI.Tag = Replace(miFile.FullName, ControlHelper.AppendDirSep(DirCollection(0).Text), "", 1, -1, CompareMethod.Text)
+            lvI.Tag = Replace(miFile.FullName, ControlHelper.appendBackslash(DirCollection(0).Text), "", 1, -1, CompareMethod.Text)
 
             ' This adds Columns.Count sub-items, so with 3 columns the item has 4 sub-items,
             ' counting the item text at index 0; indices 1 and 2 are then set.
@@ -297,9 +297,9 @@ Public Class frmSynchronize
             siKey = DiffDateNewer(0).Keys(i)
             miFile = DiffDateNewer(0).Item(siKey)
 
-            lstResult.Items.Add(siKey, Replace(miFile.FullName, ControlHelper.AppendDirSep(DirCollection(0).Text), "", 1, -1, CompareMethod.Text) & StringTable.GetString(6189) & stateNewer.Text & StringTable.GetString(6116) & Format(miFile.LastWriteTime, StringTable.GetString(33135)) & StringTable.GetString(33174) & miFile.Length & StringTable.GetString(33181), "")
+            lstResult.Items.Add(siKey, Replace(miFile.FullName, ControlHelper.appendBackslash(DirCollection(0).Text), "", 1, -1, CompareMethod.Text) & StringTable.GetString(6189) & stateNewer.Text & StringTable.GetString(6116) & Format(miFile.LastWriteTime, StringTable.GetString(33135)) & StringTable.GetString(33174) & miFile.Length & StringTable.GetString(33181), "")
             lvI = lstResult.Items.Item(siKey)
-            lvI.Tag = Replace(miFile.FullName, ControlHelper.AppendDirSep(DirCollection(0).Text), "", 1, -1, CompareMethod.Text)
+            lvI.Tag = Replace(miFile.FullName, ControlHelper.appendBackslash(DirCollection(0).Text), "", 1, -1, CompareMethod.Text)
 
             For j = 1 To lstResult.Columns.Count
                 lvI.SubItems.Add("")
@@ -314,7 +314,7 @@ Public Class frmSynchronize
                 miFile = DiffDateOlder(1).Item(siKey)
 
                 '--- Endnameausschmücken
-                .SubItems.Item(2).Text = Replace(miFile.FullName, ControlHelper.AppendDirSep(DirCollection(1).Text), "", 1, -1, CompareMethod.Text) & StringTable.GetString(6189) & stateOlder.Text & StringTable.GetString(6116) & Format(miFile.LastWriteTime, StringTable.GetString(33135)) & StringTable.GetString(33174) & miFile.Length & StringTable.GetString(33181)
+                .SubItems.Item(2).Text = Replace(miFile.FullName, ControlHelper.appendBackslash(DirCollection(1).Text), "", 1, -1, CompareMethod.Text) & StringTable.GetString(6189) & stateOlder.Text & StringTable.GetString(6116) & Format(miFile.LastWriteTime, StringTable.GetString(33135)) & StringTable.GetString(33174) & miFile.Length & StringTable.GetString(33181)
 
                 .SubItems.Item(2).ForeColor = Color.DarkRed
 
@@ -339,10 +339,10 @@ Public Class frmSynchronize
             siKey = DiffDateLenBigger(0).Keys(i)
             miFile = DiffDateLenBigger(0).Item(siKey)
 
-            lstResult.Items.Add(siKey, Replace(miFile.FullName, ControlHelper.AppendDirSep(DirCollection(0).Text), "", 1, -1, CompareMethod.Text) & StringTable.GetString(6189) & stateBigger.Text & StringTable.GetString(6116) & Format(miFile.LastWriteTime, StringTable.GetString(33135)) & StringTable.GetString(33174) & miFile.Length & StringTable.GetString(33181), "")
+            lstResult.Items.Add(siKey, Replace(miFile.FullName, ControlHelper.appendBackslash(DirCollection(0).Text), "", 1, -1, CompareMethod.Text) & StringTable.GetString(6189) & stateBigger.Text & StringTable.GetString(6116) & Format(miFile.LastWriteTime, StringTable.GetString(33135)) & StringTable.GetString(33174) & miFile.Length & StringTable.GetString(33181), "")
 
             lvI = lstResult.Items.Item(siKey)
-            lvI.Tag = Replace(miFile.FullName, ControlHelper.AppendDirSep(DirCollection(0).Text), "", 1, -1, CompareMethod.Text)
+            lvI.Tag = Replace(miFile.FullName, ControlHelper.appendBackslash(DirCollection(0).Text), "", 1, -1, CompareMethod.Text)
 
             For j = 1 To lstResult.Columns.Count
                 lvI.SubItems.Add("")
@@ -357,7 +357,7 @@ Public Class frmSynchronize
                 miFile = DiffDateLenSmaller(1).Item(siKey)
 
                 '--- Endnameausschmücken
-                .SubItems.Item(2).Text = Replace(miFile.FullName, ControlHelper.AppendDirSep(DirCollection(1).Text), "", 1, -1, CompareMethod.Text) & StringTable.GetString(6189) & stateSmaller.Text & StringTable.GetString(6116) & Format(miFile.LastWriteTime, StringTable.GetString(33135)) & StringTable.GetString(33174) & miFile.Length & StringTable.GetString(33181)
+                .SubItems.Item(2).Text = Replace(miFile.FullName, ControlHelper.appendBackslash(DirCollection(1).Text), "", 1, -1, CompareMethod.Text) & StringTable.GetString(6189) & stateSmaller.Text & StringTable.GetString(6116) & Format(miFile.LastWriteTime, StringTable.GetString(33135)) & StringTable.GetString(33174) & miFile.Length & StringTable.GetString(33181)
 
                 .SubItems.Item(2).ForeColor = Color.DarkRed
 
@@ -391,7 +391,7 @@ Public Class frmSynchronize
             ' mnuSetAction_Click checks before it allows a copy from left to right.
             lstResult.Items.Add(siKey, StringTable.GetString(2172) & stateNA.Text & StringTable.GetString(8360), "")
             lvI = lstResult.Items.Item(siKey)
-            lvI.Tag = Replace(miFile.FullName, ControlHelper.AppendDirSep(DirCollection(1).Text), "", 1, -1, CompareMethod.Text)
+            lvI.Tag = Replace(miFile.FullName, ControlHelper.appendBackslash(DirCollection(1).Text), "", 1, -1, CompareMethod.Text)
 
             For j = 1 To lstResult.Columns.Count
                 lvI.SubItems.Add("")
@@ -405,7 +405,7 @@ Public Class frmSynchronize
 
                 '--- Daten von Verzeichnis 2 hinzufügen
                 '--- Endnameausschmücken
-                .SubItems.Item(2).Text = Replace(miFile.FullName, ControlHelper.AppendDirSep(DirCollection(1).Text), "", 1, -1, CompareMethod.Text) & StringTable.GetString(6189) & Format(miFile.LastWriteTime, StringTable.GetString(33135)) & StringTable.GetString(33174) & miFile.Length & StringTable.GetString(33181)
+                .SubItems.Item(2).Text = Replace(miFile.FullName, ControlHelper.appendBackslash(DirCollection(1).Text), "", 1, -1, CompareMethod.Text) & StringTable.GetString(6189) & Format(miFile.LastWriteTime, StringTable.GetString(33135)) & StringTable.GetString(33174) & miFile.Length & StringTable.GetString(33181)
 
                 .SubItems.Item(2).ForeColor = Color.Green
 
@@ -432,9 +432,9 @@ Public Class frmSynchronize
             ' DiffDateOlder(0) while column 2 shows the newer file from folder 2.
             siKey = DiffDateNewer(1).Keys(i)
             miFile = DiffDateOlder(0).Item(siKey)
-            lstResult.Items.Add(siKey, Replace(miFile.FullName, ControlHelper.AppendDirSep(DirCollection(0).Text), "", 1, -1, CompareMethod.Text) & StringTable.GetString(6189) & stateOlder.Text & StringTable.GetString(6116) & Format(miFile.LastWriteTime, StringTable.GetString(33135)) & StringTable.GetString(33174) & miFile.Length & StringTable.GetString(33181), "")
+            lstResult.Items.Add(siKey, Replace(miFile.FullName, ControlHelper.appendBackslash(DirCollection(0).Text), "", 1, -1, CompareMethod.Text) & StringTable.GetString(6189) & stateOlder.Text & StringTable.GetString(6116) & Format(miFile.LastWriteTime, StringTable.GetString(33135)) & StringTable.GetString(33174) & miFile.Length & StringTable.GetString(33181), "")
             lvI = lstResult.Items.Item(siKey)
-            lvI.Tag = Replace(miFile.FullName, ControlHelper.AppendDirSep(DirCollection(0).Text), "", 1, -1, CompareMethod.Text)
+            lvI.Tag = Replace(miFile.FullName, ControlHelper.appendBackslash(DirCollection(0).Text), "", 1, -1, CompareMethod.Text)
 
             For j = 1 To lstResult.Columns.Count
                 lvI.SubItems.Add("")
@@ -450,7 +450,7 @@ Public Class frmSynchronize
                 miFile = DiffDateNewer(1).Item(siKey)
 
                 '--- Endnameausschmücken
-                .SubItems.Item(2).Text = Replace(miFile.FullName, ControlHelper.AppendDirSep(DirCollection(1).Text), "", 1, -1, CompareMethod.Text) & StringTable.GetString(6189) & stateNewer.Text & StringTable.GetString(6116) & Format(miFile.LastWriteTime, StringTable.GetString(33135)) & StringTable.GetString(33174) & miFile.Length & StringTable.GetString(33181)
+                .SubItems.Item(2).Text = Replace(miFile.FullName, ControlHelper.appendBackslash(DirCollection(1).Text), "", 1, -1, CompareMethod.Text) & StringTable.GetString(6189) & stateNewer.Text & StringTable.GetString(6116) & Format(miFile.LastWriteTime, StringTable.GetString(33135)) & StringTable.GetString(33174) & miFile.Length & StringTable.GetString(33181)
 
                 .SubItems.Item(2).ForeColor = Color.Green
 
@@ -477,9 +477,9 @@ Public Class frmSynchronize
             ' As above, column 0 takes the smaller file in folder 1 and column 2 the bigger one in
             ' folder 2.
             miFile = DiffDateLenSmaller(0).Item(siKey)
-            lstResult.Items.Add(siKey, Replace(miFile.FullName, ControlHelper.AppendDirSep(DirCollection(0).Text), "", 1, -1, CompareMethod.Text) & StringTable.GetString(6189) & stateSmaller.Text & StringTable.GetString(6116) & Format(miFile.LastWriteTime, StringTable.GetString(33135)) & StringTable.GetString(33174) & miFile.Length & StringTable.GetString(33181), "")
+            lstResult.Items.Add(siKey, Replace(miFile.FullName, ControlHelper.appendBackslash(DirCollection(0).Text), "", 1, -1, CompareMethod.Text) & StringTable.GetString(6189) & stateSmaller.Text & StringTable.GetString(6116) & Format(miFile.LastWriteTime, StringTable.GetString(33135)) & StringTable.GetString(33174) & miFile.Length & StringTable.GetString(33181), "")
             lvI = lstResult.Items.Item(siKey)
-            lvI.Tag = Replace(miFile.FullName, ControlHelper.AppendDirSep(DirCollection(0).Text), "", 1, -1, CompareMethod.Text)
+            lvI.Tag = Replace(miFile.FullName, ControlHelper.appendBackslash(DirCollection(0).Text), "", 1, -1, CompareMethod.Text)
 
             For j = 1 To lstResult.Columns.Count
                 lvI.SubItems.Add("")
@@ -495,7 +495,7 @@ Public Class frmSynchronize
                 miFile = DiffDateLenBigger(1).Item(siKey)
 
                 '--- Endnameausschmücken
-                .SubItems.Item(2).Text = Replace(miFile.FullName, ControlHelper.AppendDirSep(DirCollection(1).Text), "", 1, -1, CompareMethod.Text) & StringTable.GetString(6189) & stateBigger.Text & StringTable.GetString(6116) & Format(miFile.LastWriteTime, StringTable.GetString(33135)) & StringTable.GetString(33174) & miFile.Length & StringTable.GetString(33181)
+                .SubItems.Item(2).Text = Replace(miFile.FullName, ControlHelper.appendBackslash(DirCollection(1).Text), "", 1, -1, CompareMethod.Text) & StringTable.GetString(6189) & stateBigger.Text & StringTable.GetString(6116) & Format(miFile.LastWriteTime, StringTable.GetString(33135)) & StringTable.GetString(33174) & miFile.Length & StringTable.GetString(33181)
 
                 .SubItems.Item(2).ForeColor = Color.Green
 
@@ -519,8 +519,8 @@ Public Class frmSynchronize
 
         ' The outer column headers show the two folder paths, so the user can see which side each
         ' column belongs to.
-        lstResult.Columns.Item(0).Text = ControlHelper.AppendDirSep(DirCollection(0).Text)
-        lstResult.Columns.Item(2).Text = ControlHelper.AppendDirSep(DirCollection(1).Text)
+        lstResult.Columns.Item(0).Text = ControlHelper.appendBackslash(DirCollection(0).Text)
+        lstResult.Columns.Item(2).Text = ControlHelper.appendBackslash(DirCollection(1).Text)
 
         stbMain.Items.Item("Process1").Text = ""
 
@@ -552,13 +552,13 @@ Public Class frmSynchronize
                 ' target folder.
                 Select Case (.SubItems(1).Text)
                     Case mnuCopyL2R.Text
-                        tmpOut(tmpCount) = ControlHelper.AppendDirSep(DirCollection(0).Text) & .Tag.ToString
-                        tmpOut2(tmpCount) = ControlHelper.AppendDirSep(DirCollection(1).Text) & .Tag.ToString
+                        tmpOut(tmpCount) = ControlHelper.appendBackslash(DirCollection(0).Text) & .Tag.ToString
+                        tmpOut2(tmpCount) = ControlHelper.appendBackslash(DirCollection(1).Text) & .Tag.ToString
                         tmpCount = tmpCount + 1
 
                     Case mnuCopyR2L.Text
-                        tmpOut(tmpCount) = ControlHelper.AppendDirSep(DirCollection(1).Text) & .Tag.ToString
-                        tmpOut2(tmpCount) = ControlHelper.AppendDirSep(DirCollection(0).Text) & .Tag.ToString
+                        tmpOut(tmpCount) = ControlHelper.appendBackslash(DirCollection(1).Text) & .Tag.ToString
+                        tmpOut2(tmpCount) = ControlHelper.appendBackslash(DirCollection(0).Text) & .Tag.ToString
                         tmpCount = tmpCount + 1
                 End Select
             End With
@@ -675,7 +675,7 @@ Public Class frmSynchronize
 
 
     Private Sub cmdSelPath_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdSelPath_0.Click, cmdSelPath_1.Click
-        Dim Index As Integer = clsControlArrays.getIndexOfEventSender(eventSender, "cmdSelPath_")
+        Dim Index As Integer = clsControlArrays.getIndexOfEventSender(eventSender, "_")
         AppState.MainForm.dlgFolder.SelectedPath = DirCollection(Index).Text
         If AppState.MainForm.dlgFolder.ShowDialog() = System.Windows.Forms.DialogResult.OK Then DirCollection(Index).Text = AppState.MainForm.dlgFolder.SelectedPath
     End Sub

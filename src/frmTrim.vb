@@ -28,11 +28,11 @@ Public Class frmTrim
         End Select
 
         If (AppState.IncludeSubfolders Or AppState.CounterStart <> -1) And FormatOptions.Columns = 0 Then
-            ControlHelper.f_ToolTipSpecial(Me, Me.Name, 1)
+            ControlHelper.SaveDialogState(Me, Me.Name, 1)
         End If
 
         If FormatOptions.Width = 1 Then
-            ControlHelper.f_ToolTipSpecial(Me, "ToolTips", 2)
+            ControlHelper.SaveDialogState(Me, Me.Name, 2)
         End If
 
         ' optMaxPath leaves strBuf empty and trims by the nudMaxPath length instead.
@@ -81,7 +81,7 @@ Public Class frmTrim
         ByVal Sender As Object,
         ByVal e As EventArgs) Handles cmdHelp.Click
 
-        ControlHelper.f_HelpFromFile(Me, HelpFile)
+        ControlHelper.ShowHelp(Me, HelpFile)
     End Sub
     Private Sub cmdOK_Click(
         ByVal Sender As Object,
@@ -100,10 +100,10 @@ Public Class frmTrim
             Select Case FormatOptions.Columns
                 Case 0
                     If AppState.IncludeSubfolders Or AppState.CounterStart <> -1 Then
-                        ControlHelper.SetToolTip(Me, Me.Name, 1)
+                        ControlHelper.LoadDialogState(Me, Me.Name, 1)
                     End If
                 Case 1, 2
-                    ControlHelper.SetToolTip(Me, CStr(FormatOptions.Priority), 2)
+                    ControlHelper.LoadDialogState(Me, CStr(FormatOptions.Priority), 2)
             End Select
 
             If nudFrom.Value > nudTo.Value Then
@@ -133,7 +133,7 @@ Public Class frmTrim
 
         ' The form gets F1 before its controls because KeyPreview is True.
         If e.KeyData = Keys.F1 Then
-            ControlHelper.f_HelpFromFile(Me, HelpFile)
+            ControlHelper.ShowHelp(Me, HelpFile)
         End If
     End Sub
     Private Sub frmTrim_Load(
@@ -141,13 +141,13 @@ Public Class frmTrim
         ByVal e As EventArgs) Handles Me.Load
 
         DialogHelper.SetControlDefault(Me, "")
-        ToolTipHelper.SetToolTip(ToolTip1, cmdApply, cmdCancel, cmdHelp, cmdOK)
-        ToolTipHelper.SetControlMaxWidth(Me, -1, -1)
+        ToolTipHelper.SetToolTips(ToolTip1, cmdApply, cmdCancel, cmdHelp, cmdOK)
+        ToolTipHelper.PositionForm(Me, -1, -1)
 
-        ControlHelper.f_RadioButtonLinkControl(optChrFirst, nudPos_0)
-        ControlHelper.f_RadioButtonLinkControl(optChrLast, nudPos_1)
-        ControlHelper.f_RadioButtonLinkControl(optChrFromTo, nudFrom, nudTo)
-        ControlHelper.f_RadioButtonLinkControl(optMaxPath, nudMaxPath)
+        ControlHelper.LinkOption(optChrFirst, nudPos_0)
+        ControlHelper.LinkOption(optChrLast, nudPos_1)
+        ControlHelper.LinkOption(optChrFromTo, nudFrom, nudTo)
+        ControlHelper.LinkOption(optMaxPath, nudMaxPath)
 
     End Sub
     Private Sub optChr_CheckedChanged(
@@ -162,25 +162,25 @@ Public Class frmTrim
         Dim bEnabled As Boolean = False
         ' Disable every linked control first, then enable only those of the chosen option.
         ' optDosName enables nothing.
-        ControlHelper.f_EnabledControl(bEnabled, nudPos_0, nudPos_1, nudFrom, nudTo, cmdGetPos, nudMaxPath)
+        ControlHelper.SetEnabled(bEnabled, nudPos_0, nudPos_1, nudFrom, nudTo, cmdGetPos, nudMaxPath)
         ' cmdGetPos.Tag holds the name of the checked option. cmdApply_Click and cmdGetPos_Click
         ' choose their action from it, so option names and their Case labels must match.
         cmdGetPos.Tag = optTemp.Name
         Select Case optTemp.Name
             Case "optChrFirst"
                 bEnabled = True
-                ControlHelper.f_EnabledControl(bEnabled, nudPos_0, cmdGetPos)
+                ControlHelper.SetEnabled(bEnabled, nudPos_0, cmdGetPos)
                 ' Moves cmdGetPos onto the row of the chosen option, 2 pixels above it.
                 cmdGetPos.Top = optChrFirst.Top - 2
 
             Case "optChrLast"
                 bEnabled = True
-                ControlHelper.f_EnabledControl(bEnabled, nudPos_1, cmdGetPos)
+                ControlHelper.SetEnabled(bEnabled, nudPos_1, cmdGetPos)
                 cmdGetPos.Top = optChrLast.Top - 2
 
             Case "optChrFromTo"
                 bEnabled = True
-                ControlHelper.f_EnabledControl(bEnabled, nudFrom, nudTo, cmdGetPos)
+                ControlHelper.SetEnabled(bEnabled, nudFrom, nudTo, cmdGetPos)
                 cmdGetPos.Top = optChrFromTo.Top - 2
 
             Case "optMaxPath"

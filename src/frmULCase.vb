@@ -18,16 +18,16 @@ Public NotInheritable Class frmULCase
         Dim intApplyTo As Integer
 
         If (AppState.IncludeSubfolders Or AppState.CounterStart <> -1) And FormatOptions.Columns = 0 Then
-            Call ControlHelper.ValidateForm(Me, Me.Name, 1)
+            Call ControlHelper.SaveDialogState(Me, Me.Name, 1)
         End If
 
         If FormatOptions.Width = 1 Then
-            Call ControlHelper.ValidateForm(Me, StringTable.GetString(33880), 2)
+            Call ControlHelper.SaveDialogState(Me, Me.Name, 2)
         End If
 
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         ' Apply and OK stay disabled while the command is built so it cannot be queued twice.
-        Call ControlHelper.EnableDisableRelevantButtons(False, cmdApply, cmdOK)
+        Call ControlHelper.SetEnabled(False, cmdApply, cmdOK)
         ' Index 0 is never checked. If no option is checked, intOption stays 0, no case matches
         ' and strConvert stays empty.
         For intLoop = 1 To rdoOption.Count - 1
@@ -66,14 +66,14 @@ Public NotInheritable Class frmULCase
                 strConvert = "AddField(" + strConvert + StringTable.GetString(33883) + strConvert + StringTable.GetString(33951) + strConvert + StringTable.GetString(33932) + strConvert + StringTable.GetString(8360)
         End Select
         Call FileRenamer.AddCommand(strConvert)
-        Call ControlHelper.EnableDisableRelevantButtons(True, cmdApply, cmdOK)
+        Call ControlHelper.SetEnabled(True, cmdApply, cmdOK)
         Me.Cursor = System.Windows.Forms.Cursors.Default
     End Sub
     Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
         Me.Close()
     End Sub
     Private Sub cmdHelp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdHelp.Click
-        Call ControlHelper.SubShowHelpFile(Me, mstrHelpFilename)
+        Call ControlHelper.ShowHelp(Me, mstrHelpFilename)
     End Sub
     Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
         ' The handler never reads its arguments, so passing Nothing is harmless.
@@ -87,10 +87,10 @@ Public NotInheritable Class frmULCase
             Select Case FormatOptions.Columns
                 Case 0
                     If AppState.IncludeSubfolders Or AppState.CounterStart <> -1 Then
-                        Call ControlHelper.setStatusForm(Me, Me.Name, 1)
+                        Call ControlHelper.LoadDialogState(Me, Me.Name, 1)
                     End If
                 Case 1, 2
-                    Call ControlHelper.setStatusForm(Me, CStr(FormatOptions.Priority), 2)
+                    Call ControlHelper.LoadDialogState(Me, CStr(FormatOptions.Priority), 2)
                     ' The localized prefix is added in front of the existing title.
                     Me.Text = DialogHelper.GetLocalizedString(StringTable.GetString(2100), StringTable.GetString(2119)) & StringTable.GetString(2146) & Me.Text
                     Call cmdOK.Focus()
@@ -107,17 +107,17 @@ Public NotInheritable Class frmULCase
         'call help file on F1 KeyPress
         Select Case eventArgs.KeyData
             Case System.Windows.Forms.Keys.F1
-                Call ControlHelper.SubShowHelpFile(Me, mstrHelpFilename)
+                Call ControlHelper.ShowHelp(Me, mstrHelpFilename)
         End Select
     End Sub
     Private Sub frmULCase_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         ' Load runs before Activated, so these arrays exist before the automatic OK click can
         ' reach Apply.
-        rdoOption = clsControlArrays.getControlArray(Me, "optOption")
-        rdoApplyTo = clsControlArrays.getControlArray(Me, "optApplyTo")
+        rdoOption = clsControlArrays.getControlArray(Me, "optOption_")
+        rdoApplyTo = clsControlArrays.getControlArray(Me, "optApplyTo_")
 
         Call DialogHelper.FormResourceString(Me, "")
-        Call ToolTipHelper.AddToolTipToControl(Me.ToolTip1, cmdApply, cmdCancel, cmdHelp, cmdOK)
-        Call ToolTipHelper.SetFormSize(Me, -1, -1)
+        Call ToolTipHelper.SetToolTips(Me.ToolTip1, cmdApply, cmdCancel, cmdHelp, cmdOK)
+        Call ToolTipHelper.PositionForm(Me, -1, -1)
     End Sub
 End Class

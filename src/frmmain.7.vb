@@ -364,7 +364,7 @@ Partial Public NotInheritable Class frmMain
     Private Sub OpenWebsite(ByVal e As Object, _
                                       ByVal h As System.EventArgs) Handles mnuRegistration.Click
 
-        ControlHelper.writeHistory(Me, AppState.NameSuffix & StringTable.GetString(22171))
+        ControlHelper.ShowHelp(Me, AppState.NameSuffix & StringTable.GetString(22171))
 
         Dim strReply As String = PathTracker.readSetting(StringTable.GetString(3309), StringTable.GetString(3318), AppState.SearchPattern)
         ' Only the first four characters of NamePrefix go into the address, or fewer if it is

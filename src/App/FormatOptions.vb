@@ -1,5 +1,6 @@
 Imports CydeDor
 Imports Microsoft.VisualBasic
+Imports System.IO
 
 Namespace Global.App
     Friend Module FormatOptions
@@ -13,6 +14,156 @@ Namespace Global.App
         Public Width As Short
         Public Columns As Short = 0
 
+#End Region
+
+#Region "Scripts"
+        ''' <summary>
+        ''' A script file (FolderPath\Scripts\&lt;title&gt;.xml, written through PathTracker) holds
+        ''' its title in [frmScript] lstScript_1 and one section per step, "1", "2", ...: the key
+        ''' SCRIPT_DIALOG_KEY names the dialog, the other keys are its control values as
+        ''' ControlHelper.SaveDialogState writes them (a frmNameStructure step holds only
+        ''' SCRIPT_STRUCTURE_KEY).
+        ''' </summary>
+        Friend Const SCRIPT_DIALOG_KEY As String = "Dialog"
+        Friend Const SCRIPT_STRUCTURE_KEY As String = "Structure"
+        Private Const SCRIPT_TITLE_SECTION As String = "frmScript"
+        Private Const SCRIPT_TITLE_KEY As String = "lstScript_1"
+
+        ''' <summary>The steps recorded since startRecordingScript, written out by stopRecordingScript.</summary>
+        Private RecordedSteps As New List(Of KeyValuePair(Of String, List(Of KeyValuePair(Of String, String))))
+
+        Private Function ScriptFolder() As String
+            Return Path.Combine(AppState.FolderPath, "Scripts")
+        End Function
+
+        ''' <summary>Appends one step (dialog name and control values) while a script is recorded.</summary>
+        Friend Sub AddScriptStep(ByVal dialogName As String, ByVal values As List(Of KeyValuePair(Of String, String)))
+            If Width = 0 Then Exit Sub
+            RecordedSteps.Add(New KeyValuePair(Of String, List(Of KeyValuePair(Of String, String)))(dialogName, values))
+        End Sub
+
+        Public Sub startRecordingScript()
+            RecordedSteps.Clear()
+            Width = 1
+            SetExtraMenuChecks()
+        End Sub
+
+        ''' <summary>
+        ''' Ends the recording and writes the recorded steps as a script. The title is Title when
+        ''' it is set, else the one asked for; no title or no step writes nothing.
+        ''' </summary>
+        Public Sub stopRecordingScript()
+            Dim strTitle As String = Title
+            If RecordedSteps.Count > 0 And (strTitle Is Nothing OrElse strTitle = "") Then
+                strTitle = InputBox(DialogHelper.GetText(SCRIPT_TITLE_SECTION, "lblScript"), My.Application.Info.ProductName, Format(Now, "yyyy-MM-dd HHmm"))
+            End If
+            If RecordedSteps.Count > 0 And strTitle <> "" Then
+                Directory.CreateDirectory(ScriptFolder())
+                Dim strFile As String = Path.Combine(ScriptFolder(), ControlHelper.StripIllegalCharacters(strTitle, "_") & ".xml")
+                If File.Exists(strFile) Then File.Delete(strFile)
+                PathTracker.SaveValue(SCRIPT_TITLE_SECTION, SCRIPT_TITLE_KEY, strTitle, strFile)
+                For intStep As Integer = 1 To RecordedSteps.Count
+                    PathTracker.SaveValue(CStr(intStep), SCRIPT_DIALOG_KEY, RecordedSteps(intStep - 1).Key, strFile)
+                    For Each kvValue As KeyValuePair(Of String, String) In RecordedSteps(intStep - 1).Value
+                        PathTracker.SaveValue(CStr(intStep), kvValue.Key, kvValue.Value, strFile)
+                    Next
+                Next
+                PathTracker.Flush(strFile)
+            End If
+            RecordedSteps.Clear()
+            Title = ""
+            Width = 0
+            SetExtraMenuChecks()
+            UpdateMRUlists()
+        End Sub
+
+        ''' <summary>
+        ''' Replays the script Description when Columns is 1 (every dialog presses OK itself) or
+        ''' 2 (step by step): each step opens its dialog through the frmMain handler, and the
+        ''' dialog loads section CStr(Priority) in mode 2. At the end Columns = 0, Description = "".
+        ''' </summary>
+        Public Sub startRunScripts()
+            If Columns = 0 Then Exit Sub
+            If Description <> "" AndAlso File.Exists(Description) Then
+                SetExtraMenuChecks()
+                Priority = 1
+                Do
+                    Dim strDialog As String = PathTracker.fstrGetProfileString(CStr(Priority), SCRIPT_DIALOG_KEY, Description)
+                    If strDialog = "" Then Exit Do
+                    RunScriptStep(strDialog)
+                    Priority += 1
+                Loop
+            End If
+            Columns = 0
+            Description = ""
+            Priority = 0
+            SetExtraMenuChecks()
+        End Sub
+
+        ''' <summary>Opens the dialog of one step through its frmMain menu handler.</summary>
+        Private Sub RunScriptStep(ByVal dialogName As String)
+            Dim frmMainForm As frmMain = AppState.MainForm
+            Select Case dialogName.ToLowerInvariant()
+                Case NameOf(frmNumber).ToLowerInvariant() : frmMainForm.mnuRename01_Click(Nothing, EventArgs.Empty)
+                Case NameOf(frmRenumber).ToLowerInvariant() : frmMainForm.mnuRename02_Click(Nothing, EventArgs.Empty)
+                Case NameOf(frmFileExtension).ToLowerInvariant() : frmMainForm.mnuRename03_Click(Nothing, EventArgs.Empty)
+                Case NameOf(frmULCase).ToLowerInvariant() : frmMainForm.mnuRename04_Click(Nothing, EventArgs.Empty)
+                Case NameOf(frmPrefixSuffix).ToLowerInvariant() : frmMainForm.mnuRename05_Click(Nothing, EventArgs.Empty)
+                Case NameOf(frmReplace).ToLowerInvariant() : frmMainForm.mnuRename06_Click(Nothing, EventArgs.Empty)
+                Case NameOf(frmInsert).ToLowerInvariant() : frmMainForm.mnuRename07_Click(Nothing, EventArgs.Empty)
+                Case NameOf(frmMove).ToLowerInvariant() : frmMainForm.mnuRename08_Click(Nothing, EventArgs.Empty)
+                Case NameOf(frmDateTime).ToLowerInvariant() : frmMainForm.mnuRename09_Click(Nothing, EventArgs.Empty)
+                Case NameOf(frmTrim).ToLowerInvariant() : frmMainForm.mnuRename10_Click(Nothing, EventArgs.Empty)
+                Case NameOf(frmNameStructure).ToLowerInvariant()
+                    ' frmNameStructure does not replay a step itself, so the stored structure is
+                    ' applied to the rows here, as its Apply does.
+                    FileRenamer.CleanStructure(PathTracker.fstrGetProfileString(CStr(Priority), SCRIPT_STRUCTURE_KEY, Description))
+            End Select
+        End Sub
+
+        ''' <summary>
+        ''' Fills frmMain's script combo with a blank placeholder at index 0, then the scripts of
+        ''' FolderPath\Scripts by title, the most recently written first.
+        ''' </summary>
+        Public Sub UpdateMRUlists()
+            Dim colFiles As New List(Of FileInfo)
+            If Directory.Exists(ScriptFolder()) Then
+                For Each strFile As String In Directory.GetFiles(ScriptFolder())
+                    If strFile.EndsWith(".xml", StringComparison.OrdinalIgnoreCase) Then colFiles.Add(New FileInfo(strFile))
+                Next
+            End If
+            colFiles.Sort(Function(a As FileInfo, b As FileInfo) b.LastWriteTime.CompareTo(a.LastWriteTime))
+            With AppState.MainForm.tlsScript_cmbSelected
+                .Items.Clear()
+                .Items.Add(New clsListWithItemData("", ""))
+                For Each fiScript As FileInfo In colFiles
+                    ' A file whose title cannot be read is left out, as in frmScript.
+                    Try
+                        .Items.Add(New clsListWithItemData(PathTracker.GetScriptTitle(SCRIPT_TITLE_SECTION, SCRIPT_TITLE_KEY, fiScript.FullName), fiScript.FullName))
+                    Catch ex As Exception
+                    End Try
+                Next
+                .SelectedIndex = 0
+            End With
+        End Sub
+
+        ''' <summary>
+        ''' Sets frmMain's record and run controls from Width (recording) and Columns (replay):
+        ''' start recording and run only while neither goes on, stop recording while recording.
+        ''' </summary>
+        Public Sub SetExtraMenuChecks()
+            Dim blnRecording As Boolean = (Width <> 0)
+            Dim blnIdle As Boolean = (Width = 0 And Columns = 0)
+            With AppState.MainForm
+                .mnuStartRecordScript.Checked = blnRecording
+                .mnuStartRecordScript.Enabled = blnIdle
+                .tlsScript_StartRecord.Enabled = blnIdle And .lstFiles.Items.Count > 0
+                .mnuStopRecordScript.Enabled = blnRecording
+                .tlsScript_StopRecord.Enabled = blnRecording
+                .mnuStartRunScript.Enabled = blnIdle
+                .tlsScript_StartRun.Enabled = blnIdle And .lstFiles.Items.Count > 0
+            End With
+        End Sub
 #End Region
     End Module
 End Namespace
