@@ -128,7 +128,7 @@ Partial Public Class frmMain
                 End Try
             End If
             ' In details view, or with no icon size, the dummy list is attached so every item's
-            ' key can be set to "dummy", column 0 is collapsed, and then both lists are detached.
+            ' key can be set to the placeholder key, column 0 is collapsed, and then both lists are detached.
             ' This runs only while a large image list is attached.
             If mnuViewDetails.Checked = True Or CurrentIconSize = 0 Then
                 If Not IsNothing(Me.lstFiles.LargeImageList) Then
@@ -136,7 +136,7 @@ Partial Public Class frmMain
                     Me.lstFiles.SmallImageList = Me.imgListPreviewDummy
                     Me.lstFiles.LargeImageList = Me.imgListPreviewDummy
                     For k = 0 To CInt(Me.lstFiles.Items.Count - 1)
-                        Me.lstFiles.Items(k).ImageKey = "dummy"
+                        Me.lstFiles.Items(k).ImageKey = StringTable.GetString(20087)
                     Next k
                     Me.lstFiles.Columns(CInt(0)).Width = 0
                     Me.lstFiles.SmallImageList = Nothing
@@ -149,7 +149,7 @@ Partial Public Class frmMain
                     Me.lstFiles.SmallImageList = Me.imgListPreview
                     Me.lstFiles.LargeImageList = Me.imgListPreview
                 End If
-                Me.lstFiles.Items(i).ImageKey = CStr(IIf(blnError = False, strKey, "dummy")).ToString
+                Me.lstFiles.Items(i).ImageKey = CStr(IIf(blnError = False, strKey, StringTable.GetString(20087))).ToString
             End If
         Next i
     End Sub

@@ -103,7 +103,7 @@ Public Class frmNewNamesFromFile
         Next intI
 
         For intI = 0 To AppState.MainForm.lstFiles.Items.Count - 1
-            AppState.MainForm.stbMain.Items("stbStatus").Text = ControlHelper.StringFormat(AppState.ColumnTitles(6), intI.ToString, CStr(AppState.MainForm.lstFiles.Items.Count))
+            AppState.MainForm.stbMain.Items(StringTable.GetString(6457)).Text = ControlHelper.StringFormat(AppState.ColumnTitles(6), intI.ToString, CStr(AppState.MainForm.lstFiles.Items.Count))
 #Region "Update matching files"
             ' Apply-to index 0 means every file, 1 only selected files, and 2 only unselected
             ' files.

@@ -142,7 +142,7 @@ Public NotInheritable Class frmNumber
                     If AppState.IncludeSubfolders Or AppState.CounterStart <> -1 Then ControlHelper.ReadHistory(Me, Me.Name, 1)
                 Case 1, 2
                     ControlHelper.ReadHistory(Me, CStr(FormatOptions.Priority), 2)
-                    Me.Text = DialogHelper.FCaption(HistCaptionP, HistCaptionS) & " - " & Me.Text
+                    Me.Text = DialogHelper.FCaption(StringTable.GetString(2100), StringTable.GetString(2119)) & " - " & Me.Text
                     cmdOK.Focus()
 
                     If FormatOptions.Columns = 1 Then
