@@ -41,7 +41,7 @@ Public NotInheritable Class clsAppManager
             '    --> application better be installed locally or on a network share
             'set configration repository to AppData Local subdirectory in user's profile 
 
-            AppState.FolderPath = System.Environment.GetFolderPath(System.Environment.SpecialFolder.LocalApplicationData) & "\" & My.Application.Info.ProductName & "\"
+            AppState.FolderPath = Path.Combine(System.Environment.GetFolderPath(System.Environment.SpecialFolder.LocalApplicationData), My.Application.Info.ProductName) & Path.DirectorySeparatorChar
             If Directory.Exists(AppState.FolderPath) = False Then
                 ' create configuration repository
                 Dim di As DirectoryInfo = Directory.CreateDirectory(AppState.FolderPath)
@@ -112,32 +112,41 @@ Public NotInheritable Class clsAppManager
 
         AppState.DateFormat = "Registration Second Level"
 
-        AppState.PanelTitles(0) = "Name"
-        AppState.PanelTitles(1) = "Company"
-
-        ' This takes at most 26 characters. The 23-character placeholder is taken whole.
-        AppState.PanelTitles(2) = "Key for Purchase Order " + Microsoft.VisualBasic.Left(AppState.InsertText, 26).ToUpper
+        ' The characters each numbering style of frmNumber accepts (CheckStateConverter.fNumberFormat
+        ' reads them too): 0 decimal digits, 1 Roman numerals, 2 upper-case letters, 3 lower-case
+        ' letters. A "-" marks the styles that allow a negative start value; style 1 does not.
+        AppState.PanelTitles(0) = "0123456789-"
+        AppState.PanelTitles(1) = "IVXLCDM"
+        AppState.PanelTitles(2) = "ABCDEFGHIJKLMNOPQRSTUVWXYZ-"
         AppState.PanelTitles(3) = AppState.PanelTitles(2).ToLower
 
-        Call CollectionBuilder.fInsertCollectionItemBasedOnTwoStrings(AppState.OperationLists(0), "Purchase Order #1 Second Level")
-        Call CollectionBuilder.fInsertCollectionItemBasedOnTwoStrings(AppState.OperationLists(1), "Purchase Order #2 Second Level")
-        Call CollectionBuilder.fInsertCollectionItemBasedOnTwoStrings(AppState.OperationLists(2), "Purchase Order #3 Second Level")
-        Call CollectionBuilder.fInsertCollectionItemBasedOnTwoStrings(AppState.OperationLists(3), "Purchase Order #4 Second Level")
+        ' The preset date/time patterns (for Date.ToString) by the type index of frmDateTime and
+        ' frmInsert: 0 date, 1 time (24 hours), 2 time (12 hours), 3 date and time. None holds a
+        ' character that a file name may not contain.
+        Dim strFormats() As String = {"yyyy-MM-dd|yyyyMMdd|yyMMdd|dd.MM.yyyy|dd-MM-yyyy|MM-dd-yyyy|yyyy_MM_dd|dd MMM yyyy|yyyy-MM", _
+                                      "HH-mm-ss|HHmmss|HH.mm.ss|HH_mm_ss|HH-mm|HHmm|HH.mm", _
+                                      "hh-mm-ss tt|hhmmss tt|hh.mm.ss tt|hh-mm tt|hh.mm tt", _
+                                      "yyyy-MM-dd HH-mm-ss|yyyyMMdd_HHmmss|yyyyMMdd-HHmmss|yyyy-MM-dd_HH.mm|dd.MM.yyyy HH.mm.ss|yyMMdd HHmm"}
+        For i = 0 To 3
+            For Each tmpChar In Split(strFormats(i), "|")
+                Call CollectionBuilder.fInsertCollectionItemBasedOnTwoStrings(AppState.OperationLists(i), tmpChar)
+            Next
+        Next
 
-        ' This collection is recreated on each call, so purchase orders from an earlier run do not
+        ' This collection is recreated on each call, so user formats from an earlier run do not
         ' pile up.
         AppState.OperationLists(4) = New Collection
 
         Dim k As Integer = 0
-        ' Reads "Purchase Order #1", "#2" and so on, stopping at the first missing or empty key,
-        ' so entries after a gap are never read. Each value is also its own key, so a repeated
-        ' value raises an error from Collection.Add.
+        ' Reads the user formats that frmDateTime writes, [key 2075] key 2094 & 1, & 2 and so on,
+        ' stopping at the first missing or empty key, so entries after a gap are never read. A
+        ' repeated value is added only once.
         Do
             k = k + 1
-            tmpCategoryName = "Purchase Order #" + k.ToString
-            tmpRegistrationInfo = PathTracker.fstrGetProfileString("Purchase Orders", tmpCategoryName, AppState.SearchPattern)
+            tmpCategoryName = StringTable.GetString(2094) + k.ToString
+            tmpRegistrationInfo = PathTracker.fstrGetProfileString(StringTable.GetString(2075), tmpCategoryName, AppState.SearchPattern)
             If (tmpRegistrationInfo <> "") Then
-                AppState.OperationLists(4).Add(tmpRegistrationInfo, tmpRegistrationInfo)
+                CollectionBuilder.AddItem(AppState.OperationLists(4), tmpRegistrationInfo, tmpRegistrationInfo)
             End If
         Loop While tmpRegistrationInfo <> ""
     End Sub
@@ -153,7 +162,7 @@ Public NotInheritable Class clsAppManager
                 'moderately force to enter registration data
                 Dim dlgResult As MsgBoxResult
                 dlgResult = MsgBox("Cracked version has been modified after the program has been created." & vbCr & _
-                                         "ATTENTION! ILLEGAL COPY OF BraviNia!", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "STOP!")
+                                         "ATTENTION! ILLEGAL COPY OF BraviNia!", MsgBoxStyle.OkOnly Or MsgBoxStyle.Critical, "STOP!")
                 ' The file is deleted before End, because End stops the process at once and no
                 ' cleanup code runs after it.
                 If File.Exists(AppState.FileExtension & "LastDesigner.txt") = True Then File.Delete(AppState.FileExtension & "LastDesigner.txt")

@@ -24,27 +24,33 @@ Partial Public Class frmMain
         Dim j As Integer = 0
         Dim k As Integer = 0
         Dim strTMP As String
+        Dim lblCaptions() As Label = {lbl1_1, lbl1_2, lbl1_3}, lblValues() As Label = {lbl2_1, lbl2_2, lbl2_3}
         For i = 0 To Me.lstFiles.Columns.Count - 1
             Me.lstFiles.Columns(i).Text = DialogHelper.GetText(StringTable.GetString(10590), "Column " & i.ToString)
             If i < 7 Then
+                ' Removed first, so a second run (from frmOptions) does not add the handler twice.
+                RemoveHandler mnuViewPreview.DropDownItems(i).Click, AddressOf Me.ToggleColumnVisibility
                 AddHandler mnuViewPreview.DropDownItems(i).Click, AddressOf Me.ToggleColumnVisibility
+                ' Entry i toggles column i + 1; ToggleColumnVisibility reads the number back
+                ' from the name.
+                mnuViewPreview.DropDownItems(i).Name = StringTable.GetString(22338) + CStr(i + 1)
                 mnuViewPreview.DropDownItems(i).Enabled = True
                 mnuViewPreview.DropDownItems(i).Text = DialogHelper.GetText(StringTable.GetString(10590), "Column " & CStr(i + 1))
                 Dim varMenuItems As ToolStripItemCollection = mnuViewSorting.DropDownItems
-                ' Grows the sorting menu to i*2+3 entries, so column i's descending and ascending
-                ' entries are the last two; e.g. column 2 needs 7 entries and uses indexes 5 and
-                ' 6.
+                ' Grows the sorting menu to i*2+3 entries, so the ascending (odd) and descending
+                ' (even) entries of column i + 1 are the last two; e.g. i = 2 needs 7 entries and
+                ' uses indexes 5 and 6.
                 Do While varMenuItems.Count < i * 2 + 3
                     varMenuItems.Add(Chr(45), Nothing, AddressOf Me.SortByColumn)
-                    varMenuItems.Item(varMenuItems.Count - 1).Name = ("mnuColumns_" + CStr((varMenuItems.Count - 1)))
+                    varMenuItems.Item(varMenuItems.Count - 1).Name = (StringTable.GetString(20767) + CStr((varMenuItems.Count - 1)))
                 Loop
-                varMenuItems.Item(varMenuItems.Count - 2).Text = (mnuViewPreview.DropDownItems(i).Text + " " + DialogHelper.GetText(StringTable.GetString(10590), "descending"))
-                varMenuItems.Item(varMenuItems.Count - 1).Text = (mnuViewPreview.DropDownItems(i).Text + " " + DialogHelper.GetText(StringTable.GetString(10590), "ascending"))
+                varMenuItems.Item(varMenuItems.Count - 2).Text = (mnuViewPreview.DropDownItems(i).Text + " " + DialogHelper.GetText(StringTable.GetString(10590), "ascending"))
+                varMenuItems.Item(varMenuItems.Count - 1).Text = (mnuViewPreview.DropDownItems(i).Text + " " + DialogHelper.GetText(StringTable.GetString(10590), "descending"))
                 varMenuItems = Nothing
                 ' Columns 1 to 3 also have labels; j tracks the widest one so the headers can be
                 ' placed to its right later.
                 If i > 0 And i <= 3 Then
-                    With Me.Controls("ctrlMainSplit").Controls("Splitcontainer3").Controls("lblColumn_" + i.ToString)
+                    With lblCaptions(i - 1)
                         .Text = Me.lstFiles.Columns(i).Text
                         If .Width > j Then j = CInt(.Width)
                     End With
@@ -61,16 +67,17 @@ Partial Public Class frmMain
         For i = 1 To Byte.MaxValue
             strTMP = DialogHelper.GetText(Me.Name, "Custom.IconSize." + i.ToString)
             If strTMP <> "" Then
-                ' An icon-size entry is added only when the menu holds fewer than i entries; the
-                ' last entry is always the one configured.
-                If Me.mnuViewIconSizeMain.DropDownItems.Count < i Then Me.mnuViewIconSizeMain.DropDownItems.Add(Chr(45))
-                With CType(Me.mnuViewIconSizeMain.DropDownItems.Item(Me.mnuViewIconSizeMain.DropDownItems.Count - 1), ToolStripMenuItem)
-                    .Name = "mnuIconSize_" + i.ToString
+                ' k counts the sizes found so far; an entry is added only when the menu holds
+                ' fewer than k entries, so a second run reuses the entries.
+                If Me.mnuViewIconSizeMain.DropDownItems.Count < k Then Me.mnuViewIconSizeMain.DropDownItems.Add(Chr(45))
+                With CType(Me.mnuViewIconSizeMain.DropDownItems.Item(k - 1), ToolStripMenuItem)
+                    .Name = StringTable.GetString(20924) + i.ToString
+                    RemoveHandler .Click, AddressOf Me.SetIconSize
                     AddHandler .Click, AddressOf Me.SetIconSize
                     .Text = strTMP
                     .Checked = False
                     ' The size whose index matches the stored default is applied at once.
-                    If i = PathTracker.ReadSetting(StringTable.GetString(12017), "ListView.IconSize.Default", AppState.SearchPattern) Then SetIconSize(Me.mnuViewIconSizeMain.DropDownItems.Item(Me.mnuViewIconSizeMain.DropDownItems.Count - 1), New EventArgs)
+                    If i = PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(20957), AppState.SearchPattern) Then SetIconSize(Me.mnuViewIconSizeMain.DropDownItems.Item(k - 1), New EventArgs)
                 End With
 
                 k += 1
@@ -86,7 +93,7 @@ Partial Public Class frmMain
 
         ' set left position of listview column headers
         For i = 1 To 3
-            Me.Controls("ctrlMainSplit").Controls("Splitcontainer3").Controls("lblHeader_" + i.ToString).Left = j + 10
+            lblValues(i - 1).Left = j + 10
         Next i
         Me.mnuEditMan.Text = CStr(tlsLeft_EditMan.ToolTipText)
         Me.mnuID3Data1.Text = CStr(Me.mnuContext_ID3Data.Text)
@@ -99,11 +106,11 @@ Partial Public Class frmMain
         Me.tlsMain_lstApplyTo.ToolTipText = DialogHelper.GetText(StringTable.GetString(21029), "Apply.To.ToolTip")
         ControlHelper.FillComboBox((Me.tlsMain_lstApplyTo), Replace(mnuDelList1.Text + " or " + mnuDelList2.Text + " or " + mnuDelList3.Text, StringTable.GetString(11008), "", 1, -1, CompareMethod.Binary), 1)
 
-        Me.hlpProvider1.HelpNamespace = (AppState.FileExtension + "\" + AppState.NameSuffix + StringTable.GetString(21076))
+        Me.hlpProvider1.HelpNamespace = (AppState.FileExtension + StringTable.GetString(21065) + AppState.NameSuffix + StringTable.GetString(21076))
         Me.stbMain.Items(StringTable.GetString(6457)).Text = AppState.ColumnTitles(1)
-        ' The three values are passed in this order: items in the list, added files and changed
-        ' names.
-        Me.stbMain.Items(StringTable.GetString(6457)).Text = ControlHelper.FormatText(Me.stbMain.Items(StringTable.GetString(6457)).Text, New Object() {CStr(Me.lstFiles.Items.Count), Me.intAddedFilesCounter.ToString, Me.ChangedNameCount.ToString})
+        ' The three values are passed in this order, as refreshPreview does: items in the list,
+        ' folders and changed names.
+        Me.stbMain.Items(StringTable.GetString(6457)).Text = ControlHelper.FormatText(Me.stbMain.Items(StringTable.GetString(6457)).Text, New Object() {CStr(Me.lstFiles.Items.Count), Me.FolderCount.ToString, Me.ChangedNameCount.ToString})
     End Sub
 
     Private Sub LoadPreviewImages()
@@ -128,15 +135,15 @@ Partial Public Class frmMain
                 End Try
             End If
             ' In details view, or with no icon size, the dummy list is attached so every item's
-            ' key can be set to "dummy", column 0 is collapsed, and then both lists are detached.
-            ' This runs only while a large image list is attached.
+            ' key can be set to the placeholder (key 20087), column 0 is collapsed, and then both
+            ' lists are detached. This runs only while a large image list is attached.
             If mnuViewDetails.Checked = True Or CurrentIconSize = 0 Then
                 If Not IsNothing(Me.lstFiles.LargeImageList) Then
                     Dim k As Integer
                     Me.lstFiles.SmallImageList = Me.imgListPreviewDummy
                     Me.lstFiles.LargeImageList = Me.imgListPreviewDummy
                     For k = 0 To CInt(Me.lstFiles.Items.Count - 1)
-                        Me.lstFiles.Items(k).ImageKey = "dummy"
+                        Me.lstFiles.Items(k).ImageKey = StringTable.GetString(20087)
                     Next k
                     Me.lstFiles.Columns(CInt(0)).Width = 0
                     Me.lstFiles.SmallImageList = Nothing
@@ -149,7 +156,7 @@ Partial Public Class frmMain
                     Me.lstFiles.SmallImageList = Me.imgListPreview
                     Me.lstFiles.LargeImageList = Me.imgListPreview
                 End If
-                Me.lstFiles.Items(i).ImageKey = CStr(IIf(blnError = False, strKey, "dummy")).ToString
+                Me.lstFiles.Items(i).ImageKey = CStr(IIf(blnError = False, strKey, StringTable.GetString(20087))).ToString
             End If
         Next i
     End Sub
@@ -178,7 +185,7 @@ Partial Public Class frmMain
         ' The chosen action is stored on the split button.
         Me.tlsMain_DelList.Tag = strDelListAction
         Select Case strDelListAction
-            Case "DelList_All"
+            Case StringTable.GetString(13500)
                 ' With no changed names, dlgMsg keeps its default value (neither Yes nor Cancel),
                 ' so the list is cleared without committing.
                 If Me.ChangedNameCount > 0 Then dlgMsg = CType(MsgBox(DialogHelper.GetText(StringTable.GetString(1524), "One.ormore.recordings.from.your.list.will.be.deleted" + vbNewLine + "Do.you.really.want.to.take.these.changes.now." + vbNewLine + vbNewLine + vbNewLine + "Click.No.to.delete.the.single.items.one.by.one"), MsgBoxStyle.Question Or MsgBoxStyle.YesNoCancel Or MsgBoxStyle.DefaultButton3, DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(21128))), MsgBoxResult)
@@ -186,8 +193,8 @@ Partial Public Class frmMain
                 If dlgMsg = MsgBoxResult.Yes Then ChangeHistory.Commit(-1)
                 Me.lstFiles.Items.Clear()
 
-            Case "DelList_Selected", "DelList_Unselected"
-                blnTMP = strDelListAction = "DelList_Selected"
+            Case StringTable.GetString(13540), StringTable.GetString(13580)
+                blnTMP = strDelListAction = StringTable.GetString(13540)
                 ' No is the default, so items are removed without committing when none of the
                 ' affected items has a pending change.
                 dlgMsg = MsgBoxResult.No
@@ -216,7 +223,7 @@ Partial Public Class frmMain
                 Loop
                 Me.lstFiles.EndUpdate()
 
-            Case "DelList_Changed"
+            Case StringTable.GetString(13620)
                 ' With no changed names there is nothing to remove, so the handler ends here and
                 ' the label and preview are not refreshed.
                 If Me.ChangedNameCount > 0 Then dlgMsg = CType(MsgBox(DialogHelper.GetText(StringTable.GetString(1524), "One.ormore.recordings.from.your.list.will.be.deleted" + vbNewLine + "Do.you.really.want.to.take.these.changes.now." + vbNewLine + vbNewLine + vbNewLine + "Click.No.to.delete.the.single.items.one.by.one"), MsgBoxStyle.Question Or MsgBoxStyle.YesNoCancel Or MsgBoxStyle.DefaultButton3, DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(21128))), MsgBoxResult) Else Exit Sub
@@ -231,7 +238,7 @@ Partial Public Class frmMain
                     End If
                 Loop
 
-            Case "DelList_Unchanged"
+            Case StringTable.GetString(13660)
                 i = 0
                 Do While i < Me.lstFiles.Items.Count
                     If Me.lstFiles.Items(i).SubItems(2).Text = Me.lstFiles.Items(i).SubItems(3).Text Then Me.lstFiles.Items.RemoveAt(i) Else i += 1
@@ -262,7 +269,9 @@ Partial Public Class frmMain
             Do While _isBusy2
                 Application.DoEvents()
             Loop
-            If Me.lstFiles.Items(i).SubItems(6).Text.ToLower = StringTable.GetString(21163) Then
+            ' An empty EXIF column is not loaded yet; Resolve writes the date, or key 21163's text
+            ' when the file has none.
+            If Me.lstFiles.Items(i).SubItems(6).Text = "" Then
                 Dim tmpStr As String = NameResolver.Resolve(i)
             End If
             Application.DoEvents()
@@ -273,7 +282,7 @@ Partial Public Class frmMain
         Dim strName As String = ""
 
         ' Both collections are rebuilt on each call, so earlier contents are dropped.
-        _fileCollection = New Collection
+        aodFilesSelected = New Collection
         _nameIndex = New SortedList
         Dim i As Integer = 0
         Dim lviTMP As ListViewItem
@@ -300,7 +309,7 @@ Partial Public Class frmMain
                 ' SortedList.Add throws on a duplicate key, so in mode -1 item names must be
                 ' unique; the other modes append the item index to keep keys distinct.
                 _nameIndex.Add(strName, CType(i, Integer))
-                CollectionBuilder.AddItem(_fileCollection, strName, (i.ToString))
+                CollectionBuilder.AddItem(aodFilesSelected, strName, (i.ToString))
             End If
 
             lviTMP = Nothing

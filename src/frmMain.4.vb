@@ -428,14 +428,14 @@ Partial Public NotInheritable Class frmMain
     End Sub
 
     ''' <summary>
-    ''' This handles bgwPreview and runs LoadPreviewImages on the UI thread through Invoke.
+    ''' This handles bgwPreview and runs LoadPreviewImages on the UI thread through Invoke. The
+    ''' worker thread only waits, and errors are ignored.
     ''' </summary>
     Private Sub ExifWorkerDoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgwPreview.DoWork
 
         Try
             Dim m As Object = Me.Invoke(New ExifCallback(AddressOf Me.LoadPreviewImages))
         Catch ex As Exception
-            ExifWorkerDoWork(Nothing, Nothing)
         End Try
 
     End Sub
@@ -449,7 +449,7 @@ Partial Public NotInheritable Class frmMain
 
     End Sub
 
-    Private Sub OnFormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Overloads Sub OnFormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
         ' CancelAsync only requests cancellation and does not wait for the workers.
         Me.bgwEXIFDates.CancelAsync()

@@ -15,8 +15,8 @@ Partial Public NotInheritable Class frmMain
     '==================================================
     Private Sub SaveStateOnClose(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
-        ' Holds the loop counter and also the answer from the message boxes, so its value
-        ' carries over between the two.
+        ' Holds the loop counter and also the answer from the message boxes; it is reset before
+        ' each question, so no value carries over.
         Dim lngCounter As Integer                    'general counter and answer of message-box
         Dim strMessage As String                     'message from message-box
         Dim strTitle As String                       'title of message-box
@@ -110,9 +110,9 @@ Partial Public NotInheritable Class frmMain
             strValue = CheckStateConverter.ToFlag(mnuGridLines.Checked).ToString
             Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SearchPattern)
 
-            ' lngCounter still holds 9 from the column loop, so when this question is not
-            ' asked it matches neither vbCancel (2) nor vbYes (6). Closing then goes on
-            ' without stopping the recording.
+            ' When this question is not asked, 0 matches neither vbCancel (2) nor vbYes (6).
+            ' Closing then goes on without stopping the recording.
+            lngCounter = 0
             If FormatOptions.Width = 1 Or FormatOptions.Width = 2 Then
                 strSection = StringTable.GetString(1524)
                 strKey = StringTable.GetString(21478)
@@ -128,9 +128,10 @@ Partial Public NotInheritable Class frmMain
 
             'Cancel exit?
             If lngCounter = vbCancel Then
-                ' Leaving here skips every setting below and the Flush at the end, although
-                ' the window and column values above were already passed to SaveValue.
+                ' Leaving here skips every setting below; the window and column values above
+                ' were already passed to SaveValue, so they are flushed now.
                 e.Cancel = True
+                Call PathTracker.Flush(AppState.SearchPattern)
             End If
             If e.Cancel = True Then
                 Exit Sub
@@ -142,6 +143,7 @@ Partial Public NotInheritable Class frmMain
             End If
 
             'ask for saving changed names
+            lngCounter = 0
             If ChangedNameCount > 0 Then
                 strSection = StringTable.GetString(1524)
                 strKey = StringTable.GetString(21238)
@@ -156,6 +158,7 @@ Partial Public NotInheritable Class frmMain
             'Cancel exit?
             If lngCounter = vbCancel Then
                 e.Cancel = True
+                Call PathTracker.Flush(AppState.SearchPattern)
             End If
             If e.Cancel = True Then
                 Exit Sub

@@ -146,7 +146,10 @@ Partial Public NotInheritable Class frmMain
                                 , MsgBoxStyle.Critical _
                                 , DialogHelper.Translation(StringTable.GetString(1524) _
                                 , StringTable.GetString(21893)))
+        End Select
 
+        ' Expired or expiring today: frmInfo lets the user enter a licence first.
+        If SessionState.ProcessedCount = -2 Or SessionState.ProcessedCount = 0 Then
                 frmDialog = New frmInfo()
                 frmDialog.ShowDialog()
                 frmDialog.Dispose()
@@ -154,7 +157,7 @@ Partial Public NotInheritable Class frmMain
                 ' Registration is checked again after the dialog, so anything changed there
                 ' decides whether startup continues.
                 SessionState.ProcessedCount = SessionState.CheckRegistration()
-        End Select
+        End If
 
         ' Only 25 and -1 let startup go on. Any other value shows and closes the form, then End
         ' stops the process at once, so no later step of this method runs.
@@ -190,18 +193,6 @@ Partial Public NotInheritable Class frmMain
         If Me.tlsMain_DelList.Tag.ToString = "" Then Me.tlsMain_DelList.Tag = StringTable.GetString(13500)
         Me.tlsMain_TakeChanges.Tag = PathTracker.ReadKey(StringTable.GetString(12017), StringTable.GetString(18222), AppState.SearchPattern)
         If Me.tlsMain_TakeChanges.Tag.ToString = "" Then Me.tlsMain_TakeChanges.Tag = StringTable.GetString(14088)
-
-        i = PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21635), AppState.SearchPattern)
-        ' A stored index with no matching sorting menu item raises an error that is ignored here,
-        ' so startup continues with the current order. A stored 0 or -1 resets the sort.
-        Try
-            If i > 0 Then
-                Me.SortByColumn(Me.mnuViewSorting.DropDownItems(i), DirectCast(Nothing, System.EventArgs))
-            Else
-                Me.ResetSort(Nothing, Nothing)
-            End If
-        Catch perr
-        End Try
 
         Dim sView As String
         sView = PathTracker.ReadKey(StringTable.GetString(12017), StringTable.GetString(21369), AppState.SearchPattern)
@@ -266,6 +257,20 @@ Partial Public NotInheritable Class frmMain
 
         additionalSettings()
         Call FormatOptions.SetExtraMenuChecks()
+
+        ' The sort is restored only now, because additionalSettings creates the sorting entries.
+        i = PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21635), AppState.SearchPattern)
+        ' A stored index with no matching sorting menu item raises an error that is ignored here,
+        ' so startup continues with the current order. A stored 0 or -1 resets the sort.
+        Try
+            If i > 0 Then
+                Me.SortByColumn(Me.mnuViewSorting.DropDownItems(i), DirectCast(Nothing, System.EventArgs))
+            Else
+                Me.ResetSort(Nothing, Nothing)
+            End If
+        Catch perr
+        End Try
+
         refreshPreview()
 
         'Ok part two of the command line parsing.
@@ -275,8 +280,8 @@ Partial Public NotInheritable Class frmMain
         ReDim arrCmdLine(0)
 
 
-        Call RecentFiles.CommandLineArgs(arrCmdLine)
-        Call RecentFiles.LoadFilesFromCMD(arrCmdLine)
+        Call CommandLine.CommandLineArgs(arrCmdLine)
+        Call CommandLine.LoadFilesFromCMD(arrCmdLine)
 
         ' Registration is read a third time because loading command-line files comes between this
         ' check and the earlier one.
@@ -325,18 +330,18 @@ Partial Public NotInheritable Class frmMain
             ' example, version 3.2.15 gives "3215", which becomes 3215. The concatenation must fit
             ' an Int32.
             BuildNumber = (AppHost.AssemblyInfo.Info.Version.Major.ToString & AppHost.AssemblyInfo.Info.Version.Minor.ToString & AppHost.AssemblyInfo.Info.Version.Build.ToString)
-            ' Only the first character and the last two characters of the stored install marker
-            ' are kept. For example, "2.0.15" gives "215". The result must parse as a Short at the
-            ' next CShort.
-            sInstall = Microsoft.VisualBasic.Left(sInstall, 1) & Microsoft.VisualBasic.Right(sInstall, 2)
+            ' The stored install marker is (Major - 1), key 21350, Revision, key 22025, then Minor
+            ' and Build (written below). Major, Minor and Build are put together again the way
+            ' BuildNumber is: for version 3.2.15 the marker starts with 2 and ends with "215",
+            ' which gives "3215". A marker without both separators counts as missing.
+            If InStr(sInstall, StringTable.GetString(21350)) > 1 And InStr(sInstall, StringTable.GetString(22025)) > 0 Then sInstall = CStr(CLng(Microsoft.VisualBasic.Left(sInstall, InStr(sInstall, StringTable.GetString(21350)) - 1)) + 1) & Mid(sInstall, InStrRev(sInstall, StringTable.GetString(22025)) + Len(StringTable.GetString(22025))) Else sInstall = ""
 
             If sInstall = "" Then sInstall = StringTable.GetString(21679)
-            sInstall = CStr(CShort(sInstall) + 100)
 
-            If sExpiryDate = "" Or (CShort(sInstall) < BuildNumber) Then
+            If sExpiryDate = "" Or (CLng(sInstall) < BuildNumber) Then
 
                 ' The period is stamped from today when no expiry is stored, or when the stored
-                ' install value plus 100 is below the current build number.
+                ' install version is below the current one.
                 Call PathTracker.WriteKey(StringTable.GetString(12017) _
                                              , StringTable.GetString(22011), 270879 - CLng(Now.ToOADate) _
                                              , AppState.SearchPattern)

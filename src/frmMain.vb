@@ -22,19 +22,24 @@ Partial Public NotInheritable Class frmMain
     ''' </summary>
     Friend _itemCount, ChangedNameCount, _listIndex As Integer
     ''' <summary>
-    ''' These reference fields start as Nothing, and any member access before one is assigned throws
-    ''' NullReferenceException.
+    ''' lstFichiers is a hidden ListBox, never placed on the form, that frmOpenPower fills with the
+    ''' paths to load. The other reference fields start as Nothing, and any member access before one
+    ''' is assigned throws NullReferenceException.
     ''' </summary>
-    Friend _fileListBox As ListBox
+    Friend lstFichiers As New ListBox
     ''' <summary>
     ''' The non-generic SortedList keeps its keys in sorted order. Add throws on a Nothing key or a
     ''' key already present. Keys must be comparable with each other, so mixing key types throws
     ''' once two of them are compared.
     ''' </summary>
     Friend _nameIndex As SortedList
-    Friend _fileCollection As Collection
+    Friend aodFilesSelected As Collection
     Private CurrentIconSize As Integer
     Private _currentItem As ListViewItem
     Private _configuredPath As String
+    ''' <summary>
+    ''' Name of the row the drop marker was last drawn at while dragging.
+    ''' </summary>
+    Private _pendingText As String = ""
 #End Region
 End Class

@@ -10,7 +10,7 @@ Public NotInheritable Class frmOpenPower
     '------------------------------------------------------------------------------------------
     '	VARIABLES PRIVEES
     '------------------------------------------------------------------------------------------
-    Private mstrHelpFileName As String = AppState.NameSuffix & "Add.png"
+    Private mstrHelpFileName As String = AppState.NameSuffix & StringTable.GetString(21076)
     ''' <summary>
     ''' Path currently listed in lvwFiles, with its trailing backslash, or "" when the drive list is
     ''' shown. FillCmbPathSel and the combo handler compare against it to skip reloading the same
@@ -76,7 +76,7 @@ Public NotInheritable Class frmOpenPower
         Else
             ' On ajoute le dossier parent
             Me.lvwFiles.Items.Add( _
-                Strings.Left(PathRoot, InStrRev(ControlHelper.RemoveBackslash(PathRoot), "\")), _
+                Strings.Left(PathRoot, InStrRev(ControlHelper.RemoveBackslash(PathRoot), IO.Path.DirectorySeparatorChar)), _
                     "..", _
                     "FolderUp.ico")
             ' In this branch item 0 is always the ".." entry. The hidden lblFolderUp only carries
@@ -279,13 +279,13 @@ Public NotInheritable Class frmOpenPower
                     cintImageComboFolderGroup _
                 ))
 
-            ' On ajoute les dossiers du chemin sélectionné sous son disque
-            If Microsoft.VisualBasic.Left(PathSelected, 3).ToUpper = drLoop.Name.ToUpper Then
+            ' On ajoute les dossiers du chemin sélectionné sous son disque (its root: "C:\" or "/")
+            If PathSelected <> "" AndAlso String.Compare(IO.Path.GetPathRoot(PathSelected), drLoop.Name, True) = 0 Then
 
                 ' For C:\Data\Sub\ (length 12), the first pass gives "Data", key C:\Data\, level
                 ' 2. The second pass gives "Sub", key C:\Data\Sub\, level 3, with the open-folder
                 ' icon because ChildPos = 12.
-                Dim ParentPos As Integer = 4
+                Dim ParentPos As Integer = drLoop.Name.Length + 1
                 Dim ChildPos As Integer
                 Dim strFolder As String
                 Dim ImageFolder As String
@@ -293,7 +293,7 @@ Public NotInheritable Class frmOpenPower
 
                 Do
                     Level += 1
-                    ChildPos = InStr(ParentPos, PathSelected, "\")
+                    ChildPos = InStr(ParentPos, PathSelected, IO.Path.DirectorySeparatorChar)
                     If ChildPos = 0 Then
                         Exit Do
                     End If
@@ -328,7 +328,8 @@ Public NotInheritable Class frmOpenPower
             Dim intCmbPathLoop As Integer
             ' On sélectionne l'élément voulu dans le combobox
             For intCmbPathLoop = 0 To cmbPathSel.Items.Count - 1
-                If CType(cmbPathSel.Items(intCmbPathLoop), clsImageComboItem).Key.ToUpper = PathSelected.ToUpper Then
+                ' Paths compare without case only where the file system ignores it (Windows).
+                If String.Equals(CType(cmbPathSel.Items(intCmbPathLoop), clsImageComboItem).Key, PathSelected, If(IO.Path.DirectorySeparatorChar = "\"c, StringComparison.OrdinalIgnoreCase, StringComparison.Ordinal)) Then
                     Exit For
                 End If
             Next
@@ -459,9 +460,10 @@ Public NotInheritable Class frmOpenPower
         For intIncr = 0 To Me.lvwFiles.Items.Count - 1
 
             ' And binds tighter than Or: the item is selected, or "all files" is checked and
-            ' enabled.
+            ' enabled and no subfolder walk from the listed folder follows (that walk takes its
+            ' files).
             If Me.lvwFiles.Items(intIncr).Selected _
-                Or (Me.chkAllFiles.CheckState = CheckState.Checked) And Me.chkAllFiles.Enabled Then
+                Or (Me.chkAllFiles.CheckState = CheckState.Checked) And Me.chkAllFiles.Enabled And Not (Me.chkSubFolders.Enabled And Me.chkSubFolders.CheckState = CheckState.Checked) Then
 
                 Dim strFileItem As String = Me.lvwFiles.Items(intIncr).Name
                 ' -------------------------------------------------------------------
@@ -474,9 +476,10 @@ Public NotInheritable Class frmOpenPower
                 Else
                     ' -------------------------------------------------------------------
                     ' ETAPE 3 On récupère les dossiers pour y inclure tous ses fichiers  
+                    ' (not the ".." entry, nor a drive of the drive list)
                     ' -------------------------------------------------------------------
                     If IO.Directory.Exists(strFileItem) And _
-                        Me.lvwFiles.Items(intIncr).Selected Then lstTemp.Items.Add(strFileItem)
+                        Me.lvwFiles.Items(intIncr).Selected And Me.lvwFiles.Items(intIncr).Text <> ".." And Me.mstrSelRepDefault <> "" Then lstTemp.Items.Add(strFileItem)
 
                 End If
             End If
@@ -705,7 +708,7 @@ Public NotInheritable Class frmOpenPower
                 ' Seuls les fichiers seront sélectionnés...
                 ' L'ajout des dossiers est fait par un traitement récursif.
                 ' ----------------------------------------------------------
-                If Mid(Me.lvwFiles.Items(intIncr).Name, 2, 1) <> ":" Then
+                If Mid(Me.lvwFiles.Items(intIncr).Name, 2, 1) <> ":" And IO.Path.DirectorySeparatorChar = "\"c Then
                     strFiles += (" " & Me.lvwFiles.Items(intIncr).Name & vbLf)
                 Else
                     strFiles += (" " & Me.lvwFiles.Items(intIncr).Text & vbLf)
@@ -750,7 +753,7 @@ Public NotInheritable Class frmOpenPower
     Private Sub lvwFiles_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lvwFiles.KeyDown
 
         Dim intIncr As Integer
-        If e.Control Then
+        If e.Control And Me.lvwFiles.Items.Count > 0 Then
             ' Item 0 is left out and deselected. In a folder it is the ".." entry. In the drive
             ' list it is the first drive.
             Me.lvwFiles.BeginUpdate()
@@ -783,7 +786,7 @@ Public NotInheritable Class frmOpenPower
     ' Add/Change/Remove [formulaire]
     ' ************************************************************
     Private Sub tlsFilter_Add_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tlsFilter_Add.Click
-        Dim strFilter As String = InputBox("Filter (ex: *.txt) :", "", "", -1, -1)
+        Dim strFilter As String = InputBox(Me.lblType.Text, Me.tlsFilter_Add.Text, "", -1, -1)
         If strFilter <> "" Then
             Me.lstFilters.Items.Add(strFilter, True)
         End If
@@ -791,7 +794,7 @@ Public NotInheritable Class frmOpenPower
 
     Private Sub tlsFilter_Edit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tlsFilter_Edit.Click
 
-        Dim strFilter As String = InputBox("Filter (ex: *.txt) :", "", Me.lstFilters.SelectedItem.ToString, -1, -1)
+        Dim strFilter As String = InputBox(Me.lblType.Text, Me.tlsFilter_Edit.Text, Me.lstFilters.SelectedItem.ToString, -1, -1)
         If strFilter <> "" Then
             Dim intItemPos As Integer = Me.lstFilters.SelectedIndex
             ' Removing and inserting keeps the position. SetItemChecked then raises ItemCheck,

@@ -32,7 +32,7 @@ Public Class frmSelAction
         ' form, resets button mode and closes without touching any file.
         If SessionState.ProcessedCount = -1 And Me.Tag.ToString = StringTable.GetString(21267) Then
             Dim answer As MsgBoxResult = MsgBox(DialogHelper.GetLanguageText(StringTable.GetString(1524), StringTable.GetString(8102)), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, DialogHelper.GetLanguageText(StringTable.GetString(1524), StringTable.GetString(6318)))
-            AppState.MainForm.tlsMain_TakeChanges.Tag = StringTable.GetString(14119)
+            AppState.MainForm.tlsMain_TakeChanges.Tag = StringTable.GetString(14088)
             ControlHelper.SetButtonMode(Me, Me.Name, 1)
             Me.Close()
             Return

@@ -49,13 +49,16 @@ Partial Public NotInheritable Class frmMain
                     Dim r As Rectangle = objTempLVI.GetBounds(ItemBoundsPortion.Entire)
 
                     ' The item is removed before it is inserted again, because a ListViewItem can
-                    ' be in the list only once and Insert throws while it is still present.
+                    ' be in the list only once and Insert throws while it is still present. A
+                    ' marker below the moved item moves up one row with the removal, so it is
+                    ' shifted first.
+                    If lstFiles.LineBefore > _currentItem.Index Then lstFiles.LineBefore -= 1
+                    If lstFiles.LineAfter >= _currentItem.Index Then lstFiles.LineAfter -= 1
                     lstFiles.Items.Remove(_currentItem)
 
 
                     ' A LineBefore of -1 means no marker is set, so the drop goes after LineAfter
-                    ' instead. Both indexes are used after the removal, so they apply to the
-                    ' shortened list.
+                    ' instead.
                     If lstFiles.LineBefore > -1 Then
                         lstFiles.Items.Insert(lstFiles.LineBefore, _currentItem)
                     Else
@@ -80,8 +83,9 @@ Partial Public NotInheritable Class frmMain
         End If
 
         ' Cleared after every mouse-up in Details view, so a later release cannot move a stale
-        ' item.
+        ' item and the next drag draws its marker again.
         _currentItem = Nothing
+        _pendingText = ""
     End Sub
 
     Private Sub CopyFileName(ByVal e As Object, _
@@ -161,10 +165,9 @@ Partial Public NotInheritable Class frmMain
     End Sub
 
     ''' <summary>
-    ''' Also wired to MouseHover, so pointing at the menu is enough to raise the prompt. Once
-    ''' preview mode is on, it never asks again.
+    ''' Once preview mode is on, it never asks again.
     ''' </summary>
-    Public Sub mnuExperts_Click(eventSender As Object, eventArgs As System.EventArgs) Handles mnuExperts.MouseHover, mnuExperts.Click
+    Public Sub mnuExperts_Click(eventSender As Object, eventArgs As System.EventArgs) Handles mnuExperts.Click
 
         If Not AppState.PreviewEnabled Then
             If MsgBox(DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(22072)) & _
@@ -270,8 +273,9 @@ Partial Public NotInheritable Class frmMain
         ' state.
         tlsMain_ImgPreview.Checked = mnuImgPreview.Checked
 
-        ' A new preview form is created each time preview is turned on. The off branch closes and
-        ' disposes the one created here.
+        ' A new preview form is created each time preview is turned on. The off branch closes the
+        ' one created here; closing a modeless form disposes it, and its FormClosed handler sets
+        ' PreviewForm to Nothing.
         If mnuImgPreview.Checked Then
 
             AppState.PreviewForm = New frmPreview
@@ -280,7 +284,6 @@ Partial Public NotInheritable Class frmMain
         Else
 
             AppState.PreviewForm.Close()
-            AppState.PreviewForm.Dispose()
 
         End If
 
@@ -309,7 +312,7 @@ Partial Public NotInheritable Class frmMain
 
     Public Sub mnuNewNamesFromFile_Click(eventSender As Object, eventArgs As System.EventArgs) Handles mnuNewNamesFromFile.Click
 
-        SessionState.ProcessedCount = SessionState.xmlLoadDictFromXML()
+        SessionState.ProcessedCount = SessionState.CheckRegistration()
         Dim objFormNewNamesFromFile As frmNewNamesFromFile = New frmNewNamesFromFile
         Dim objResult As DialogResult
         objResult = objFormNewNamesFromFile.ShowDialog()
@@ -353,7 +356,7 @@ Partial Public NotInheritable Class frmMain
 
     Public Sub mnuPictureIndex_Click(sender As System.Object, e As System.EventArgs) Handles mnuPictureIndex.Click
 
-        SessionState.ProcessedCount = SessionState.xmlLoadDictFromXML()
+        SessionState.ProcessedCount = SessionState.CheckRegistration()
         Dim objFrmPictureIndex As frmPictureIndex = New frmPictureIndex
         Dim objResult As DialogResult
         objResult = objFrmPictureIndex.ShowDialog()
@@ -420,9 +423,9 @@ Partial Public NotInheritable Class frmMain
 
     Public Sub mnuRename01_Click(sender As System.Object, e As System.EventArgs) Handles mnuRename01.Click, tlsMain_Rename01.Click
 
-        ' Each rename dialog reloads the dictionary first, so every one opens with a freshly set
+        ' Each rename dialog checks the registration first, so every one opens with a freshly set
         ' ProcessedCount.
-        SessionState.ProcessedCount = SessionState.xmlLoadDictFromXML()
+        SessionState.ProcessedCount = SessionState.CheckRegistration()
         AppState.NumberForm = New frmNumber
         Dim objResult As DialogResult = AppState.NumberForm.ShowDialog()
         AppState.NumberForm.Dispose()
@@ -431,7 +434,7 @@ Partial Public NotInheritable Class frmMain
 
     Public Sub mnuRename02_Click(sender As System.Object, e As System.EventArgs) Handles mnuRename02.Click, tlsMain_Rename02.Click
 
-        SessionState.ProcessedCount = SessionState.xmlLoadDictFromXML()
+        SessionState.ProcessedCount = SessionState.CheckRegistration()
         Dim objFormRenumber As frmRenumber = New frmRenumber
         Dim objResult As DialogResult = objFormRenumber.ShowDialog()
         objFormRenumber.Dispose()
@@ -440,7 +443,7 @@ Partial Public NotInheritable Class frmMain
 
     Public Sub mnuRename03_Click(sender As System.Object, e As System.EventArgs) Handles mnuRename03.Click, tlsMain_Rename03.Click
 
-        SessionState.ProcessedCount = SessionState.xmlLoadDictFromXML()
+        SessionState.ProcessedCount = SessionState.CheckRegistration()
         Dim objFrmFileExtension As frmFileExtension = New frmFileExtension
         Dim objResult As DialogResult
         objResult = objFrmFileExtension.ShowDialog()
@@ -450,7 +453,7 @@ Partial Public NotInheritable Class frmMain
 
     Public Sub mnuRename04_Click(sender As System.Object, e As System.EventArgs) Handles mnuRename04.Click, tlsMain_Rename04.Click
 
-        SessionState.ProcessedCount = SessionState.xmlLoadDictFromXML()
+        SessionState.ProcessedCount = SessionState.CheckRegistration()
         Dim objFormRename04 As frmULCase = New frmULCase
         Dim objResult As DialogResult
         objResult = objFormRename04.ShowDialog()
@@ -460,7 +463,7 @@ Partial Public NotInheritable Class frmMain
 
     Public Sub mnuRename05_Click(sender As System.Object, e As System.EventArgs) Handles mnuRename05.Click, tlsMain_Rename05.Click
 
-        SessionState.ProcessedCount = SessionState.xmlLoadDictFromXML()
+        SessionState.ProcessedCount = SessionState.CheckRegistration()
         Dim objFormPrefixSuffix As frmPrefixSuffix = New frmPrefixSuffix
         Dim objResult As DialogResult
         objResult = objFormPrefixSuffix.ShowDialog()
@@ -470,7 +473,7 @@ Partial Public NotInheritable Class frmMain
 
     Public Sub mnuRename06_Click(sender As System.Object, e As System.EventArgs) Handles mnuRename06.Click, tlsMain_Rename06.Click
 
-        SessionState.ProcessedCount = SessionState.xmlLoadDictFromXML()
+        SessionState.ProcessedCount = SessionState.CheckRegistration()
         Dim objFormReplace As frmReplace = New frmReplace
         Dim objResult As DialogResult
         objResult = objFormReplace.ShowDialog()
@@ -480,7 +483,7 @@ Partial Public NotInheritable Class frmMain
 
     Public Sub mnuRename07_Click(sender As System.Object, e As System.EventArgs) Handles mnuRename07.Click, tlsMain_Rename07.Click
 
-        SessionState.ProcessedCount = SessionState.xmlLoadDictFromXML()
+        SessionState.ProcessedCount = SessionState.CheckRegistration()
         AppState.InsertForm = New frmInsert
         Dim objResult As DialogResult = AppState.InsertForm.ShowDialog()
         AppState.InsertForm.Dispose()
@@ -489,7 +492,7 @@ Partial Public NotInheritable Class frmMain
 
     Public Sub mnuRename08_Click(sender As System.Object, e As System.EventArgs) Handles mnuRename08.Click, tlsMain_Rename08.Click
 
-        SessionState.ProcessedCount = SessionState.xmlLoadDictFromXML()
+        SessionState.ProcessedCount = SessionState.CheckRegistration()
         Dim objFormMove As frmMove = New frmMove
         Dim objResult As DialogResult
         objResult = objFormMove.ShowDialog()
@@ -499,7 +502,7 @@ Partial Public NotInheritable Class frmMain
 
     Public Sub mnuRename09_Click(sender As System.Object, e As System.EventArgs) Handles mnuRename09.Click, tlsMain_Rename09.Click
 
-        SessionState.ProcessedCount = SessionState.xmlLoadDictFromXML()
+        SessionState.ProcessedCount = SessionState.CheckRegistration()
         Dim objFormRename09 As frmDateTime = New frmDateTime
         Dim objResult As DialogResult
         objResult = objFormRename09.ShowDialog()
@@ -509,7 +512,7 @@ Partial Public NotInheritable Class frmMain
 
     Public Sub mnuRename10_Click(sender As System.Object, e As System.EventArgs) Handles mnuRename10.Click, tlsMain_Rename10.Click
 
-        SessionState.ProcessedCount = SessionState.xmlLoadDictFromXML()
+        SessionState.ProcessedCount = SessionState.CheckRegistration()
         Dim objFormRename10 As frmTrim = New frmTrim
         Dim objResult As DialogResult
         objResult = objFormRename10.ShowDialog()
@@ -519,7 +522,7 @@ Partial Public NotInheritable Class frmMain
 
     Public Sub mnuRename99_Click(sender As System.Object, e As System.EventArgs) Handles mnuRenameStructure.Click, tlsMain_Rename99.Click
 
-        SessionState.ProcessedCount = SessionState.xmlLoadDictFromXML()
+        SessionState.ProcessedCount = SessionState.CheckRegistration()
         Dim objFormRename99 As frmNameStructure = New frmNameStructure
         Dim objResult As DialogResult
         objResult = objFormRename99.ShowDialog()

@@ -12,5 +12,170 @@ Namespace Global.App
 
 #End Region
 
+		''' <summary>
+		''' Adds a file, or the files of a folder, as rows of the main list. flag = True also takes
+		''' the files of every subfolder. Rows already in the list are skipped, hidden files are
+		''' taken only when AutoStart (show hidden files) is on, and loading stops when
+		''' SelectedIndex becomes 1 (the cancel button); the caller resets it and refreshes.
+		''' </summary>
+		Public Sub LoadFiles(ByVal path As String, ByVal flag As Boolean)
+			AddPath(path, flag, ListedPaths())
+		End Sub
+
+		''' <summary>
+		''' Standard open: frmOpenStandard picks a file (or several), or with "All" a folder whose
+		''' files are loaded, with its subfolders when that box is ticked.
+		''' </summary>
+		Public Sub loadFiles()
+			Dim objDialog As New frmOpenStandard
+			Dim strPaths As New List(Of String)
+
+			If objDialog.ShowDialog() = DialogResult.OK Then
+				PathTracker.SaveValue(sRegTexts, "b16ChkAllFiles", CInt(objDialog.chkAllFiles.CheckState), AppState.SearchPattern)
+				PathTracker.SaveValue(sRegTexts, "b16ChkSubDlgState", CInt(objDialog.chkSubFolders.CheckState), AppState.SearchPattern)
+				If objDialog.chkAllFiles.CheckState = CheckState.Checked Then
+					strPaths.Add(objDialog.DlgFileName)
+					' A chosen file stands for its folder.
+					If IO.File.Exists(strPaths(0)) Then strPaths(0) = IO.Path.GetDirectoryName(strPaths(0))
+				Else
+					strPaths.AddRange(objDialog.DlgFileNames)
+				End If
+				LoadPathList(strPaths, objDialog.chkAllFiles.CheckState = CheckState.Checked And objDialog.chkSubFolders.CheckState = CheckState.Checked)
+			End If
+			objDialog.Dispose()
+		End Sub
+
+		''' <summary>
+		''' Loads the paths listed in text files, one per line; a relative path is taken from the
+		''' list file's folder and surrounding quotes are dropped.
+		''' </summary>
+		Public Sub loadFromList()
+			Dim strPaths As New List(Of String)
+			Dim strListFile As String
+			Dim strLine As String
+
+			If AppState.MainForm.dlgOpen.ShowDialog() <> DialogResult.OK Then Exit Sub
+			For Each strListFile In AppState.MainForm.dlgOpen.FileNames
+				For Each strLine In IO.File.ReadAllLines(strListFile, System.Text.Encoding.Default)
+					strLine = strLine.Trim.Trim(""""c).Trim
+					If strLine <> "" Then strPaths.Add(IO.Path.Combine(IO.Path.GetDirectoryName(strListFile), strLine))
+				Next
+			Next
+			LoadPathList(strPaths, False)
+		End Sub
+
+		''' <summary>
+		''' Loads the files that frmOpenPower put into MainForm.lstFichiers.
+		''' </summary>
+		Public Sub LoadSelection()
+			Dim strPaths As New List(Of String)
+			Dim objItem As Object
+
+			For Each objItem In AppState.MainForm.lstFichiers.Items
+				strPaths.Add(objItem.ToString)
+			Next
+			LoadPathList(strPaths, False)
+		End Sub
+
+		''' <summary>
+		''' Loads several paths with the cancel button enabled, then refreshes the list.
+		''' </summary>
+		Friend Sub LoadPathList(ByVal paths As List(Of String), ByVal flag As Boolean)
+			Dim objListed As HashSet(Of String) = ListedPaths()
+			Dim strPath As String
+
+			AppState.MainForm.Cursor = Cursors.WaitCursor
+			AppState.MainForm.tlsLeft_CancelAction.Enabled = True
+			For Each strPath In paths
+				AddPath(strPath, flag, objListed)
+				If AppState.SelectedIndex = 1 Then Exit For
+			Next
+			AppState.SelectedIndex = 0
+			AppState.MainForm.tlsLeft_CancelAction.Enabled = False
+			AppState.MainForm.refreshPreview()
+			AppState.MainForm.Cursor = Cursors.Default
+		End Sub
+
+		''' <summary>
+		''' The keys (full paths) of the rows now in the main list.
+		''' </summary>
+		Private Function ListedPaths() As HashSet(Of String)
+			Dim objListed As New HashSet(Of String)(StringComparer.Ordinal)
+			Dim objItem As ListViewItem
+
+			For Each objItem In AppState.MainForm.lstFiles.Items
+				objListed.Add(objItem.Name)
+			Next
+			Return objListed
+		End Function
+
+		Private Sub AddPath(ByVal path As String, ByVal flag As Boolean, ByVal listed As HashSet(Of String))
+			Dim objRows As New List(Of ListViewItem)
+			Dim strFiles() As String
+			Dim strFolder As String
+			Dim i As Integer
+
+			If IO.File.Exists(path) Then
+				AddRow(New IO.FileInfo(path), listed, objRows)
+			ElseIf IO.Directory.Exists(path) Then
+				' An unreadable folder is skipped.
+				Try
+					strFiles = IO.Directory.GetFiles(path)
+				Catch
+					strFiles = New String() {}
+				End Try
+				Array.Sort(strFiles)
+				For i = 0 To strFiles.Length - 1
+					Dim objFile As New IO.FileInfo(strFiles(i))
+					If AppState.AutoStart Or (objFile.Attributes And IO.FileAttributes.Hidden) = 0 Then AddRow(objFile, listed, objRows)
+					' Messages are pumped now and then, so the cancel button can be clicked.
+					If i Mod 100 = 99 Then Application.DoEvents()
+					If AppState.SelectedIndex = 1 Then Exit For
+				Next
+			End If
+			AppState.MainForm.lstFiles.Items.AddRange(objRows.ToArray)
+
+			If flag And IO.Directory.Exists(path) And AppState.SelectedIndex <> 1 Then
+				Try
+					strFiles = IO.Directory.GetDirectories(path)
+				Catch
+					strFiles = New String() {}
+				End Try
+				Array.Sort(strFiles)
+				For Each strFolder In strFiles
+					Application.DoEvents()
+					If AppState.SelectedIndex = 1 Then Exit For
+					If AppState.AutoStart Or (New IO.DirectoryInfo(strFolder).Attributes And IO.FileAttributes.Hidden) = 0 Then AddPath(strFolder, True, listed)
+				Next
+			End If
+		End Sub
+
+		''' <summary>
+		''' One row: Name = full path, 21 subitems, columns 1-5 and 7 filled, the size's number in
+		''' the Tag of column 7, column 9 = the name (the first undo step). Column 6 (EXIF date)
+		''' stays empty until NameResolver fills it.
+		''' </summary>
+		Private Sub AddRow(ByVal file As IO.FileInfo, ByVal listed As HashSet(Of String), ByVal rows As List(Of ListViewItem))
+			Dim objRow As ListViewItem
+			Dim i As Integer
+
+			If Not listed.Add(file.FullName) Then Exit Sub
+			objRow = New ListViewItem("")
+			objRow.Name = file.FullName
+			objRow.SubItems.Add(file.DirectoryName.TrimEnd(IO.Path.DirectorySeparatorChar) & IO.Path.DirectorySeparatorChar)
+			objRow.SubItems.Add(file.Name)
+			objRow.SubItems.Add(file.Name)
+			objRow.SubItems.Add(Format(file.CreationTime, "yyyy-MM-dd HH:mm:ss"))
+			objRow.SubItems.Add(Format(file.LastWriteTime, "yyyy-MM-dd HH:mm:ss"))
+			objRow.SubItems.Add("")
+			objRow.SubItems.Add(Format(file.Length, "#,##0"))
+			objRow.SubItems(7).Tag = file.Length
+			For i = 8 To 20
+				objRow.SubItems.Add("")
+			Next
+			objRow.SubItems(9).Text = file.Name
+			rows.Add(objRow)
+		End Sub
+
 	End Module
 End Namespace

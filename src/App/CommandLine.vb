@@ -1,0 +1,32 @@
+Imports CydeDor
+
+Namespace Global.App
+	''' <summary>
+	''' Files and folders named on the command line, loaded at start-up.
+	''' </summary>
+	Friend Module CommandLine
+
+		''' <summary>
+		''' Fills arr with the command-line arguments after the program's own path; no arguments
+		''' give an empty array.
+		''' </summary>
+		Friend Sub CommandLineArgs(ByRef arr() As String)
+			Dim strArgs() As String = Environment.GetCommandLineArgs()
+			Dim i As Integer
+
+			ReDim arr(strArgs.Length - 2)
+			For i = 1 To strArgs.Length - 1
+				arr(i - 1) = strArgs(i)
+			Next
+		End Sub
+
+		''' <summary>
+		''' Loads each file, or each folder's files, named in arr, and refreshes the list.
+		''' </summary>
+		Friend Sub LoadFilesFromCMD(ByVal arr() As String)
+			If arr.Length = 0 Then Exit Sub
+			FileList.LoadPathList(New List(Of String)(arr), False)
+		End Sub
+
+	End Module
+End Namespace
