@@ -24,7 +24,7 @@ Namespace Global.App
 				If strDate Is Nothing Then strDate = ""
 				strDate = strDate.Trim(ChrW(0), " "c)
 				' EXIF writes "yyyy:MM:dd HH:mm:ss".
-				If Date.TryParseExact(strDate, "yyyy:MM:dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, dtmTaken) Or Date.TryParse(strDate, dtmTaken) Then strDate = Format(dtmTaken, "yyyy-MM-dd HH:mm:ss")
+				If Date.TryParseExact(strDate, "yyyy:MM:dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, dtmTaken) OrElse Date.TryParse(strDate, dtmTaken) Then strDate = Format(dtmTaken, "yyyy-MM-dd HH:mm:ss")
 				If strDate = "" Then strDate = StringTable.GetString(21163)
 				.SubItems(6).Text = strDate
 			End With
