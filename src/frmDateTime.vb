@@ -11,6 +11,7 @@ Public NotInheritable Class frmDateTime
 	Private Shared Forms As New System.Collections.Generic.List(Of System.WeakReference)
 
 	Private m_strHelpName As String
+    Private m_blnFirstActivation As Boolean = True
 
 	Public Sub New()
         MyBase.New()
@@ -57,8 +58,8 @@ Public NotInheritable Class frmDateTime
     Private Sub cmdApply_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdApply.Click
         Dim filetype As Integer
         Dim intchr As String
-        ' This default is passed unchanged when chkReplace is unchecked.
-        Dim rplto As String = "File.fr"
+        ' "" (chkReplace unchecked) keeps the name.
+        Dim rplto As String = ""
         Dim intLoopCounter As Integer
 
         ' This uses the same condition under which Load saved the list with mode 1 for Columns =
@@ -165,6 +166,16 @@ Public NotInheritable Class frmDateTime
     End Sub
     Private Sub frmDateTime_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
 
+        ' The default format is set only when the field is empty, so a format already chosen
+        ' survives reactivation. Setting the text also fires TextChanged, which fills the preview.
+        ' It comes before the automatic OK below, which applies the format.
+        If txtFormat.Text = "" Then
+            txtFormat.Text = StringTable.GetString(2151)
+        End If
+
+        ' The caption prefix and the automatic OK belong to the first activation only.
+        If Not m_blnFirstActivation Then Exit Sub
+        m_blnFirstActivation = False
         Select Case FormatOptions.Columns
             Case 1, 2
                 Me.Text = DialogHelper.GetTranslatedString(StringTable.GetString(2100), StringTable.GetString(2119)) & " " & Me.Text
@@ -176,12 +187,6 @@ Public NotInheritable Class frmDateTime
                     cmdOK_Click(cmdOK, New System.EventArgs())
                 End If
         End Select
-
-        ' The default format is set only when the field is empty, so a format already chosen
-        ' survives reactivation. Setting the text also fires TextChanged, which fills the preview.
-        If txtFormat.Text = "" Then
-            txtFormat.Text = StringTable.GetString(2151)
-        End If
 
     End Sub
     Private Sub frmDateTime_KeyUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp

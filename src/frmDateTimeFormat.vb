@@ -134,9 +134,11 @@ Public NotInheritable Class frmDateTimeFormat
     End Sub
 
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
-        'Ok
-        CType(myParentForm.Controls.Item(App.StringTable.GetString(1928)), ComboBox).SelectedIndex = cmbType.SelectedIndex
-        CType(myParentForm.Controls.Item(App.StringTable.GetString(1615)), TextBox).Text = App.AppState.OperationLists(cmbType.SelectedIndex).Item(lstFormat.SelectedIndex + 1).ToString()
+        'Ok; with no format chosen (an empty list) the parent keeps its own
+        If lstFormat.SelectedIndex > -1 Then
+            CType(myParentForm.Controls.Item(App.StringTable.GetString(1928)), ComboBox).SelectedIndex = cmbType.SelectedIndex
+            CType(myParentForm.Controls.Item(App.StringTable.GetString(1615)), TextBox).Text = App.AppState.OperationLists(cmbType.SelectedIndex).Item(lstFormat.SelectedIndex + 1).ToString()
+        End If
         Me.Close()
 
     End Sub

@@ -2,7 +2,8 @@ Imports App
 
 Public NotInheritable Class frmFileExtension
 
-    Dim strHelpFile As String = AppState.NameSuffix & ""
+    Dim strHelpFile As String = AppState.NameSuffix & "html/dlgfileextension.htm"
+    Dim blnFirstActivation As Boolean = True
 
     Private Sub cmdApply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdApply.Click
         Dim strTemp As String
@@ -51,6 +52,9 @@ Public NotInheritable Class frmFileExtension
         Me.Close()
     End Sub
     Private Sub frmFileExtension_Activated(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
+        ' The caption prefix and the automatic OK belong to the first activation only.
+        If Not blnFirstActivation Then Exit Sub
+        blnFirstActivation = False
         Select Case FormatOptions.Columns
             Case 1, 2
                 Me.Text = DialogHelper.LoadResString("452", "Rename to") & " " & Me.Text

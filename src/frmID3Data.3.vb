@@ -18,7 +18,7 @@ Partial Public NotInheritable Class frmID3Data
             cmdFileBack.Enabled = (_entryIndex > 1)
             cmdFileNext.Enabled = (_entryIndex < _entryCollection.Count)
 
-            ControlHelper.SetButtonVisibility(FileRenamer.GetExtension(Me.txtFile.Text, True).ToLower() = StringTable.GetString(10581), Me.cmdUpdate, Me.cmdCopyData_1, Me.cmdCopyData_2, Me.fraAdditionalInfo, Me.fraID3v1, Me.fraID3v2)
+            ControlHelper.SetButtonVisibility(FileRenamer.GetFileExtension(Me.txtFile.Text, True).ToLower() = StringTable.GetString(10581), Me.cmdUpdate, Me.cmdCopyData_1, Me.cmdCopyData_2, Me.fraAdditionalInfo, Me.fraID3v1, Me.fraID3v2)
 
             ' Files whose extension doesn't match are shown by name only, and their tag data is
             ' never read.

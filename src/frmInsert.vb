@@ -13,7 +13,7 @@ Public Class frmInsert
 
     Public Sub New()
 
-        strF1URL = AppState.NameSuffix & "\" & gstrFR_HELP_FILE & "#InsertInsert"
+        strF1URL = AppState.NameSuffix & "html/dlginsert.htm"
 
         ' This must be True before the first Activated event so the one-time setup there runs.
         blnInitialised = True
@@ -72,10 +72,9 @@ Public Class frmInsert
 
             ndx += 1
         Loop While ndx <= 99
-        ' Setting SelectedIndex to 0 throws ArgumentOutOfRangeException if no entries were read
-        ' into the list.
-        cmbEXIF.SelectedIndex = 0
-        cmbMP3Tag.SelectedIndex = 0
+        ' An empty list (no entries read) keeps no selection.
+        If cmbEXIF.Items.Count > 0 Then cmbEXIF.SelectedIndex = 0
+        If cmbMP3Tag.Items.Count > 0 Then cmbMP3Tag.SelectedIndex = 0
 
     End Sub
 
@@ -231,7 +230,7 @@ Public Class frmInsert
             Select Case FormatOptions.Columns
 
                 Case 0
-                    If AppState.IncludeSubfolders Then Call ControlHelper.subSetFormIconFromImages(Me, Me.Name, 1)
+                    If AppState.IncludeSubfolders Or AppState.CounterStart <> -1 Then Call ControlHelper.subSetFormIconFromImages(Me, Me.Name, 1)
 
                 Case 1, 2
                     Call ControlHelper.subSetFormIconFromImages(Me, CStr(FormatOptions.Priority), 2)
@@ -283,7 +282,7 @@ Public Class frmInsert
 
     Public Sub mnuContextBlank_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) _
      Handles mnuContextBlank.Click
-        txtIns.Text = "XXX"
+        txtIns.Text = StringTable.GetString(13271)
     End Sub
 
     Private Sub opt1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) _

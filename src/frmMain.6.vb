@@ -528,7 +528,7 @@ Partial Public NotInheritable Class frmMain
                 If mnuImgPreview.Checked Then AppState.PreviewForm.loadPreviewImage(.FocusedItem.Name)
 
                 ' ID3 menus are enabled only when the lowercased extension matches exactly.
-                objHasID3 = (FileRenamer.FileExtensions(.FocusedItem.Name, True).ToLower = StringTable.GetString(10581))
+                objHasID3 = (FileRenamer.GetFileExtension(.FocusedItem.Name, True).ToLower = StringTable.GetString(10581))
                 ControlHelper.EnableMenus(objHasID3, mnuContext_ID3Data, mnuID3Data1)
 
             End If

@@ -57,6 +57,9 @@ Public NotInheritable Class frmMove
         ' To, which puts the range at the very end. For "abcdef" with To=4 that is 2, giving
         ' "abefcd". The minimum, 1 - From, puts it at the start.
         HScrollMove.Maximum = (txtFileName.Text.Length - CInt(txtTo.Text)) + HScrollMove.LargeChange - 1
+        ' The offset in txtPos is kept, clamped to the new limits.
+        HScrollMove.Value = Math.Min(Math.Max(CInt(txtPos.Text), HScrollMove.Minimum), HScrollMove.Maximum - HScrollMove.LargeChange + 1)
+        txtPos.Text = CStr(HScrollMove.Value)
         'update the poition boxes and text preview
         OnMovement()
     End Sub
@@ -148,14 +151,15 @@ Public NotInheritable Class frmMove
 
             'this ends initialazation
             OnInit = False
-        End If
-        VScrollFile.Value = AppState.MainForm.lstFiles.FocusedItem.Index + 1
+        ' The rest runs on the first activation only as well, so the caption prefix is added once.
+        ' Without a focused row the first file is shown.
+        If AppState.MainForm.lstFiles.FocusedItem IsNot Nothing Then VScrollFile.Value = AppState.MainForm.lstFiles.FocusedItem.Index + 1
         ' Called directly because setting Value to the value it already has does not raise
         ' ValueChanged, and the shown name must still refresh.
         VScrollFile_ValueChanged(VScrollFile, Nothing)
         Select Case FormatOptions.Columns
             Case 1, 2
-                Text = DialogHelper.GetLocalizedText(StringTable.GetString(2100), StringTable.GetString(2119)) & "s :" & Text
+                Text = DialogHelper.GetLocalizedText(StringTable.GetString(2100), StringTable.GetString(2119)) & StringTable.GetString(2146) & Text
                 'Give the default command button to the most bassic button on the form
                 Dim DummyAsix As Boolean = cmdOK.Focus()
                 If FormatOptions.Columns = 1 Then
@@ -163,6 +167,7 @@ Public NotInheritable Class frmMove
                     cmdOK_Click(cmdOK, New System.EventArgs())
                 End If
         End Select
+        End If
     End Sub
     Private Sub frmMove_KeyUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
 
@@ -183,7 +188,7 @@ Public NotInheritable Class frmMove
         VScrollFile.Maximum = AppState.MainForm.lstFiles.Items.Count + VScrollFile.LargeChange - 1
 
         ' Expects at least one listed file.
-        txtFileName.Text = FileRenamer.ConvexFromFile(AppState.MainForm.lstFiles.Items.Item(0).SubItems(3).Text)
+        txtFileName.Text = FileRenamer.SplitPath(AppState.MainForm.lstFiles.Items.Item(0).SubItems(3).Text)
     End Sub
     Private Sub HScrollMove_ValueChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles HScrollMove.ValueChanged
         txtPos.Text = CStr(HScrollMove.Value)
@@ -212,20 +217,17 @@ Public NotInheritable Class frmMove
 
         'set the text to be the same as the selected.
         'the param is the exact index of the file without the header
-        txtFileName.Text = FileRenamer.ConvexFromFile(AppState.MainForm.lstFiles.Items.Item(VScrollFile.Value - 1).SubItems(3).Text)
+        txtFileName.Text = FileRenamer.SplitPath(AppState.MainForm.lstFiles.Items.Item(VScrollFile.Value - 1).SubItems(3).Text)
 
         Dim DummyAxis As Boolean = txtFileName.Focus()
 
         ' Assigning new text resets the selection, so the previous range is put back before being
-        ' clamped to the new name.
-        txtFileName.SelectionStart = CType(txtFrom.Text, Integer) - 1
+        ' clamped to the new name (the designer's From "0" counts as 1).
+        txtFileName.SelectionStart = Math.Max(CType(txtFrom.Text, Integer) - 1, 0)
         txtFileName.SelectionLength = CType(txtTo.Text, Integer) - CType(txtFrom.Text, Integer) + 1
 
-        'update the poition boxes and text preview
-        HScrollMove.Value = 0
-
-        ' Recomputes the scroll limits for the new name's length with the offset already reset to
-        ' zero.
+        ' Recomputes the scroll limits for the new name's length; the offset (chosen, restored or
+        ' replayed) is kept within them.
         OnSelectionChange()
     End Sub
 End Class

@@ -1,17 +1,14 @@
 Public NotInheritable Class frmNameStructure
 
 #Region "Properties"
-    Private strHelpText As String = App.AppState.NameSuffix & "#" & MyConsts.HELP_ID_NAME_STRUCTURE
+    Private strHelpText As String = App.AppState.NameSuffix & MyConsts.HELP_ID_NAME_STRUCTURE
     ''' <summary>
     ''' While this is True, ValueChanged only updates the file name. It skips the preview while
     ''' LoadItems is still changing the scroll bar and the structure text.
     ''' </summary>
     Private blnIsLoading As Boolean = True
     Private blnIsDragging As Boolean = False
-
-    Private Const EM_CHARFROMPOS = 215
-
-    Private Declare Function SendMessage Lib "user32" Alias "SendMessageA" (ByVal hwnd As IntPtr, ByVal wMsg As Int32, ByVal wParam As Int32, ByVal lParam As Int32) As Long
+    Private blnFirstActivation As Boolean = True
 #End Region
 
 #Region "Initialization"
@@ -26,19 +23,19 @@ Public NotInheritable Class frmNameStructure
 #Region "Sub Routines"
 
     ''' <summary>
-    ''' EM_CHARFROMPOS takes the client point packed as x in the low word and y in the high word,
-    ''' and returns the character index in the low word. For example, x=10 and y=3 give 10 + 3*65536
-    ''' = 196618, and the result is masked with 65535 to keep only the index.
+    ''' The index of the character at screen point (x, y); right of the last character it is the
+    ''' text length, so a drop there appends.
     ''' </summary>
-    Private Function GetFocusedControlMargins(ByVal ctlText As TextBox, ByVal x As Integer, ByVal y As Integer) As Long
+    Private Function GetFocusedControlMargins(ByVal ctlText As TextBox, ByVal x As Integer, ByVal y As Integer) As Integer
         Dim ptTextCord As Point
+        Dim intIndex As Integer
         ' Wandle die Bildschirmkoordinaten in Koordinaten des Clients um
         ptTextCord = ctlText.PointToClient(New Point(x, y))
 
         ' Ermittle, welches Zeichen vom Benutzer angeklickt wurde
-        Return CType(SendMessage(ctlText.Handle(), _
-            EM_CHARFROMPOS, _
-            0, ptTextCord.X + ptTextCord.Y * 65536) And 65535, Long)
+        intIndex = ctlText.GetCharIndexFromPosition(ptTextCord)
+        If intIndex = ctlText.TextLength - 1 AndAlso ptTextCord.X > ctlText.GetPositionFromCharIndex(intIndex).X Then intIndex = ctlText.TextLength
+        Return intIndex
     End Function
 
     Private Sub LoadItems()
@@ -353,6 +350,22 @@ Public NotInheritable Class frmNameStructure
         End Select
     End Sub
 
+    ''' <summary>
+    ''' On replay (Columns 1 or 2) the step's structure is loaded into txtStructure, which Apply
+    ''' uses; with Columns 1 the dialog applies it and closes without user input.
+    ''' </summary>
+    Private Sub frmNameStructure_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Activated
+        If Not blnFirstActivation Then Exit Sub
+        blnFirstActivation = False
+        Select Case App.FormatOptions.Columns
+            Case 1, 2
+                App.ControlHelper.LoadDialogState(Me, CStr(App.FormatOptions.Priority), 2)
+                Me.Text = App.DialogHelper.GetText(App.StringTable.GetString(2100), App.StringTable.GetString(2119)) & App.StringTable.GetString(2146) & Me.Text
+                cmdOK.Focus()
+                If App.FormatOptions.Columns = 1 Then cmdOK_Click(cmdOK, New EventArgs)
+        End Select
+    End Sub
+
     Private Sub frmNameStructure_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         LoadItems()
         ' Loading is finished, react on vscrollfile.value_changed event from now on
@@ -483,18 +496,18 @@ Public NotInheritable Class frmNameStructure
 
         ' Check structure
         If CheckName() Then
-            ' Update Value of format
-            With lstStructures.FocusedItem.SubItems(1)
-                App.FileRenamer.CleanStructure(.Text)
-            End With
+            ' Update Value of format; txtStructure holds the checked structure (the focused row's,
+            ' or the replayed one)
+            App.FileRenamer.CleanStructure(txtStructure.Text)
 
             If App.FormatOptions.Width = 1 Then
                 ' Save structures
-                App.ControlHelper.SaveStructureValues(lstStructures.FocusedItem.SubItems(1).Text)
+                App.ControlHelper.SaveStructureValues(txtStructure.Text)
             End If
         Else
             ' When the check fails, the editor panel is shown so the structure can be corrected in
-            ' place.
+            ' place; its OK then saves the focused row.
+            cmdStructureOK.Tag = MyConsts.ACTION_EDIT
             panMain.Visible = False
             panEdit.Visible = True
             panEdit.BringToFront()
@@ -580,6 +593,7 @@ Public NotInheritable Class frmNameStructure
                         ' reads.
                         .Item(.Count - 1).SubItems.Add(txtStructure.Text)
                         .Item(.Count - 1).Selected = True
+                        lstStructures.FocusedItem = .Item(.Count - 1)
                     End With
                 Case MyConsts.ACTION_EDIT
                     With lstStructures.FocusedItem

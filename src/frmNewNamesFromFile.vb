@@ -3,7 +3,7 @@ Imports App
 
 
 Public Class frmNewNamesFromFile
-    Private strFormHelpfile As String = AppState.NameSuffix & ""
+    Private strFormHelpfile As String = AppState.NameSuffix & "html/dlgnewnamesfromfile.htm"
     Private strSeparator As String
     Private cboNewFileNames() As ComboBox
     Private lblNewFNopt() As Label
@@ -12,7 +12,7 @@ Public Class frmNewNamesFromFile
     ''' <summary>Shows the dialog to select the file, and returns the path to file.</summary>
     Private Function selLocationOfDatabase() As String
         With AppState.MainForm.dlgOpen
-            .Filter = DialogHelper.GetText("frmNewNamesFromFile", "Delimiter Separated Values Files") & ""
+            .Filter = DialogHelper.GetText("frmNewNamesFromFile", "Delimiter Separated Values Files") & "|*.csv;*.tsv;*.txt"
             .Multiselect = False
             If .ShowDialog() = DialogResult.OK Then
                 Return .FileName
@@ -83,8 +83,8 @@ Public Class frmNewNamesFromFile
         Dim intI As Integer
         Dim intX As Integer
         ' Row 1 holds the old name, row 2 the new name and row 2+n the part picked in option combo
-        ' n; each column is one row of the file.
-        Dim arrOutput(0 To cboNewFileNames.Count + 2, 0 To colNewFiles.Items.Count - 1) As String
+        ' n (slot 0 of the combo array is empty); each column is one row of the file.
+        Dim arrOutput(0 To cboNewFileNames.GetUpperBound(0) + 2, 0 To colNewFiles.Items.Count - 1) As String
         Dim itmTemp As ListViewItem
 
         'Get elements from the order of files
@@ -121,15 +121,16 @@ Public Class frmNewNamesFromFile
                     ' " [ " is compared with the item's Name instead of its third column.
                     str2 = IIf(InStr(str, " [ ") > 0, El.Name, El.SubItems(2).Text).ToString.ToUpper
                     If str = str2 Then 'We should update this
-                        ' Each digit in the template is replaced by a field: 1 by the new name, 2
-                        ' by option 1, and so on. Example: ",1,4," with new name "A" and option 3
-                        ' "B" gives ",A,B,".
+                        ' Each field number in angle brackets in the template is replaced by a
+                        ' field: <1> by the new name, <2> by option 1, and so on. Example:
+                        ' "<1>_<4>" with new name "A" and option 3 "B" gives "A_B". The brackets
+                        ' cannot occur in a name, so an inserted value is never replaced again.
                         El.SubItems(3).Text = txtStructure.Text
                         ' Starting at 2 keeps the old name (row 1) out of the template.
                         For i As Integer = 2 To arrOutput.GetUpperBound(0)
                             If arrOutput(i, intX) Is Nothing Then arrOutput(i, intX) = ""
                             El.SubItems(3).Text = Replace(El.SubItems(3).Text, _
-                                                                "" & CStr(i - 1) & "", arrOutput(i, intX))
+                                                                "<" & CStr(i - 1) & ">", arrOutput(i, intX))
                         Next i
 
                         'adjust the extension (if the appropriate check box is selected)
@@ -142,7 +143,7 @@ Public Class frmNewNamesFromFile
                             ' The new name's extension is only stripped when it is at most 4
                             ' characters; a longer one stays as part of the name before the
                             ' original extension is added.
-                            strNewName = IIf(strExt.Length <= 4, FileRenamer.RemoveFileExtension(El.SubItems(3).Text), El.SubItems(3).Text).ToString
+                            strNewName = IIf(strExt.Length <= 4, FileRenamer.SplitPath(El.SubItems(3).Text), El.SubItems(3).Text).ToString
 
                             'Add original extension
                             El.SubItems(3).Text = strNewName & strOriginalString
@@ -223,8 +224,9 @@ Public Class frmNewNamesFromFile
 
         ToolTipHelper.centreFormOnForm(Me, -1, -1)
 
+        ' "#" in a label stands for the field number of its option (2 for option 1).
         For i = 1 To lblNewFNopt.GetUpperBound(0)
-            lblNewFNopt(i).Text = Replace(lblNewFNopt(i).Text, "", CStr(i + 1))
+            lblNewFNopt(i).Text = Replace(lblNewFNopt(i).Text, "#", CStr(i + 1))
         Next
 
         'Load last values (not store)

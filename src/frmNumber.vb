@@ -25,7 +25,7 @@ Public NotInheritable Class frmNumber
             instances.Add(New WeakReference(Me))
         End SyncLock
 
-        mstrFile = AppState.NameSuffix & ".chm::/html/dlgnumber.htm"
+        mstrFile = AppState.NameSuffix & "html/dlgnumber.htm"
 
         ' The Activated handler fires on every activation; this flag limits its setup to the first
         ' one.
@@ -103,7 +103,7 @@ Public NotInheritable Class frmNumber
     Private Sub cmdGetPos_Click_Renamed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdGetPos.Click
         Dim Dialog As New frmGetPos()
         'Tag muss hinzugefügt werden, da es noch benötigt wird
-        Dialog.Tag = "7557"
+        Dialog.Tag = StringTable.GetString(7557)
         Dim dr As System.Windows.Forms.DialogResult = Dialog.ShowDialog()
         Dialog = Nothing
     End Sub
@@ -142,7 +142,7 @@ Public NotInheritable Class frmNumber
                     If AppState.IncludeSubfolders Or AppState.CounterStart <> -1 Then ControlHelper.ReadHistory(Me, Me.Name, 1)
                 Case 1, 2
                     ControlHelper.ReadHistory(Me, CStr(FormatOptions.Priority), 2)
-                    Me.Text = DialogHelper.FCaption(HistCaptionP, HistCaptionS) & " - " & Me.Text
+                    Me.Text = DialogHelper.FCaption(StringTable.GetString(2100), StringTable.GetString(2119)) & " - " & Me.Text
                     cmdOK.Focus()
 
                     If FormatOptions.Columns = 1 Then
@@ -161,10 +161,14 @@ Public NotInheritable Class frmNumber
     Private Sub frmNumber_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         '-Standardwerte eintragen
         ControlHelper.MYCbo(cmbIChr, ChrW(45) & ", " & ChrW(46) & ", " & ChrW(95) & ", " & ChrW(35) & ", " & ChrW(36) & ", " & ChrW(37) & ", " & ChrW(38) & ", " & ChrW(39) & ", " & ChrW(40) & ", " & ChrW(41) & ", " & ChrW(43) & ", " & ChrW(44) & ", " & ChrW(59) & ", " & ChrW(61) & ", " & ChrW(64) & ", " & ChrW(91) & ", " & ChrW(93) & ", " & ChrW(94) & ", " & ChrW(96) & ", " & ChrW(123) & ", " & ChrW(125) & ", " & ChrW(126) & ", " & ChrW(160) & ", " & ChrW(171) & " " & DialogHelper.FCaption("frmNumber", "und") & ChrW(187), 1)
+        ' Item 0 is the blank separator (see cmdApply), so "-" stays the preset.
+        cmbIChr.Items.Insert(0, DialogHelper.GetText(Me.Name, "cmbIChr_0"))
+        cmbIChr.SelectedIndex = 1
         ControlHelper.MYCbo(cmbAnz, getstring(25067), 1)
         DialogHelper.Set_FormText(Me, "")
-        ' After this removal, every item past the second in cmbSource moves down one index.
-        cmbSource.Items.RemoveAt(2)
+        ' After this removal, every item past the second in cmbSource moves down one index
+        ' (funcNumber maps them back).
+        If cmbSource.Items.Count > 2 Then cmbSource.Items.RemoveAt(2)
         ToolTipHelper.Set_ToolTips(ToolTip1, cmdApply, cmdCancel, cmdHelp, cmdOK)
         ToolTipHelper.optMyCheckBox(Me, -1, -1)
     End Sub

@@ -1,6 +1,7 @@
 Partial Public NotInheritable Class frmPrefixSuffix
 #Region "Reference Page - Class level Fields"
-    Private _MyHelpKey As String = App.AppState.NameSuffix & "BraviNia.chm" & "::/htm/frm_PrefixSuffix.htm"
+    Private _MyHelpKey As String = App.AppState.NameSuffix & "html/dlgprefixsuffix.htm"
+    Private _FirstActivation As Boolean = True
 #End Region
 
     Public Sub New()
@@ -40,9 +41,12 @@ Partial Public NotInheritable Class frmPrefixSuffix
 
     Private Sub frmPrefixSuffix_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) _
         Handles Me.Activated
+        ' The caption prefix and the automatic OK belong to the first activation only.
+        If Not _FirstActivation Then Exit Sub
+        _FirstActivation = False
         Select Case App.FormatOptions.Columns
             Case 1, 2
-                Me.Text = App.DialogHelper.DefineFilenamePage("", "", New String() {}) & "" & Text
+                Me.Text = App.DialogHelper.DefineFilenamePage(App.StringTable.GetString(2100), App.StringTable.GetString(2119)) & App.StringTable.GetString(2146) & Text
                 Dim blnFocused As Boolean = cmdOK.Focus()
                 ' When Columns is 1, activating the form applies and closes it at once, with
                 ' no input from the user.
@@ -61,9 +65,9 @@ Partial Public NotInheritable Class frmPrefixSuffix
 
     Private Sub frmPrefixSuffix_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Call App.DialogHelper.InitializeMasterForms(Me, "")
-        'change the text ot be friendlier
-        lblPrefix.Text = Strings.Left(Text, InStr(Text, "") - 1) + " :"
-        lblSuffix.Text = Mid(Text, InStr(Text, "") + 1, InStr(Text, "") - InStr(Text, "") - 1) + " :"
+        'change the text ot be friendlier: the caption is "<prefix label>/<suffix label>"
+        lblPrefix.Text = Strings.Left(Text, InStr(Text & "/", "/") - 1) + " :"
+        lblSuffix.Text = Mid(Text, InStr(Text & "/", "/") + 1) + " :"
         'set all of the tooltips
         App.ToolTipHelper.SetToolTips(ToolTip1, New System.Windows.Forms.Control() {cmdApply, cmdCancel, cmdHelp, cmdOK})
         Call App.ToolTipHelper.CenterChildFormOnParent(Me, -1, -1)
@@ -93,7 +97,7 @@ Partial Public NotInheritable Class frmPrefixSuffix
         ByVal eventSender As System.Object, _
         ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) _
     Handles txtPrefix.KeyPress, txtSuffix.KeyPress
-        If InStr("", CStr(eventArgs.KeyChar)) > 0 Then
+        If InStr(App.AppState.InvalidFileNameChars, CStr(eventArgs.KeyChar)) > 0 Then
             ' Clearing the character and marking the event handled keeps the key out of the
             ' text box.
             eventArgs.KeyChar = ChrW(0)

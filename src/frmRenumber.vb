@@ -3,6 +3,7 @@ Option Explicit On
 Imports App
 Public NotInheritable Class frmRenumber
     Dim helpFile As String = AppState.NameSuffix & StringTable.GetString(30574)
+    Dim firstActivation As Boolean = True
 #Region " Windows Form Designer generated code "
     Public Sub New()
         MyBase.New()
@@ -51,8 +52,9 @@ Public NotInheritable Class frmRenumber
     End Sub
     Private Sub SetNextPrefix()
         optPrefix.Checked = True
-        ' The start value stays as it is in txtInit. A leading zero there switches to automatic
-        ' width and is stripped.
+        ' lstPrefix is sorted as text like lstSuffix. A leading zero switches to automatic width
+        ' and is stripped.
+        txtInit.Text = lstPrefix.Items(0).ToString
         If Strings.Left(txtInit.Text, 1) = "0" Then
             cmbAnzahl.SelectedIndex = 0
             txtInit.Text = CLng(txtInit.Text).ToString
@@ -165,8 +167,8 @@ Public NotInheritable Class frmRenumber
             ControlHelper.WriteLogLine(Me, StringTable.GetString(439), 2)
         End If
         lstTemp.Visible = True
-        ' Sorting by column 1 puts the rows back in lstFiles order before ItemData, which holds
-        ' that position, is used as an index into lstTemp.
+        ' Sorting by column 1 puts the rows back in lstFiles order. ItemData holds the lstFiles
+        ' position, which TempIndex finds in column 1.
         lstTemp.ListViewItemSorter = New clsListViewSorter(1, System.Windows.Forms.SortOrder.Ascending)
         lstTemp.Sort()
         lstTemp.ListViewItemSorter = Nothing
@@ -193,7 +195,7 @@ Public NotInheritable Class frmRenumber
         'rename
         With lstTemp.Items
             For i = 0 To lstFilesSorted.Items.Count - 1
-                dataIdx = CType(lstFilesSorted.Items(i), clsListWithItemData).ItemData
+                dataIdx = TempIndex(CType(lstFilesSorted.Items(i), clsListWithItemData).ItemData)
                 ' The replacement name goes in before the number is joined to it.
                 If chkReplace.CheckState = System.Windows.Forms.CheckState.Checked Then .Item(dataIdx).SubItems(8).Text = txtRepName.Text
                 If optPrefix.Checked = True Then
@@ -205,17 +207,17 @@ Public NotInheritable Class frmRenumber
             ' Unassigned files get back only the digits from the side not being renumbered,
             ' because their base in column 8 had both digit runs stripped at load.
             For i = 0 To lstFilesUnsorted.Items.Count - 1
-                dataIdx = CType(lstFilesUnsorted.Items(i), clsListWithItemData).ItemData
+                dataIdx = TempIndex(CType(lstFilesUnsorted.Items(i), clsListWithItemData).ItemData)
                 If optPrefix.Checked = True Then
                     .Item(dataIdx).SubItems(8).Text = .Item(dataIdx).SubItems(8).Text & .Item(dataIdx).SubItems(5).Text
                 Else
                     .Item(dataIdx).SubItems(8).Text = .Item(dataIdx).SubItems(4).Text & .Item(dataIdx).SubItems(8).Text
                 End If
             Next i
-            ' Row i of lstTemp is written to row i of lstFiles, with the extension from column 3
-            ' appended.
+            ' Row i of lstTemp is written to the lstFiles row of its column 1, with the extension
+            ' from column 3 appended.
             For i = 0 To lstTemp.Items.Count - 1
-                AppState.MainForm.lstFiles.Items.Item(i).SubItems(3).Text = .Item(i).SubItems(8).Text & .Item(i).SubItems(3).Text
+                AppState.MainForm.lstFiles.Items.Item(CInt(.Item(i).SubItems(1).Text)).SubItems(3).Text = .Item(i).SubItems(8).Text & .Item(i).SubItems(3).Text
             Next i
         End With
 
@@ -223,6 +225,14 @@ Public NotInheritable Class frmRenumber
 
         Me.Close()
     End Sub
+
+    ''' <summary>The lstTemp row that holds lstFiles row fileIndex (column 1).</summary>
+    Private Function TempIndex(ByVal fileIndex As Integer) As Integer
+        For i As Integer = 0 To lstTemp.Items.Count - 1
+            If CInt(lstTemp.Items(i).SubItems(1).Text) = fileIndex Then Return i
+        Next
+        Return -1
+    End Function
 
     Private Sub cmdR2L_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdR2L.Click
         lstFilesUnsorted.Items.Add(lstFilesSorted.SelectedItem)
@@ -250,7 +260,9 @@ Public NotInheritable Class frmRenumber
         ' as soon as it is shown.
         If cmbAvailableNumbering.Text = StringTable.GetString(30471) Then 'no items for renumbering
             Me.Close()
-        Else
+        ElseIf firstActivation Then
+            ' The caption prefix and the automatic OK belong to the first activation only.
+            firstActivation = False
             Select Case FormatOptions.Columns
                 Case 1, 2
                     Me.Text = DialogHelper.GetLocalized(StringTable.GetString(30482), StringTable.GetString(30501)) & StringTable.GetString(2146) & Me.Text
@@ -296,7 +308,7 @@ Public NotInheritable Class frmRenumber
                 ' list entries and the key that restores the order in cmdOK.
                 newLvItem.SubItems.Add(Format(entry, StringTable.GetString(30528)))   'position in lstFiles
                 newLvItem.SubItems.Add(FileRenamer.SplitPath(tempString))  'path and filename without extension
-                newLvItem.SubItems.Add(FileRenamer.ExtractExt(tempString, True))   'just the extension (".???")
+                newLvItem.SubItems.Add(FileRenamer.GetFileExtension(tempString, True))   'just the extension (".???")
                 newLvItem.SubItems.Add("")  'prefix
                 newLvItem.SubItems.Add("")  'suffix
                 ' Other code reads sub-items by index (4 prefix, 5 suffix, 8 base, 9 and 10 sort

@@ -238,15 +238,15 @@ Public Class frmReplace
                 nudFrom.Value = nudTo.Value
                 nudTo.Value = decHelp
             End If
-        End If
-        ' This runs on every activation. When Columns is 1, the dialog applies and closes itself
-        ' without user input.
+        ' This runs on the first activation only, so the caption prefix is added once. When
+        ' Columns is 1, the dialog applies and closes itself without user input.
         Select Case FormatOptions.Columns
             Case 1, 2
                 Me.Text = DialogHelper.GetLangString(StringTable.GetString(2100), StringTable.GetString(2119)) & StringTable.GetString(2146) & Me.Text
                 cmdOK.Focus()
                 If FormatOptions.Columns = 1 Then cmdOK_Click(cmdOK, New System.EventArgs)
         End Select
+        End If
     End Sub
 
     Private Sub frmReplace_KeyUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp

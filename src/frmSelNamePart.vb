@@ -67,14 +67,14 @@ Public NotInheritable Class frmSelNamePart
             Try
                 ' The stored part number is one more than the list index, and a value that fails
                 ' to convert or is out of range leaves the selection unchanged.
-                Me.cmbPartCount.SelectedIndex = CInt(args(2)) - 1
+                Me.cmbPartCount.SelectedIndex = CInt(Replace(args(2), "P=", "")) - 1
             Catch ex As Exception
 
             End Try
         End If
         If UBound(args) >= 3 Then
             Try
-                Me.chkRemoveBlanks.CheckState = CType(CInt(args(3)), CheckState)
+                Me.chkRemoveBlanks.CheckState = CType(CInt(Replace(args(3), "C=", "")), CheckState)
             Catch ex1 As Exception
             End Try
         End If
@@ -89,7 +89,7 @@ Public NotInheritable Class frmSelNamePart
             txtResult.Text = ""
         Else
             cmdOK.Enabled = True
-            txtResult.Text = FileRenamer.SelNamePart(FileRenamer.SplitFileNameExt((txtFileName.Text)), txtSeparator.Text, CInt(cmbPartCount.Text), CheckStateConverter.GetBoolean(CType(chkRemoveBlanks.CheckState, Integer), False))
+            txtResult.Text = FileRenamer.SelNamePart(FileRenamer.SplitPath((txtFileName.Text)), txtSeparator.Text, CInt(cmbPartCount.Text), CheckStateConverter.GetBoolean(CType(chkRemoveBlanks.CheckState, Integer), False))
         End If
     End Sub
 

@@ -3,29 +3,13 @@ Imports App
 Public Class frmTrim
     ' Класс формы для функции "Обрезка".
 #Region "Методы"
-    Private HelpFile As String = AppState.NameSuffix & "HelpFiles.ini"
+    Private HelpFile As String = AppState.NameSuffix & "html/dlgtrim.htm"
     Private bInit As Boolean = True
     Private Sub cmdApply_Click(
         ByVal Sender As Object,
         ByVal e As EventArgs) Handles cmdApply.Click
 
-        Dim strBuf As String = ""
         Dim strOptions As String = cmdGetPos.Tag.ToString
-        Select Case strOptions
-            Case "optChrFirst"
-                strBuf = "Строка обрезается начиная с позиции " & CInt(nudPos_0.Value).ToString & ", включая символ этой позиции."
-
-            Case "optChrLast"
-                strBuf = "Строка обрезается по позицию " & CInt(nudPos_1.Value).ToString & ", включая символ этой позиции."
-
-            Case "optChrFromTo"
-                strBuf = "Строка обрезается начиная с позиции " & CInt(nudFrom.Value).ToString & _
-                    ", включая символ этой позиции по " & CInt(nudTo.Value).ToString & ", включая символ этой позиции."
-
-            Case "optDosName"
-                strBuf = "Удаление символов, запрещенных в именах файлов OS DOS."
-
-        End Select
 
         If (AppState.IncludeSubfolders Or AppState.CounterStart <> -1) And FormatOptions.Columns = 0 Then
             ControlHelper.f_ToolTipSpecial(Me, Me.Name, 1)
@@ -35,11 +19,11 @@ Public Class frmTrim
             ControlHelper.f_ToolTipSpecial(Me, "ToolTips", 2)
         End If
 
-        ' optMaxPath leaves strBuf empty and trims by the nudMaxPath length instead.
+        ' optMaxPath trims by the nudMaxPath length; every other option hands its positions over.
         If cmdGetPos.Tag.ToString = "optMaxPath" Then
             FileRenamer.f_TrimMaxPath(CInt(nudMaxPath.Value))
         Else
-            FileRenamer.f_Trim(strBuf)
+            FileRenamer.f_Trim(strOptions, CInt(nudPos_0.Value), CInt(nudPos_1.Value), CInt(nudFrom.Value), CInt(nudTo.Value))
         End If
 
     End Sub
@@ -56,10 +40,10 @@ Public Class frmTrim
         Dim Temp As Decimal
         Select Case cmdGetPos.Tag.ToString
             Case "optChrFirst"
-                frmTemp.nudSrc = nudPos_0
+                frmTemp.nudPos = nudPos_0
                 frmTemp.Tag = "frmTrim_"
             Case "optChrLast"
-                frmTemp.nudSrc = nudPos_1
+                frmTemp.nudPos = nudPos_1
                 frmTemp.Tag = "frmTrim_1"
             Case "optChrFromTo"
                 ' Swap so that From is not greater than To; From 8 and To 3 become 3 and 8.
@@ -68,8 +52,8 @@ Public Class frmTrim
                     nudFrom.Value = nudTo.Value
                     nudTo.Value = Temp
                 End If
-                frmTemp.nudFromSrc = nudFrom
-                frmTemp.nudDst = nudTo
+                frmTemp.nudFrom = nudFrom
+                frmTemp.nudTo = nudTo
                 frmTemp.Tag = "frmTrim_2"
         End Select
 
@@ -94,8 +78,7 @@ Public Class frmTrim
     Private Sub frmTrim_Activated(
         ByVal sender As Object,
         ByVal e As EventArgs) Handles Me.Activated
-        ' The tooltips and the From/To swap run only on the first activation; the Columns block
-        ' below runs on every activation.
+        ' Everything here runs only on the first activation, so the caption prefix is added once.
         If bInit Then
             Select Case FormatOptions.Columns
                 Case 0
@@ -113,8 +96,6 @@ Public Class frmTrim
             End If
             bInit = False
 
-        End If
-
         Select Case FormatOptions.Columns
             Case 1, 2
                 Me.Text = DialogHelper.lng("Обрезка") & " | " & Me.Text
@@ -125,6 +106,7 @@ Public Class frmTrim
                 End If
 
         End Select
+        End If
 
     End Sub
     Private Sub frmTrim_KeyUp(
