@@ -162,7 +162,7 @@ Public NotInheritable Class frmNumber
         '-Standardwerte eintragen
         ControlHelper.MYCbo(cmbIChr, ChrW(45) & ", " & ChrW(46) & ", " & ChrW(95) & ", " & ChrW(35) & ", " & ChrW(36) & ", " & ChrW(37) & ", " & ChrW(38) & ", " & ChrW(39) & ", " & ChrW(40) & ", " & ChrW(41) & ", " & ChrW(43) & ", " & ChrW(44) & ", " & ChrW(59) & ", " & ChrW(61) & ", " & ChrW(64) & ", " & ChrW(91) & ", " & ChrW(93) & ", " & ChrW(94) & ", " & ChrW(96) & ", " & ChrW(123) & ", " & ChrW(125) & ", " & ChrW(126) & ", " & ChrW(160) & ", " & ChrW(171) & " " & DialogHelper.FCaption("frmNumber", "und") & ChrW(187), 1)
         ' Item 0 is the blank separator (see cmdApply), so "-" stays the preset.
-        cmbIChr.Items.Insert(0, DialogHelper.GetText(Me.Name, "cmbIChr_0"))
+        cmbIChr.Items.Insert(0, DialogHelper.GetText(Me.Name, "cmbIChrBlank"))
         cmbIChr.SelectedIndex = 1
         ControlHelper.MYCbo(cmbAnz, getstring(25067), 1)
         DialogHelper.Set_FormText(Me, "")

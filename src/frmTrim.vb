@@ -98,7 +98,7 @@ Public Class frmTrim
 
         Select Case FormatOptions.Columns
             Case 1, 2
-                Me.Text = DialogHelper.lng("Обрезка") & " | " & Me.Text
+                Me.Text = DialogHelper.lng(StringTable.GetString(2100), StringTable.GetString(2119)) & " | " & Me.Text
                 Dim Temp As Boolean = cmdOK.Focus()
                 ' With Columns = 1 the dialog applies the trim and closes without user input.
                 If FormatOptions.Columns = 1 Then
