@@ -260,7 +260,7 @@ Partial NotInheritable Class frmFileAttributes
         Me.lblOffset_3.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.lblOffset_3.Size = New System.Drawing.Size(157, 24)
         Me.lblOffset_3.TabIndex = 41
-        Me.lblOffset_3.Text = "+ 00d 00h 00m 00s"
+        Me.lblOffset_3.Text = "+00:00:00:00:00:00"
         '
         'fraDate_2
         '
@@ -374,7 +374,7 @@ Partial NotInheritable Class frmFileAttributes
         Me.lblOffset_2.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.lblOffset_2.Size = New System.Drawing.Size(157, 24)
         Me.lblOffset_2.TabIndex = 33
-        Me.lblOffset_2.Text = "+ 00d 00h 00m 00s"
+        Me.lblOffset_2.Text = "+00:00:00:00:00:00"
         '
         'fraDate_1
         '
@@ -488,7 +488,7 @@ Partial NotInheritable Class frmFileAttributes
         Me.lblOffset_1.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.lblOffset_1.Size = New System.Drawing.Size(157, 24)
         Me.lblOffset_1.TabIndex = 25
-        Me.lblOffset_1.Text = "+ 00d 00h 00m 00s"
+        Me.lblOffset_1.Text = "+00:00:00:00:00:00"
         '
         'fraAttributes
         '
@@ -927,7 +927,7 @@ Partial NotInheritable Class frmFileAttributes
         Me.lblOffset_4.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.lblOffset_4.Size = New System.Drawing.Size(157, 24)
         Me.lblOffset_4.TabIndex = 41
-        Me.lblOffset_4.Text = "+ 00d 00h 00m 00s"
+        Me.lblOffset_4.Text = "+00:00:00:00:00:00"
         '
         'frmFileAttributes
         '

@@ -109,10 +109,10 @@ Public Class frmFileAttributes
                     dtmSuggestion(i) = Date.FromOADate(CDbl(cmbDate(i).SelectedIndex))
                 End If
             End If
-            If chkOffset(i).CheckState = CheckState.Unchecked Then
+            If chkOffset(i).CheckState = CheckState.Unchecked Or cmbDate(i).SelectedIndex = 0 Then
                 ' Zeroes the label's own text, because the label objects themselves are passed to
-                ' Apply.
-                lblOffset(i).Text = "+ 00d 00h 00m 00s"
+                ' Apply. An absolute date takes no offset: its row hides the offset panel.
+                lblOffset(i).Text = "+00:00:00:00:00:00"
             End If
         Next i
         Call App.FileAttributeSettings.Apply(blnReadOnly, blnHidden, blnArchive, dtmSuggestion, lblOffset)
@@ -169,6 +169,7 @@ Public Class frmFileAttributes
         dtp(1).Value = dateNow
         dtp(2).Value = dateNow
         dtp(3).Value = dateNow
+        dtp(4).Value = dateNow
         blnInit = False
     End Sub
     Private Sub optAttributes_3state_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles optReadOnly_1.CheckedChanged, optReadOnly_2.CheckedChanged, optReadOnly_3.CheckedChanged

@@ -16,12 +16,12 @@ Public Class frmFindDuplications
     Private CheckingNode As Boolean = False ' We'll use this flag for the node-checking logic
 
     ''' <summary>
-    ''' Both files go through the same default hash algorithm, so the two results are comparable.
+    ''' Both files go through the same SHA-256 algorithm, so the two results are comparable.
     ''' Equal hashes are taken as identical content. A missing or unreadable file throws out of this
     ''' function.
     ''' </summary>
     Private Function CompareHash(ByVal file1Path As String, ByVal file2Path As String) As Boolean
-        Dim file1HashAlgorithm As HashAlgorithm = HashAlgorithm.Create()
+        Dim file1HashAlgorithm As HashAlgorithm = SHA256.Create()
         Dim file1FileStream As New FileStream(file1Path, FileMode.Open, FileAccess.Read, FileShare.Read)
         Dim file1Hash As Byte() = file1HashAlgorithm.ComputeHash(file1FileStream)
         file1FileStream.Close()
@@ -44,6 +44,8 @@ Public Class frmFindDuplications
             If (AppState.MainForm.tlsMain_lstApplyTo.SelectedIndex = 0) Or _
             (AppState.MainForm.tlsMain_lstApplyTo.SelectedIndex = 1 And AppState.MainForm.lstFiles.Items.Item(an_fill_lstFiles).Selected = True) Or _
             (AppState.MainForm.tlsMain_lstApplyTo.SelectedIndex = 2 And AppState.MainForm.lstFiles.Items.Item(an_fill_lstFiles).Selected = False) Then
+                ' A file that no longer exists has no content to compare.
+                If Not File.Exists(AppState.MainForm.lstFiles.Items.Item(an_fill_lstFiles).Name) Then Continue For
                 Dim fi As New FileInfo(AppState.MainForm.lstFiles.Items.Item(an_fill_lstFiles).Name)
                 Dim lFileSize As Long = fi.Length
                 lstFiles.Items.Add(Format(lFileSize, Messages.frmFindDuplications_SizeFormat) & AppState.MainForm.lstFiles.Items.Item(an_fill_lstFiles).Name)
@@ -150,7 +152,7 @@ Public Class frmFindDuplications
             Me.Close()
             Return
         End If
-        Dim sNodes(tvwIdentical.Nodes.Count) As String
+        Dim sNodes(tvwIdentical.GetNodeCount(True)) As String
         Dim i As Integer = 0
         ' Only the file nodes under each group are collected. A checked group node adds nothing by
         ' itself.
@@ -177,14 +179,17 @@ Public Class frmFindDuplications
         End If
         If optMoveMarked.Checked Then
             If AppState.MainForm.dlgFolder.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                FileCopier.moveFiles(sNodes, AppState.MainForm.dlgFolder.SelectedPath, FileCopier.ExistAction.Prompt, False)
+                result = FileCopier.moveFiles(sNodes, AppState.MainForm.dlgFolder.SelectedPath, FileCopier.ExistAction.Prompt, False)
+            Else
+                result = False
             End If
         End If
-        ' When deleting, files leave the main list only if deleteFiles reported success.
-        If result And (optRemoveMarked.Checked Or optDeleteMarked.Checked Or optMoveMarked.Checked) Then
+        ' When deleting or moving, a file leaves the main list when the action reported success
+        ' or the file is gone.
+        If optRemoveMarked.Checked Or optDeleteMarked.Checked Or optMoveMarked.Checked Then
             For k As Integer = 0 To sNodes.GetUpperBound(0)
                 'remove the file from the main list
-                AppState.MainForm.lstFiles.Items.RemoveByKey(sNodes(k))
+                If result Or Not File.Exists(sNodes(k)) Then AppState.MainForm.lstFiles.Items.RemoveByKey(sNodes(k))
             Next
             AppState.MainForm.refreshPreview()
         End If

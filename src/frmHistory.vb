@@ -13,7 +13,12 @@ Public Class frmHistory
         Dim intColumn As Integer
         intFile = FreeFile()
 
-        ' Input mode does not create the file, so History.txt must already exist.
+        ' Input mode does not create the file; before the first logged rename the list is empty.
+        If Not File.Exists(AppState.FolderPath & "History.txt") Then
+            lstFiles.Items.Clear()
+            cmdDeleteHistory.Enabled = False
+            Exit Sub
+        End If
         FileOpen(intFile, AppState.FolderPath & "History.txt", OpenMode.Input)
 
         'Loop through all files in history file
@@ -22,6 +27,8 @@ Public Class frmHistory
         Do Until EOF(intFile)
             strLine = LineInput(intFile)
             strParts = Split(strLine, Chr(9))
+            ' Lines with fewer than four fields are skipped.
+            If UBound(strParts) < 3 Then Continue Do
             For intColumn = 0 To UBound(strParts)
                 If intColumn = 0 Then
                     objCurrent.Items.Add(ControlHelper.DisplayText(strParts(intColumn)))
@@ -42,8 +49,7 @@ Public Class frmHistory
                 End If
             Next intColumn
 
-            ' This colour is state, not just display: undo reads it to skip missing files. Every
-            ' line needs at least four tab-separated fields, since fields 1 and 3 are read here.
+            ' This colour is state, not just display: undo reads it to skip missing files.
             If File.Exists(ControlHelper.GetFolderName(strParts(1)) & strParts(3)) Then
                 objCurrent.Items(objCurrent.Items.Count - 1).ForeColor = Color.Black
             Else
@@ -66,7 +72,7 @@ Public Class frmHistory
         intFile = FreeFile()
         ' The list is written to a second file first and swapped in for History.txt afterwards;
         ' after Clear History the list is empty, so the result is an empty file.
-        FileOpen(intFile, AppState.FolderPath & "History_New.txt", OpenMode.Append)
+        FileOpen(intFile, AppState.FolderPath & "History_New.txt", OpenMode.Output)
         'Loop through all files in history file
         objCurrent = lstFiles.Items
         For intIndex = 0 To objCurrent.Count - 1
@@ -87,7 +93,21 @@ Public Class frmHistory
             File.Delete(AppState.FolderPath & "History.txt")
             File.Move(AppState.FolderPath & "History_New.txt", AppState.FolderPath & "History.txt")
         Catch ex As Exception
+            MsgBox(ex.Message, vbExclamation)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' A main-list row that shows the file renamed back by undo is pointed at its original name.
+    ''' </summary>
+    Private Sub UpdateMainList(ByVal strRenamedPath As String, ByVal strRestoredPath As String)
+        For Each objItem As ListViewItem In AppState.MainForm.lstFiles.Items.Find(strRenamedPath, False)
+            If objItem.Name = strRenamedPath Then
+                If objItem.SubItems(3).Text = objItem.SubItems(2).Text Then objItem.SubItems(3).Text = Path.GetFileName(strRestoredPath)
+                objItem.SubItems(2).Text = Path.GetFileName(strRestoredPath)
+                objItem.Name = objItem.SubItems(1).Text & objItem.SubItems(2).Text
+            End If
+        Next
     End Sub
 
     Private Sub SortListview(ByRef column As Integer, Optional ByVal SortOrder As SortOrder = Windows.Forms.SortOrder.None)
@@ -193,6 +213,7 @@ Public Class frmHistory
                             ' Next lands here, so the failed row stays in the list and the flag is
                             ' reset for the next row.
                             If Not blnAlreadyMessageShown Then
+                                UpdateMainList(strOriginalPath, strNewPath)
                                 .RemoveAt(intIndex)
                                 ' The next row has moved into this index; stepping back keeps it
                                 ' from being skipped.
@@ -204,6 +225,7 @@ Public Class frmHistory
                     End If
                 Next intIndex
             End With
+            AppState.MainForm.refreshPreview()
             ' History.txt is rewritten from the remaining rows, then reloaded so the colours are
             ' checked again.
             DeleteHistoryFile()

@@ -393,11 +393,11 @@ Partial Public NotInheritable Class frmMain
                     If MsgBox(App.DialogHelper.cjv(GetString(1524), GetString(21238)), MsgBoxStyle.Question + MsgBoxStyle.YesNo, App.DialogHelper.cjv(GetString(1524), GetString(21128))) = MsgBoxResult.Yes Then
                         ' The list is refreshed after applying, so colours, counts and menus match
                         ' the new names.
-                        App.ChangeHistory.clc(-1)
+                        App.ChangeHistory.Commit(-1)
                         Me.refreshPreview()
                     End If
                 Else
-                    App.ChangeHistory.clc(-1)
+                    App.ChangeHistory.Commit(-1)
                     Me.refreshPreview()
                 End If
             Case GetString(14144)

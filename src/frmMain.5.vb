@@ -164,7 +164,7 @@ Partial Public NotInheritable Class frmMain
             'YES => save list
             If lngCounter = vbYes Then
                 ' Yes saves the list of changed names before the settings below are written.
-                Call ChangeHistory.SaveItems(-1)
+                Call ChangeHistory.Commit(-1)
             End If
 
             'view of splash-screen

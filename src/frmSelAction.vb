@@ -33,7 +33,7 @@ Public Class frmSelAction
         If SessionState.ProcessedCount = -1 And Me.Tag.ToString = StringTable.GetString(21267) Then
             Dim answer As MsgBoxResult = MsgBox(DialogHelper.GetLanguageText(StringTable.GetString(1524), StringTable.GetString(8102)), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, DialogHelper.GetLanguageText(StringTable.GetString(1524), StringTable.GetString(6318)))
             AppState.MainForm.tlsMain_TakeChanges.Tag = StringTable.GetString(14119)
-            ControlHelper.SetButtonMode(Me, Me.Name, 1)
+            ControlHelper.SetButtonMode(Me, Me.Tag.ToString, 1)
             Me.Close()
             Return
         End If
@@ -88,9 +88,9 @@ Public Class frmSelAction
                     End If
 
                     Me.Cursor = System.Windows.Forms.Cursors.WaitCursor 'Change cursor
-                    ' History is cleared only when list entries are about to be rewritten to point
-                    ' at new names or folders.
-                    If optRenOriginal.Checked Or optRenBoth.Checked Then ChangeHistory.ClearHistory(-1)
+                    ' With optRenOriginal or optRenBoth the original files are renamed on disk as
+                    ' well.
+                    If optRenOriginal.Checked Or optRenBoth.Checked Then ChangeHistory.Commit(-1)
                     For iCounter = 0 To .Count - 1
                         If optRenOriginal.Checked Then
                             .Item(iCounter).SubItems(3).Text = .Item(iCounter).SubItems(2).Text
@@ -184,6 +184,9 @@ Public Class frmSelAction
                             End If
                         Next iCounter
                     End If
+
+                    'Display message if cancelled
+                    If AppState.SelectedIndex = 1 Then MsgBox(DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(32082)), MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(6318)))
 
             End Select
 

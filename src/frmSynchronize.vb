@@ -229,6 +229,8 @@ Public Class frmSynchronize
 
         lstResult.Items.Clear()
         lstResult.BeginUpdate()
+        ' Finally ends the update on every way out, a cancel included.
+        Try
 
         Dim siKey As String
         Dim i As Integer
@@ -248,15 +250,13 @@ Public Class frmSynchronize
             siKey = Missing(0).Keys(i)
             miFile = Missing(0).Item(siKey)
 
-            ' Each relative key falls into exactly one group in Step_1, so the key is unique in
-            ' the list and Items.Item(siKey) on the next line finds this row.
-            lstResult.Items.Add(siKey, Replace(miFile.FullName, ControlHelper.AppendDirSep(DirCollection(0).Text), "", 1, -1, CompareMethod.Text) & StringTable.GetString(6189) & Format(miFile.LastWriteTime, StringTable.GetString(33135)) & StringTable.GetString(33174) & miFile.Length & StringTable.GetString(33181), "")
+            ' The row is taken from Add itself, because ListView keys ignore case and a lookup
+            ' could find another row.
+            lvI = lstResult.Items.Add(siKey, siKey & StringTable.GetString(6189) & Format(miFile.LastWriteTime, StringTable.GetString(33135)) & StringTable.GetString(33174) & miFile.Length & StringTable.GetString(33181), "")
 
-            lvI = lstResult.Items.Item(siKey)
-            ' The Tag is the full path with every occurrence of the folder prefix removed,
-            ' case-insensitively. If the prefix is C:\A\, the file C:\A\sub\x.txt gives sub\x.txt.
-            ' Step_3 rebuilds both paths from it.
-            lvI.Tag = Replace(miFile.FullName, ControlHelper.AppendDirSep(DirCollection(0).Text), "", 1, -1, CompareMethod.Text)
+            ' The Tag is the path relative to the folder, the scan key: C:\A\sub\x.txt under
+            ' C:\A\ gives sub\x.txt. Step_3 rebuilds both paths from it.
+            lvI.Tag = siKey
 
             ' This adds Columns.Count sub-items, so with 3 columns the item has 4 sub-items,
             ' counting the item text at index 0; indices 1 and 2 are then set.
@@ -297,9 +297,8 @@ Public Class frmSynchronize
             siKey = DiffDateNewer(0).Keys(i)
             miFile = DiffDateNewer(0).Item(siKey)
 
-            lstResult.Items.Add(siKey, Replace(miFile.FullName, ControlHelper.AppendDirSep(DirCollection(0).Text), "", 1, -1, CompareMethod.Text) & StringTable.GetString(6189) & stateNewer.Text & StringTable.GetString(6116) & Format(miFile.LastWriteTime, StringTable.GetString(33135)) & StringTable.GetString(33174) & miFile.Length & StringTable.GetString(33181), "")
-            lvI = lstResult.Items.Item(siKey)
-            lvI.Tag = Replace(miFile.FullName, ControlHelper.AppendDirSep(DirCollection(0).Text), "", 1, -1, CompareMethod.Text)
+            lvI = lstResult.Items.Add(siKey, siKey & StringTable.GetString(6189) & stateNewer.Text & StringTable.GetString(6116) & Format(miFile.LastWriteTime, StringTable.GetString(33135)) & StringTable.GetString(33174) & miFile.Length & StringTable.GetString(33181), "")
+            lvI.Tag = siKey
 
             For j = 1 To lstResult.Columns.Count
                 lvI.SubItems.Add("")
@@ -314,7 +313,7 @@ Public Class frmSynchronize
                 miFile = DiffDateOlder(1).Item(siKey)
 
                 '--- Endnameausschmücken
-                .SubItems.Item(2).Text = Replace(miFile.FullName, ControlHelper.AppendDirSep(DirCollection(1).Text), "", 1, -1, CompareMethod.Text) & StringTable.GetString(6189) & stateOlder.Text & StringTable.GetString(6116) & Format(miFile.LastWriteTime, StringTable.GetString(33135)) & StringTable.GetString(33174) & miFile.Length & StringTable.GetString(33181)
+                .SubItems.Item(2).Text = siKey & StringTable.GetString(6189) & stateOlder.Text & StringTable.GetString(6116) & Format(miFile.LastWriteTime, StringTable.GetString(33135)) & StringTable.GetString(33174) & miFile.Length & StringTable.GetString(33181)
 
                 .SubItems.Item(2).ForeColor = Color.DarkRed
 
@@ -339,10 +338,9 @@ Public Class frmSynchronize
             siKey = DiffDateLenBigger(0).Keys(i)
             miFile = DiffDateLenBigger(0).Item(siKey)
 
-            lstResult.Items.Add(siKey, Replace(miFile.FullName, ControlHelper.AppendDirSep(DirCollection(0).Text), "", 1, -1, CompareMethod.Text) & StringTable.GetString(6189) & stateBigger.Text & StringTable.GetString(6116) & Format(miFile.LastWriteTime, StringTable.GetString(33135)) & StringTable.GetString(33174) & miFile.Length & StringTable.GetString(33181), "")
+            lvI = lstResult.Items.Add(siKey, siKey & StringTable.GetString(6189) & stateBigger.Text & StringTable.GetString(6116) & Format(miFile.LastWriteTime, StringTable.GetString(33135)) & StringTable.GetString(33174) & miFile.Length & StringTable.GetString(33181), "")
 
-            lvI = lstResult.Items.Item(siKey)
-            lvI.Tag = Replace(miFile.FullName, ControlHelper.AppendDirSep(DirCollection(0).Text), "", 1, -1, CompareMethod.Text)
+            lvI.Tag = siKey
 
             For j = 1 To lstResult.Columns.Count
                 lvI.SubItems.Add("")
@@ -357,7 +355,7 @@ Public Class frmSynchronize
                 miFile = DiffDateLenSmaller(1).Item(siKey)
 
                 '--- Endnameausschmücken
-                .SubItems.Item(2).Text = Replace(miFile.FullName, ControlHelper.AppendDirSep(DirCollection(1).Text), "", 1, -1, CompareMethod.Text) & StringTable.GetString(6189) & stateSmaller.Text & StringTable.GetString(6116) & Format(miFile.LastWriteTime, StringTable.GetString(33135)) & StringTable.GetString(33174) & miFile.Length & StringTable.GetString(33181)
+                .SubItems.Item(2).Text = siKey & StringTable.GetString(6189) & stateSmaller.Text & StringTable.GetString(6116) & Format(miFile.LastWriteTime, StringTable.GetString(33135)) & StringTable.GetString(33174) & miFile.Length & StringTable.GetString(33181)
 
                 .SubItems.Item(2).ForeColor = Color.DarkRed
 
@@ -389,9 +387,8 @@ Public Class frmSynchronize
             miFile = Missing(1).Item(siKey)
             ' The file is missing in folder 1, so column 0 shows the same marker that
             ' mnuSetAction_Click checks before it allows a copy from left to right.
-            lstResult.Items.Add(siKey, StringTable.GetString(2172) & stateNA.Text & StringTable.GetString(8360), "")
-            lvI = lstResult.Items.Item(siKey)
-            lvI.Tag = Replace(miFile.FullName, ControlHelper.AppendDirSep(DirCollection(1).Text), "", 1, -1, CompareMethod.Text)
+            lvI = lstResult.Items.Add(siKey, StringTable.GetString(2172) & stateNA.Text & StringTable.GetString(8360), "")
+            lvI.Tag = siKey
 
             For j = 1 To lstResult.Columns.Count
                 lvI.SubItems.Add("")
@@ -405,7 +402,7 @@ Public Class frmSynchronize
 
                 '--- Daten von Verzeichnis 2 hinzufügen
                 '--- Endnameausschmücken
-                .SubItems.Item(2).Text = Replace(miFile.FullName, ControlHelper.AppendDirSep(DirCollection(1).Text), "", 1, -1, CompareMethod.Text) & StringTable.GetString(6189) & Format(miFile.LastWriteTime, StringTable.GetString(33135)) & StringTable.GetString(33174) & miFile.Length & StringTable.GetString(33181)
+                .SubItems.Item(2).Text = siKey & StringTable.GetString(6189) & Format(miFile.LastWriteTime, StringTable.GetString(33135)) & StringTable.GetString(33174) & miFile.Length & StringTable.GetString(33181)
 
                 .SubItems.Item(2).ForeColor = Color.Green
 
@@ -432,9 +429,8 @@ Public Class frmSynchronize
             ' DiffDateOlder(0) while column 2 shows the newer file from folder 2.
             siKey = DiffDateNewer(1).Keys(i)
             miFile = DiffDateOlder(0).Item(siKey)
-            lstResult.Items.Add(siKey, Replace(miFile.FullName, ControlHelper.AppendDirSep(DirCollection(0).Text), "", 1, -1, CompareMethod.Text) & StringTable.GetString(6189) & stateOlder.Text & StringTable.GetString(6116) & Format(miFile.LastWriteTime, StringTable.GetString(33135)) & StringTable.GetString(33174) & miFile.Length & StringTable.GetString(33181), "")
-            lvI = lstResult.Items.Item(siKey)
-            lvI.Tag = Replace(miFile.FullName, ControlHelper.AppendDirSep(DirCollection(0).Text), "", 1, -1, CompareMethod.Text)
+            lvI = lstResult.Items.Add(siKey, siKey & StringTable.GetString(6189) & stateOlder.Text & StringTable.GetString(6116) & Format(miFile.LastWriteTime, StringTable.GetString(33135)) & StringTable.GetString(33174) & miFile.Length & StringTable.GetString(33181), "")
+            lvI.Tag = siKey
 
             For j = 1 To lstResult.Columns.Count
                 lvI.SubItems.Add("")
@@ -450,7 +446,7 @@ Public Class frmSynchronize
                 miFile = DiffDateNewer(1).Item(siKey)
 
                 '--- Endnameausschmücken
-                .SubItems.Item(2).Text = Replace(miFile.FullName, ControlHelper.AppendDirSep(DirCollection(1).Text), "", 1, -1, CompareMethod.Text) & StringTable.GetString(6189) & stateNewer.Text & StringTable.GetString(6116) & Format(miFile.LastWriteTime, StringTable.GetString(33135)) & StringTable.GetString(33174) & miFile.Length & StringTable.GetString(33181)
+                .SubItems.Item(2).Text = siKey & StringTable.GetString(6189) & stateNewer.Text & StringTable.GetString(6116) & Format(miFile.LastWriteTime, StringTable.GetString(33135)) & StringTable.GetString(33174) & miFile.Length & StringTable.GetString(33181)
 
                 .SubItems.Item(2).ForeColor = Color.Green
 
@@ -477,9 +473,8 @@ Public Class frmSynchronize
             ' As above, column 0 takes the smaller file in folder 1 and column 2 the bigger one in
             ' folder 2.
             miFile = DiffDateLenSmaller(0).Item(siKey)
-            lstResult.Items.Add(siKey, Replace(miFile.FullName, ControlHelper.AppendDirSep(DirCollection(0).Text), "", 1, -1, CompareMethod.Text) & StringTable.GetString(6189) & stateSmaller.Text & StringTable.GetString(6116) & Format(miFile.LastWriteTime, StringTable.GetString(33135)) & StringTable.GetString(33174) & miFile.Length & StringTable.GetString(33181), "")
-            lvI = lstResult.Items.Item(siKey)
-            lvI.Tag = Replace(miFile.FullName, ControlHelper.AppendDirSep(DirCollection(0).Text), "", 1, -1, CompareMethod.Text)
+            lvI = lstResult.Items.Add(siKey, siKey & StringTable.GetString(6189) & stateSmaller.Text & StringTable.GetString(6116) & Format(miFile.LastWriteTime, StringTable.GetString(33135)) & StringTable.GetString(33174) & miFile.Length & StringTable.GetString(33181), "")
+            lvI.Tag = siKey
 
             For j = 1 To lstResult.Columns.Count
                 lvI.SubItems.Add("")
@@ -495,7 +490,7 @@ Public Class frmSynchronize
                 miFile = DiffDateLenBigger(1).Item(siKey)
 
                 '--- Endnameausschmücken
-                .SubItems.Item(2).Text = Replace(miFile.FullName, ControlHelper.AppendDirSep(DirCollection(1).Text), "", 1, -1, CompareMethod.Text) & StringTable.GetString(6189) & stateBigger.Text & StringTable.GetString(6116) & Format(miFile.LastWriteTime, StringTable.GetString(33135)) & StringTable.GetString(33174) & miFile.Length & StringTable.GetString(33181)
+                .SubItems.Item(2).Text = siKey & StringTable.GetString(6189) & stateBigger.Text & StringTable.GetString(6116) & Format(miFile.LastWriteTime, StringTable.GetString(33135)) & StringTable.GetString(33174) & miFile.Length & StringTable.GetString(33181)
 
                 .SubItems.Item(2).ForeColor = Color.Green
 
@@ -515,7 +510,9 @@ Public Class frmSynchronize
 
         If OpCanceled Then Exit Sub
 
-        lstResult.EndUpdate()
+        Finally
+            lstResult.EndUpdate()
+        End Try
 
         ' The outer column headers show the two folder paths, so the user can see which side each
         ' column belongs to.
@@ -565,6 +562,7 @@ Public Class frmSynchronize
         Next i
 
         tmpFile = DialogHelper.translate_fct(StringTable.GetString(1524), StringTable.GetString(33078))
+        Dim tmpErrors As New List(Of String)
         If tmpCount > 0 Then
 
             For i = 0 To tmpCount - 1
@@ -573,18 +571,22 @@ Public Class frmSynchronize
                 stbMain.Items.Item("Process2").Text = Replace(tmpFile, StringTable.GetString(7133), CStr(tmpCount - i))
                 System.Windows.Forms.Application.DoEvents()
 
+                Try
                 '--- Prüfen, ob Unterverzeichnis vorhanden ist
                 If Directory.Exists(IO.Path.GetDirectoryName(tmpOut2(i))) = False Then
                     '--- Wenn NEIN -> Anlegen
                     Dim subDirInfo As DirectoryInfo = System.IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(tmpOut2(i)))
                 End If
 
-                ' Existing targets are overwritten. Errors from File.Copy are not caught here, so
-                ' one failure ends the loop and the remaining files are not copied.
+                ' Existing targets are overwritten. A failed copy is noted and the rest go on.
                 File.Copy(tmpOut(i), tmpOut2(i), True)
+                Catch ex As Exception
+                    tmpErrors.Add(tmpOut(i) & vbTab & ex.Message)
+                End Try
 
             Next
 
+            If tmpErrors.Count > 0 Then MsgBox(String.Join(vbCrLf, tmpErrors.ToArray()), MsgBoxStyle.Critical)
         End If
 
         stbMain.Items.Item("Process1").Text = ""
