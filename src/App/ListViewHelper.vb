@@ -1,0 +1,18 @@
+Imports CydeDor
+Namespace Global.App
+    Friend Module ListViewHelper
+        ''' <summary>
+        ''' Moves item to position newIndex of an unsorted list (clamped to the end), keeping its
+        ''' selection and check state.
+        ''' </summary>
+        Public Sub moveItemundeordered(ByVal lv As ListView, ByVal item As ListViewItem, ByVal newIndex As Integer)
+            Dim blnSelected As Boolean = item.Selected
+            Dim blnChecked As Boolean = item.Checked
+
+            lv.Items.Remove(item)
+            lv.Items.Insert(Math.Max(0, Math.Min(newIndex, lv.Items.Count)), item)
+            If item.Checked <> blnChecked Then item.Checked = blnChecked
+            item.Selected = blnSelected
+        End Sub
+    End Module
+End Namespace
