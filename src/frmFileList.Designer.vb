@@ -161,7 +161,7 @@ Partial Class frmFileList
         chkOutputCDate.RightToLeft = System.Windows.Forms.RightToLeft.No
         chkOutputCDate.Size = New System.Drawing.Size(256, 17)
         chkOutputCDate.TabIndex = 20
-        chkOutputCDate.Text = My.Resources.General_LastModified
+        chkOutputCDate.Text = My.Resources.General_Created
         chkOutputCDate.UseVisualStyleBackColor = False
         '
         'chkOutputSize
@@ -175,7 +175,7 @@ Partial Class frmFileList
         chkOutputSize.RightToLeft = System.Windows.Forms.RightToLeft.No
         chkOutputSize.Size = New System.Drawing.Size(256, 17)
         chkOutputSize.TabIndex = 19
-        chkOutputSize.Text = My.Resources.General_LastModified
+        chkOutputSize.Text = My.Resources.General_Size
         chkOutputSize.UseVisualStyleBackColor = False
         '
         'optOutputFileName

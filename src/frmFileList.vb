@@ -46,8 +46,9 @@ Public Class frmFileList
         'Sort array if path written once
         If optOutputPathOnce.Checked Then
             ' The directory header is written only when SubItems(1) differs from the previous
-            ' item. Sorting keeps each directory's files together so its header appears once.
-            colApply.Sort(AddressOf New clsListViewSorter(0, Windows.Forms.SortOrder.Ascending).Compare)
+            ' item. Sorting by the folder (stable, so the list order stays within a folder) keeps
+            ' each directory's files together so its header appears once.
+            colApply = colApply.OrderBy(Function(o) o.SubItems(1).Text, StringComparer.Ordinal).ToList()
         End If
 
         'Add data lines
@@ -58,19 +59,18 @@ Public Class frmFileList
 
                 'Write out file information according to what user wanted
                 If optOutputFileName.Checked Then
-                    ' Ampersands are doubled in every branch. The plain-text path at 548 collapses
-                    ' "&&" back, so "a&b" round-trips as "a&b".
-                    vOutput = vOutput & Main.strHtml_Tab & .Item(iFile).SubItems(2).Text.Replace("&", "&&")
+                    ' Names and paths are escaped for RTF in formatted output (see RtfText).
+                    vOutput = vOutput & Main.strHtml_Tab & RtfText(.Item(iFile).SubItems(2).Text, bFormatted)
                 ElseIf optOutputFullPath.Checked Then
-                    vOutput = vOutput & Main.strHtml_Tab & .Item(iFile).Text.Replace("&", "&&")
+                    vOutput = vOutput & Main.strHtml_Tab & RtfText(.Item(iFile).Text, bFormatted)
                 ElseIf optOutputPathOnce.Checked Then
                     ' vCurrVol starts empty, so the first file always gets a header unless its
                     ' directory text is empty.
                     If Not vCurrVol = .Item(iFile).SubItems(1).Text Then
-                        vOutput = vOutput & Main.strHtml_Path & ControlHelper.OptimizePath(.Item(iFile).SubItems(1).Text).Replace("&", "&&")
+                        vOutput = vOutput & Main.strHtml_Path & RtfText(ControlHelper.OptimizePath(.Item(iFile).SubItems(1).Text), bFormatted)
                         vCurrVol = .Item(iFile).SubItems(1).Text
                     End If
-                    vOutput = vOutput & Main.strHtml_Path_2 & .Item(iFile).SubItems(2).Text.Replace("&", "&&")
+                    vOutput = vOutput & Main.strHtml_Path_2 & RtfText(.Item(iFile).SubItems(2).Text, bFormatted)
                 End If
 
                 'Check if file details are wanted
@@ -104,7 +104,6 @@ Public Class frmFileList
             ' Only the tab marker becomes a newline in plain text; the other markers are left as
             ' they are.
             vOutput = vOutput.Replace(Main.strHtml_Tab, Main.strNEWLINE)
-            vOutput = vOutput.Replace("&&", "&")
             My.Computer.Clipboard.SetText(vOutput)
         End If
 
@@ -113,6 +112,25 @@ Public Class frmFileList
         MsgBox(DialogHelper.getLanguageString(Main.strLANGSECTION_MSGBOX, Main.MsgBoxCopy2Clipboard_Text, AppState.MainForm.tlsMain_lstApplyTo.Text), 64, DialogHelper.getLanguageString(Main.strLANGSECTION_MSGBOX, Main.MsgBoxCopy2Clipboard_Title))
 
     End Sub
+    ''' <summary>
+    ''' A name or path for the formatted (RTF) output: "\", "{" and "}" escaped, characters past
+    ''' ASCII as \uN?. Plain-text output takes the text as it is.
+    ''' </summary>
+    Private Function RtfText(ByVal strText As String, ByVal bFormatted As Boolean) As String
+        If Not bFormatted Then Return strText
+        Dim sb As New System.Text.StringBuilder
+        For Each c As Char In strText
+            If c = "\"c OrElse c = "{"c OrElse c = "}"c Then
+                sb.Append("\"c).Append(c)
+            ElseIf AscW(c) > 127 Then
+                sb.Append("\u").Append(CShort(AscW(c) - If(AscW(c) > 32767, 65536, 0))).Append("?"c)
+            Else
+                sb.Append(c)
+            End If
+        Next
+        Return sb.ToString()
+    End Function
+
 	Private Sub cmdDown_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdDown.Click
 		' cmdDown is disabled on the last row, so Index + 1 stays in range. Calling the click
 		' handler again refreshes the button states for the new position.
@@ -185,7 +203,7 @@ Public Class frmFileList
     ''' </summary>
     Private Sub ExportFileInfos()
         Dim iFile, j As Integer
-        Dim m As clsMP3Infos = New clsMP3Infos()
+        Dim m As clsMP3Infos
         Dim vFilePath, vValue As String
         Dim vExportData(,) As String
         Dim vFields() As String
@@ -241,7 +259,7 @@ Public Class frmFileList
                 For iFile = 0 To colApply.Count - 1
 
                     'Updating status bar
-                    AppState.MainForm.stbMain.Items(Main.MAINFORM_STATUSBAR_S4).Text = ControlHelper.sprintf(AppState.ColumnTitles(6), iFile.ToString, CStr(colApply.Count))
+                    AppState.MainForm.stbMain.Items(Main.MAINFORM_STATUSBAR_S4).Text = ControlHelper.sprintf(AppState.ColumnTitles(6), (iFile + 1).ToString, CStr(colApply.Count))
                     AppState.MainForm.Refresh()
                     ' Lets the main window repaint between files during a long export.
                     System.Windows.Forms.Application.DoEvents()
@@ -410,7 +428,7 @@ Public Class frmFileList
                 Case Main.strSECTION_EXIFINFO
 
                     'Setting help file
-                    strHelpTopic = AppState.NameSuffix & Main.strHELP_MP3INFOS
+                    strHelpTopic = AppState.NameSuffix & Main.strHELP_EXIFINFOS
 
                     'Initializing UI
                     ControlHelper.enableControlsInFrame(True, fraFileInfos)

@@ -74,7 +74,7 @@ Partial Public NotInheritable Class frmID3Data
 				' is why _entryIndex counts from 1.
 				Call CollectionBuilder.AddIfDoesNotExist(_entryCollection, AppState.MainForm.lstFiles.Items(lngCounter).Name, AppState.MainForm.lstFiles.Items(lngCounter).Name)
 				' FocusedItem can be Nothing, and the exception is swallowed. lngBreakOn then
-				' stays 0 and no file is loaded.
+				' stays 0 and the first collected file is loaded.
 				Try
 					If lngCounter = AppState.MainForm.lstFiles.FocusedItem.Index Then
 						' Records the focused file's 1-based position in the collected set. For
@@ -88,12 +88,11 @@ Partial Public NotInheritable Class frmID3Data
 			End If
 		Next lngCounter
 		
-		' If the focused file was not collected, nothing is loaded, even when other files were
-		' collected.
-		If lngBreakOn > 0 Then
-			' In mode 1 the dialog opens at the focused file; otherwise it opens at the first
-			' collected file.
-			_entryIndex = CInt(IIf(intMode = 1, lngBreakOn, 1))
+		' Nothing is loaded only when no file was collected.
+		If _entryCollection.Count > 0 Then
+			' In mode 1 the dialog opens at the focused file when it was collected; otherwise it
+			' opens at the first collected file.
+			_entryIndex = CInt(IIf(intMode = 1 And lngBreakOn > 0, lngBreakOn, 1))
 			Call LoadCurrentFile()
 		End If
 		

@@ -380,13 +380,14 @@ Partial Public NotInheritable Class frmID3Data
         ' by the copied values.
         Me.chkID3v1.CheckState = CheckState.Checked
         Me.cmbGenre_1.SelectedIndex = Me.cmbGenre_2.SelectedIndex
-        ' ID3v1 stores title, artist, album and comment in 30-character fields and the year in 4,
-        ' so longer v2 text is cut. For example, "2004-05" becomes "2004". Track is copied uncut.
+        ' ID3v1 stores title, artist, album and comment in 30-character fields (the comment in 28
+        ' beside a track) and the year in 4, so longer v2 text is cut. For example, "2004-05"
+        ' becomes "2004". The track keeps its number ("3/12" gives 3) when it is 1 to 255.
         Me.txtAlbum_1.Text = Microsoft.VisualBasic.Left(Me.txtAlbum_2.Text, 30)
         Me.txtArtist_1.Text = Microsoft.VisualBasic.Left(Me.txtArtist_2.Text, 30)
-        Me.txtComment_1.Text = Microsoft.VisualBasic.Left(Me.txtComment_2.Text, 30)
+        Me.txtComment_1.Text = Microsoft.VisualBasic.Left(Me.txtComment_2.Text, If(Int(Val(Me.txtTrack_2.Text)) >= 1 And Val(Me.txtTrack_2.Text) < 256, 28, 30))
         Me.txtSongTitle_1.Text = Microsoft.VisualBasic.Left(Me.txtSongTitle_2.Text, 30)
-        Me.txtTrack_1.Text = Me.txtTrack_2.Text
+        Me.txtTrack_1.Text = If(Int(Val(Me.txtTrack_2.Text)) >= 1 And Val(Me.txtTrack_2.Text) < 256, CStr(Int(Val(Me.txtTrack_2.Text))), "")
         Me.txtYear_1.Text = Microsoft.VisualBasic.Left(Me.txtYear_2.Text, 4)
     End Sub
     Private Sub GoToPreviousFile(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFileBack.Click
@@ -429,14 +430,22 @@ Partial Public NotInheritable Class frmID3Data
     , cmdSelectEntry_15.Click _
     , cmdSelectEntry_16.Click _
     , cmdSelectEntry_17.Click
-        ' The button name is stored here and matched by ApplyContextText to pick the field that
-        ' receives the selected text.
-        Me.mnuContextButtons.Tag = DirectCast(sender, System.Windows.Forms.Control).Name
+        ' The button's field key is stored here and matched by ApplyContextText to pick the field
+        ' that receives the selected text.
+        Me.mnuContextButtons.Tag = TargetKey(sender)
 
         With System.Windows.Forms.Control.MousePosition()
             Me.mnuContextButtons.Show(.X, .Y)
         End With
     End Sub
+    ''' <summary>
+    ''' The key that ApplyContextText and mnuNamePart_Click match for a select-entry button: its
+    ''' field, by the button's index 1-17 (track, artist, title, album, year, comment for v1; then
+    ''' for v2 also composer, lyricist, original artist, original album, copyright).
+    ''' </summary>
+    Private Function TargetKey(ByVal objButton As Object) As String
+        Return StringTable.GetString(New Integer() {0, 9856, 9823, 9790, 9757, 9724, 9691, 8998, 8965, 8932, 8897, 8862, 8827, 8792, 8757, 8722, 8687, 8462}(Array.IndexOf(_controlArray, objButton)))
+    End Function
     Private Sub EnterEditMode(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSettings.Click
         intMode = 2
         PopulateControls()

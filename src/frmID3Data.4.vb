@@ -85,10 +85,9 @@ Partial Public Class frmID3Data
     End Sub
 
     ''' <summary>
-    ''' Activated also fires when a child dialog closes and focus returns. mnuNamePart_Click sets
-    ''' _isUpdating first, so that one activation skips PopulateControls and keeps the text written
-    ''' into the target field. The flag is then cleared, so every later activation repopulates
-    ''' again.
+    ''' Activated also fires when a child dialog closes and focus returns. Only the first activation
+    ''' runs PopulateControls; the flag then stays set, so later activations keep the user's edits
+    ''' and the genre lists.
     ''' </summary>
     Private Sub OnFormActivated(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
         '----------------------------------------------------------------------
@@ -106,8 +105,8 @@ Partial Public Class frmID3Data
             PopulateControls()
         End If
 
-        'Reset the Value
-        _isUpdating = False
+        'Populate only once.
+        _isUpdating = True
 
     End Sub
 
@@ -116,8 +115,8 @@ Partial Public Class frmID3Data
         'Useful when ToolBar is clicked and form is phocused again.
 
         _formClosed = True
-        ' After closing, _mp3Infos is Nothing, so any handler that uses it from here on has no
-        ' object to work with.
+        ' The timer reads _mp3Infos, so it stops before the object goes.
+        Timer1.Stop()
         _mp3Infos = Nothing
     End Sub
 
@@ -148,8 +147,8 @@ Partial Public Class frmID3Data
         '             
         '----------------------------------------------------------------------
 
-        'Get ButtonArray.
-        _controlArray = CType(clsControlArrays.getControlArray(Me, StringTable.GetString(11011)), System.Windows.Forms.Button())
+        'Get ButtonArray: the buttons cmdSelectEntry_0 to _17, index = name suffix.
+        _controlArray = New System.Windows.Forms.Button() {cmdSelectEntry_0, cmdSelectEntry_1, cmdSelectEntry_2, cmdSelectEntry_3, cmdSelectEntry_4, cmdSelectEntry_5, cmdSelectEntry_6, cmdSelectEntry_7, cmdSelectEntry_8, cmdSelectEntry_9, cmdSelectEntry_10, cmdSelectEntry_11, cmdSelectEntry_12, cmdSelectEntry_13, cmdSelectEntry_14, cmdSelectEntry_15, cmdSelectEntry_16, cmdSelectEntry_17}
 
         Dim i As Integer
         Dim strSetting As String
@@ -216,10 +215,10 @@ Partial Public Class frmID3Data
     Private Sub OnContextMenuOpening(ByVal eventSender As Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles mnuContextButtons.Opening
         'Store the Name of sourceControl in Tag of Menu.
         Try
-            ' The source control's name is kept in Tag so mnuNamePart_Click can pick the field to
-            ' fill. If reading it throws, the exception is ignored and Tag keeps the name from the
+            ' The source button's field key is kept in Tag so mnuNamePart_Click can pick the field to
+            ' fill. If reading it throws, the exception is ignored and Tag keeps the key from the
             ' previous opening.
-            mnuContextButtons.Tag = CType(eventSender, System.Windows.Forms.ContextMenuStrip).SourceControl.Name
+            mnuContextButtons.Tag = TargetKey(CType(eventSender, System.Windows.Forms.ContextMenuStrip).SourceControl)
         Catch ex2 As System.Exception
         End Try
     End Sub

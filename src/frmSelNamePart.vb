@@ -59,22 +59,24 @@ Public NotInheritable Class frmSelNamePart
         'Set start values
         SetFileInfo(1)
 
-        FileRenamer.SplitArgs((Me.TargetControl.Text), "/", args)
+        ' Split as written by cmdOK_Click: "", "S=<sep> ", "P=<n> ", "C=<0|1>".
+        args = Split(Me.TargetControl.Text, "/")
         If UBound(args) >= 1 Then
-            txtSeparator.Text = Replace(args(1), "S=", "")
+            ' Only the blank written after the separator is cut, so a blank separator stays.
+            txtSeparator.Text = Mid(args(1), 3, Math.Max(0, Len(args(1)) - 3))
         End If
         If UBound(args) >= 2 Then
             Try
                 ' The stored part number is one more than the list index, and a value that fails
                 ' to convert or is out of range leaves the selection unchanged.
-                Me.cmbPartCount.SelectedIndex = CInt(args(2)) - 1
+                Me.cmbPartCount.SelectedIndex = CInt(Replace(args(2), "P=", "")) - 1
             Catch ex As Exception
 
             End Try
         End If
         If UBound(args) >= 3 Then
             Try
-                Me.chkRemoveBlanks.CheckState = CType(CInt(args(3)), CheckState)
+                Me.chkRemoveBlanks.CheckState = CType(CInt(Replace(args(3), "C=", "")), CheckState)
             Catch ex1 As Exception
             End Try
         End If
