@@ -8,8 +8,9 @@ Imports System.Text
 ''' Tags and MPEG data of one MP3 file. Set FilePath, call getFileInfos (which first resets every
 ''' field, because one object serves many files), change the fields, then updateFileInfos writes
 ''' the ID3v1 (v1.1 with track) and ID3v2 tags. ID3v2 2.2 to 2.4 is read; a tag is written back in
-''' its own version 2.3 or 2.4 (a new or 2.2 tag as 2.3), keeping the frames this class does not
-''' handle. All text properties are "" when absent, never Nothing.
+''' its own version 2.3 or 2.4, keeping the frames this class does not handle (a new tag, or a 2.2
+''' tag with only the handled frames, is written as 2.3). All text properties are "" when absent,
+''' never Nothing.
 ''' </summary>
 Public Class clsMP3Infos
     Implements IDisposable
