@@ -59,9 +59,11 @@ Public NotInheritable Class frmSelNamePart
         'Set start values
         SetFileInfo(1)
 
-        FileRenamer.SplitArgs((Me.TargetControl.Text), "/", args)
+        ' Split as written by cmdOK_Click: "", "S=<sep> ", "P=<n> ", "C=<0|1>".
+        args = Split(Me.TargetControl.Text, "/")
         If UBound(args) >= 1 Then
-            txtSeparator.Text = Replace(args(1), "S=", "")
+            ' Only the blank written after the separator is cut, so a blank separator stays.
+            txtSeparator.Text = Mid(args(1), 3, Math.Max(0, Len(args(1)) - 3))
         End If
         If UBound(args) >= 2 Then
             Try
