@@ -79,8 +79,9 @@ Public Class frmPictureIndex
         panMain.Visible = False
         panEdit.Visible = True
         panEdit.Tag = "NEW"
-        ' The timestamp becomes the section name, so it is unique per second.
-        txtProfileName.Tag = Format(Now, "yyyy-MM-dd o THH-mm-ss")
+        ' The timestamp becomes the section name, so it is unique per second. The leading letter
+        ' makes it a valid XML name.
+        txtProfileName.Tag = Format(Now, "\Pyyyy-MM-dd\THH-mm-ss")
         txtProfileName.Text = DialogHelper.LoadResString(Me.Name, "584") & " " & txtProfileName.Tag.ToString
     End Sub
     Private Sub btnProfileDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProfileDel.Click
@@ -289,13 +290,19 @@ Public Class frmPictureIndex
             ' Orientation stays portrait because checkOrientation has already swapped width and
             ' height to match the chosen option.
             m_objPDFDoc.Orientation = clsPDF.pdfOrientations.pdfPortrait
-            m_objPDFDoc.PageWidth = CInt(nudPaperWidth.Value)
-            m_objPDFDoc.PageHeight = CInt(nudPaperHeight.Value)
+            m_objPDFDoc.PageWidth = nudPaperWidth.Value * m_objPDFDoc.PDFConvFactor
+            m_objPDFDoc.PageHeight = nudPaperHeight.Value * m_objPDFDoc.PDFConvFactor
 
+            Directory.CreateDirectory(AppState.FolderPath & PDF_TEMP_DIR)
             m_objPDFDoc.beginDoc()
 
             m_objPDFDoc.setPDFFont(clsPDF.pdfFontNames.FONT_ARIAL, 8, clsPDF.pdfFontStyles.FONT_NORMAL)
             Dim fntPDF As New System.Drawing.Font(FONT_USUAL, 8, Drawing.FontStyle.Regular)
+            ' GetGdiTextWidth measures in screen pixels; this turns them into mm.
+            Dim dblPixelToMm As Double
+            Using objGraphics As Graphics = Me.CreateGraphics()
+                dblPixelToMm = 25.4 / objGraphics.DpiX
+            End Using
             Dim dblMarginPageX As Double = CDbl(nudMarginLeft.Value)
             Dim dblMarginPageY As Double = CDbl(nudMarginTop.Value)
             Dim i, intPageCntPics, intPageCntRows As Integer
@@ -312,21 +319,18 @@ Public Class frmPictureIndex
 
             ' Cycle thru all selected Files
             For cnt As Integer = 1 To AppState.MainForm.aodFilesSelected.Count
-                AppState.MainForm.stbMain.Items(tsInfo).Text = ControlHelper.formatInfo(AppState.ColumnTitles(6), cnt.ToString, AppState.MainForm.lstFiles.Items.Count.ToString)
+                AppState.MainForm.stbMain.Items(tsInfo).Text = ControlHelper.formatInfo(AppState.ColumnTitles(6), cnt.ToString, AppState.MainForm.aodFilesSelected.Count.ToString)
                 Application.DoEvents()
                 i += 1
                 strtmpFiles(i) = AppState.MainForm.lstFiles.Items(CInt(AppState.MainForm.aodFilesSelected(cnt))).Name
 
                 Try
                     ' LoadImage and Resize it and access the needed exifdata
-                    Dim objFS As New System.IO.FileStream(strtmpFiles(i), IO.FileMode.Open, IO.FileAccess.Read)
-                    imgTemp = System.Drawing.Image.FromStream(objFS)
-                    objFS.Close()
-                    objFS.Dispose()
-
-                    ' Scales to fit the cell's pixel box. The actual size comes back in
-                    ' sngPicWidth and sngPicHeight, in pixels.
-                    imgTemp = ImageScaler.resizePicAndMemStream(imgTemp, intMaxWidthNext_mm, intMaxHeightNext_mm, sngPicWidth, sngPicHeight, True)
+                    Using objFS As New System.IO.FileStream(strtmpFiles(i), IO.FileMode.Open, IO.FileAccess.Read), imgSource As Drawing.Image = System.Drawing.Image.FromStream(objFS)
+                        ' Scales to fit the cell's pixel box while the stream is open. The actual
+                        ' size comes back in sngPicWidth and sngPicHeight, in pixels.
+                        imgTemp = ImageScaler.resizePicAndMemStream(imgSource, intMaxWidthNext_mm, intMaxHeightNext_mm, sngPicWidth, sngPicHeight, True)
+                    End Using
 
                     Dim ms As New MemoryStream()
                     imgTemp.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
@@ -358,10 +362,10 @@ Public Class frmPictureIndex
                             dblMarginPageY += m_intVerticalPics + nudMinDistanceY.Value
                         Else
                             ' Footer for each thumbnail page: title, page word and page count. It
-                            ' is centered using the GDI width of the 8 pt font and placed 8 mm
-                            ' above the bottom edge.
+                            ' is centered using the GDI width of the 8 pt font, converted to mm, and
+                            ' placed 8 mm above the bottom edge.
                             strLowResPdfName = m_objPDFDoc.PDFTitle & " - " & strFilename & " " & m_objPDFDoc.PageCount.ToString
-                            m_objPDFDoc.printText(strLowResPdfName, (nudPaperWidth.Value - ControlHelper.GetGdiTextWidth(strLowResPdfName, fntPDF)) / 2, nudPaperHeight.Value - 8)
+                            m_objPDFDoc.printText(strLowResPdfName, (nudPaperWidth.Value - ControlHelper.GetGdiTextWidth(strLowResPdfName, fntPDF) * dblPixelToMm) / 2, nudPaperHeight.Value - 8)
                             intPageCntRows = 1
                             dblMarginPageY = nudMarginTop.Value
                             m_objPDFDoc.endPage()
@@ -380,14 +384,14 @@ Public Class frmPictureIndex
             ' break here.
             If intPageCntRows <> 1 Or intPageCntPics <> 1 Then ' Last page not full or just a few pics 
                 strLowResPdfName = m_objPDFDoc.PDFTitle & " - " & strFilename & " " & m_objPDFDoc.PageCount.ToString
-                m_objPDFDoc.printText(strLowResPdfName, (nudPaperWidth.Value - ControlHelper.GetGdiTextWidth(strLowResPdfName, fntPDF)) / 2, nudPaperHeight.Value - 8)
+                m_objPDFDoc.printText(strLowResPdfName, (nudPaperWidth.Value - ControlHelper.GetGdiTextWidth(strLowResPdfName, fntPDF) * dblPixelToMm) / 2, nudPaperHeight.Value - 8)
                 m_objPDFDoc.endPage()
                 m_objPDFDoc.beginPage()
             End If
 
             ' Index-Page
             strLowResPdfName = m_objPDFDoc.PDFTitle & " - " & strFilename & " " & m_objPDFDoc.PageCount.ToString
-            m_objPDFDoc.printText(strLowResPdfName, (nudPaperWidth.Value - ControlHelper.GetGdiTextWidth(strLowResPdfName, fntPDF)) / 2, nudPaperHeight.Value - 8)
+            m_objPDFDoc.printText(strLowResPdfName, (nudPaperWidth.Value - ControlHelper.GetGdiTextWidth(strLowResPdfName, fntPDF) * dblPixelToMm) / 2, nudPaperHeight.Value - 8)
 
             m_objPDFDoc.setPDFFont(clsPDF.pdfFontNames.FONT_ARIAL, 14, clsPDF.pdfFontStyles.FONT_BOLD)
             m_objPDFDoc.printText(m_objPDFDoc.PDFTitle, nudMarginLeft.Value, nudMarginTop.Value)
@@ -407,13 +411,12 @@ Public Class frmPictureIndex
                     m_objPDFDoc.endPage()
                     m_objPDFDoc.beginPage()
                     strLowResPdfName = m_objPDFDoc.PDFTitle & " - " & strFilename & " " & m_objPDFDoc.PageCount.ToString
-                    m_objPDFDoc.printText(strLowResPdfName, (nudPaperWidth.Value - ControlHelper.GetGdiTextWidth(strLowResPdfName, fntPDF)) / 2, nudPaperHeight.Value - 8)
+                    m_objPDFDoc.printText(strLowResPdfName, (nudPaperWidth.Value - ControlHelper.GetGdiTextWidth(strLowResPdfName, fntPDF) * dblPixelToMm) / 2, nudPaperHeight.Value - 8)
                 End If
             Next
             m_objPDFDoc.endDoc()
             m_objPDFDoc.Dispose()
 
-            PathTracker.writeValueToProfile(Me.Name, "LastPdfFile", strTempFile, AppState.SearchPattern)
             Me.Cursor = Cursors.Default
 
             ' The PDF is built in the temp file and then moved. An existing target is deleted
@@ -423,7 +426,13 @@ Public Class frmPictureIndex
                     File.Delete(strTempFile)
                 End If
                 File.Move(AppState.FolderPath & PDF_TEMP_DIR & PDF_TEMP_FILE, strTempFile)
-                Process.Start(strTempFile) ' Open PDF in PDF-Viewer
+                PathTracker.writeValueToProfile(Me.Name, "LastPdfFile", strTempFile, AppState.SearchPattern)
+                PathTracker.Flush(AppState.SearchPattern)
+                Try
+                    Process.Start(strTempFile) ' Open PDF in PDF-Viewer
+                Catch exViewer As Exception
+                    ' No viewer to open it (no xdg-open on Linux): the PDF is written all the same.
+                End Try
                 Me.Close()
             Catch ex As Exception
                 MsgBox(DialogHelper.LoadResString("Messages", "599", AppState.FolderPath & PDF_TEMP_DIR & PDF_TEMP_FILE, strTempFile), MsgBoxStyle.Exclamation, DialogHelper.LoadResString("Messages", "592"))
