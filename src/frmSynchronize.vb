@@ -561,7 +561,7 @@ Public Class frmSynchronize
             End With
         Next i
 
-        tmpFile = DialogHelper.translate_fct(StringTable.GetString(1524), StringTable.GetString(33078))
+        tmpFile = DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(33078))
         Dim tmpErrors As New List(Of String)
         If tmpCount > 0 Then
 

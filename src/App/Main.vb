@@ -72,5 +72,6 @@ Namespace Global.App
         ''' <summary>Help topics, after the help-file prefix.</summary>
         Friend Const strHELP_EXPORTFILEINFOS As String = ".chm::/html/dlgfilelist.htm"
         Friend Const strHELP_MP3INFOS As String = ".chm::/html/dlgmp3infos.htm"
+        Friend Const strHELP_EXIFINFOS As String = ".chm::/html/dlgexifinfos.htm"
     End Module
 End Namespace

@@ -125,6 +125,12 @@ Namespace My.Resources
             End Get
         End Property
 
+        Friend ReadOnly Property General_Created() As String
+            Get
+                Return ResourceManager.GetString("General_Created", resourceCulture)
+            End Get
+        End Property
+
         Friend ReadOnly Property General_LastModified() As String
             Get
                 Return ResourceManager.GetString("General_LastModified", resourceCulture)
@@ -134,6 +140,12 @@ Namespace My.Resources
         Friend ReadOnly Property General_Options() As String
             Get
                 Return ResourceManager.GetString("General_Options", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property General_Size() As String
+            Get
+                Return ResourceManager.GetString("General_Size", resourceCulture)
             End Get
         End Property
 
