@@ -1,0 +1,174 @@
+Imports System.Threading
+Imports System.Runtime.ExceptionServices
+
+''' <summary>
+''' Runs everything that touches forms on one long-lived UI thread with its own message loop,
+''' starts the program there once (through the trial notice, as a user does), and answers the
+''' modal dialogs a test expects.
+''' </summary>
+Public Module Ui
+    Private _host As Form
+    Private _answers As New List(Of Func(Of Form, Boolean))
+    ''' <summary>The button a message box gets pressed with.</summary>
+    Public MessageAnswer As DialogResult = DialogResult.Yes
+    ''' <summary>Folder that holds this run's settings (the per-user config folder).</summary>
+    Public ReadOnly DataHome As String = Path.Combine(Path.GetTempPath(), "cydedor-tests-" & Process.GetCurrentProcess().Id)
+
+    Public Sub Run(action As Action)
+        If _host Is Nothing Then StartThread()
+        Dim err As Exception = Nothing
+        _host.Invoke(New MethodInvoker(Sub()
+                                           Try
+                                               action()
+                                           Catch ex As Exception
+                                               err = ex
+                                           End Try
+                                       End Sub))
+        If err IsNot Nothing Then ExceptionDispatchInfo.Capture(err).Throw()
+    End Sub
+
+    Public Function Run(Of T)(f As Func(Of T)) As T
+        Dim r As T
+        Run(Sub() r = f())
+        Return r
+    End Function
+
+    ''' <summary>Adds an answer for modal dialogs: it returns True when it handled the form.</summary>
+    Public Sub Answer(handler As Func(Of Form, Boolean))
+        SyncLock _answers
+            _answers.Insert(0, handler)
+        End SyncLock
+    End Sub
+
+    ''' <summary>Handles the next modal dialog of type T once, on the UI thread (e.g. fill it in and press OK).</summary>
+    Public Sub OnDialog(Of T As Form)(handler As Action(Of T))
+        Dim done As Boolean = False
+        Answer(Function(f)
+                   If done OrElse Not TypeOf f Is T Then Return False
+                   done = True
+                   handler(DirectCast(f, T))
+                   Return True
+               End Function)
+    End Sub
+
+    ''' <summary>A new folder under the temp folder holding the named files (with a few bytes each).</summary>
+    Public Function NewFolder(ParamArray names() As String) As String
+        Dim dir = Path.Combine(Path.GetTempPath(), "cydedor-" & Guid.NewGuid().ToString("N").Substring(0, 8))
+        Directory.CreateDirectory(dir)
+        For Each n In names
+            Directory.CreateDirectory(Path.GetDirectoryName(Path.Combine(dir, n)))
+            File.WriteAllText(Path.Combine(dir, n), n)
+        Next
+        Return dir
+    End Function
+
+    ''' <summary>Empties the main list and loads a file or folder as a drop does.</summary>
+    Public Sub LoadIntoList(path As String, Optional subfolders As Boolean = False)
+        Run(Sub()
+                App.AppState.MainForm.lstFiles.Items.Clear()
+                App.FileList.LoadFiles(path, subfolders)
+                App.AppState.MainForm.refreshPreview()
+            End Sub)
+    End Sub
+
+    ''' <summary>Column c of every row of the main list, in list order.</summary>
+    Public Function Column(c As Integer) As String()
+        Return Run(Function() App.AppState.MainForm.lstFiles.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(c).Text).ToArray())
+    End Function
+
+    Public Sub ClearAnswers()
+        SyncLock _answers
+            _answers.Clear()
+        End SyncLock
+    End Sub
+
+    ''' <summary>Starts the program once: its main window, with the settings under DataHome.</summary>
+    Public Sub StartProgram()
+        If App.AppState.MainForm IsNot Nothing AndAlso App.AppState.MainForm.Visible Then Return
+        Run(Sub()
+                App.AppState.MainForm.Show()
+                ' The xunit runner's own arguments reach the program's command line: drop them.
+                App.AppState.MainForm.lstFiles.Items.Clear()
+                App.AppState.MainForm.refreshPreview()
+            End Sub)
+    End Sub
+
+    Private Sub StartThread()
+        Directory.CreateDirectory(DataHome)
+        Environment.SetEnvironmentVariable("XDG_DATA_HOME", DataHome)
+        Dim ready As New ManualResetEvent(False)
+        Dim t As New Thread(Sub()
+                                _host = New Form With {.ShowInTaskbar = False}
+                                Dim h = _host.Handle
+                                Dim timer As New Windows.Forms.Timer With {.Interval = 100}
+                                AddHandler timer.Tick, AddressOf AnswerDialogs
+                                timer.Start()
+                                ready.Set()
+                                Application.Run()
+                            End Sub)
+        t.IsBackground = True
+        t.SetApartmentState(ApartmentState.STA)
+        t.Start()
+        ready.WaitOne()
+    End Sub
+
+    Private Sub AnswerDialogs(sender As Object, e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If Not f.Visible OrElse Not f.Modal Then Continue For
+            Dim handlers As List(Of Func(Of Form, Boolean))
+            SyncLock _answers
+                handlers = _answers.ToList()
+            End SyncLock
+            If handlers.Any(Function(h) h(f)) Then Continue For
+            If TypeOf f Is frmInfo Then
+                ' The trial notice: wait out its countdown, then continue.
+                Dim wait = DirectCast(f, frmInfo).cmdWait
+                If wait.Enabled Then wait.PerformClick()
+            ElseIf TypeOf f Is frmEndTest Then
+                ' The end-of-trial notice shown when the demo closes.
+                PressButton(f, DialogResult.Cancel)
+            ElseIf f.GetType().Name = "MessageBoxForm" Then
+                PressButton(f, MessageAnswer)
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Presses the button of a dialog that returns the given result.</summary>
+    Public Sub PressButton(f As Form, result As DialogResult)
+        For Each b In AllControls(f).OfType(Of Button)()
+            If b.DialogResult = result Then b.PerformClick() : Return
+        Next
+        f.DialogResult = result
+    End Sub
+
+    Public Iterator Function AllControls(parent As Control) As IEnumerable(Of Control)
+        For Each c As Control In parent.Controls
+            Yield c
+            For Each d In AllControls(c)
+                Yield d
+            Next
+        Next
+    End Function
+End Module
+
+<CollectionDefinition("Program")>
+Public Class ProgramCollection
+    Implements ICollectionFixture(Of ProgramFixture)
+End Class
+
+''' <summary>Starts the program for the tests of the collection, and closes it as a user does.</summary>
+Public Class ProgramFixture
+    Implements IDisposable
+
+    Public Sub New()
+        Ui.StartProgram()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Ui.MessageAnswer = DialogResult.No
+        Ui.Run(Sub()
+                   App.AppState.MainForm.Close()
+                   Application.ExitThread()
+               End Sub)
+    End Sub
+End Class
