@@ -84,7 +84,7 @@ Public Module Ui
 
     ''' <summary>Starts the program once: its main window, with the settings under DataHome.</summary>
     Public Sub StartProgram()
-        If App.AppState.MainForm IsNot Nothing AndAlso App.AppState.MainForm.Visible Then Return
+        If Run(Function() App.AppState.MainForm.Visible) Then Return
         Run(Sub()
                 App.AppState.MainForm.Show()
                 ' The xunit runner's own arguments reach the program's command line: drop them.
