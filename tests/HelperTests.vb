@@ -1,0 +1,127 @@
+<Collection("Program")>
+Public Class HelperTests
+    ''' <summary>Issue 3: every form's designer finds its resources (resx, Icons) under Mono.</summary>
+    <Fact>
+    Public Sub EveryFormCanBeCreated()
+        ' frmMove and frmNameStructure show the first file of the list while they are built.
+        Ui.LoadIntoList(Ui.NewFolder("a.txt"))
+        Dim failed As New List(Of String)
+        For Each t In GetType(App.AppState).Assembly.GetTypes().Where(Function(x) x.Name.StartsWith("frm") AndAlso GetType(Form).IsAssignableFrom(x))
+            Dim err = Ui.Run(Function()
+                                 Try
+                                     DirectCast(Activator.CreateInstance(t, True), Form).Dispose()
+                                     Return ""
+                                 Catch ex As Exception
+                                     Return t.Name & ": " & If(ex.InnerException, ex).ToString()
+                                 End Try
+                             End Function)
+            If err <> "" Then failed.Add(err)
+        Next
+        Assert.True(failed.Count = 0, String.Join(vbLf & vbLf, failed))
+    End Sub
+
+    ''' <summary>Issue 4: a value written, committed and read back; "" and -1 when absent or not a number.</summary>
+    <Fact>
+    Public Sub IniValueWrittenAndReadBack()
+        Dim ini = Path.Combine(Ui.NewFolder(), "test.ini")
+        App.PathTracker.SaveValue("Sec", "Text", " a b ", ini)
+        App.PathTracker.SaveValue("Sec", "Number", 42, ini)
+        App.PathTracker.SaveValue("Sec", "Empty", "", ini)
+        App.PathTracker.Flush(ini)
+        Assert.Equal("a b", App.PathTracker.fstrGetProfileString("sec", "text", ini))
+        Assert.Equal(42, App.PathTracker.ReadIntKey("Sec", "Number", ini))
+        Assert.Equal(-1, App.PathTracker.ReadIntKey("Sec", "Text", ini))
+        Assert.Equal(-1, App.PathTracker.ReadIntKey("Sec", "Empty", ini))
+        Assert.Equal("", App.PathTracker.fstrGetProfileString("Sec", "Missing", ini))
+        Assert.Equal(-1, App.PathTracker.ReadIntKey("Other", "Number", ini))
+        App.PathTracker.DeleteKey("Sec", "Number", ini)
+        Assert.Equal(-1, App.PathTracker.ReadIntKey("Sec", "Number", ini))
+        Assert.Equal("a b", App.PathTracker.fstrGetProfileString("Sec", "Text", ini))
+    End Sub
+
+    ''' <summary>Issue 4: start-up loads the language stored in the main INI; a look-up fills its placeholders.</summary>
+    <Fact>
+    Public Sub ChosenLanguageLoadedAtStartAndFilled()
+        Dim sec = App.StringTable.GetString(12017), key = App.StringTable.GetString(27494)
+        Dim oldName = App.PathTracker.fstrGetProfileString(sec, key, App.AppState.SearchPattern)
+        Dim oldFile = App.DialogHelper.LanguageFile, oldAppFolder = App.AppState.FileExtension, oldSuffix = App.AppState.NameSuffix
+        ' The application folder holds the language files: a temporary one with two of them.
+        Dim appFolder = Ui.NewFolder() & Path.DirectorySeparatorChar
+        For Each name In {"A", "CdTest"}
+            File.WriteAllLines(Path.Combine(appFolder, name & ".lng"), {"[" & App.StringTable.GetString(3309) & "]", App.StringTable.GetString(27580) & "=" & name,
+                                                                      "[Messages]", "Copied=%1 of %2 files copied to %1\nDone"})
+        Next
+        Try
+            App.AppState.FileExtension = appFolder
+            App.PathTracker.SaveValue(sec, key, "CdTest", App.AppState.SearchPattern)
+            App.AppStartup.Initialize()
+            Assert.Equal(Path.Combine(appFolder, "CdTest.lng"), App.DialogHelper.LanguageFile)
+            Assert.Equal("3 of 12 files copied to 3" & vbCrLf & "Done", App.DialogHelper.GetText("Messages", "Copied", 3, 12))
+            Assert.Equal("", App.DialogHelper.GetText("Messages", "Missing", 1))
+        Finally
+            App.PathTracker.SaveValue(sec, key, oldName, App.AppState.SearchPattern)
+            App.DialogHelper.LanguageFile = oldFile
+            App.AppState.FileExtension = oldAppFolder
+            App.AppState.NameSuffix = oldSuffix
+        End Try
+    End Sub
+
+    ''' <summary>Issue 4: fNumberFormat number to text and back, in each numbering style.</summary>
+    <Fact>
+    Public Sub NumberFormatBothWaysForEachStyle()
+        Dim cases = {(0, 1994, "1994"), (0, -7, "-7"), (1, 1994, "MCMXCIV"), (1, 0, ""), (2, 28, "AB"), (2, 26, "Z"), (3, 703, "aaa"), (3, -2, "-b")}
+        For Each c In cases
+            Dim style = CType(c.Item1, App.AppState.SortMode)
+            Assert.Equal(c.Item3, App.CheckStateConverter.fNumberFormat(c.Item2, style))
+            Assert.Equal(c.Item2.ToString(), App.CheckStateConverter.fNumberFormat(c.Item3, style))
+        Next
+        ' Partial input while typing, and characters the style does not allow.
+        Assert.Equal("4", App.CheckStateConverter.fNumberFormat("IIII", CType(1, App.AppState.SortMode)))
+        Assert.Equal("1", App.CheckStateConverter.fNumberFormat("A1", CType(2, App.AppState.SortMode)))
+    End Sub
+
+    ''' <summary>
+    ''' Issue 5: frmDateTime, opened from the menu with "save dialog settings" on, stores its values
+    ''' on OK (mode 1) and shows them again when opened next, the option buttons in a GroupBox too.
+    ''' </summary>
+    <Fact>
+    Public Sub DialogStateSavedAndRestoredInMode1()
+        Ui.LoadIntoList(Ui.NewFolder("a.txt"))
+        Dim m = App.AppState.MainForm
+        Dim oldSave = App.AppState.IncludeSubfolders
+        Dim seen As (Prefix As Boolean, Suffix As Boolean, Format As String, Replace As Boolean, Name As String) = Nothing
+        Try
+            App.AppState.IncludeSubfolders = True
+            Ui.OnDialog(Of frmDateTime)(Sub(d)
+                                            d.optPrefix.Checked = True
+                                            d.txtFormat.Text = "yyyy"
+                                            d.chkReplace.Checked = True
+                                            d.txtRepName.Text = " n "
+                                            d.cmdOK.PerformClick()
+                                        End Sub)
+            Ui.Run(Sub() m.mnuRename09_Click(m.mnuRename09, EventArgs.Empty))
+            Ui.OnDialog(Of frmDateTime)(Sub(d)
+                                            seen = (d.optPrefix.Checked, d.optSuffix.Checked, d.txtFormat.Text, d.chkReplace.Checked, d.txtRepName.Text)
+                                            d.cmdCancel.PerformClick()
+                                        End Sub)
+            Ui.Run(Sub() m.mnuRename09_Click(m.mnuRename09, EventArgs.Empty))
+        Finally
+            App.AppState.IncludeSubfolders = oldSave
+            Ui.ClearAnswers()
+        End Try
+        Assert.Equal((True, False, "yyyy", True, " n "), seen)
+    End Sub
+
+    ''' <summary>Issue 5: the control arrays of frmFileAttributes, whose rows sit in GroupBoxes and Panels.</summary>
+    <Fact>
+    Public Sub FileAttributesControlArraysFound()
+        Dim names = Ui.Run(Function()
+                               Using f As New frmFileAttributes
+                                   Return {"chkDate_", "cmbDate_", "dtp_", "panOffset_", "lblOffset_"}.Select(
+                                       Function(p) String.Join(",", clsControlArrays.getControlArray(f, p).Cast(Of Control)().Select(Function(c) If(c Is Nothing, "-", c.Name)))).ToArray()
+                               End Using
+                           End Function)
+        Assert.Equal({"-,chkDate_1,chkDate_2,chkDate_3,chkDate_4", "-,cmbDate_1,cmbDate_2,cmbDate_3,cmbDate_4", "-,dtp_1,dtp_2,dtp_3,dtp_4",
+                      "-,panOffset_1,panOffset_2,panOffset_3,panOffset_4", "-,lblOffset_1,lblOffset_2,lblOffset_3,lblOffset_4"}, names)
+    End Sub
+End Class
