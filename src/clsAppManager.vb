@@ -22,7 +22,9 @@ Public NotInheritable Class clsAppManager
 
         'determine path to configuration repository
 
-        AppState.FileExtension = ControlHelper.appendBackslash(My.Application.Info.DirectoryPath)
+        ' The folder of this program's own file (not of whatever process hosts it), where its
+        ' language file and default settings lie.
+        AppState.FileExtension = ControlHelper.appendBackslash(Path.GetDirectoryName(GetType(clsAppManager).Assembly.Location))
 
         ' A settings.ini beside the executable selects portable mode, and all configuration then
         ' stays in the application folder.

@@ -128,8 +128,9 @@ Partial Public Class frmMain
                 Application.DoEvents()
                 Try
                     imgPreview = ImageScaler.GetThumbnail(strKey, CurrentIconSize)
+                    ' Not disposed: an image list whose handle is not made yet keeps the image
+                    ' itself and reads it when it is first drawn.
                     Me.imgListPreview.Images.Add(strKey, imgPreview)
-                    imgPreview.Dispose()
                 Catch ex As Exception
                     blnError = True
                 End Try

@@ -89,6 +89,8 @@ Public NotInheritable Class frmOpenPower
                 Dim arrFolders() As String
                 Dim strFolder As String
                 arrFolders = System.IO.Directory.GetDirectories(PathRoot)
+                ' Sorted, as the file system may list in any order.
+                Array.Sort(arrFolders)
                 For Each strFolder In arrFolders
                     ' The folder key gets a trailing backslash so FillCmbPathSel can split it into
                     ' segments. The display name assumes PathRoot already ends with one.
@@ -103,6 +105,7 @@ Public NotInheritable Class frmOpenPower
                 Dim arrFiles() As String
                 Dim strFile As String
                 arrFiles = System.IO.Directory.GetFiles(PathRoot)
+                Array.Sort(arrFiles)
                 ' ApplyFilter blanks rejected entries instead of shrinking the array, so ""
                 ' entries must be skipped below.
                 Me.ApplyFilter(arrFiles)
@@ -506,6 +509,7 @@ Public NotInheritable Class frmOpenPower
                     Dim arrFolders() As String
                     Dim strLoop As String
                     arrFolders = IO.Directory.GetDirectories(lstTemp.Items(intPointerB).ToString)
+                    Array.Sort(arrFolders)
                     ' Ajoute Dossier
                     For Each strLoop In arrFolders
                         lstTemp.Items.Add(strLoop)
@@ -515,6 +519,7 @@ Public NotInheritable Class frmOpenPower
                     Dim arrFiles() As String
                     Dim strFile As String
                     arrFiles = IO.Directory.GetFiles(lstTemp.Items(intPointerB).ToString)
+                    Array.Sort(arrFiles)
                     Me.ApplyFilter(arrFiles)
 
                     ' Ajout fichiers

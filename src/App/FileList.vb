@@ -54,6 +54,8 @@ Namespace Global.App
 			Dim strListFile As String
 			Dim strLine As String
 
+			' All files: frmNewNamesFromFile leaves its own filter on this shared dialog.
+			AppState.MainForm.dlgOpen.Filter = ""
 			If AppState.MainForm.dlgOpen.ShowDialog() <> DialogResult.OK Then Exit Sub
 			For Each strListFile In AppState.MainForm.dlgOpen.FileNames
 				For Each strLine In IO.File.ReadAllLines(strListFile, System.Text.Encoding.Default)
