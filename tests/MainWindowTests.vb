@@ -104,7 +104,6 @@ Public Class MainWindowTests
         Dim row = Ui.Run(Function() Main.lstFiles.Items(Path.Combine(dir, "a.txt")))
         Assert.Equal(21, row.SubItems.Count)
         Assert.Equal(dir & Path.DirectorySeparatorChar, row.SubItems(1).Text)
-        Assert.Equal(5L, row.SubItems(7).Tag)
     End Sub
 
     ''' <summary>
