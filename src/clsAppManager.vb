@@ -22,9 +22,7 @@ Public NotInheritable Class clsAppManager
 
         'determine path to configuration repository
 
-        ' The folder of this program's own file (not of whatever process hosts it), where its
-        ' language file and default settings lie.
-        AppState.FileExtension = ControlHelper.appendBackslash(Path.GetDirectoryName(GetType(clsAppManager).Assembly.Location))
+        AppState.FileExtension = ControlHelper.appendBackslash(My.Application.Info.DirectoryPath)
 
         ' A settings.ini beside the executable selects portable mode, and all configuration then
         ' stays in the application folder.
