@@ -1,0 +1,196 @@
+''' <summary>
+''' MP3 tags, the file list and the MP3 table (area H), on MP3 files built here: MPEG-1 Layer III
+''' frames (128 kbit/s, 44.1 kHz, joint stereo) and an ID3v1.1 tag.
+''' </summary>
+<Collection("Program")>
+Public Class TagTests
+
+    <Fact>
+    Public Sub Mp3TableHoldsTheCheckedElementsOfEveryFile()
+        Dim dir = Mp3Folder()
+        Dim csv = Path.Combine(dir, "table.csv")
+        Dim wanted = {"FileFileName", "<ID3_SongTitle_v1>", "<ID3_Track_v1>", "<BitrateKB>", "<VersionText>", "<ChannelModeText>"}
+        Ui.OnDialog(Of frmFileList)(Sub(d)
+                                        For Each i As ListViewItem In d.lstElements.Items
+                                            i.Checked = wanted.Contains(i.Name)
+                                        Next
+                                        d.cmbSeparator.SelectedIndex = 1    ' ";"
+                                        Later(d, AddressOf d.cmdOK.PerformClick)
+                                    End Sub)
+        SaveAs(csv)
+        WithLanguage(Sub() Ui.Run(Sub() App.AppState.MainForm.mnuMP3List_Click(App.AppState.MainForm.mnuMP3List, EventArgs.Empty)))
+
+        Dim lines = File.ReadAllLines(csv)
+        Assert.Equal(String.Join(";", wanted), lines(0))
+        Assert.Equal({"Band - Song1.mp3;Title1;1;128;MPEG 1;Joint Stereo", "Band - Song2.mp3;Title2;2;128;MPEG 1;Joint Stereo"}, lines.Skip(1).OrderBy(Function(l) l).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub FileListGoesToTheClipboardPlainAndFormatted()
+        Dim dir = Ui.NewFolder("a.txt", "sub/b{1}.txt", "c.txt")
+        Ui.LoadIntoList(dir, True)
+        For Each rtf In {False, True}
+            Ui.OnDialog(Of frmFileList)(Sub(d)
+                                            d.optOutputPathOnce.Checked = True
+                                            d.optFormatFormattedText.Checked = rtf
+                                            d.optFormatPlainText.Checked = Not rtf
+                                            Later(d, AddressOf d.cmdOK.PerformClick)
+                                        End Sub)
+            WithLanguage(Sub() Ui.Run(Sub() App.AppState.MainForm.mnuFileList_Click(App.AppState.MainForm.mnuFileList, EventArgs.Empty)))
+            If rtf Then
+                Dim text = Ui.Run(Function() Clipboard.GetText(TextDataFormat.Rtf))
+                Assert.StartsWith("{\rtf1", text)
+                Assert.Contains("\par     b\{1\}.txt", text)
+            Else
+                ' Each folder once, its files below it.
+                Dim text = Ui.Run(Function() Clipboard.GetText())
+                Dim sep = Path.DirectorySeparatorChar
+                Assert.Contains(dir & sep & vbLf & "    a.txt" & vbLf & "    c.txt" & vbLf & vbLf & dir & sep & "sub" & sep & vbLf & "    b{1}.txt", text.Replace(vbCrLf, vbLf))
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The batch template's fields, set as a user does: a select-entry button's menu puts a name
+    ''' part (frmSelNamePart) into its own field and "delete" into another; the dialog has its width.
+    ''' </summary>
+    <Fact>
+    Public Sub BatchTemplateTakesNamePartAndDelete()
+        Mp3Folder()
+        Dim fields As String() = Nothing
+        Ui.OnDialog(Of frmID3Data)(Sub(d)
+                                       Later(d, Sub()
+                                                    Dim keep = d.txtArtist_2.Text
+                                                    NamePartAndDelete(d)
+                                                    fields = {d.Width.ToString(), d.txtSongTitle_1.Text, d.txtArtist_1.Text, keep, d.txtArtist_2.Text}
+                                                    d.cmdCancel.PerformClick()
+                                                End Sub)
+                                   End Sub)
+        WithLanguage(Sub() Ui.Run(Sub() App.AppState.MainForm.mnuID3Data2_Click(App.AppState.MainForm.mnuID3Data2, EventArgs.Empty)))
+
+        Assert.True(CInt(fields(0)) >= 800)
+        Assert.Equal("/S= -  /P=2 /C=0", fields(1))
+        Assert.Equal(fields(3), fields(2))          ' untouched fields keep
+        Assert.NotEqual(fields(3), fields(4))       ' delete is not keep
+    End Sub
+
+    ''' <summary>
+    ''' The editor writes tags that another reader confirms, and the batch rewrites every file.
+    ''' </summary>
+    <Fact(Skip:="frmID3Data shows and writes tags only for files whose extension equals hidden key 10581 (frmID3Data.3.vb:21, frmMain.6.vb:536)")>
+    Public Sub EditorAndBatchWriteTagsThatReadBack()
+        Dim dir = Mp3Folder()
+        Dim song1 = Path.Combine(dir, "Band - Song1.mp3")
+        Ui.OnDialog(Of frmID3Data)(Sub(d)
+                                       Later(d, Sub()
+                                                    d.chkID3v2.Checked = True
+                                                    d.txtSongTitle_2.Text = "Neuer Titel é"
+                                                    d.txtArtist_1.Text = "New Artist"
+                                                    ' Timer1 enables Update within a second of a change.
+                                                    Dim t = Now
+                                                    Do Until d.cmdUpdate.Enabled OrElse (Now - t).TotalSeconds > 3
+                                                        Application.DoEvents()
+                                                    Loop
+                                                    d.cmdUpdate.PerformClick()
+                                                    d.cmdCancel.PerformClick()
+                                                End Sub)
+                                   End Sub)
+        WithLanguage(Sub() Ui.Run(Sub() App.AppState.MainForm.mnuContext_ID3Data_Click(App.AppState.MainForm.mnuContext_ID3Data, EventArgs.Empty)))
+        Dim m As New clsMP3Infos With {.FilePath = song1}
+        Assert.True(m.getFileInfos())
+        Assert.Equal({"Neuer Titel é", "New Artist", "Title1", "1"}, {m(clsMP3Infos.ID3v2_Elements.v2_SongTitle), m.ID3_Artist_v1, m.ID3_SongTitle_v1, m.ID3_Track_v1})
+        ' The bytes: the v1 trailer and the 2.3 TIT2 frame (size, flags, encoding, text).
+        Dim b = File.ReadAllBytes(song1)
+        Assert.Equal("TAGTitle1", Text.Encoding.ASCII.GetString(b, b.Length - 128, 9))
+        Assert.Equal("New Artist", Text.Encoding.ASCII.GetString(b, b.Length - 95, 30).TrimEnd(Chr(0)))
+        Dim tit2 = Text.Encoding.ASCII.GetString(b, 0, 400).IndexOf("TIT2")
+        Assert.Equal("ID3", Text.Encoding.ASCII.GetString(b, 0, 3))
+        Assert.Equal("Neuer Titel é", Text.Encoding.GetEncoding(28591).GetString(b, tit2 + 11, b(tit2 + 7) - 1))
+
+        ' Batch: v1 title from the name part, v2 artist deleted, every file written at once.
+        Ui.OnDialog(Of frmID3Data)(Sub(d)
+                                       Later(d, Sub()
+                                                    NamePartAndDelete(d)
+                                                    d.optPrompt_2.Checked = True
+                                                    d.cmdApply.PerformClick()
+                                                End Sub)
+                                   End Sub)
+        WithLanguage(Sub() Ui.Run(Sub() App.AppState.MainForm.mnuID3Data2_Click(App.AppState.MainForm.mnuID3Data2, EventArgs.Empty)))
+        For Each n In {1, 2}
+            m.FilePath = Path.Combine(dir, "Band - Song" & n & ".mp3")
+            m.getFileInfos()
+            Assert.Equal({"Song" & n, "", n.ToString()}, {m.ID3_SongTitle_v1, m(clsMP3Infos.ID3v2_Elements.v2_Artist), m.ID3_Track_v1})
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Sets the batch template through the select-entry buttons' menu: the v1 title takes name part 2
+    ''' at " - " (frmSelNamePart), the v2 artist is deleted.
+    ''' </summary>
+    Private Shared Sub NamePartAndDelete(d As frmID3Data)
+        Ui.OnDialog(Of frmSelNamePart)(Sub(s)
+                                           s.txtSeparator.Text = " - "
+                                           s.cmbPartCount.SelectedIndex = 1
+                                           s.cmdOK.PerformClick()
+                                       End Sub)
+        d.cmdSelectEntry_3.PerformClick()
+        d.mnuNamePart.PerformClick()
+        d.cmdSelectEntry_8.PerformClick()
+        d.mnuDelete.PerformClick()
+        d.mnuContextButtons.Close()
+    End Sub
+
+    ''' <summary>A folder with "Band - Song1.mp3" and "Band - Song2.mp3", loaded into the list.</summary>
+    Private Shared Function Mp3Folder() As String
+        Dim dir = Ui.NewFolder()
+        Dim frame(416) As Byte
+        frame(0) = &HFF : frame(1) = &HFB : frame(2) = &H90 : frame(3) = &H44
+        For n = 1 To 2
+            Dim tag(127) As Byte
+            Text.Encoding.ASCII.GetBytes("TAG" & "Title" & n).CopyTo(tag, 0)
+            Text.Encoding.ASCII.GetBytes("Artist" & n).CopyTo(tag, 33)
+            tag(126) = CByte(n) : tag(127) = 17
+            Using fs = File.Create(Path.Combine(dir, "Band - Song" & n & ".mp3"))
+                For i = 1 To 20 : fs.Write(frame, 0, frame.Length) : Next
+                fs.Write(tag, 0, tag.Length)
+            End Using
+        Next
+        Ui.LoadIntoList(dir)
+        Return dir
+    End Function
+
+    ''' <summary>
+    ''' Runs a step after the dialog's own start-up, outside the answering tick, so the dialogs it
+    ''' opens get answered too.
+    ''' </summary>
+    Private Shared Sub Later(f As Form, action As MethodInvoker)
+        f.BeginInvoke(action)
+    End Sub
+
+    ''' <summary>Answers the save dialog (Mono's own form) with path.</summary>
+    Private Shared Sub SaveAs(path As String)
+        Dim done = False
+        Ui.Answer(Function(f)
+                      If done OrElse f.GetType().Name <> "DialogForm" Then Return False
+                      done = True
+                      Ui.AllControls(f).OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso Not c.Text.Contains("*")).Text = path
+                      Ui.AllControls(f).OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
+                      Return True
+                  End Function)
+    End Sub
+
+    ''' <summary>
+    ''' Runs action with the program's language file: the fixture's application folder is the test
+    ''' runner's, which holds none.
+    ''' </summary>
+    Private Shared Sub WithLanguage(action As Action)
+        Dim old = App.DialogHelper.LanguageFile
+        App.DialogHelper.LanguageFile = Path.Combine(Path.GetDirectoryName(GetType(frmFileList).Assembly.Location), "English.lng")
+        Try
+            action()
+        Finally
+            App.DialogHelper.LanguageFile = old
+            Ui.ClearAnswers()
+        End Try
+    End Sub
+End Class
