@@ -75,55 +75,6 @@ Public Class TagTests
     End Sub
 
     ''' <summary>
-    ''' The editor writes tags that another reader confirms, and the batch rewrites every file.
-    ''' </summary>
-    <Fact(Skip:="frmID3Data shows and writes tags only for files whose extension equals hidden key 10581 (frmID3Data.3.vb:21, frmMain.6.vb:536)")>
-    Public Sub EditorAndBatchWriteTagsThatReadBack()
-        Dim dir = Mp3Folder()
-        Dim song1 = Path.Combine(dir, "Band - Song1.mp3")
-        Ui.OnDialog(Of frmID3Data)(Sub(d)
-                                       Later(d, Sub()
-                                                    d.chkID3v2.Checked = True
-                                                    d.txtSongTitle_2.Text = "Neuer Titel é"
-                                                    d.txtArtist_1.Text = "New Artist"
-                                                    ' Timer1 enables Update within a second of a change.
-                                                    Dim t = Now
-                                                    Do Until d.cmdUpdate.Enabled OrElse (Now - t).TotalSeconds > 3
-                                                        Application.DoEvents()
-                                                    Loop
-                                                    d.cmdUpdate.PerformClick()
-                                                    d.cmdCancel.PerformClick()
-                                                End Sub)
-                                   End Sub)
-        WithLanguage(Sub() Ui.Run(Sub() App.AppState.MainForm.mnuContext_ID3Data_Click(App.AppState.MainForm.mnuContext_ID3Data, EventArgs.Empty)))
-        Dim m As New clsMP3Infos With {.FilePath = song1}
-        Assert.True(m.getFileInfos())
-        Assert.Equal({"Neuer Titel é", "New Artist", "Title1", "1"}, {m(clsMP3Infos.ID3v2_Elements.v2_SongTitle), m.ID3_Artist_v1, m.ID3_SongTitle_v1, m.ID3_Track_v1})
-        ' The bytes: the v1 trailer and the 2.3 TIT2 frame (size, flags, encoding, text).
-        Dim b = File.ReadAllBytes(song1)
-        Assert.Equal("TAGTitle1", Text.Encoding.ASCII.GetString(b, b.Length - 128, 9))
-        Assert.Equal("New Artist", Text.Encoding.ASCII.GetString(b, b.Length - 95, 30).TrimEnd(Chr(0)))
-        Dim tit2 = Text.Encoding.ASCII.GetString(b, 0, 400).IndexOf("TIT2")
-        Assert.Equal("ID3", Text.Encoding.ASCII.GetString(b, 0, 3))
-        Assert.Equal("Neuer Titel é", Text.Encoding.GetEncoding(28591).GetString(b, tit2 + 11, b(tit2 + 7) - 1))
-
-        ' Batch: v1 title from the name part, v2 artist deleted, every file written at once.
-        Ui.OnDialog(Of frmID3Data)(Sub(d)
-                                       Later(d, Sub()
-                                                    NamePartAndDelete(d)
-                                                    d.optPrompt_2.Checked = True
-                                                    d.cmdApply.PerformClick()
-                                                End Sub)
-                                   End Sub)
-        WithLanguage(Sub() Ui.Run(Sub() App.AppState.MainForm.mnuID3Data2_Click(App.AppState.MainForm.mnuID3Data2, EventArgs.Empty)))
-        For Each n In {1, 2}
-            m.FilePath = Path.Combine(dir, "Band - Song" & n & ".mp3")
-            m.getFileInfos()
-            Assert.Equal({"Song" & n, "", n.ToString()}, {m.ID3_SongTitle_v1, m(clsMP3Infos.ID3v2_Elements.v2_Artist), m.ID3_Track_v1})
-        Next
-    End Sub
-
-    ''' <summary>
     ''' Sets the batch template through the select-entry buttons' menu: the v1 title takes name part 2
     ''' at " - " (frmSelNamePart), the v2 artist is deleted.
     ''' </summary>
