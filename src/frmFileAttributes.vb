@@ -24,7 +24,7 @@ Public Class frmFileAttributes
 #End Region
 #Region "Form Events"
     Private Sub attDate_Check_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkDate_1.CheckStateChanged, chkDate_3.CheckStateChanged, chkDate_2.CheckStateChanged, chkDate_4.CheckStateChanged
-        Dim Index As Integer = clsControlArrays.getIndexOfEventSender(eventSender, App.StringTable.GetString(4916))
+        Dim Index As Integer = clsControlArrays.getIndexOfEventSender(eventSender)
         Dim blnChecked As Boolean = App.CheckStateConverter.ToBoolean(CInt(CType(eventSender, CheckBox).CheckState), False)
         ' Enables or disables every control in the date row together, including the offset button
         ' and label, whatever the offset box says.
@@ -39,10 +39,10 @@ Public Class frmFileAttributes
         App.ControlHelper.SetEnabled(blnChecked, cmdOffset(intIndex), lblOffset(intIndex))
     End Sub
     Private Sub fme_attOffset_CheckedStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkOffset_1.CheckStateChanged, chkOffset_4.CheckStateChanged, chkOffset_3.CheckStateChanged, chkOffset_2.CheckStateChanged
-        Call fme_attOffset_CheckedStateChanged(clsControlArrays.getIndexOfEventSender(eventSender, App.StringTable.GetString(4916)))
+        Call fme_attOffset_CheckedStateChanged(clsControlArrays.getIndexOfEventSender(eventSender))
     End Sub
     Private Sub attDTP_Toggle(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbDate_4.SelectedIndexChanged, cmbDate_2.SelectedIndexChanged, cmbDate_3.SelectedIndexChanged, cmbDate_1.SelectedIndexChanged
-        Dim Index As Integer = clsControlArrays.getIndexOfEventSender(eventSender, App.StringTable.GetString(4916))
+        Dim Index As Integer = clsControlArrays.getIndexOfEventSender(eventSender)
         Dim blnVal As Boolean = False
         'Hide both datetimepicker (dtp) and offset boxes (panel_offset).
         App.ControlHelper.SetVisible(blnVal, dtp(Index), panOffset(Index))
@@ -66,7 +66,7 @@ Public Class frmFileAttributes
         Call App.ControlHelper.ShowHelp(Me, hlpHelpFile)
     End Sub
     Private Sub frmFileAttributes_OffsetFromSelector(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOffsetSel_4.Click, cmdOffsetSel_3.Click, cmdOffsetSel_1.Click, cmdOffsetSel_2.Click
-        Dim Index As Integer = clsControlArrays.getIndexOfEventSender(eventSender, App.StringTable.GetString(4916))
+        Dim Index As Integer = clsControlArrays.getIndexOfEventSender(eventSender)
         Dim rsp As DialogResult
         'Create offset selector control and pass index to it
         Dim frmOffSel As New frmOffset
@@ -78,8 +78,8 @@ Public Class frmFileAttributes
             .blnInit = True
             'Identity sender of offset
             .Tag = Index
-            'Set +/- value
-            .cmbPlusMinus.SelectedIndex = CInt(IIf(Strings.Left(lblOffset(Index).Text, 1) = App.StringTable.GetString(4919), 0, 1))
+            'Set +/- value (the label's sign was written from the combo's own entries)
+            .cmbPlusMinus.SelectedIndex = CInt(IIf(Strings.Left(lblOffset(Index).Text, 1) = .cmbPlusMinus.Items(0).ToString, 0, 1))
             'Set numerics for displayed offset
             Dim i As Integer
             For i = 1 To 6 Step 1
@@ -176,17 +176,17 @@ Public Class frmFileAttributes
         ' Acts only on the button that became checked. The button being unchecked in the same
         ' group also raises this event.
         If CType(eventSender, RadioButton).Checked And CType(eventSender, Control).Name <> "" Then
-            blnReadOnly = clsControlArrays.getIndexOfEventSender(eventSender, App.StringTable.GetString(4916))
+            blnReadOnly = clsControlArrays.getIndexOfEventSender(eventSender)
         End If
     End Sub
     Private Sub optAttributes3State_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles optHidden_1.CheckedChanged, optHidden_2.CheckedChanged, optHidden_3.CheckedChanged
         If CType(eventSender, RadioButton).Checked And CType(eventSender, Control).Name <> "" Then
-            blnHidden = clsControlArrays.getIndexOfEventSender(eventSender, App.StringTable.GetString(4916))
+            blnHidden = clsControlArrays.getIndexOfEventSender(eventSender)
         End If
     End Sub
     Private Sub optArchive3State_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles optArchive_1.CheckedChanged, optArchive_2.CheckedChanged, optArchive_3.CheckedChanged
         If CType(eventSender, RadioButton).Checked And CType(eventSender, Control).Name <> "" Then
-            blnArchive = clsControlArrays.getIndexOfEventSender(eventSender, App.StringTable.GetString(4916))
+            blnArchive = clsControlArrays.getIndexOfEventSender(eventSender)
         End If
     End Sub
 #End Region

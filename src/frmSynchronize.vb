@@ -49,6 +49,9 @@ Public Class frmSynchronize
         lstResult.Columns.Item(1).Text = DialogHelper.GetText(Me.Name, StringTable.GetString(33313))
 
         '--- Antextung vervollständigen
+        ' Step_3 tells the directions apart by these texts, so a caption without the placeholder
+        ' gets it appended.
+        If InStr(actionCopy.Text, StringTable.GetString(7133)) = 0 Then actionCopy.Text = actionCopy.Text & " " & StringTable.GetString(7133)
         mnuCopyL2R.Text = Replace(actionCopy.Text, StringTable.GetString(7133), StringTable.GetString(33338))
         mnuCopyR2L.Text = Replace(actionCopy.Text, StringTable.GetString(7133), StringTable.GetString(33343))
         mnuNoAction.Text = actionNo.Text
