@@ -101,12 +101,13 @@ Partial Class frmAutoUpdate
 
 		BtnCaption = ToolTip1.GetToolTip(CType(eventSender, Button))
 
-		StatusReporter.downloadFile(BtnCaption, FolderPath & "\setup.exe", pgbMain)
+		StatusReporter.downloadFile(BtnCaption, FolderPath & "setup.exe", pgbMain)
 
-		If New System.IO.FileInfo(FolderPath & "\setup.exe").Length > 100 Then
+		' A failed download leaves no file (FolderPath ends in a separator).
+		If System.IO.File.Exists(FolderPath & "setup.exe") AndAlso New System.IO.FileInfo(FolderPath & "setup.exe").Length > 100 Then
 			Dim msg As String = DialogHelper.GetText("2004", "2005")
 			Dim response As MsgBoxResult = MsgBox(msg, MsgBoxStyle.Information, DialogHelper.GetText("2004", "2006"))
-			Process.Start(FolderPath & "\setup.exe")
+			Process.Start(FolderPath & "setup.exe")
 			End
 		End If
 

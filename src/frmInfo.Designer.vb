@@ -510,7 +510,7 @@ Partial Class frmInfo
         Me.Controls.Add(Me.panInfo)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.Margin = New System.Windows.Forms.Padding(2)
-        Me.Name = ""
+        Me.Name = "frmInfo"
         Me.ShowIcon = False
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent

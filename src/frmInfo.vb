@@ -49,7 +49,7 @@ Public NotInheritable Class frmInfo
 
                     MsgBox(DialogHelper.GetText("", ""), vbInformation)
                     ' The stored code lets cmdLicSV refill the box later in FREE_LICENCE mode.
-                    PathTracker.SaveValue("", "", strLicense, AppState.SearchPattern)
+                    PathTracker.SaveValue("Registration", "Licence", strLicense, AppState.SearchPattern)
 
                     cmdCancel_Click(Nothing, Nothing)
                     ' Re-running Activated refreshes the title, labels and panels for the new
@@ -92,7 +92,7 @@ Public NotInheritable Class frmInfo
         Me.panInfo.Visible = False
         Me.panLicense.Visible = True
         If SessionState.Mode = SessionState.SessionMode.FREE_LICENCE Then
-            Me.txtLicenseString.Text = "" & PathTracker.fstrGetProfileString("", "", AppState.SearchPattern) & ""
+            Me.txtLicenseString.Text = "" & PathTracker.fstrGetProfileString("Registration", "Licence", AppState.SearchPattern) & ""
         ElseIf (SessionState.Mode = SessionState.SessionMode.EVALUATION_LICENCE) And (SessionState.ProcessedCount = 25) Then
             MsgBox(DialogHelper.GetText("", ""), vbInformation, DialogHelper.GetText("", ""))
             Me.txtLicenseString.Text = "PASTE LICENCE INTO HERE"
@@ -113,19 +113,20 @@ Public NotInheritable Class frmInfo
 
     Private Sub frmInfo_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Activated
 
-        ' NamePrefix must hold at least two characters, or Left throws.
-        AppState.NamePrefix = Microsoft.VisualBasic.Left(AppState.NamePrefix, AppState.NamePrefix.Length - 2)
+        ' The edition replaces the last two characters of NamePrefix in a copy, so NamePrefix
+        ' keeps its value and every activation shows the same title.
+        Dim strVersion As String = Microsoft.VisualBasic.Left(AppState.NamePrefix, AppState.NamePrefix.Length - 2)
 
         If SessionState.ProcessedCount = 25 Then
-            AppState.NamePrefix = AppState.NamePrefix & " 25 file Full version"
+            strVersion = strVersion & " 25 file Full version"
         Else
-            AppState.NamePrefix = AppState.NamePrefix & " Demo Version"
+            strVersion = strVersion & " Demo Version"
         End If
 
-        AppState.MainForm.Text = My.Application.Info.ProductName & " - " & AppState.NamePrefix
+        AppState.MainForm.Text = My.Application.Info.ProductName & " - " & strVersion
 
         Me.lblProductName.Text = My.Application.Info.ProductName
-        Me.lblVers.Text = "Version : " & AppState.NamePrefix
+        Me.lblVers.Text = "Version : " & strVersion
         ' Revision is padded to five digits, e.g. 42 gives "00042".
         Me.lblBuild.Text = "Build : " & Format(My.Application.Info.Version.Revision, "00000") & ""
         ' This runs after lblVers gets its text, so the build label sits 20 px right of its

@@ -673,11 +673,11 @@ Partial Class frmOptions
         Me.Margin = New System.Windows.Forms.Padding(2)
         Me.MaximizeBox = False
         Me.MinimizeBox = False
-        Me.Name = "cmdOpenPathSettings"
+        Me.Name = "frmOptions"
         Me.ShowIcon = False
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "cmdOpenPathSettings"
+        Me.Text = "frmOptions"
         Me.tabDialogs.ResumeLayout(False)
         Me.tabDialogs.PerformLayout()
         CType(Me.picColor_0, System.ComponentModel.ISupportInitialize).EndInit()

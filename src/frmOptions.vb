@@ -34,8 +34,8 @@ Public NotInheritable Class frmOptions
         c = Me.cmbLngSel.SelectedItem
         retVal = c.ItemData
 
-        ' set flag
-        Me.picLng.Image = imgLstFlags.Images(retVal - 1)
+        ' set flag (a language file without a flag number has none)
+        If retVal > 0 Then Me.picLng.Image = imgLstFlags.Images(retVal - 1)
         ' A new language is saved and applied as soon as it is chosen. This also runs from Load
         ' when the current language is preselected. Cancel writes the language from load time
         ' back.
@@ -128,8 +128,11 @@ Public NotInheritable Class frmOptions
     End Sub
 
     Private Sub cmdOpenPathSettings_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOpenPathSettings.Click
-        Dim iProc As Integer
-        iProc = Shell(StringTable.GetString(27501) & AppState.FolderPath, AppWinStyle.NormalFocus, False, -1)
+        ' The desktop's file manager opens the folder (xdg-open on Linux); without one nothing opens.
+        Try
+            Process.Start(New ProcessStartInfo(AppState.FolderPath) With {.UseShellExecute = True})
+        Catch ex As Exception
+        End Try
     End Sub
 
     Private Sub cmdReset_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdReset.Click
@@ -232,7 +235,7 @@ Public NotInheritable Class frmOptions
 
         strtmp = AppState.MainForm.tlsMain_OpenFile.Tag.ToString.ToLower
         ' Any Tag other than this value selects the power option.
-        If strtmp = StringTable.GetString(27595) Then
+        If strtmp = StringTable.GetString(17820) Then
             optStandard.Checked = True
         Else
             optPower.Checked = True

@@ -16,7 +16,14 @@ Public NotInheritable Class frmPreview
 			If strImgFile <> "[History]" Then
 				Using objImgStream As FileStream = New FileStream(strImgFile, FileMode.Open, FileAccess.Read)
 
-					imgPreviewFull.Image = Image.FromStream(objImgStream)
+					' A copy keeps the image usable once the stream is closed; the old one is freed.
+					Dim objOld As Image = imgPreviewFull.Image
+					Using objImg As Image = Image.FromStream(objImgStream)
+						imgPreviewFull.Image = New Bitmap(objImg)
+					End Using
+					' AutoSize does not size this PictureBox, which sits on no form, under Mono.
+					imgPreviewFull.Size = imgPreviewFull.Image.Size
+					If objOld IsNot Nothing Then objOld.Dispose()
 
 					objImgStream.Close()
 				End Using
@@ -80,6 +87,9 @@ Public NotInheritable Class frmPreview
 
 		Text = Replace(My.Application.Info.ProductName & ": " & DialogHelper.GetText(Me.Name, StringTable.GetString(12876)), "&", "")
 
+		' Filled before the saved values are read, so a failed read still leaves the zoom steps.
+		ControlHelper.FillComboBox(CObj(cmbZoom), "", 1)
+
 		With Me
 
 			Try
@@ -105,8 +115,6 @@ Public NotInheritable Class frmPreview
 				Dim intAppTop As Integer = PathTracker.ReadIntKey(SP_Preview, "Top", AppState.SearchPattern)
 
 				.Top = IIf(intAppTop >= 20 - .Height And (intAppTop <> -1) And (intAppTop < Screen.PrimaryScreen.WorkingArea.Height - 20), intAppTop, 0)
-
-				ControlHelper.FillComboBox(CObj(cmbZoom), "", 1)
 
 				Dim intImgScale As Integer = PathTracker.ReadIntKey(SP_Preview, "imgScale", AppState.SearchPattern)
 

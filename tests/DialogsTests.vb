@@ -1,0 +1,259 @@
+Imports System.Reflection
+
+''' <summary>Issue 12: options, assistant, about box and licence entry, update, image preview.</summary>
+<Collection("Program")>
+Public Class DialogsTests
+
+    ''' <summary>
+    ''' Options: OK puts the settings into AppState and the INI; after a restart (the main window
+    ''' closed and started again: AppInit, InitializeMainForm) they come back and the dialog shows
+    ''' them. On the way: the language list from the *.lng files with its flag, the colour
+    ''' dialog, the settings-folder button without a file manager.
+    ''' </summary>
+    <Fact>
+    Public Sub OptionsComeBackAfterRestart()
+        Dim ini = App.AppState.SearchPattern
+        Dim iniBefore = File.ReadAllText(ini)
+        Dim lngName = "K" & Process.GetCurrentProcess().Id
+        Dim lng = CopyLanguage(lngName)
+        Dim err As Exception = Nothing
+        Dim flag, standard As Boolean, shown As String = ""
+        Try
+            Ui.OnDialog(Of frmOptions)(Sub(d)
+                                           Try
+                                               d.cmbLngSel.SelectedItem = d.cmbLngSel.Items.Cast(Of Object).First(Function(i) i.ToString.StartsWith(lngName & " "))
+                                               flag = d.picLng.Image IsNot Nothing
+                                               standard = d.optStandard.Checked
+                                               d.cmdOpenPathSettings.PerformClick()
+                                               d.chkAutoComplete.Checked = True
+                                               d.lstSecQuest.SetItemChecked(1, True)
+                                               d.optPower.Checked = True
+                                               d.chkLoadEXIF.Checked = False
+                                               d.chkShowHidden.Checked = True
+                                               d.chkCheckExistence.Checked = True
+                                               d.tabMain.SelectedTab = d.tabDialogs
+                                               Nested(d, Sub() d.cmdSelColor_0.PerformClick(), Sub(c)
+                                                                                                     d.dlgColor.Color = Color.Red
+                                                                                                     Ui.AllControls(c).OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+                                                                                                 End Sub)
+                                               d.cmdOK.PerformClick()
+                                           Catch ex As Exception
+                                               err = ex
+                                               d.Close()
+                                           End Try
+                                       End Sub)
+            Ui.Run(Sub() App.AppState.MainForm.mnuOptions.PerformClick())
+            Assert.Null(err)
+            Assert.True(flag And standard)
+            Assert.Equal("100", App.PathTracker.fstrGetProfileString(App.StringTable.GetString(12017), App.StringTable.GetString(21960), ini))
+            Assert.Equal("1", App.PathTracker.fstrGetProfileString(App.StringTable.GetString(12017), App.StringTable.GetString(21985) & "2", ini))
+
+            Restart(Nothing)
+            Assert.Equal(lng, App.DialogHelper.LanguageFile)
+            Assert.Equal({100, ColorTranslator.ToOle(Color.Red)}, {App.AppState.CounterStart, App.AppState.CounterStep})
+            Assert.Equal({True, False, True, True}, {App.AppState.PanelVisibility(2), App.AppState.UndoEnabled, App.AppState.AutoStart, App.AppState.ConfirmBeforeRename})
+            Assert.Equal(App.StringTable.GetString(17890), Ui.Run(Function() App.AppState.MainForm.tlsMain_OpenFile.Tag.ToString))
+            Ui.OnDialog(Of frmOptions)(Sub(d)
+                                           shown = String.Join(",", d.Name, d.optPower.Checked, d.chkShowHidden.Checked, d.chkLoadEXIF.Checked, d.lstSecQuest.GetItemChecked(1), d.picColor_0.BackColor.ToArgb = Color.Red.ToArgb)
+                                           d.cmdCancel.PerformClick()
+                                       End Sub)
+            Ui.Run(Sub() App.AppState.MainForm.mnuOptions.PerformClick())
+            Assert.Equal("frmOptions,True,True,False,True,True", shown)
+        Finally
+            Ui.ClearAnswers()
+            Restart(iniBefore)
+            File.Delete(lng)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Image preview: shows the focused file at its own size and follows the focus; the zoom
+    ''' scales it; zoom and place are kept in [SP_Preview] and come back at the next opening.
+    ''' </summary>
+    <Fact>
+    Public Sub PreviewShowsFocusedFileAndKeepsZoom()
+        Dim dir = Ui.NewFolder()
+        For Each size In {"40x30", "24x16"}
+            Process.Start("convert", "-size " & size & " xc:red " & Path.Combine(dir, size & ".png")).WaitForExit()
+        Next
+        Ui.LoadIntoList(dir)
+        Dim m = App.AppState.MainForm
+        Dim toggle = Sub() Ui.Run(Sub() m.mnuImgPreview_Click(m.mnuImgPreview, EventArgs.Empty))
+        Dim shows = Function() Ui.Run(Function()
+                                          Dim p = App.AppState.PreviewForm.imgPreview
+                                          Return If(p.Image Is Nothing, "", p.Image.Width & "x" & p.Image.Height & " " & p.Width)
+                                      End Function)
+        Dim focus = Sub(name As String)
+                        Dim item = m.lstFiles.Items.Cast(Of ListViewItem).First(Function(i) i.Name.EndsWith(name))
+                        item.Selected = True
+                        m.lstFiles.FocusedItem = item
+                    End Sub
+        Ui.Run(Sub() focus("40x30.png"))
+        toggle()
+        Try
+            Ui.Run(Sub() Activate(App.AppState.PreviewForm))
+            Assert.StartsWith("40x30 ", shows())
+            Ui.Run(Sub()
+                       App.AppState.PreviewForm.cmbZoom.SelectedItem = "50%"
+                       App.AppState.PreviewForm.Location = New Point(123, 134)
+                       focus("24x16.png")
+                       GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(m.lstFiles, {EventArgs.Empty})
+                   End Sub)
+            Assert.Equal("24x16 12", shows())
+            toggle()
+            Assert.Null(App.AppState.PreviewForm)
+            toggle()
+            Assert.Equal("50% {X=123,Y=134}", Ui.Run(Function() App.AppState.PreviewForm.cmbZoom.Text & " " & App.AppState.PreviewForm.Location.ToString))
+        Finally
+            If App.AppState.PreviewForm IsNot Nothing Then toggle()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Assistant: opened from its menu at its saved place, with files loaded it offers the
+    ''' actions; the chosen one runs its rename dialog, and step 3 takes the changes through the
+    ''' main window (the file is renamed on disk).
+    ''' </summary>
+    <Fact>
+    Public Sub AssistantRunsChosenRenameAndTakesChanges()
+        Dim dir = Ui.NewFolder("a.txt")
+        Ui.LoadIntoList(dir)
+        Dim m = App.AppState.MainForm
+        Dim oldLanguage = App.DialogHelper.LanguageFile
+        App.DialogHelper.LanguageFile = Path.Combine(Path.GetDirectoryName(GetType(frmMain).Assembly.Location), "English.lng")
+        Dim menu = Sub() Ui.Run(Sub() m.mnuShowAssistant.PerformClick())
+        Try
+            If Not Ui.Run(Function() m.mnuShowAssistant.Checked) Then menu()
+            Ui.Run(Sub() App.AppState.AssistantForm.Location = New Point(111, 122))
+            menu()
+            menu()
+            Dim a = App.AppState.AssistantForm
+            Assert.Equal("{X=111,Y=122} 2", Ui.Run(Function() a.Location.ToString & " " & a.intCurrentStep))
+            Ui.OnDialog(Of frmPrefixSuffix)(Sub(d)
+                                                d.txtPrefix.Text = "P-"
+                                                d.cmdOK.PerformClick()
+                                            End Sub)
+            Ui.Run(Sub()
+                       a.cmbAction.SelectedIndex = 5
+                       a.cmdOK.PerformClick()
+                   End Sub)
+            Assert.Equal({"P-a.txt"}, Ui.Column(3))
+            Ui.Run(Sub()
+                       a.cmdNext.PerformClick()
+                       GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(a.lblTakeChanges, {EventArgs.Empty})
+                   End Sub)
+            Assert.True(File.Exists(Path.Combine(dir, "P-a.txt")))
+        Finally
+            Ui.ClearAnswers()
+            App.DialogHelper.LanguageFile = oldLanguage
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' About box: the same title at every opening; the licence entry takes no licence (the trial
+    ''' stays and nothing is stored). The update dialog opens from its menu, and its download
+    ''' writes a file or, failing, leaves none.
+    ''' </summary>
+    <Fact>
+    Public Sub InfoAcceptsNoLicenceAndUpdateOpens()
+        Dim texts As New List(Of String)
+        Dim menu = Sub() Ui.Run(Sub() App.AppState.MainForm.mnuInfo.PerformClick())
+        Ui.OnDialog(Of frmInfo)(Sub(d)
+                                    For i = 1 To 2
+                                        Activate(d)
+                                        texts.Add(d.lblVers.Text & "|" & App.AppState.MainForm.Text)
+                                    Next
+                                    d.cmdLicSV.PerformClick()
+                                    d.txtLicenseString.Text = New String("A"c, 400)
+                                    Nested(d, Sub() d.cmdApply.PerformClick(), Sub(b) Ui.PressButton(b, DialogResult.OK))
+                                    d.Close()
+                                End Sub)
+        menu()
+        Assert.Equal(2, texts.Count)
+        Assert.Equal(texts(0), texts(1))
+        Assert.Equal(-1, App.SessionState.CheckRegistration())
+        Assert.Equal("", App.PathTracker.fstrGetProfileString("Registration", "Licence", App.AppState.SearchPattern))
+        ' As the trial notice at start: the button waits out the countdown (the fixture then presses it).
+        Dim waitEnabled As Boolean = True
+        Ui.OnDialog(Of frmInfo)(Sub(d)
+                                    d.timMain.Enabled = True
+                                    Activate(d)
+                                    waitEnabled = d.cmdWait.Enabled
+                                End Sub)
+        Dim clock = Stopwatch.StartNew()
+        menu()
+        Assert.False(waitEnabled)
+        Assert.InRange(clock.Elapsed.TotalSeconds, 4.0, 60.0)
+
+        Dim opened As Boolean
+        Ui.OnDialog(Of frmAutoUpdate)(Sub(d)
+                                          Activate(d)
+                                          opened = True
+                                          d.Close()
+                                      End Sub)
+        Ui.Run(Sub() App.AppState.MainForm.mnuUpdate.PerformClick())
+        Assert.True(opened)
+        Dim dir = Ui.NewFolder("setup.txt")
+        Dim target = Path.Combine(dir, "setup.exe")
+        Dim bar As New ProgressBar
+        Assert.True(App.StatusReporter.downloadFile(New Uri(Path.Combine(dir, "setup.txt")).AbsoluteUri, target, bar))
+        Assert.Equal("setup.txt", File.ReadAllText(target))
+        Assert.Equal(100, bar.Value)
+        Assert.False(App.StatusReporter.downloadFile(New Uri(Path.Combine(dir, "none.txt")).AbsoluteUri, target, bar))
+        Assert.False(File.Exists(target))
+    End Sub
+
+    ''' <summary>Closes the main window as a user does and starts a new one (with ini as the main INI, if given).</summary>
+    Private Shared Sub Restart(ini As String)
+        Dim answer = Ui.MessageAnswer
+        Ui.MessageAnswer = DialogResult.No
+        Try
+            Ui.Run(Sub() App.AppState.MainForm.Close())
+            ' A new process starts with none of the settings in memory.
+            App.AppState.CounterStart = 0 : App.AppState.CounterStep = 0 : App.DialogHelper.LanguageFile = ""
+            App.AppState.UndoEnabled = True : App.AppState.AutoStart = False : App.AppState.ConfirmBeforeRename = False
+            Array.Clear(App.AppState.PanelVisibility, 0, App.AppState.PanelVisibility.Length)
+            If ini IsNot Nothing Then File.WriteAllText(App.AppState.SearchPattern, ini)
+            Ui.Run(Sub() App.AppState.MainForm = New frmMain)
+            Ui.StartProgram()
+        Finally
+            Ui.MessageAnswer = answer
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The program's English.lng under another language name in the application folder (the
+    ''' test runner's folder, where the program looks for *.lng).
+    ''' </summary>
+    Private Shared Function CopyLanguage(name As String) As String
+        Dim lng = Path.Combine(App.AppState.FileExtension, name & ".lng")
+        Dim key = App.StringTable.GetString(27580) & "="
+        File.WriteAllText(lng, File.ReadAllText(Path.Combine(Path.GetDirectoryName(GetType(frmMain).Assembly.Location), "English.lng")).Replace(key & "English", key & name))
+        Return lng
+    End Function
+
+    ''' <summary>
+    ''' Runs action inside a dialog handler, where the fixture's answers don't reach, and answers
+    ''' the modal window it opens with answer.
+    ''' </summary>
+    Private Shared Sub Nested(owner As Form, action As Action, answer As Action(Of Form))
+        Dim t As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Modal AndAlso x.Visible AndAlso x IsNot owner)
+                               If f Is Nothing Then Return
+                               t.Stop()
+                               answer(f)
+                           End Sub
+        t.Start()
+        Try
+            action()
+        Finally
+            t.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>Raises Activated, as the window manager does when the window comes to the front (Xvfb has none).</summary>
+    Private Shared Sub Activate(f As Form)
+        GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {EventArgs.Empty})
+    End Sub
+End Class
