@@ -69,10 +69,10 @@ Public NotInheritable Class frmPreview
 		End If
 	End Sub
 
-	Private Sub frmPreview_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
+	Private Sub frmPreview_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated, MyBase.Shown
 
 		' Loads the focused file only on the first activation; later activations keep the current
-		' image.
+		' image. Shown stands in where the window manager does not activate the new window.
 		If (blnLoadingPreview = True And AppState.MainForm.lstFiles.Items.Count > 0) AndAlso AppState.MainForm.lstFiles.FocusedItem IsNot Nothing Then
 			loadPreviewImage(AppState.MainForm.lstFiles.FocusedItem.Name)
 		End If

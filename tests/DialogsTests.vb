@@ -91,7 +91,6 @@ Public Class DialogsTests
         Ui.Run(Sub() focus("40x30.png"))
         toggle()
         Try
-            Ui.Run(Sub() Activate(App.AppState.PreviewForm))
             Assert.StartsWith("40x30 ", shows())
             Ui.Run(Sub()
                        App.AppState.PreviewForm.cmbZoom.SelectedItem = "50%"
