@@ -16,7 +16,14 @@ Public NotInheritable Class frmPreview
 			If strImgFile <> "[History]" Then
 				Using objImgStream As FileStream = New FileStream(strImgFile, FileMode.Open, FileAccess.Read)
 
-					imgPreviewFull.Image = Image.FromStream(objImgStream)
+					' A copy keeps the image usable once the stream is closed; the old one is freed.
+					Dim objOld As Image = imgPreviewFull.Image
+					Using objImg As Image = Image.FromStream(objImgStream)
+						imgPreviewFull.Image = New Bitmap(objImg)
+					End Using
+					' AutoSize does not size this PictureBox, which sits on no form, under Mono.
+					imgPreviewFull.Size = imgPreviewFull.Image.Size
+					If objOld IsNot Nothing Then objOld.Dispose()
 
 					objImgStream.Close()
 				End Using
@@ -62,10 +69,10 @@ Public NotInheritable Class frmPreview
 		End If
 	End Sub
 
-	Private Sub frmPreview_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
+	Private Sub frmPreview_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated, MyBase.Shown
 
 		' Loads the focused file only on the first activation; later activations keep the current
-		' image.
+		' image. Shown stands in where the window manager does not activate the new window.
 		If (blnLoadingPreview = True And AppState.MainForm.lstFiles.Items.Count > 0) AndAlso AppState.MainForm.lstFiles.FocusedItem IsNot Nothing Then
 			loadPreviewImage(AppState.MainForm.lstFiles.FocusedItem.Name)
 		End If
@@ -79,6 +86,9 @@ Public NotInheritable Class frmPreview
 		imgPreviewFull.SizeMode = PictureBoxSizeMode.AutoSize
 
 		Text = Replace(My.Application.Info.ProductName & ": " & DialogHelper.GetText(Me.Name, StringTable.GetString(12876)), "&", "")
+
+		' Filled before the saved values are read, so a failed read still leaves the zoom steps.
+		ControlHelper.FillComboBox(CObj(cmbZoom), "", 1)
 
 		With Me
 
@@ -105,8 +115,6 @@ Public NotInheritable Class frmPreview
 				Dim intAppTop As Integer = PathTracker.ReadIntKey(SP_Preview, "Top", AppState.SearchPattern)
 
 				.Top = IIf(intAppTop >= 20 - .Height And (intAppTop <> -1) And (intAppTop < Screen.PrimaryScreen.WorkingArea.Height - 20), intAppTop, 0)
-
-				ControlHelper.FillComboBox(CObj(cmbZoom), "", 1)
 
 				Dim intImgScale As Integer = PathTracker.ReadIntKey(SP_Preview, "imgScale", AppState.SearchPattern)
 
