@@ -214,10 +214,10 @@ Public NotInheritable Class frmRenumber
                     .Item(dataIdx).SubItems(8).Text = .Item(dataIdx).SubItems(4).Text & .Item(dataIdx).SubItems(8).Text
                 End If
             Next i
-            ' Row i of lstTemp is written to the lstFiles row of its column 1, with the extension
+            ' Row i of lstTemp is written to the lstFiles row kept in its Tag, with the extension
             ' from column 3 appended.
             For i = 0 To lstTemp.Items.Count - 1
-                AppState.MainForm.lstFiles.Items.Item(CInt(.Item(i).SubItems(1).Text)).SubItems(3).Text = .Item(i).SubItems(8).Text & .Item(i).SubItems(3).Text
+                AppState.MainForm.lstFiles.Items.Item(CInt(.Item(i).Tag)).SubItems(3).Text = .Item(i).SubItems(8).Text & .Item(i).SubItems(3).Text
             Next i
         End With
 
@@ -307,6 +307,8 @@ Public NotInheritable Class frmRenumber
                 ' Column 1 keeps the row's position in lstFiles. It becomes the ItemData of the
                 ' list entries and the key that restores the order in cmdOK.
                 newLvItem.SubItems.Add(Format(entry, StringTable.GetString(30528)))   'position in lstFiles
+                ' The Tag keeps the plain lstFiles index, whatever the number format of column 1.
+                newLvItem.Tag = entry
                 newLvItem.SubItems.Add(FileRenamer.SplitPath(tempString))  'path and filename without extension
                 newLvItem.SubItems.Add(FileRenamer.GetFileExtension(tempString, True))   'just the extension (".???")
                 newLvItem.SubItems.Add("")  'prefix

@@ -130,6 +130,8 @@ Public Class frmTrim
         ControlHelper.LinkOption(optChrLast, nudPos_1)
         ControlHelper.LinkOption(optChrFromTo, nudFrom, nudTo)
         ControlHelper.LinkOption(optMaxPath, nudMaxPath)
+        ' The designer checks optDosName before naming it, so its Tag is set here.
+        optChr_CheckedChanged(optDosName, EventArgs.Empty)
 
     End Sub
     Private Sub optChr_CheckedChanged(

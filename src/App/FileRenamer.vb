@@ -227,13 +227,13 @@ Namespace Global.App
 
         ''' <summary>
         ''' The date of the date-source lists (frmDateTime cmbSource, frmNumber cmbSource before its
-        ''' item 2 is removed): 0 modified, 1 created, 2 now, 3 EXIF date taken (the modified date
+        ''' item 2 is removed): 0 created, 1 modified, 2 now, 3 EXIF date taken (the modified date
         ''' when the file has none).
         ''' </summary>
         Private Function SourceDate(ByVal item As ListViewItem, ByVal source As Integer) As Date
             Dim path As String = FilePathOf(item)
             Select Case source
-                Case 1
+                Case 0
                     Return IO.File.GetCreationTime(path)
                 Case 2
                     Return Now
@@ -294,7 +294,7 @@ Namespace Global.App
             Dim value As String
             Select Case code
                 Case "$D("
-                    Return SourceDate(item, 0).ToString(fmt)
+                    Return SourceDate(item, 1).ToString(fmt)
                 Case "$XD2("
                     Dim taken As Date
                     If ParseExifDate(ExifValue(FilePathOf(item), "DateTimeOriginal"), taken) Then Return taken.ToString(fmt)
@@ -582,7 +582,7 @@ Namespace Global.App
                         Return folder.Substring(Math.Max(folder.LastIndexOf("\"c), folder.LastIndexOf("/"c)) + 1)
                     End If
                 Case MyConsts.FUNCTION_FILE_DATE_TIME
-                    If n >= 1 AndAlso n <= 12 Then Return SourceDate(item, If(n > 6, 1, 0)).ToString(DateParts((n - 1) Mod 6))
+                    If n >= 1 AndAlso n <= 12 Then Return SourceDate(item, If(n > 6, 0, 1)).ToString(DateParts((n - 1) Mod 6))
                 Case MyConsts.FUNCTION_DATE_TIME
                     If n >= 1 AndAlso n <= 6 Then Return Now.ToString(DateParts(n - 1))
                 Case MyConsts.FUNCTION_FILE_ATTRIBUTES
