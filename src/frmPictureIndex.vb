@@ -86,13 +86,15 @@ Public Class frmPictureIndex
     End Sub
     Private Sub btnProfileDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProfileDel.Click
         If MsgBox(DialogHelper.GetText("Messages", "587"), MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, DialogHelper.GetText("Messages", "588")) = MsgBoxResult.Yes Then
-            ' The delete button is disabled on the static entry (1033), so a saved profile is
+            ' The delete button is disabled on the static entry, so a saved profile is
             ' selected here. Reselecting index 0 restores the defaults.
             Dim objItm As clsListWithItemData = cmbProfile.SelectedItem
             PathTracker.ClearProfileSection(objItm.ItemTag, m_strProfDir)
             PathTracker.Flush(m_strProfDir)
-            cmbProfile.Items.Remove(cmbProfile.SelectedItem)
+            ' Moved off the entry first: removing the selected entry leaves no selection, and
+            ' cmbProfile_SelectedIndexChanged would then read a missing item.
             cmbProfile.SelectedIndex = 0
+            cmbProfile.Items.Remove(objItm)
         End If
     End Sub
     Private Sub btnProfileEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProfileEdit.Click
@@ -433,6 +435,7 @@ Public Class frmPictureIndex
                 Catch exViewer As Exception
                     ' No viewer to open it (no xdg-open on Linux): the PDF is written all the same.
                 End Try
+                Me.Enabled = True ' a disabled form ignores Close under Mono
                 Me.Close()
             Catch ex As Exception
                 MsgBox(DialogHelper.GetText("Messages", "599", AppState.FolderPath & PDF_TEMP_DIR & PDF_TEMP_FILE, strTempFile), MsgBoxStyle.Exclamation, DialogHelper.GetText("Messages", "592"))
