@@ -86,7 +86,7 @@ Public Class frmPictureIndex
     End Sub
     Private Sub btnProfileDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProfileDel.Click
         If MsgBox(DialogHelper.GetText("Messages", "587"), MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, DialogHelper.GetText("Messages", "588")) = MsgBoxResult.Yes Then
-            ' The delete button is disabled on the static entry, so a saved profile is
+            ' The delete button is disabled on the static entry (1033), so a saved profile is
             ' selected here. Reselecting index 0 restores the defaults.
             Dim objItm As clsListWithItemData = cmbProfile.SelectedItem
             PathTracker.ClearProfileSection(objItm.ItemTag, m_strProfDir)
