@@ -91,8 +91,10 @@ Public Class frmPictureIndex
             Dim objItm As clsListWithItemData = cmbProfile.SelectedItem
             PathTracker.ClearProfileSection(objItm.ItemTag, m_strProfDir)
             PathTracker.Flush(m_strProfDir)
-            cmbProfile.Items.Remove(cmbProfile.SelectedItem)
+            ' Moved off the entry first: removing the selected entry leaves no selection, and
+            ' cmbProfile_SelectedIndexChanged would then read a missing item.
             cmbProfile.SelectedIndex = 0
+            cmbProfile.Items.Remove(objItm)
         End If
     End Sub
     Private Sub btnProfileEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProfileEdit.Click
@@ -433,6 +435,7 @@ Public Class frmPictureIndex
                 Catch exViewer As Exception
                     ' No viewer to open it (no xdg-open on Linux): the PDF is written all the same.
                 End Try
+                Me.Enabled = True ' a disabled form ignores Close under Mono
                 Me.Close()
             Catch ex As Exception
                 MsgBox(DialogHelper.GetText("Messages", "599", AppState.FolderPath & PDF_TEMP_DIR & PDF_TEMP_FILE, strTempFile), MsgBoxStyle.Exclamation, DialogHelper.GetText("Messages", "592"))
