@@ -370,10 +370,13 @@ Namespace Global.App
             Next
         End Sub
 
-        ''' <summary>A structure step of frmNameStructure for the script being recorded.</summary>
+        ''' <summary>
+        ''' A structure step of frmNameStructure for the script being recorded: the structure is
+        ''' stored as the text of its txtStructure, which the dialog's replay loads in mode 2.
+        ''' </summary>
         Public Sub SaveStructureValues(ByVal nameStructure As String)
             Dim colValues As New List(Of KeyValuePair(Of String, String))
-            colValues.Add(New KeyValuePair(Of String, String)(FormatOptions.SCRIPT_STRUCTURE_KEY, nameStructure))
+            colValues.Add(New KeyValuePair(Of String, String)(FormatOptions.SCRIPT_STRUCTURE_KEY, TEXT_WRAP & nameStructure & TEXT_WRAP))
             FormatOptions.AddScriptStep(NameOf(frmNameStructure), colValues)
         End Sub
 

@@ -22,10 +22,10 @@ Namespace Global.App
         ''' its title in [frmScript] lstScript_1 and one section per step, "1", "2", ...: the key
         ''' SCRIPT_DIALOG_KEY names the dialog, the other keys are its control values as
         ''' ControlHelper.SaveDialogState writes them (a frmNameStructure step holds only
-        ''' SCRIPT_STRUCTURE_KEY).
+        ''' SCRIPT_STRUCTURE_KEY, the box its replay loads the structure into).
         ''' </summary>
         Friend Const SCRIPT_DIALOG_KEY As String = "Dialog"
-        Friend Const SCRIPT_STRUCTURE_KEY As String = "Structure"
+        Friend Const SCRIPT_STRUCTURE_KEY As String = "txtStructure"
         Private Const SCRIPT_TITLE_SECTION As String = "frmScript"
         Private Const SCRIPT_TITLE_KEY As String = "lstScript_1"
 
@@ -114,10 +114,7 @@ Namespace Global.App
                 Case NameOf(frmMove).ToLowerInvariant() : frmMainForm.mnuRename08_Click(Nothing, EventArgs.Empty)
                 Case NameOf(frmDateTime).ToLowerInvariant() : frmMainForm.mnuRename09_Click(Nothing, EventArgs.Empty)
                 Case NameOf(frmTrim).ToLowerInvariant() : frmMainForm.mnuRename10_Click(Nothing, EventArgs.Empty)
-                Case NameOf(frmNameStructure).ToLowerInvariant()
-                    ' frmNameStructure does not replay a step itself, so the stored structure is
-                    ' applied to the rows here, as its Apply does.
-                    FileRenamer.CleanStructure(PathTracker.fstrGetProfileString(CStr(Priority), SCRIPT_STRUCTURE_KEY, Description))
+                Case NameOf(frmNameStructure).ToLowerInvariant() : frmMainForm.mnuRename99_Click(Nothing, EventArgs.Empty)
             End Select
         End Sub
 
