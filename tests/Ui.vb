@@ -112,25 +112,53 @@ Public Module Ui
         ready.WaitOne()
     End Sub
 
+    Private _seen As New Dictionary(Of Form, Date)
+    Private _busy As New HashSet(Of Form)
+
+    ''' <summary>
+    ''' Answers each modal dialog once the window manager has activated it (so its Activated
+    ''' handlers have run, as for a user), outside the timer's tick, so that dialogs it opens in
+    ''' turn are answered too.
+    ''' </summary>
     Private Sub AnswerDialogs(sender As Object, e As EventArgs)
-        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If Not f.Visible OrElse Not f.Modal Then Continue For
-            Dim handlers As List(Of Func(Of Form, Boolean))
-            SyncLock _answers
-                handlers = _answers.ToList()
-            End SyncLock
-            If handlers.Any(Function(h) h(f)) Then Continue For
-            If TypeOf f Is frmInfo Then
-                ' The trial notice: wait out its countdown, then continue.
-                Dim wait = DirectCast(f, frmInfo).cmdWait
-                If wait.Enabled Then wait.PerformClick()
-            ElseIf TypeOf f Is frmEndTest Then
-                ' The end-of-trial notice shown when the demo closes.
-                PressButton(f, DialogResult.Cancel)
-            ElseIf f.GetType().Name = "MessageBoxForm" Then
-                PressButton(f, MessageAnswer)
-            End If
+        Dim open = Application.OpenForms.Cast(Of Form)().ToList()
+        For Each f In _seen.Keys.Except(open).ToList()
+            _seen.Remove(f)
         Next
+        For Each f As Form In open
+            If Not f.Visible OrElse Not f.Modal OrElse _busy.Contains(f) Then Continue For
+            If Not _seen.ContainsKey(f) Then _seen(f) = Now
+            If Form.ActiveForm IsNot f AndAlso (Now - _seen(f)).TotalSeconds < 2 Then Continue For
+            _busy.Add(f)
+            Dim dialog = f
+            _host.BeginInvoke(New MethodInvoker(Sub()
+                                                    Try
+                                                        AnswerDialog(dialog)
+                                                    Finally
+                                                        _busy.Remove(dialog)
+                                                    End Try
+                                                End Sub))
+        Next
+    End Sub
+
+    Private Sub AnswerDialog(f As Form)
+        If Not f.Visible Then Return
+        Dim handlers As List(Of Func(Of Form, Boolean))
+        SyncLock _answers
+            handlers = _answers.ToList()
+        End SyncLock
+        If handlers.Any(Function(h) h(f)) Then Return
+        If TypeOf f Is frmInfo Then
+            ' The trial notice: wait out its countdown, then continue.
+            Dim wait = DirectCast(f, frmInfo).cmdWait
+            If wait.Enabled Then wait.PerformClick()
+        ElseIf TypeOf f Is frmEndTest Then
+            ' The end-of-trial notice shown when the demo closes.
+            PressButton(f, DialogResult.Cancel)
+        ElseIf f.GetType().Name = "MessageBoxForm" Then
+            ' Mono's message box buttons carry no reliable DialogResult: set the answer itself.
+            f.DialogResult = MessageAnswer
+        End If
     End Sub
 
     ''' <summary>Presses the button of a dialog that returns the given result.</summary>
