@@ -19,22 +19,17 @@ Namespace Global.App
 
 #Region "Enable, show, reset"
         Public Sub SetEnabled(ByVal enabled As Boolean, ByVal ParamArray items() As Object)
-            For Each objItem As Object In FlattenItems(items)
-                If TypeOf objItem Is Control Then
-                    DirectCast(objItem, Control).Enabled = enabled
-                ElseIf TypeOf objItem Is ToolStripItem Then
-                    DirectCast(objItem, ToolStripItem).Enabled = enabled
-                End If
-            Next
+            SetEach(items, "Enabled", enabled)
         End Sub
 
         Public Sub SetVisible(ByVal visible As Boolean, ByVal ParamArray items() As Object)
+            SetEach(items, "Visible", visible)
+        End Sub
+
+        ''' <summary>Sets one property of each Control and ToolStripItem of items.</summary>
+        Private Sub SetEach(ByVal items() As Object, ByVal propertyName As String, ByVal value As Object)
             For Each objItem As Object In FlattenItems(items)
-                If TypeOf objItem Is Control Then
-                    DirectCast(objItem, Control).Visible = visible
-                ElseIf TypeOf objItem Is ToolStripItem Then
-                    DirectCast(objItem, ToolStripItem).Visible = visible
-                End If
+                If TypeOf objItem Is Control OrElse TypeOf objItem Is ToolStripItem Then CallByName(objItem, propertyName, CallType.Let, value)
             Next
         End Sub
 
@@ -58,13 +53,7 @@ Namespace Global.App
         End Sub
 
         Public Sub SetControlsText(ByVal text As String, ByVal ParamArray items() As Object)
-            For Each objItem As Object In FlattenItems(items)
-                If TypeOf objItem Is Control Then
-                    DirectCast(objItem, Control).Text = text
-                ElseIf TypeOf objItem Is ToolStripItem Then
-                    DirectCast(objItem, ToolStripItem).Text = text
-                End If
-            Next
+            SetEach(items, "Text", text)
         End Sub
 
         ''' <summary>Keeps each control's current text in its Tag.</summary>
@@ -77,13 +66,7 @@ Namespace Global.App
         End Sub
 
         Public Sub SetFormWidth(ByVal width As Integer, ByVal ParamArray items() As Object)
-            For Each objItem As Object In FlattenItems(items)
-                If TypeOf objItem Is Control Then
-                    DirectCast(objItem, Control).Width = width
-                ElseIf TypeOf objItem Is ToolStripItem Then
-                    DirectCast(objItem, ToolStripItem).Width = width
-                End If
-            Next
+            SetEach(items, "Width", width)
         End Sub
 
         ''' <summary>
