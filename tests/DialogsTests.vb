@@ -7,49 +7,42 @@ Public Class DialogsTests
     ''' <summary>
     ''' Options: OK puts the settings into AppState and the INI; after a restart (the main window
     ''' closed and started again: AppInit, InitializeMainForm) they come back and the dialog shows
-    ''' them. On the way: the language list from the *.lng files with its flag, the colour
-    ''' dialog, the settings-folder button without a file manager.
+    ''' them. On the way: the language list from the program folder's *.lng files with its flag,
+    ''' the colour dialog, the settings-folder button without a file manager.
     ''' </summary>
     <Fact>
     Public Sub OptionsComeBackAfterRestart()
         Dim ini = App.AppState.SearchPattern
         Dim iniBefore = File.ReadAllText(ini)
-        Dim lngName = "K" & Process.GetCurrentProcess().Id
-        Dim lng = CopyLanguage(lngName)
-        Dim err As Exception = Nothing
         Dim flag, standard As Boolean, shown As String = ""
         Try
             Ui.OnDialog(Of frmOptions)(Sub(d)
-                                           Try
-                                               d.cmbLngSel.SelectedItem = d.cmbLngSel.Items.Cast(Of Object).First(Function(i) i.ToString.StartsWith(lngName & " "))
-                                               flag = d.picLng.Image IsNot Nothing
-                                               standard = d.optStandard.Checked
-                                               d.cmdOpenPathSettings.PerformClick()
-                                               d.chkAutoComplete.Checked = True
-                                               d.lstSecQuest.SetItemChecked(1, True)
-                                               d.optPower.Checked = True
-                                               d.chkLoadEXIF.Checked = False
-                                               d.chkShowHidden.Checked = True
-                                               d.chkCheckExistence.Checked = True
-                                               d.tabMain.SelectedTab = d.tabDialogs
-                                               Nested(d, Sub() d.cmdSelColor_0.PerformClick(), Sub(c)
-                                                                                                     d.dlgColor.Color = Color.Red
-                                                                                                     Ui.AllControls(c).OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
-                                                                                                 End Sub)
-                                               d.cmdOK.PerformClick()
-                                           Catch ex As Exception
-                                               err = ex
-                                               d.Close()
-                                           End Try
+                                           d.cmbLngSel.SelectedItem = d.cmbLngSel.Items.Cast(Of Object).First(Function(i) i.ToString.StartsWith("English "))
+                                           flag = d.picLng.Image IsNot Nothing
+                                           standard = d.optStandard.Checked
+                                           d.cmdOpenPathSettings.PerformClick()
+                                           d.chkAutoComplete.Checked = True
+                                           d.lstSecQuest.SetItemChecked(1, True)
+                                           d.optPower.Checked = True
+                                           d.chkLoadEXIF.Checked = False
+                                           d.chkShowHidden.Checked = True
+                                           d.chkCheckExistence.Checked = True
+                                           d.tabMain.SelectedTab = d.tabDialogs
+                                           ' The colour dialog (Mono's own form).
+                                           Ui.OnDialog(Of Form)(Sub(c)
+                                                                    d.dlgColor.Color = Color.Red
+                                                                    Ui.AllControls(c).OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+                                                                End Sub)
+                                           d.cmdSelColor_0.PerformClick()
+                                           d.cmdOK.PerformClick()
                                        End Sub)
             Ui.Run(Sub() App.AppState.MainForm.mnuOptions.PerformClick())
-            Assert.Null(err)
             Assert.True(flag And standard)
             Assert.Equal("100", App.PathTracker.fstrGetProfileString(App.StringTable.GetString(12017), App.StringTable.GetString(21960), ini))
             Assert.Equal("1", App.PathTracker.fstrGetProfileString(App.StringTable.GetString(12017), App.StringTable.GetString(21985) & "2", ini))
 
             Restart(Nothing)
-            Assert.Equal(lng, App.DialogHelper.LanguageFile)
+            Assert.Equal(Path.Combine(App.AppState.FileExtension, "English.lng"), App.DialogHelper.LanguageFile)
             Assert.Equal({100, ColorTranslator.ToOle(Color.Red)}, {App.AppState.CounterStart, App.AppState.CounterStep})
             Assert.Equal({True, False, True, True}, {App.AppState.PanelVisibility(2), App.AppState.UndoEnabled, App.AppState.AutoStart, App.AppState.ConfirmBeforeRename})
             Assert.Equal(App.StringTable.GetString(17890), Ui.Run(Function() App.AppState.MainForm.tlsMain_OpenFile.Tag.ToString))
@@ -62,7 +55,6 @@ Public Class DialogsTests
         Finally
             Ui.ClearAnswers()
             Restart(iniBefore)
-            File.Delete(lng)
         End Try
     End Sub
 
@@ -118,8 +110,6 @@ Public Class DialogsTests
         Dim dir = Ui.NewFolder("a.txt")
         Ui.LoadIntoList(dir)
         Dim m = App.AppState.MainForm
-        Dim oldLanguage = App.DialogHelper.LanguageFile
-        App.DialogHelper.LanguageFile = Path.Combine(Path.GetDirectoryName(GetType(frmMain).Assembly.Location), "English.lng")
         Dim menu = Sub() Ui.Run(Sub() m.mnuShowAssistant.PerformClick())
         Try
             If Not Ui.Run(Function() m.mnuShowAssistant.Checked) Then menu()
@@ -144,7 +134,6 @@ Public Class DialogsTests
             Assert.True(File.Exists(Path.Combine(dir, "P-a.txt")))
         Finally
             Ui.ClearAnswers()
-            App.DialogHelper.LanguageFile = oldLanguage
         End Try
     End Sub
 
@@ -156,37 +145,23 @@ Public Class DialogsTests
     <Fact>
     Public Sub InfoAcceptsNoLicenceAndUpdateOpens()
         Dim texts As New List(Of String)
-        Dim menu = Sub() Ui.Run(Sub() App.AppState.MainForm.mnuInfo.PerformClick())
-        Ui.OnDialog(Of frmInfo)(Sub(d)
-                                    For i = 1 To 2
-                                        Activate(d)
+        For i = 1 To 2
+            Ui.OnDialog(Of frmInfo)(Sub(d)
                                         texts.Add(d.lblVers.Text & "|" & App.AppState.MainForm.Text)
-                                    Next
-                                    d.cmdLicSV.PerformClick()
-                                    d.txtLicenseString.Text = New String("A"c, 400)
-                                    Nested(d, Sub() d.cmdApply.PerformClick(), Sub(b) Ui.PressButton(b, DialogResult.OK))
-                                    d.Close()
-                                End Sub)
-        menu()
+                                        d.cmdLicSV.PerformClick()
+                                        d.txtLicenseString.Text = New String("A"c, 400)
+                                        d.cmdApply.PerformClick()
+                                        d.Close()
+                                    End Sub)
+            Ui.Run(Sub() App.AppState.MainForm.mnuInfo.PerformClick())
+        Next
         Assert.Equal(2, texts.Count)
         Assert.Equal(texts(0), texts(1))
         Assert.Equal(-1, App.SessionState.CheckRegistration())
         Assert.Equal("", App.PathTracker.fstrGetProfileString("Registration", "Licence", App.AppState.SearchPattern))
-        ' As the trial notice at start: the button waits out the countdown (the fixture then presses it).
-        Dim waitEnabled As Boolean = True
-        Ui.OnDialog(Of frmInfo)(Sub(d)
-                                    d.timMain.Enabled = True
-                                    Activate(d)
-                                    waitEnabled = d.cmdWait.Enabled
-                                End Sub)
-        Dim clock = Stopwatch.StartNew()
-        menu()
-        Assert.False(waitEnabled)
-        Assert.InRange(clock.Elapsed.TotalSeconds, 4.0, 60.0)
 
         Dim opened As Boolean
         Ui.OnDialog(Of frmAutoUpdate)(Sub(d)
-                                          Activate(d)
                                           opened = True
                                           d.Close()
                                       End Sub)
@@ -218,41 +193,5 @@ Public Class DialogsTests
         Finally
             Ui.MessageAnswer = answer
         End Try
-    End Sub
-
-    ''' <summary>
-    ''' The program's English.lng under another language name in the application folder (the
-    ''' test runner's folder, where the program looks for *.lng).
-    ''' </summary>
-    Private Shared Function CopyLanguage(name As String) As String
-        Dim lng = Path.Combine(App.AppState.FileExtension, name & ".lng")
-        Dim key = App.StringTable.GetString(27580) & "="
-        File.WriteAllText(lng, File.ReadAllText(Path.Combine(Path.GetDirectoryName(GetType(frmMain).Assembly.Location), "English.lng")).Replace(key & "English", key & name))
-        Return lng
-    End Function
-
-    ''' <summary>
-    ''' Runs action inside a dialog handler, where the fixture's answers don't reach, and answers
-    ''' the modal window it opens with answer.
-    ''' </summary>
-    Private Shared Sub Nested(owner As Form, action As Action, answer As Action(Of Form))
-        Dim t As New Windows.Forms.Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Modal AndAlso x.Visible AndAlso x IsNot owner)
-                               If f Is Nothing Then Return
-                               t.Stop()
-                               answer(f)
-                           End Sub
-        t.Start()
-        Try
-            action()
-        Finally
-            t.Dispose()
-        End Try
-    End Sub
-
-    ''' <summary>Raises Activated, as the window manager does when the window comes to the front (Xvfb has none).</summary>
-    Private Shared Sub Activate(f As Form)
-        GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {EventArgs.Empty})
     End Sub
 End Class

@@ -17,22 +17,9 @@ Public Class FileOperationTests
                End Sub)
     End Sub
 
-    ''' <summary>Runs a step of a dialog after the dialog answer returns, so the message boxes it shows get answered.</summary>
-    Private Sub Later(d As Form, action As Action)
-        d.BeginInvoke(action)
-    End Sub
-
-    ''' <summary>Like Ui.OnDialog, but first activates the dialog as a window manager does (frmSelAction sets itself up on activation; Xvfb has no window manager).</summary>
-    Private Sub OnActiveDialog(Of T As Form)(handler As Action(Of T))
-        Ui.OnDialog(Of T)(Sub(d)
-                              Raise(d, "OnActivated")
-                              handler(d)
-                          End Sub)
-    End Sub
-
-    ''' <summary>Raises an event of a control as the system does (OnClick, OnActivated).</summary>
-    Private Sub Raise(c As Control, onEvent As String)
-        c.GetType().GetMethod(onEvent, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {GetType(EventArgs)}, Nothing).Invoke(c, {EventArgs.Empty})
+    ''' <summary>Clicks a control as the system does, through its protected OnClick.</summary>
+    Private Sub RaiseClick(c As Control)
+        c.GetType().GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {GetType(EventArgs)}, Nothing).Invoke(c, {EventArgs.Empty})
     End Sub
 
     Private Sub Click(item As ToolStripMenuItem)
@@ -115,12 +102,10 @@ Public Class FileOperationTests
                                        black = item.ForeColor = Color.Black
                                        ' Select the row as a click does, then undo (refused in the trial) and clear the log.
                                        item.Selected = True
-                                       Raise(d.lstFiles, "OnClick")
-                                       Later(d, Sub()
-                                                    d.cmdUndoRenaming.PerformClick()
-                                                    d.cmdDeleteHistory.PerformClick()
-                                                    d.cmdClose.PerformClick()
-                                                End Sub)
+                                       RaiseClick(d.lstFiles)
+                                       d.cmdUndoRenaming.PerformClick()
+                                       d.cmdDeleteHistory.PerformClick()
+                                       d.cmdClose.PerformClick()
                                    End Sub)
         Click(AppState.MainForm.mnuHistory)
         Assert.Equal({"a.txt", "a1.txt"}, row)
@@ -135,7 +120,7 @@ Public Class FileOperationTests
         Dim target = Ui.NewFolder()
         Ui.LoadIntoList(dir)
         Dim copyOrMove = Sub(menu As ToolStripMenuItem, folder As String)
-                             OnActiveDialog(Of frmSelAction)(Sub(d)
+                             Ui.OnDialog(Of frmSelAction)(Sub(d)
                                                                  d.txtTargetPath.Text = folder
                                                                  d.cmdOK.PerformClick()
                                                              End Sub)
@@ -158,10 +143,10 @@ Public Class FileOperationTests
         Dim target3 = Ui.NewFolder()
         SetNewNames("a1.txt", "b1.txt")
         Dim shown = False
-        OnActiveDialog(Of frmSelAction)(Sub(d)
+        Ui.OnDialog(Of frmSelAction)(Sub(d)
                                             shown = True
                                             d.txtTargetPath.Text = target3
-                                            Later(d, Sub() d.cmdOK.PerformClick())
+                                            d.cmdOK.PerformClick()
                                         End Sub)
         Click(AppState.MainForm.mnuTakeChanges2)
         Assert.True(shown)
@@ -180,7 +165,7 @@ Public Class FileOperationTests
         File.WriteAllText(Path.Combine(dir, "d.txt"), "longer text")
         Ui.LoadIntoList(dir)
         Dim groups As String()() = Nothing
-        OnActiveDialog(Of frmFindDuplications)(Sub(d)
+        Ui.OnDialog(Of frmFindDuplications)(Sub(d)
                                                    groups = d.tvwIdentical.Nodes.Cast(Of TreeNode)().Select(Function(g) g.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text).OrderBy(Function(t) t).ToArray()).ToArray()
                                                    d.tvwIdentical.Nodes(0).Nodes(0).Checked = True
                                                    d.optDeleteMarked.Checked = True
@@ -218,10 +203,8 @@ Public Class FileOperationTests
                                            rows(3).Selected = True
                                            d.mnuNoAction.PerformClick()
                                            actions = rows.Select(Function(i) If(i.SubItems(1).Text = d.mnuCopyL2R.Text, "L2R", If(i.SubItems(1).Text = d.mnuCopyR2L.Text, "R2L", "-"))).ToArray()
-                                           Later(d, Sub()
-                                                        d.cmdNext.PerformClick()
-                                                        d.cmdCancel.PerformClick()
-                                                    End Sub)
+                                           d.cmdNext.PerformClick()
+                                           d.cmdCancel.PerformClick()
                                        End Sub)
         Ui.Run(Sub() AppState.MainForm.mnuSyncFolders.PerformClick())
         Assert.Equal({"L2R", "R2L", "L2R", "-"}, actions)
@@ -239,7 +222,7 @@ Public Class FileOperationTests
         Dim fixedDate = New Date(2001, 2, 3, 4, 5, 6)
         Ui.OnDialog(Of frmFileAttributes)(Sub(d)
                                               d.optReadOnly_2.Checked = True
-                                              Raise(d.chkDate_3, "OnClick")
+                                              RaiseClick(d.chkDate_3)
                                               d.dtp_3.Value = fixedDate
                                               d.cmdOK.PerformClick()
                                           End Sub)
@@ -256,23 +239,14 @@ Public Class FileOperationTests
                                   End Sub)
         Ui.OnDialog(Of frmFileAttributes)(Sub(d)
                                               d.optReadOnly_3.Checked = True
-                                              Raise(d.chkDate_3, "OnClick")
+                                              RaiseClick(d.chkDate_3)
                                               d.cmbDate_3.SelectedIndex = 3
-                                              Raise(d.chkOffset_3, "OnClick")
-                                              Later(d, Sub()
-                                                           d.cmdOffsetSel_3.PerformClick()
-                                                           d.cmdOffsetSel_3.PerformClick()
-                                                           d.cmdOK.PerformClick()
-                                                       End Sub)
+                                              RaiseClick(d.chkOffset_3)
+                                              d.cmdOffsetSel_3.PerformClick()
+                                              d.cmdOffsetSel_3.PerformClick()
+                                              d.cmdOK.PerformClick()
                                           End Sub)
-        ' The date lists come from the language file next to the program (the runner's folder has none).
-        Dim language = DialogHelper.LanguageFile
-        Try
-            DialogHelper.LanguageFile = Path.Combine(Path.GetDirectoryName(GetType(frmMain).Assembly.Location), "English.lng")
-            Ui.Run(Sub() AppState.MainForm.mnuFileAttributes_Click(AppState.MainForm.mnuFileAttributes, EventArgs.Empty))
-        Finally
-            DialogHelper.LanguageFile = language
-        End Try
+        Ui.Run(Sub() AppState.MainForm.mnuFileAttributes_Click(AppState.MainForm.mnuFileAttributes, EventArgs.Empty))
         Assert.Equal(fixedDate.AddDays(1), File.GetLastWriteTime(file1))
         Assert.False(File.GetAttributes(file1).HasFlag(FileAttributes.ReadOnly))
         Assert.Equal(CStr(fixedDate.AddDays(1)), Ui.Column(5)(0))

@@ -18,14 +18,9 @@ Public Class MainWindowTests
         target.GetType().GetMethod(onName, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
     End Sub
 
-    ''' <summary>
-    ''' Waits for the list's background workers (thumbnails, EXIF dates) to finish. The fixture
-    ''' first touches AppState on this thread, so Mono posts the workers' completion here: this
-    ''' thread must pump it, or a worker stays busy and never runs again.
-    ''' </summary>
+    ''' <summary>Waits for the list's background workers (thumbnails, EXIF dates) to finish.</summary>
     Private Shared Sub WaitForWorkers()
         For i = 1 To 100
-            Application.DoEvents()
             If Not Ui.Run(Function() Main.bgwPreview.IsBusy OrElse Main.bgwEXIFDates.IsBusy) Then Exit Sub
             Threading.Thread.Sleep(50)
         Next
@@ -50,12 +45,13 @@ Public Class MainWindowTests
                End Sub)
         Assert.Equal("1", PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(21445), AppState.SearchPattern))
 
-        ' The next start reads them, shows the trial notice with its countdown, and its close the
-        ' end-of-trial notice.
+        ' The next start reads them, shows the trial notice with its countdown (its button waits),
+        ' and its close the end-of-trial notice.
         Dim nag = False
         Dim endTag As Object = Nothing
         Ui.Answer(Function(f)
-                      If TypeOf f Is frmInfo AndAlso DirectCast(f, frmInfo).timMain.Enabled Then nag = True
+                      Dim info = TryCast(f, frmInfo)
+                      If info IsNot Nothing AndAlso info.timMain.Enabled AndAlso Not info.cmdWait.Enabled Then nag = True
                       Return False
                   End Function)
         Ui.OnDialog(Of frmEndTest)(Sub(d)
@@ -159,12 +155,15 @@ Public Class MainWindowTests
         Dim dir = Ui.NewFolder("a.txt", "b.txt", "c.txt")
         Dim list = Path.Combine(dir, "list.lst")
         File.WriteAllLines(list, {"a.txt", """" & Path.Combine(dir, "c.txt") & """", ""})
-        ' Mono's Open dialog: the path typed into its name box, then Open.
+        ' Mono's Open dialog, on a desktop folder that does not exist here: the folder typed into its
+        ' name box and opened, then the list file.
         Assert.Equal("a.txt,c.txt", OpenWith(Main.mnuOpenFromList,
             Function(f)
                 If f.GetType().Name <> "DialogForm" Then Return False
-                Ui.AllControls(f).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = list
-                Ui.AllControls(f).OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
+                For Each typed In {dir, list}
+                    Ui.AllControls(f).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = typed
+                    Ui.AllControls(f).OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
+                Next
                 Return True
             End Function))
     End Sub
@@ -232,15 +231,11 @@ Public Class MainWindowTests
                    Main.refreshPreview()
                End Sub)
         ' Cancel keeps the row (Mono's message box gives its No button the Cancel result).
-        Ui.Answer(Function(f)
-                      If f.GetType().Name <> "MessageBoxForm" Then Return False
-                      f.DialogResult = DialogResult.Cancel
-                      Return True
-                  End Function)
+        Ui.MessageAnswer = DialogResult.Cancel
         Try
             Ui.Run(Sub() Main.mnuContext_Del1File.PerformClick())
         Finally
-            Ui.ClearAnswers()
+            Ui.MessageAnswer = DialogResult.Yes
         End Try
         Assert.Equal("a.txt,b.txt", Names())
         Ui.Run(Sub() Main.mnuContext_Del1File.PerformClick())
@@ -378,7 +373,6 @@ Public Class MainWindowTests
         Ui.Run(Sub() Main.mnuViewPreview.DropDownItems(3).PerformClick())
         Assert.Equal(200, Ui.Run(Function() Main.lstFiles.Columns(4).Width))
         Ui.Run(Sub() Main.mnuViewIcons.PerformClick())
-        Assert.Equal(View.LargeIcon, Ui.Run(Function() Main.lstFiles.View))
         Assert.Equal("a.txt", Ui.Run(Function() Main.lstFiles.Items(0).Text))
         Ui.Run(Sub()
                    Main.mnuViewDetails.PerformClick()

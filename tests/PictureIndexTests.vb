@@ -7,38 +7,27 @@ Public Class PictureIndexTests
     ''' the save dialog with target (Nothing: no save dialog expected).
     ''' </summary>
     Private Sub RunDialog(setup As Action(Of frmPictureIndex), Optional target As String = Nothing)
-        Ui.StartProgram()
         If target IsNot Nothing Then
             Ui.Answer(Function(f)
                           ' The save dialog is a common-dialog form: type the path, press its accept button.
                           If TypeOf f Is frmPictureIndex OrElse f.AcceptButton Is Nothing OrElse Not Ui.AllControls(f).OfType(Of ComboBox).Any(Function(c) c.Text.EndsWith(".pdf")) Then Return False
+                          ' It opens on the desktop folder, which does not exist here: first to the home folder.
+                          Dim home = Ui.AllControls(f).First(Function(c) c.Text = "Personal")
+                          GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(home, {EventArgs.Empty})
                           Ui.AllControls(f).OfType(Of ComboBox).First(Function(c) c.Text.EndsWith(".pdf")).Text = target
                           f.AcceptButton.PerformClick()
                           Return True
                       End Function)
         End If
-        ' setup runs from the dialog's own message loop, so the dialogs it opens get answered.
-        Dim err As Exception = Nothing
-        Ui.OnDialog(Of frmPictureIndex)(Sub(d) d.BeginInvoke(New MethodInvoker(
-            Sub()
-                Try
-                    setup(d)
-                Catch ex As Exception
-                    err = ex
-                End Try
-                If d.Visible Then d.Close()
-            End Sub)))
-        ' The paper list comes from the language file beside the program (under the runner the
-        ' program's folder is the runner's).
-        Dim lng = App.DialogHelper.LanguageFile
-        App.DialogHelper.LanguageFile = Path.Combine(Path.GetDirectoryName(GetType(frmPictureIndex).Assembly.Location), "English.lng")
+        Ui.OnDialog(Of frmPictureIndex)(Sub(d)
+                                            setup(d)
+                                            If d.Visible Then d.Close()
+                                        End Sub)
         Try
             Ui.Run(Sub() App.AppState.MainForm.mnuPictureIndex.PerformClick())
         Finally
             Ui.ClearAnswers()
-            App.DialogHelper.LanguageFile = lng
         End Try
-        If err IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(err).Throw()
     End Sub
 
     Private Shared Function Count(text As String, pattern As String) As Integer

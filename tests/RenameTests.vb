@@ -7,12 +7,6 @@ Imports App
 <Collection("Program")>
 Public Class RenameTests
 
-    Public Sub New()
-        ' Under the test runner the program's folder (AppState.FileExtension) is the runner's: the
-        ' dialogs read the language file that the build puts beside the program.
-        Ui.Run(Sub() DialogHelper.LanguageFile = Path.Combine(Path.GetDirectoryName(GetType(frmMain).Assembly.Location), "English.lng"))
-    End Sub
-
     ''' <summary>
     ''' Loads files into the main list, sets the Apply-to scope (the given rows selected), opens a
     ''' rename dialog through its menu handler and lets use fill it in and press its buttons.
@@ -28,9 +22,6 @@ Public Class RenameTests
                    Next
                End Sub)
         Ui.OnDialog(Of T)(Sub(d)
-                              ' Bare Xvfb has no window manager to activate the shown dialog, so its
-                              ' Activated handler (first-activation setup) is raised as one would.
-                              GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(d, {EventArgs.Empty})
                               use(d)
                               If d.Visible Then d.Close()
                           End Sub)
@@ -260,31 +251,16 @@ Public Class RenameTests
         Assert.Equal({"a.txt", "y-2.txt"}, Ui.Column(3))
     End Sub
 
-    ''' <summary>
-    ''' Answers a dialog that a dialog under test opens (the answers of Ui wait while one of them
-    ''' runs): once the dialog of type T shows, handler gets it.
-    ''' </summary>
-    Private Shared Sub AnswerNested(Of T As Form)(handler As Action(Of T))
-        Dim tick As New Timer With {.Interval = 100}
-        AddHandler tick.Tick, Sub()
-                                  Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
-                                  If f Is Nothing Then Return
-                                  tick.Dispose()
-                                  handler(f)
-                              End Sub
-        tick.Start()
-    End Sub
-
     <Fact>
     Public Sub GetPosPicksARangeForTrimAndACaretForInsert()
         Dim steps As New List(Of String)
         Open(Of frmTrim)({"abcdef.txt"}, 0, Nothing, Sub(m) m.mnuRename10_Click(m.mnuRename10, EventArgs.Empty),
             Sub(d)
                 d.optChrFromTo.Checked = True
-                AnswerNested(Of frmGetPos)(Sub(p)
-                                               p.txtName.Select(1, 3)
-                                               Press(p, "cmdOK")
-                                           End Sub)
+                Ui.OnDialog(Of frmGetPos)(Sub(p)
+                                              p.txtName.Select(1, 3)
+                                              Press(p, "cmdOK")
+                                          End Sub)
                 Press(d, "cmdGetPos")
                 steps.Add(d.nudFrom.Value & "-" & d.nudTo.Value)
                 Press(d, "cmdCancel")
@@ -292,10 +268,10 @@ Public Class RenameTests
         Open(Of frmInsert)({"abcdef.txt"}, 0, Nothing, Sub(m) m.mnuRename07_Click(m.mnuRename07, EventArgs.Empty),
             Sub(d)
                 d.cmbAlign.SelectedIndex = 1
-                AnswerNested(Of frmGetPos)(Sub(p)
-                                               p.txtName.Select(2, 0)
-                                               Press(p, "cmdOK")
-                                           End Sub)
+                Ui.OnDialog(Of frmGetPos)(Sub(p)
+                                              p.txtName.Select(2, 0)
+                                              Press(p, "cmdOK")
+                                          End Sub)
                 Press(d, "cmdGetPos")
                 steps.Add(CStr(d.nudPos.Value))
                 Press(d, "cmdCancel")

@@ -15,10 +15,10 @@ Public Class TagTests
                                             i.Checked = wanted.Contains(i.Name)
                                         Next
                                         d.cmbSeparator.SelectedIndex = 1    ' ";"
-                                        Later(d, AddressOf d.cmdOK.PerformClick)
+                                        d.cmdOK.PerformClick()
                                     End Sub)
         SaveAs(csv)
-        WithLanguage(Sub() Ui.Run(Sub() App.AppState.MainForm.mnuMP3List_Click(App.AppState.MainForm.mnuMP3List, EventArgs.Empty)))
+        Menu(Sub(m) m.mnuMP3List_Click(m.mnuMP3List, EventArgs.Empty))
 
         Dim lines = File.ReadAllLines(csv)
         Assert.Equal(String.Join(";", wanted), lines(0))
@@ -34,9 +34,9 @@ Public Class TagTests
                                             d.optOutputPathOnce.Checked = True
                                             d.optFormatFormattedText.Checked = rtf
                                             d.optFormatPlainText.Checked = Not rtf
-                                            Later(d, AddressOf d.cmdOK.PerformClick)
+                                            d.cmdOK.PerformClick()
                                         End Sub)
-            WithLanguage(Sub() Ui.Run(Sub() App.AppState.MainForm.mnuFileList_Click(App.AppState.MainForm.mnuFileList, EventArgs.Empty)))
+            Menu(Sub(m) m.mnuFileList_Click(m.mnuFileList, EventArgs.Empty))
             If rtf Then
                 Dim text = Ui.Run(Function() Clipboard.GetText(TextDataFormat.Rtf))
                 Assert.StartsWith("{\rtf1", text)
@@ -59,14 +59,12 @@ Public Class TagTests
         Mp3Folder()
         Dim fields As String() = Nothing
         Ui.OnDialog(Of frmID3Data)(Sub(d)
-                                       Later(d, Sub()
-                                                    Dim keep = d.txtArtist_2.Text
-                                                    NamePartAndDelete(d)
-                                                    fields = {d.Width.ToString(), d.txtSongTitle_1.Text, d.txtArtist_1.Text, keep, d.txtArtist_2.Text}
-                                                    d.cmdCancel.PerformClick()
-                                                End Sub)
+                                       Dim keep = d.txtArtist_2.Text
+                                       NamePartAndDelete(d)
+                                       fields = {d.Width.ToString(), d.txtSongTitle_1.Text, d.txtArtist_1.Text, keep, d.txtArtist_2.Text}
+                                       d.cmdCancel.PerformClick()
                                    End Sub)
-        WithLanguage(Sub() Ui.Run(Sub() App.AppState.MainForm.mnuID3Data2_Click(App.AppState.MainForm.mnuID3Data2, EventArgs.Empty)))
+        Menu(Sub(m) m.mnuID3Data2_Click(m.mnuID3Data2, EventArgs.Empty))
 
         Assert.True(CInt(fields(0)) >= 800)
         Assert.Equal("/S= -  /P=2 /C=0", fields(1))
@@ -110,37 +108,26 @@ Public Class TagTests
         Return dir
     End Function
 
-    ''' <summary>
-    ''' Runs a step after the dialog's own start-up, outside the answering tick, so the dialogs it
-    ''' opens get answered too.
-    ''' </summary>
-    Private Shared Sub Later(f As Form, action As MethodInvoker)
-        f.BeginInvoke(action)
-    End Sub
-
     ''' <summary>Answers the save dialog (Mono's own form) with path.</summary>
     Private Shared Sub SaveAs(path As String)
         Dim done = False
         Ui.Answer(Function(f)
                       If done OrElse f.GetType().Name <> "DialogForm" Then Return False
                       done = True
+                      ' It opens on the desktop folder, which does not exist here: first to the home folder.
+                      Dim home = Ui.AllControls(f).First(Function(c) c.Text = "Personal")
+                      GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(home, {EventArgs.Empty})
                       Ui.AllControls(f).OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso Not c.Text.Contains("*")).Text = path
                       Ui.AllControls(f).OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
                       Return True
                   End Function)
     End Sub
 
-    ''' <summary>
-    ''' Runs action with the program's language file: the fixture's application folder is the test
-    ''' runner's, which holds none.
-    ''' </summary>
-    Private Shared Sub WithLanguage(action As Action)
-        Dim old = App.DialogHelper.LanguageFile
-        App.DialogHelper.LanguageFile = Path.Combine(Path.GetDirectoryName(GetType(frmFileList).Assembly.Location), "English.lng")
+    ''' <summary>Runs a main-window menu handler, then drops the answers left registered.</summary>
+    Private Shared Sub Menu(handler As Action(Of frmMain))
         Try
-            action()
+            Ui.Run(Sub() handler(App.AppState.MainForm))
         Finally
-            App.DialogHelper.LanguageFile = old
             Ui.ClearAnswers()
         End Try
     End Sub

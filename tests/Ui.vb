@@ -14,6 +14,9 @@ Public Module Ui
     ''' <summary>Folder that holds this run's settings (the per-user config folder).</summary>
     Public ReadOnly DataHome As String = Path.Combine(Path.GetTempPath(), "cydedor-tests-" & Process.GetCurrentProcess().Id)
 
+    ''' <summary>A failure in a dialog's answer (the dialog was closed); Run throws it.</summary>
+    Private _failure As Exception
+
     Public Sub Run(action As Action)
         If _host Is Nothing Then StartThread()
         Dim err As Exception = Nothing
@@ -24,6 +27,7 @@ Public Module Ui
                                                err = ex
                                            End Try
                                        End Sub))
+        If err Is Nothing Then err = Interlocked.Exchange(_failure, Nothing)
         If err IsNot Nothing Then ExceptionDispatchInfo.Capture(err).Throw()
     End Sub
 
@@ -147,7 +151,14 @@ Public Module Ui
         SyncLock _answers
             handlers = _answers.ToList()
         End SyncLock
-        If handlers.Any(Function(h) h(f)) Then Return
+        Try
+            If handlers.Any(Function(h) h(f)) Then Return
+        Catch ex As Exception
+            ' A failed check in an answer: close the dialog, so the test ends with the failure.
+            Interlocked.CompareExchange(_failure, ex, Nothing)
+            If f.Visible Then f.Close()
+            Return
+        End Try
         If TypeOf f Is frmInfo Then
             ' The trial notice: wait out its countdown, then continue.
             Dim wait = DirectCast(f, frmInfo).cmdWait
