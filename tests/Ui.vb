@@ -132,7 +132,11 @@ Public Module Ui
         For Each f As Form In open
             If Not f.Visible OrElse Not f.Modal OrElse _busy.Contains(f) Then Continue For
             If Not _seen.ContainsKey(f) Then _seen(f) = Now
-            If Form.ActiveForm IsNot f AndAlso (Now - _seen(f)).TotalSeconds < 2 Then Continue For
+            If Form.ActiveForm IsNot f Then
+                ' Not activated by the window manager within a second: click into it, as a user would.
+                If (Now - _seen(f)).TotalSeconds > 1 Then f.Activate()
+                If (Now - _seen(f)).TotalSeconds < 3 Then Continue For
+            End If
             _busy.Add(f)
             Dim dialog = f
             _host.BeginInvoke(New MethodInvoker(Sub()
