@@ -7,14 +7,6 @@ Namespace Global.App
             Return value <> 0
         End Function
 
-        Friend Function ToBoolean(ByVal value As Short, ByVal defaultValue As Boolean) As Boolean
-            Return ToBoolean(CInt(value), defaultValue)
-        End Function
-
-        Friend Function ToBoolean(ByVal value As CheckState, ByVal defaultValue As Boolean) As Boolean
-            Return ToBoolean(CInt(value), defaultValue)
-        End Function
-
         ''' <summary>1 for True and 0 for False, as a number that is written to and read back from the INI.</summary>
         Friend Function ToCheckState(ByVal value As Boolean) As Integer
             Return If(value, 1, 0)

@@ -1,6 +1,5 @@
 Imports CydeDor
 Imports System.Globalization
-Imports System.IO
 Imports System.Reflection
 
 Namespace Global.App
@@ -15,7 +14,6 @@ Namespace Global.App
         Private ReadOnly TEXT_WRAP As String = Chr(144)
         ''' <summary>Auto-complete entries of a TextBox are stored as Name &amp; AUTOCOMPLETE_KEY &amp; 1, 2, ...</summary>
         Private Const AUTOCOMPLETE_KEY As String = "_AC"
-        Private _settingsUpgraded As Boolean = False
 
 #Region "Enable, show, reset"
         Public Sub SetEnabled(ByVal enabled As Boolean, ByVal ParamArray items() As Object)
@@ -105,29 +103,22 @@ Namespace Global.App
         ''' selIndex, counted from 1 (0 or -1 selects nothing).
         ''' The list is split at "|", else at " or ", else at ", "; a leading separator gives a
         ''' blank first entry, a trailing one adds nothing. An empty list keeps the entries the
-        ''' language file already put into the combo, else it takes the language file's list
-        ''' (section = form name, key = combo name). Combos whose entries the code reads back
-        ''' (see FixedComboEntries) get their fixed entries when the list has fewer.
+        ''' language file put into the combo (DialogHelper.TranslateForm). Combos whose entries
+        ''' the code reads back (see FixedComboEntries) get their fixed entries when the list has fewer.
         ''' </summary>
         Public Sub FillComboBox(ByVal combo As Object, ByVal list As String, ByVal selIndex As Integer)
             Dim cboTarget As ComboBox
             If TypeOf combo Is ToolStripComboBox Then
                 cboTarget = DirectCast(combo, ToolStripComboBox).ComboBox
             Else
-                cboTarget = TryCast(combo, ComboBox)
+                cboTarget = DirectCast(combo, ComboBox)
             End If
-            If cboTarget Is Nothing Then Exit Sub
 
-            If list Is Nothing Then list = ""
-            Dim frmOwner As Form = cboTarget.FindForm()
-            If list <> "" Or cboTarget.Items.Count = 0 Then
-                If list = "" And frmOwner IsNot Nothing Then list = DialogHelper.GetText(frmOwner.Name, cboTarget.Name)
+            If list <> "" Then
                 cboTarget.Items.Clear()
-                For Each strEntry As String In SplitList(list)
-                    cboTarget.Items.Add(strEntry)
-                Next
+                cboTarget.Items.AddRange(SplitList(list).ToArray())
             End If
-            Dim strFixed() As String = FixedComboEntries(cboTarget, frmOwner)
+            Dim strFixed() As String = FixedComboEntries(cboTarget, cboTarget.FindForm())
             If strFixed IsNot Nothing AndAlso cboTarget.Items.Count < strFixed.Length Then
                 cboTarget.Items.Clear()
                 cboTarget.Items.AddRange(strFixed)
@@ -142,7 +133,6 @@ Namespace Global.App
 
         Private Function SplitList(ByVal list As String) As List(Of String)
             Dim colEntries As New List(Of String)
-            If list = "" Then Return colEntries
             Dim strSeparator As String = Nothing
             For Each strCandidate As String In New String() {"|", " or ", ", "}
                 If list.Contains(strCandidate) Then
@@ -185,12 +175,10 @@ Namespace Global.App
 #Region "Texts"
         ''' <summary>
         ''' Fills the numbered placeholders %1, %2, ... of a template with the arguments in order
-        ''' (the same form DialogHelper.GetText fills).
+        ''' (DialogHelper.GetText fills its texts through it).
         ''' </summary>
         Public Function FormatText(ByVal template As String, ByVal ParamArray args() As Object) As String
-            If template Is Nothing Then Return ""
             Dim strResult As String = template
-            If args Is Nothing Then Return strResult
             ' Highest number first, so %1 does not eat the start of %10.
             For i As Integer = args.Length To 1 Step -1
                 strResult = strResult.Replace("%" & CStr(i), Convert.ToString(args(i - 1)))
@@ -199,20 +187,12 @@ Namespace Global.App
         End Function
 
         ''' <summary>
-        ''' Display form of a stored timestamp: yyyyMMddHHmmss (or a shorter prefix of it), an
-        ''' ISO date, an OLE date number or any date text; anything else is shown as stored.
+        ''' Display form of a history timestamp (yyyy-MM-dd HH:mm:ss, as ChangeHistory writes it);
+        ''' anything else is shown as stored.
         ''' </summary>
         Public Function DisplayText(ByVal raw As String) As String
             Dim dtmValue As Date
-            Dim dblValue As Double
-            If raw Is Nothing Then Return ""
-            If Date.TryParseExact(raw.Trim, New String() {"yyyyMMddHHmmss", "yyyyMMddHHmm", "yyyyMMdd", "yyyy-MM-dd HH:mm:ss", "yyyy-MM-ddTHH:mm:ss", "o"}, CultureInfo.InvariantCulture, DateTimeStyles.None, dtmValue) Then
-                Return dtmValue.ToString("G")
-            ElseIf Double.TryParse(raw, NumberStyles.Float, CultureInfo.InvariantCulture, dblValue) AndAlso dblValue > -657435 AndAlso dblValue < 2958466 Then
-                Return Date.FromOADate(dblValue).ToString("G")
-            ElseIf Date.TryParse(raw, dtmValue) Then
-                Return dtmValue.ToString("G")
-            End If
+            If Date.TryParseExact(raw, "yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture, DateTimeStyles.None, dtmValue) Then Return dtmValue.ToString("G")
             Return raw
         End Function
 
@@ -227,26 +207,24 @@ Namespace Global.App
 
 #Region "Paths"
         Private Function EndsWithSeparator(ByVal path As String) As Boolean
-            Return path.EndsWith("\") Or path.EndsWith("/") Or path.EndsWith(IO.Path.DirectorySeparatorChar.ToString)
+            Return path.EndsWith("\") Or path.EndsWith("/")
         End Function
 
         ''' <summary>Adds a directory separator once; an empty path stays empty.</summary>
         Public Function appendBackslash(ByVal path As String) As String
-            If path Is Nothing OrElse path = "" Then Return ""
+            If path = "" Then Return ""
             If EndsWithSeparator(path) Then Return path
             Return path & IO.Path.DirectorySeparatorChar
         End Function
 
         ''' <summary>Removes one trailing directory separator; a root ("/") stays as it is.</summary>
         Public Function RemoveBackslash(ByVal path As String) As String
-            If path Is Nothing Then Return ""
             If path.Length > 1 AndAlso EndsWithSeparator(path) Then Return path.Substring(0, path.Length - 1)
             Return path
         End Function
 
         ''' <summary>The folder part of a path, with its trailing separator ("" when there is none).</summary>
         Public Function GetFolderName(ByVal path As String) As String
-            If path Is Nothing Then Return ""
             Dim intPos As Integer = Math.Max(path.LastIndexOf("\"c), path.LastIndexOf("/"c))
             Return path.Substring(0, intPos + 1)
         End Function
@@ -257,7 +235,7 @@ Namespace Global.App
         ''' </summary>
         Public Function OptimizePath(ByVal dir As String) As String
             Const MAX_LENGTH As Integer = 60
-            If dir Is Nothing OrElse dir.Length <= MAX_LENGTH Then Return dir
+            If dir.Length <= MAX_LENGTH Then Return dir
             Dim intHead As Integer = dir.IndexOfAny(New Char() {"\"c, "/"c}, 1)
             If intHead < 0 Or intHead > MAX_LENGTH \ 2 Then intHead = MAX_LENGTH \ 2
             Dim strHead As String = dir.Substring(0, intHead + 1)
@@ -269,7 +247,6 @@ Namespace Global.App
 
         ''' <summary>Replaces every character of AppState.InvalidFileNameChars in a name.</summary>
         Public Function StripIllegalCharacters(ByVal name As String, ByVal replacement As String) As String
-            If name Is Nothing Then Return ""
             Dim strResult As String = name
             For Each chrIllegal As Char In AppState.InvalidFileNameChars
                 strResult = strResult.Replace(chrIllegal.ToString, replacement)
@@ -280,38 +257,21 @@ Namespace Global.App
 
 #Region "Help and settings"
         ''' <summary>
-        ''' Shows help. helpRef is a help file, optionally followed by "::" and a topic, or by "#"
-        ''' and a topic (a number is taken as a topic id). Under Mono a missing file makes
-        ''' Help.ShowHelp show a message box; it does not throw.
+        ''' Shows help. helpRef is a help file, optionally followed by "::" and a topic. Under Mono
+        ''' a missing file makes Help.ShowHelp show a message box; it does not throw.
         ''' </summary>
         Public Sub ShowHelp(ByVal form As Form, ByVal helpRef As String)
-            Dim strFile As String = If(helpRef, "")
-            Dim strTopic As String = ""
-            Dim intPos As Integer = strFile.IndexOf("::")
-            If intPos >= 0 Then
-                strTopic = strFile.Substring(intPos + 2)
-                strFile = strFile.Substring(0, intPos)
+            Dim intPos As Integer = helpRef.IndexOf("::")
+            If intPos < 0 Then
+                Help.ShowHelp(form, helpRef)
             Else
-                intPos = strFile.IndexOf("#")
-                If intPos >= 0 Then
-                    strTopic = strFile.Substring(intPos + 1)
-                    strFile = strFile.Substring(0, intPos)
-                End If
-            End If
-            If strTopic = "" Then
-                Help.ShowHelp(form, strFile)
-            ElseIf IsNumeric(strTopic) Then
-                Help.ShowHelp(form, strFile, HelpNavigator.TopicId, strTopic)
-            Else
-                Help.ShowHelp(form, strFile, strTopic)
+                Help.ShowHelp(form, helpRef.Substring(0, intPos), helpRef.Substring(intPos + 2))
             End If
         End Sub
 
-        ''' <summary>Takes over the settings of an older version, once per run.</summary>
+        ''' <summary>Takes over the settings of an older version.</summary>
         Public Sub upgradeMySettings()
-            If _settingsUpgraded Then Exit Sub
             My.Settings.Upgrade()
-            _settingsUpgraded = True
         End Sub
 #End Region
 

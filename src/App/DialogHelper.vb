@@ -1,11 +1,10 @@
 Imports CydeDor
-Imports System.Reflection
 Namespace Global.App
     ''' <summary>
     ''' Texts from the language file, a profile (INI) file "*.lng" in the application folder.
     ''' Sections are form names, "Messages" and others. In a form's section, "Caption" is the
-    ''' form caption, a control or menu item Name is its text, Name.ToolTip its tooltip and
-    ''' Name.Item0, Name.Item1, ... the items of a list, ending at the first missing one.
+    ''' form caption, a control or menu item Name is its text and Name.Item0, Name.Item1, ...
+    ''' the items of a list, ending at the first missing one.
     ''' </summary>
     Friend Module DialogHelper
         ''' <summary>Section of the standard open dialog's texts; also its section in the main INI.</summary>
@@ -21,17 +20,11 @@ Namespace Global.App
         ''' arguments in turn, and \n by a line break.
         ''' </summary>
         Friend Function GetText(ByVal section As String, ByVal key As String, ByVal ParamArray args() As Object) As String
-            Dim text As String = PathTracker.fstrGetProfileString(section, key, LanguageFile)
-            If text = "" Then Return ""
-            ' From the last argument down, so %1 does not take the front of %10.
-            For i As Integer = args.Length To 1 Step -1
-                text = text.Replace("%" & i.ToString, CStr(args(i - 1)))
-            Next
-            Return text.Replace("\n", vbCrLf)
+            Return ControlHelper.FormatText(PathTracker.fstrGetProfileString(section, key, LanguageFile), args).Replace("\n", vbCrLf)
         End Function
 
         ''' <summary>
-        ''' Sets the caption, control and menu texts, tooltips and list items of form from the
+        ''' Sets the caption, control and menu texts and list items of form from the
         ''' section named section (the form's Name when ""), and the items of the tool strips in
         ''' extra (one, or an array of them). Only what the section holds is set, so other texts
         ''' stay. A list is filled only when it is empty, and then its first item is selected; a
@@ -41,12 +34,7 @@ Namespace Global.App
             If section = "" Then section = form.Name
             Dim text As String = GetText(section, "Caption")
             If text <> "" Then form.Text = text
-
-            Dim tips As New List(Of ToolTip)
-            For Each field As FieldInfo In form.GetType.GetFields(BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
-                If GetType(ToolTip).IsAssignableFrom(field.FieldType) AndAlso field.GetValue(form) IsNot Nothing Then tips.Add(DirectCast(field.GetValue(form), ToolTip))
-            Next
-            TranslateControls(form.Controls, section, tips)
+            TranslateControls(form.Controls, section)
 
             If TypeOf extra Is ToolStrip Then
                 TranslateItems(DirectCast(extra, ToolStrip).Items, section)
@@ -57,18 +45,12 @@ Namespace Global.App
             End If
         End Sub
 
-        Private Sub TranslateControls(ByVal controls As Control.ControlCollection, ByVal section As String, ByVal tips As List(Of ToolTip))
+        Private Sub TranslateControls(ByVal controls As Control.ControlCollection, ByVal section As String)
             Dim text As String
             For Each ctl As Control In controls
                 If ctl.Name <> "" Then
                     text = GetText(section, ctl.Name)
                     If text <> "" Then ctl.Text = text
-                    text = GetText(section, ctl.Name & ".ToolTip")
-                    If text <> "" Then
-                        For Each tip As ToolTip In tips
-                            tip.SetToolTip(ctl, text)
-                        Next
-                    End If
                     If TypeOf ctl Is ComboBox Then
                         If FillList(DirectCast(ctl, ComboBox).Items, section, ctl.Name) Then DirectCast(ctl, ComboBox).SelectedIndex = 0
                     ElseIf TypeOf ctl Is ListBox Then
@@ -78,7 +60,7 @@ Namespace Global.App
                     End If
                 End If
                 If TypeOf ctl Is ToolStrip Then TranslateItems(DirectCast(ctl, ToolStrip).Items, section)
-                TranslateControls(ctl.Controls, section, tips)
+                TranslateControls(ctl.Controls, section)
             Next
         End Sub
 
@@ -88,8 +70,6 @@ Namespace Global.App
                 If item.Name <> "" Then
                     text = GetText(section, item.Name)
                     If text <> "" Then item.Text = text
-                    text = GetText(section, item.Name & ".ToolTip")
-                    If text <> "" Then item.ToolTipText = text
                 End If
                 If TypeOf item Is ToolStripDropDownItem Then TranslateItems(DirectCast(item, ToolStripDropDownItem).DropDownItems, section)
             Next

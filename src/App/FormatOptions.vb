@@ -38,7 +38,6 @@ Namespace Global.App
 
         ''' <summary>Appends one step (dialog name and control values) while a script is recorded.</summary>
         Friend Sub AddScriptStep(ByVal dialogName As String, ByVal values As List(Of KeyValuePair(Of String, String)))
-            If Width = 0 Then Exit Sub
             RecordedSteps.Add(New KeyValuePair(Of String, List(Of KeyValuePair(Of String, String)))(dialogName, values))
         End Sub
 
@@ -49,16 +48,15 @@ Namespace Global.App
         End Sub
 
         ''' <summary>
-        ''' Ends the recording and writes the recorded steps as a script. The title is Title when
-        ''' it is set, else the one asked for; no title or no step writes nothing.
+        ''' Ends the recording and writes the recorded steps as a script under the title asked
+        ''' for; no title or no step writes nothing.
         ''' </summary>
         Public Sub stopRecordingScript()
-            Dim strTitle As String = Title
-            If RecordedSteps.Count > 0 And (strTitle Is Nothing OrElse strTitle = "") Then
+            Dim strTitle As String = ""
+            If RecordedSteps.Count > 0 Then
                 strTitle = InputBox(DialogHelper.GetText(SCRIPT_TITLE_SECTION, "lblScript"), My.Application.Info.ProductName, Format(Now, "yyyy-MM-dd HHmm"))
             End If
-            If RecordedSteps.Count > 0 And strTitle <> "" Then
-                Directory.CreateDirectory(ScriptFolder())
+            If strTitle <> "" Then
                 Dim strFile As String = Path.Combine(ScriptFolder(), ControlHelper.StripIllegalCharacters(strTitle, "_") & ".xml")
                 If File.Exists(strFile) Then File.Delete(strFile)
                 PathTracker.SaveValue(SCRIPT_TITLE_SECTION, SCRIPT_TITLE_KEY, strTitle, strFile)
@@ -68,10 +66,8 @@ Namespace Global.App
                         PathTracker.SaveValue(CStr(intStep), kvValue.Key, kvValue.Value, strFile)
                     Next
                 Next
-                PathTracker.Flush(strFile)
             End If
             RecordedSteps.Clear()
-            Title = ""
             Width = 0
             SetExtraMenuChecks()
             UpdateMRUlists()
@@ -84,16 +80,14 @@ Namespace Global.App
         ''' </summary>
         Public Sub startRunScripts()
             If Columns = 0 Then Exit Sub
-            If Description <> "" AndAlso File.Exists(Description) Then
-                SetExtraMenuChecks()
-                Priority = 1
-                Do
-                    Dim strDialog As String = PathTracker.fstrGetProfileString(CStr(Priority), SCRIPT_DIALOG_KEY, Description)
-                    If strDialog = "" Then Exit Do
-                    RunScriptStep(strDialog)
-                    Priority += 1
-                Loop
-            End If
+            SetExtraMenuChecks()
+            Priority = 1
+            Do
+                Dim strDialog As String = PathTracker.fstrGetProfileString(CStr(Priority), SCRIPT_DIALOG_KEY, Description)
+                If strDialog = "" Then Exit Do
+                RunScriptStep(strDialog)
+                Priority += 1
+            Loop
             Columns = 0
             Description = ""
             Priority = 0
@@ -103,18 +97,18 @@ Namespace Global.App
         ''' <summary>Opens the dialog of one step through its frmMain menu handler.</summary>
         Private Sub RunScriptStep(ByVal dialogName As String)
             Dim frmMainForm As frmMain = AppState.MainForm
-            Select Case dialogName.ToLowerInvariant()
-                Case NameOf(frmNumber).ToLowerInvariant() : frmMainForm.mnuRename01_Click(Nothing, EventArgs.Empty)
-                Case NameOf(frmRenumber).ToLowerInvariant() : frmMainForm.mnuRename02_Click(Nothing, EventArgs.Empty)
-                Case NameOf(frmFileExtension).ToLowerInvariant() : frmMainForm.mnuRename03_Click(Nothing, EventArgs.Empty)
-                Case NameOf(frmULCase).ToLowerInvariant() : frmMainForm.mnuRename04_Click(Nothing, EventArgs.Empty)
-                Case NameOf(frmPrefixSuffix).ToLowerInvariant() : frmMainForm.mnuRename05_Click(Nothing, EventArgs.Empty)
-                Case NameOf(frmReplace).ToLowerInvariant() : frmMainForm.mnuRename06_Click(Nothing, EventArgs.Empty)
-                Case NameOf(frmInsert).ToLowerInvariant() : frmMainForm.mnuRename07_Click(Nothing, EventArgs.Empty)
-                Case NameOf(frmMove).ToLowerInvariant() : frmMainForm.mnuRename08_Click(Nothing, EventArgs.Empty)
-                Case NameOf(frmDateTime).ToLowerInvariant() : frmMainForm.mnuRename09_Click(Nothing, EventArgs.Empty)
-                Case NameOf(frmTrim).ToLowerInvariant() : frmMainForm.mnuRename10_Click(Nothing, EventArgs.Empty)
-                Case NameOf(frmNameStructure).ToLowerInvariant() : frmMainForm.mnuRename99_Click(Nothing, EventArgs.Empty)
+            Select Case dialogName
+                Case NameOf(frmNumber) : frmMainForm.mnuRename01_Click(Nothing, EventArgs.Empty)
+                Case NameOf(frmRenumber) : frmMainForm.mnuRename02_Click(Nothing, EventArgs.Empty)
+                Case NameOf(frmFileExtension) : frmMainForm.mnuRename03_Click(Nothing, EventArgs.Empty)
+                Case NameOf(frmULCase) : frmMainForm.mnuRename04_Click(Nothing, EventArgs.Empty)
+                Case NameOf(frmPrefixSuffix) : frmMainForm.mnuRename05_Click(Nothing, EventArgs.Empty)
+                Case NameOf(frmReplace) : frmMainForm.mnuRename06_Click(Nothing, EventArgs.Empty)
+                Case NameOf(frmInsert) : frmMainForm.mnuRename07_Click(Nothing, EventArgs.Empty)
+                Case NameOf(frmMove) : frmMainForm.mnuRename08_Click(Nothing, EventArgs.Empty)
+                Case NameOf(frmDateTime) : frmMainForm.mnuRename09_Click(Nothing, EventArgs.Empty)
+                Case NameOf(frmTrim) : frmMainForm.mnuRename10_Click(Nothing, EventArgs.Empty)
+                Case NameOf(frmNameStructure) : frmMainForm.mnuRename99_Click(Nothing, EventArgs.Empty)
             End Select
         End Sub
 

@@ -8,10 +8,5 @@ Namespace Global.App
         Public Function GetString(ByVal key As Integer) As String
             Return CStr(key)
         End Function
-
-        ''' <summary>The name App/LocalizedMessages.vb calls; it stays as written.</summary>
-        Public Function gv(ByVal key As Integer) As String
-            Return GetString(key)
-        End Function
     End Module
 End Namespace

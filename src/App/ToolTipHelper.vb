@@ -41,38 +41,30 @@ Namespace Global.App
         ''' <summary>The ToolTip components the form holds in its fields.</summary>
         Private Function FormToolTips(ByVal form As Form) As List(Of ToolTip)
             Dim colToolTips As New List(Of ToolTip)
-            Dim typForm As Type = form.GetType()
-            Do While typForm IsNot Nothing AndAlso typForm IsNot GetType(Form)
-                For Each fiField As FieldInfo In typForm.GetFields(BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly)
-                    If GetType(ToolTip).IsAssignableFrom(fiField.FieldType) Then
-                        Dim ttItem As ToolTip = TryCast(fiField.GetValue(form), ToolTip)
-                        If ttItem IsNot Nothing AndAlso Not colToolTips.Contains(ttItem) Then colToolTips.Add(ttItem)
-                    End If
-                Next
-                typForm = typForm.BaseType
-            Loop
+            For Each fiField As FieldInfo In form.GetType().GetFields(BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
+                If GetType(ToolTip).IsAssignableFrom(fiField.FieldType) AndAlso fiField.GetValue(form) IsNot Nothing Then colToolTips.Add(DirectCast(fiField.GetValue(form), ToolTip))
+            Next
             Return colToolTips
         End Function
 
         ''' <summary>
-        ''' Places the form at left/top; -1, -1 centres it on the main window (kept on the
-        ''' screen). A location the caller set before (StartPosition Manual, not at 0,0) stays.
+        ''' Centres the form on the main window, kept on the screen (every caller passes left = top
+        ''' = -1, the default place). A location the caller set before (StartPosition Manual, not
+        ''' at 0,0) stays.
         ''' </summary>
         Public Sub PositionForm(ByVal form As Form, ByVal left As Integer, ByVal top As Integer)
-            If left = -1 And top = -1 Then
-                If form.StartPosition = FormStartPosition.Manual And form.Location <> Point.Empty Then Exit Sub
-                Dim rctOwner As Rectangle
-                If AppState.MainForm IsNot Nothing AndAlso AppState.MainForm IsNot form AndAlso AppState.MainForm.Visible Then
-                    rctOwner = AppState.MainForm.Bounds
-                Else
-                    rctOwner = Screen.PrimaryScreen.WorkingArea
-                End If
-                left = rctOwner.Left + (rctOwner.Width - form.Width) \ 2
-                top = rctOwner.Top + (rctOwner.Height - form.Height) \ 2
-                Dim rctScreen As Rectangle = Screen.FromRectangle(rctOwner).WorkingArea
-                left = Math.Max(rctScreen.Left, Math.Min(left, rctScreen.Right - form.Width))
-                top = Math.Max(rctScreen.Top, Math.Min(top, rctScreen.Bottom - form.Height))
+            If form.StartPosition = FormStartPosition.Manual And form.Location <> Point.Empty Then Exit Sub
+            Dim rctOwner As Rectangle
+            If AppState.MainForm IsNot Nothing AndAlso AppState.MainForm IsNot form AndAlso AppState.MainForm.Visible Then
+                rctOwner = AppState.MainForm.Bounds
+            Else
+                rctOwner = Screen.PrimaryScreen.WorkingArea
             End If
+            left = rctOwner.Left + (rctOwner.Width - form.Width) \ 2
+            top = rctOwner.Top + (rctOwner.Height - form.Height) \ 2
+            Dim rctScreen As Rectangle = Screen.FromRectangle(rctOwner).WorkingArea
+            left = Math.Max(rctScreen.Left, Math.Min(left, rctScreen.Right - form.Width))
+            top = Math.Max(rctScreen.Top, Math.Min(top, rctScreen.Bottom - form.Height))
             form.StartPosition = FormStartPosition.Manual
             form.Location = New Point(left, top)
         End Sub
