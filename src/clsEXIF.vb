@@ -231,23 +231,18 @@ Public Class clsEXIF
                 Dim s As String = Text.Encoding.UTF8.GetString(t, CInt(pos), size)
                 If s.IndexOf(Chr(0)) >= 0 Then s = s.Substring(0, s.IndexOf(Chr(0)))
                 _texts(tag) = s.Trim()
-            ElseIf count <= 16 AndAlso type <> 6 AndAlso type <> 8 Then
+            ElseIf count <= 16 AndAlso (type = 1 OrElse type = 3 OrElse type = 4 OrElse type = 5) Then
+                ' The fields read here are bytes, shorts, longs and (unsigned) rationals.
                 Dim v(CInt(count) - 1) As Double
                 For k As Integer = 0 To v.Length - 1
                     Dim p As Integer = CInt(pos) + k * sizes(type)
                     Select Case type
-                        Case 1, 7 : v(k) = t(p)
+                        Case 1 : v(k) = t(p)
                         Case 3 : v(k) = U16(t, p, le)
                         Case 4 : v(k) = U32(t, p, le)
-                        Case 9 : v(k) = U32(t, p, le) - If(U32(t, p, le) > Integer.MaxValue, 4294967296.0, 0)
-                        Case 5, 10
-                            Dim n As Double = U32(t, p, le)
+                        Case 5
                             Dim d As Double = U32(t, p + 4, le)
-                            If type = 10 Then
-                                If n > Integer.MaxValue Then n -= 4294967296.0
-                                If d > Integer.MaxValue Then d -= 4294967296.0
-                            End If
-                            v(k) = If(d = 0, 0, n / d)
+                            v(k) = If(d = 0, 0, U32(t, p, le) / d)
                     End Select
                 Next
                 _numbers(tag) = v

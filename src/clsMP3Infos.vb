@@ -30,159 +30,10 @@ Public Class clsMP3Infos
     End Enum
 
     ''' <summary>
-    ''' The standard ID3 genres 0 to 148, in their numbering (the order of the genre combo items);
-    ''' a name is the genre's name without spaces and signs. 255 means no genre.
+    ''' A genre number: 0 to 148 are the standard ID3 genres, in the order of the genre combo items;
+    ''' 255 means no genre.
     ''' </summary>
     Public Enum GenreConstants
-        Blues = 0
-        ClassicRock
-        Country
-        Dance
-        Disco
-        Funk
-        Grunge
-        HipHop
-        Jazz
-        Metal
-        NewAge
-        Oldies
-        Other
-        Pop
-        RB
-        Rap
-        Reggae
-        Rock
-        Techno
-        Industrial
-        Alternative
-        Ska
-        DeathMetal
-        Pranks
-        Soundtrack
-        EuroTechno
-        Ambient
-        TripHop
-        Vocal
-        JazzFunk
-        Fusion
-        Trance
-        Classical
-        Instrumental
-        Acid
-        House
-        Game
-        SoundClip
-        Gospel
-        Noise
-        AlternRock
-        Bass
-        Soul
-        Punk
-        Space
-        Meditative
-        InstrumentalPop
-        InstrumentalRock
-        Ethnic
-        Gothic
-        Darkwave
-        TechnoIndustrial
-        Electronic
-        PopFolk
-        Eurodance
-        Dream
-        SouthernRock
-        Comedy
-        Cult
-        Gangsta
-        Top40
-        ChristianRap
-        PopFunk
-        Jungle
-        NativeAmerican
-        Cabaret
-        NewWave
-        Psychadelic
-        Rave
-        Showtunes
-        Trailer
-        LoFi
-        Tribal
-        AcidPunk
-        AcidJazz
-        Polka
-        Retro
-        Musical
-        RockRoll
-        HardRock
-        Folk = 80
-        FolkRock
-        NationalFolk
-        Swing
-        FastFusion
-        Bebob
-        Latin
-        Revival
-        Celtic
-        Bluegrass
-        Avantgarde
-        GothicRock
-        ProgressiveRock
-        PsychedelicRock
-        SymphonicRock
-        SlowRock
-        BigBand
-        Chorus
-        EasyListening
-        Acoustic
-        Humour
-        Speech
-        Chanson
-        Opera
-        ChamberMusic
-        Sonata
-        Symphony
-        BootyBass
-        Primus
-        PornGroove
-        Satire
-        SlowJam
-        Club
-        Tango
-        Samba
-        Folklore
-        Ballad
-        PowerBallad
-        RhythmicSoul
-        Freestyle
-        Duet
-        PunkRock
-        DrumSolo
-        ACapella
-        EuroHouse
-        DanceHall
-        Goa
-        DrumBass
-        ClubHouse
-        Hardcore
-        Terror
-        Indie
-        BritPop
-        AfroPunk
-        PolskPunk
-        Beat
-        ChristianGangstaRap
-        HeavyMetal
-        BlackMetal
-        Crossover
-        ContemporaryChristian
-        ChristianRock
-        Merengue
-        Salsa
-        ThrashMetal
-        Anime
-        JPop
-        Synthpop
-        Abstract = 148
         Unknown = 255
     End Enum
 
@@ -191,148 +42,68 @@ Public Class clsMP3Infos
     Private Shared ReadOnly FrameIDs22() As String = {"TAL", "TP1", "COM", "TCM", "TCR", "TXT", "TOT", "TOA", "TT2", "TRK", "TYE"}
     Private Shared ReadOnly Latin1 As Encoding = Encoding.GetEncoding(28591)
 
-    Private _filePath As String = ""
-
-    Private _hasV1 As Boolean
-    Private _album1, _artist1, _comment1, _title1, _track1, _year1, _genre1 As String
-
-    Private _hasV2 As Boolean
     Private _v2Major As Integer
     Private _v2(10) As String
-    Private _genre2 As String
     ''' <summary>Frames of the read tag that this class does not handle, kept as read.</summary>
     Private _v2Other As New List(Of Byte())
 
-    Private _fileSize, _audioSize As Long
-    Private _sampling, _length, _bitrate As Integer
-    Private _version, _layer, _channelMode, _emphasis As String
-    Private _vbr, _copyright, _crc As Boolean
+    Public Property FilePath As String = ""
+    Public Property blnID3v1 As Boolean
+    Public Property blnID3v2 As Boolean
+    Public Property ID3_Album_v1 As String
+    Public Property ID3_Artist_v1 As String
+    Public Property ID3_Comment_v1 As String
+    Public Property ID3_SongTitle_v1 As String
+    ''' <summary>The v1.1 track, "" when none; its leading number is written when it is 1-255 ("3/12" gives 3).</summary>
+    Public Property ID3_Track_v1 As String
+    Public Property ID3_Year_v1 As String
+    ''' <summary>The v1 genre number as text; "255" = none.</summary>
+    Public Property ID3_Genre_v1 As String
+    ''' <summary>The v2 genre: its number as text when it is a number, else its text; "" = none.</summary>
+    Public Property ID3_Genre_v2 As String
+    ''' <summary>Bytes of the whole file.</summary>
+    Public Property FileSize As Long
+    ''' <summary>Bytes of the audio data, without the tags.</summary>
+    Public Property FileSizeRaw As Long
+    ''' <summary>Hz.</summary>
+    Public Property SamplingFrequency As Integer
+    ''' <summary>Seconds.</summary>
+    Public Property MP3_Length As Integer
+    ''' <summary>kbit/s; the average for a VBR file.</summary>
+    Public Property BitrateKB As Integer
+    Public Property VersionText As String
+    Public Property LayerText As String
+    Public Property ChannelModeText As String
+    Public Property EmphasisText As String
+    Public Property BitrateVBR As Boolean
+    Public Property Copyright As Boolean
+    Public Property CRCProtected As Boolean
 
     Public Sub New()
         Reset()
     End Sub
 
     Private Sub Reset()
-        _hasV1 = False
-        _album1 = "" : _artist1 = "" : _comment1 = "" : _title1 = "" : _track1 = "" : _year1 = ""
-        _genre1 = "255"
-        _hasV2 = False
+        blnID3v1 = False : blnID3v2 = False
+        ID3_Album_v1 = "" : ID3_Artist_v1 = "" : ID3_Comment_v1 = "" : ID3_SongTitle_v1 = "" : ID3_Track_v1 = "" : ID3_Year_v1 = ""
+        ID3_Genre_v1 = "255" : ID3_Genre_v2 = ""
         _v2Major = 0
         For i As Integer = 0 To _v2.Length - 1
             _v2(i) = ""
         Next
-        _genre2 = ""
         _v2Other.Clear()
-        _fileSize = 0 : _audioSize = 0
-        _sampling = 0 : _length = 0 : _bitrate = 0
-        _version = "" : _layer = "" : _channelMode = "" : _emphasis = ""
-        _vbr = False : _copyright = False : _crc = False
+        FileSize = 0 : FileSizeRaw = 0 : SamplingFrequency = 0 : MP3_Length = 0 : BitrateKB = 0
+        VersionText = "" : LayerText = "" : ChannelModeText = "" : EmphasisText = ""
+        BitrateVBR = False : Copyright = False : CRCProtected = False
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Reset()
     End Sub
 
-#Region "Properties"
-    Public Property FilePath() As String
-        Get
-            Return _filePath
-        End Get
-        Set(ByVal value As String)
-            _filePath = If(value, "")
-        End Set
-    End Property
-
-    Public ReadOnly Property blnID3v1() As Boolean
-        Get
-            Return _hasV1
-        End Get
-    End Property
-
-    Public ReadOnly Property blnID3v2() As Boolean
-        Get
-            Return _hasV2
-        End Get
-    End Property
-
-    Public Property ID3_Album_v1() As String
-        Get
-            Return _album1
-        End Get
-        Set(ByVal value As String)
-            _album1 = If(value, "")
-        End Set
-    End Property
-
-    Public Property ID3_Artist_v1() As String
-        Get
-            Return _artist1
-        End Get
-        Set(ByVal value As String)
-            _artist1 = If(value, "")
-        End Set
-    End Property
-
-    Public Property ID3_Comment_v1() As String
-        Get
-            Return _comment1
-        End Get
-        Set(ByVal value As String)
-            _comment1 = If(value, "")
-        End Set
-    End Property
-
-    Public Property ID3_SongTitle_v1() As String
-        Get
-            Return _title1
-        End Get
-        Set(ByVal value As String)
-            _title1 = If(value, "")
-        End Set
-    End Property
-
-    ''' <summary>The v1.1 track, "" when none; only 1-255 can be written.</summary>
-    Public Property ID3_Track_v1() As String
-        Get
-            Return _track1
-        End Get
-        Set(ByVal value As String)
-            _track1 = If(value, "")
-        End Set
-    End Property
-
-    Public Property ID3_Year_v1() As String
-        Get
-            Return _year1
-        End Get
-        Set(ByVal value As String)
-            _year1 = If(value, "")
-        End Set
-    End Property
-
-    ''' <summary>The v1 genre number as text; "255" = none.</summary>
-    Public Property ID3_Genre_v1() As String
-        Get
-            Return _genre1
-        End Get
-        Set(ByVal value As String)
-            _genre1 = If(value, "255")
-        End Set
-    End Property
-
-    ''' <summary>The v2 genre: its number as text when it is a standard genre, else its text; "" = none.</summary>
-    Public Property ID3_Genre_v2() As String
-        Get
-            Return _genre2
-        End Get
-        Set(ByVal value As String)
-            _genre2 = If(value, "")
-        End Set
-    End Property
-
     Public WriteOnly Property ID3_GenreID_v2() As GenreConstants
         Set(ByVal value As GenreConstants)
-            _genre2 = If(value = GenreConstants.Unknown, "", CInt(value).ToString(CultureInfo.InvariantCulture))
+            ID3_Genre_v2 = If(value = GenreConstants.Unknown, "", CInt(value).ToString(CultureInfo.InvariantCulture))
         End Set
     End Property
 
@@ -342,101 +113,23 @@ Public Class clsMP3Infos
             Return _v2(CInt(e))
         End Get
         Set(ByVal value As String)
-            _v2(CInt(e)) = If(value, "")
+            _v2(CInt(e)) = value
         End Set
     End Property
-
-    ''' <summary>Bytes of the whole file.</summary>
-    Public ReadOnly Property FileSize() As Long
-        Get
-            Return _fileSize
-        End Get
-    End Property
-
-    ''' <summary>Bytes of the audio data, without the tags.</summary>
-    Public ReadOnly Property FileSizeRaw() As Long
-        Get
-            Return _audioSize
-        End Get
-    End Property
-
-    ''' <summary>Hz.</summary>
-    Public ReadOnly Property SamplingFrequency() As Integer
-        Get
-            Return _sampling
-        End Get
-    End Property
-
-    ''' <summary>Seconds.</summary>
-    Public ReadOnly Property MP3_Length() As Integer
-        Get
-            Return _length
-        End Get
-    End Property
-
-    ''' <summary>kbit/s; the average for a VBR file.</summary>
-    Public ReadOnly Property BitrateKB() As Integer
-        Get
-            Return _bitrate
-        End Get
-    End Property
-
-    Public ReadOnly Property VersionText() As String
-        Get
-            Return _version
-        End Get
-    End Property
-
-    Public ReadOnly Property LayerText() As String
-        Get
-            Return _layer
-        End Get
-    End Property
-
-    Public ReadOnly Property ChannelModeText() As String
-        Get
-            Return _channelMode
-        End Get
-    End Property
-
-    Public ReadOnly Property EmphasisText() As String
-        Get
-            Return _emphasis
-        End Get
-    End Property
-
-    Public ReadOnly Property BitrateVBR() As Boolean
-        Get
-            Return _vbr
-        End Get
-    End Property
-
-    Public ReadOnly Property Copyright() As Boolean
-        Get
-            Return _copyright
-        End Get
-    End Property
-
-    Public ReadOnly Property CRCProtected() As Boolean
-        Get
-            Return _crc
-        End Get
-    End Property
-#End Region
 
 #Region "Reading"
     ''' <summary>Reads the tags and the first MPEG frame of FilePath; False when the file cannot be read.</summary>
     Public Function getFileInfos() As Boolean
         Reset()
         Try
-            Using fs As New IO.FileStream(_filePath, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read)
+            Using fs As New IO.FileStream(FilePath, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read)
                 Dim v1Size, v2Size As Integer
-                _fileSize = fs.Length
+                FileSize = fs.Length
 
                 If fs.Length >= 128 Then
                     Dim t(127) As Byte
                     fs.Seek(-128, IO.SeekOrigin.End)
-                    ReadBytes(fs, t)
+                    fs.Read(t, 0, 128)
                     If t(0) = 84 AndAlso t(1) = 65 AndAlso t(2) = 71 Then   ' "TAG"
                         ParseV1(t)
                         v1Size = 128
@@ -445,18 +138,18 @@ Public Class clsMP3Infos
 
                 fs.Seek(0, IO.SeekOrigin.Begin)
                 Dim h(9) As Byte
-                If ReadBytes(fs, h) = 10 AndAlso IsV2Header(h) Then
+                If fs.Read(h, 0, 10) = 10 AndAlso IsV2Header(h) Then
                     Dim body(SyncSafe(h, 6) - 1) As Byte
-                    ReadBytes(fs, body)
+                    fs.Read(body, 0, body.Length)
                     v2Size = V2TagSize(h)
                     ParseV2(h(3), h(5), body)
                 End If
 
-                _audioSize = Math.Max(0, _fileSize - v1Size - v2Size)
-                If _fileSize > v2Size Then
+                FileSizeRaw = Math.Max(0, FileSize - v1Size - v2Size)
+                If FileSize > v2Size Then
                     fs.Seek(v2Size, IO.SeekOrigin.Begin)
-                    Dim buf(CInt(Math.Min(65536, _fileSize - v2Size)) - 1) As Byte
-                    ReadBytes(fs, buf)
+                    Dim buf(CInt(Math.Min(65536, FileSize - v2Size)) - 1) As Byte
+                    fs.Read(buf, 0, buf.Length)
                     ParseMpeg(buf)
                 End If
             End Using
@@ -467,24 +160,22 @@ Public Class clsMP3Infos
     End Function
 
     Private Sub ParseV1(ByVal t() As Byte)
-        _hasV1 = True
-        _title1 = V1Text(t, 3, 30)
-        _artist1 = V1Text(t, 33, 30)
-        _album1 = V1Text(t, 63, 30)
-        _year1 = V1Text(t, 93, 4)
+        blnID3v1 = True
+        ID3_SongTitle_v1 = V1Text(t, 3, 30)
+        ID3_Artist_v1 = V1Text(t, 33, 30)
+        ID3_Album_v1 = V1Text(t, 63, 30)
+        ID3_Year_v1 = V1Text(t, 93, 4)
         If t(125) = 0 AndAlso t(126) <> 0 Then      ' v1.1: byte 126 holds the track
-            _comment1 = V1Text(t, 97, 28)
-            _track1 = t(126).ToString(CultureInfo.InvariantCulture)
+            ID3_Comment_v1 = V1Text(t, 97, 28)
+            ID3_Track_v1 = t(126).ToString(CultureInfo.InvariantCulture)
         Else
-            _comment1 = V1Text(t, 97, 30)
+            ID3_Comment_v1 = V1Text(t, 97, 30)
         End If
-        _genre1 = t(127).ToString(CultureInfo.InvariantCulture)
+        ID3_Genre_v1 = t(127).ToString(CultureInfo.InvariantCulture)
     End Sub
 
     Private Shared Function V1Text(ByVal t() As Byte, ByVal offset As Integer, ByVal length As Integer) As String
-        Dim s As String = Latin1.GetString(t, offset, length)
-        If s.IndexOf(Chr(0)) >= 0 Then s = s.Substring(0, s.IndexOf(Chr(0)))
-        Return s.TrimEnd(" "c)
+        Return Decode(0, t, offset, length).TrimEnd(" "c)
     End Function
 
     Private Sub ParseV2(ByVal major As Integer, ByVal flags As Integer, ByVal body() As Byte)
@@ -492,7 +183,7 @@ Public Class clsMP3Infos
         Dim id As String
         Dim data() As Byte
 
-        _hasV2 = True
+        blnID3v2 = True
         _v2Major = major
         If (flags And &H80) <> 0 AndAlso major < 4 Then body = RemoveUnsync(body)
         If (flags And &H40) <> 0 AndAlso body.Length >= 4 Then  ' extended header
@@ -529,7 +220,7 @@ Public Class clsMP3Infos
         If index < 0 AndAlso Not isGenre Then Return False
         If data.Length = 0 Then Return True
         If isGenre Then
-            _genre2 = GenreNumber(Decode(data(0), data, 1, data.Length - 1))
+            ID3_Genre_v2 = GenreNumber(Decode(data(0), data, 1, data.Length - 1))
             Return True
         End If
         If index = ID3v2_Elements.v2_Comment Then
@@ -543,15 +234,11 @@ Public Class clsMP3Infos
         Return True
     End Function
 
-    ''' <summary>A genre text ("(17)", "17", "Rock") as its number text when it is a standard genre.</summary>
+    ''' <summary>A genre text "(17)" (a name may follow) as "17"; any other text as it is.</summary>
     Private Shared Function GenreNumber(ByVal strGenre As String) As String
         Dim s As String = strGenre.Trim()
-        Dim g As GenreConstants
         If s.StartsWith("(") AndAlso s.IndexOf(")"c) > 1 AndAlso IsNumeric(s.Substring(1, s.IndexOf(")"c) - 1)) Then
             s = s.Substring(1, s.IndexOf(")"c) - 1)
-        End If
-        If [Enum].TryParse(System.Text.RegularExpressions.Regex.Replace(s, "[^A-Za-z0-9]", ""), True, g) AndAlso [Enum].IsDefined(GetType(GenreConstants), g) Then
-            Return CInt(g).ToString(CultureInfo.InvariantCulture)
         End If
         Return s
     End Function
@@ -582,13 +269,13 @@ Public Class clsMP3Infos
             If i + frameLen + 1 < buf.Length AndAlso (buf(i + frameLen) <> &HFF OrElse (buf(i + frameLen + 1) And &HE0) <> &HE0) Then Continue For
 
             Dim mode As Integer = buf(i + 3) >> 6
-            _version = If(ver = 3, "MPEG 1", If(ver = 2, "MPEG 2", "MPEG 2.5"))
-            _layer = "Layer " & New String("I"c, layer)
-            _channelMode = New String() {"Stereo", "Joint Stereo", "Dual Channel", "Mono"}(mode)
-            _emphasis = New String() {"None", "50/15 ms", "Reserved", "CCIT J.17"}(buf(i + 3) And 3)
-            _copyright = (buf(i + 3) And &H8) <> 0
-            _crc = (buf(i + 1) And 1) = 0
-            _sampling = sr
+            VersionText = If(ver = 3, "MPEG 1", If(ver = 2, "MPEG 2", "MPEG 2.5"))
+            LayerText = "Layer " & New String("I"c, layer)
+            ChannelModeText = New String() {"Stereo", "Joint Stereo", "Dual Channel", "Mono"}(mode)
+            EmphasisText = New String() {"None", "50/15 ms", "Reserved", "CCIT J.17"}(buf(i + 3) And 3)
+            Copyright = (buf(i + 3) And &H8) <> 0
+            CRCProtected = (buf(i + 1) And 1) = 0
+            SamplingFrequency = sr
 
             ' A Xing/Info header (after the side information) or a VBRI header gives the frame count.
             Dim frames As Long = 0
@@ -596,15 +283,15 @@ Public Class clsMP3Infos
             Dim tag As String = If(x + 12 <= buf.Length, Latin1.GetString(buf, x, 4), "")
             If (tag = "Xing" OrElse tag = "Info") AndAlso (BE32(buf, x + 4) And 1) <> 0 Then
                 frames = BE32(buf, x + 8)
-                _vbr = (tag = "Xing")
+                BitrateVBR = (tag = "Xing")
             ElseIf i + 36 + 18 <= buf.Length AndAlso Latin1.GetString(buf, i + 36, 4) = "VBRI" Then
                 frames = BE32(buf, i + 36 + 14)
-                _vbr = True
+                BitrateVBR = True
             End If
 
-            Dim seconds As Double = If(frames > 0, frames * samples / sr, _audioSize * 8 / (br * 1000.0))
-            _length = CInt(Math.Round(seconds))
-            _bitrate = If(_vbr AndAlso seconds > 0, CInt(Math.Round(_audioSize * 8 / seconds / 1000)), br)
+            Dim seconds As Double = If(frames > 0, frames * samples / sr, FileSizeRaw * 8 / (br * 1000.0))
+            MP3_Length = CInt(Math.Round(seconds))
+            BitrateKB = If(BitrateVBR AndAlso seconds > 0, CInt(Math.Round(FileSizeRaw * 8 / seconds / 1000)), br)
             Exit For
         Next
     End Sub
@@ -616,7 +303,7 @@ Public Class clsMP3Infos
     ''' tag with blnV2. The audio data stays as it is.
     ''' </summary>
     Public Sub updateFileInfos(ByVal blnV1 As Boolean, ByVal blnV2 As Boolean)
-        Dim data() As Byte = IO.File.ReadAllBytes(_filePath)
+        Dim data() As Byte = IO.File.ReadAllBytes(FilePath)
         Dim audioStart As Integer = 0
         Dim audioEnd As Integer = data.Length
 
@@ -630,30 +317,31 @@ Public Class clsMP3Infos
             ms.Write(data, audioStart, audioEnd - audioStart)
             If blnV1 Then WriteBytes(ms, BuildV1())
             ' Written beside the file first, so a failed write leaves the file as it was.
-            Dim strTemp As String = _filePath & ".tmp"
+            Dim strTemp As String = FilePath & ".tmp"
             IO.File.WriteAllBytes(strTemp, ms.ToArray())
-            IO.File.Delete(_filePath)
-            IO.File.Move(strTemp, _filePath)
+            IO.File.Delete(FilePath)
+            IO.File.Move(strTemp, FilePath)
         End Using
-        _hasV1 = blnV1
-        _hasV2 = blnV2
+        blnID3v1 = blnV1
+        blnID3v2 = blnV2
     End Sub
 
     Private Function BuildV1() As Byte()
         Dim t(127) As Byte
-        Dim track, genre As Integer
+        Dim genre As Integer
+        Dim track As Double = Int(Val(ID3_Track_v1))
         t(0) = 84 : t(1) = 65 : t(2) = 71
-        PutV1Text(t, 3, 30, _title1)
-        PutV1Text(t, 33, 30, _artist1)
-        PutV1Text(t, 63, 30, _album1)
-        PutV1Text(t, 93, 4, _year1)
-        If Integer.TryParse(_track1.Trim(), track) AndAlso track >= 1 AndAlso track <= 255 Then
-            PutV1Text(t, 97, 28, _comment1)
+        PutV1Text(t, 3, 30, ID3_SongTitle_v1)
+        PutV1Text(t, 33, 30, ID3_Artist_v1)
+        PutV1Text(t, 63, 30, ID3_Album_v1)
+        PutV1Text(t, 93, 4, ID3_Year_v1)
+        If track >= 1 AndAlso track <= 255 Then
+            PutV1Text(t, 97, 28, ID3_Comment_v1)
             t(126) = CByte(track)
         Else
-            PutV1Text(t, 97, 30, _comment1)
+            PutV1Text(t, 97, 30, ID3_Comment_v1)
         End If
-        If Not Integer.TryParse(_genre1.Trim(), genre) OrElse genre < 0 OrElse genre > 255 Then genre = 255
+        If Not Integer.TryParse(ID3_Genre_v1.Trim(), genre) OrElse genre < 0 OrElse genre > 255 Then genre = 255
         t(127) = CByte(genre)
         Return t
     End Function
@@ -676,13 +364,13 @@ Public Class clsMP3Infos
                     ' Encoding, language "eng", an empty description, the text.
                     Dim enc As Byte = TextEncoding(_v2(i), major)
                     Dim head() As Byte = {enc, 101, 110, 103}
-                    WriteFrame(ms, major, "COMM", head.Concat(Encode(enc, "", True)).Concat(Encode(enc, _v2(i), False)).ToArray())
+                    WriteFrame(ms, major, "COMM", head.Concat(Encode(enc, Chr(0))).Concat(Encode(enc, _v2(i))).ToArray())
                 Else
                     WriteFrame(ms, major, If(i = ID3v2_Elements.v2_Year AndAlso major = 4, "TDRC", FrameIDs(i)), TextFrame(_v2(i), major))
                 End If
             Next
-            If _genre2 <> "" AndAlso _genre2 <> "255" Then
-                WriteFrame(ms, major, "TCON", TextFrame(If(IsNumeric(_genre2) AndAlso major = 3, "(" & _genre2 & ")", _genre2), major))
+            If ID3_Genre_v2 <> "" AndAlso ID3_Genre_v2 <> "255" Then
+                WriteFrame(ms, major, "TCON", TextFrame(If(IsNumeric(ID3_Genre_v2) AndAlso major = 3, "(" & ID3_Genre_v2 & ")", ID3_Genre_v2), major))
             End If
             ms.Write(New Byte(255) {}, 0, 256)     ' padding
 
@@ -708,7 +396,7 @@ Public Class clsMP3Infos
 
     Private Shared Function TextFrame(ByVal text As String, ByVal major As Integer) As Byte()
         Dim enc As Byte = TextEncoding(text, major)
-        Return New Byte() {enc}.Concat(Encode(enc, text, False)).ToArray()
+        Return New Byte() {enc}.Concat(Encode(enc, text)).ToArray()
     End Function
 
     ''' <summary>ISO-8859-1 when every character fits, else UTF-16 (2.3) or UTF-8 (2.4).</summary>
@@ -717,30 +405,20 @@ Public Class clsMP3Infos
         Return CByte(If(major = 4, 3, 1))
     End Function
 
-    ''' <summary>The text in the frame encoding; with its terminating null when blnTerminate.</summary>
-    Private Shared Function Encode(ByVal enc As Byte, ByVal text As String, ByVal blnTerminate As Boolean) As Byte()
+    ''' <summary>The text in the frame encoding.</summary>
+    Private Shared Function Encode(ByVal enc As Byte, ByVal text As String) As Byte()
         Select Case enc
             Case 1
-                Return New Byte() {&HFF, &HFE}.Concat(Encoding.Unicode.GetBytes(text & If(blnTerminate, Chr(0), ""))).ToArray()
+                Return New Byte() {&HFF, &HFE}.Concat(Encoding.Unicode.GetBytes(text)).ToArray()
             Case 3
-                Return Encoding.UTF8.GetBytes(text & If(blnTerminate, Chr(0), ""))
+                Return Encoding.UTF8.GetBytes(text)
             Case Else
-                Return Latin1.GetBytes(text & If(blnTerminate, Chr(0), ""))
+                Return Latin1.GetBytes(text)
         End Select
     End Function
 #End Region
 
 #Region "Byte helpers"
-    Private Shared Function ReadBytes(ByVal fs As IO.Stream, ByVal buf() As Byte) As Integer
-        Dim total, n As Integer
-        Do While total < buf.Length
-            n = fs.Read(buf, total, buf.Length - total)
-            If n <= 0 Then Exit Do
-            total += n
-        Loop
-        Return total
-    End Function
-
     Private Shared Sub WriteBytes(ByVal ms As IO.Stream, ByVal b() As Byte)
         ms.Write(b, 0, b.Length)
     End Sub

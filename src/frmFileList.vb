@@ -357,10 +357,9 @@ Public Class frmFileList
 	End Sub
 	
     ''' <summary>
-    ''' Runs on every activation, but the setup below runs only while bIsInit is True. Shown runs
-    ''' it too, because under Mono without a window manager a dialog is never activated.
+    ''' Runs on every activation, but the setup below runs only while bIsInit is True.
     ''' </summary>
-    Private Sub frmFileList_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated, MyBase.Shown
+    Private Sub frmFileList_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
         Dim vData As String
         Dim vIndex As Integer
         Dim vArrSettings() As String

@@ -380,14 +380,13 @@ Partial Public NotInheritable Class frmID3Data
         ' by the copied values.
         Me.chkID3v1.CheckState = CheckState.Checked
         Me.cmbGenre_1.SelectedIndex = Me.cmbGenre_2.SelectedIndex
-        ' ID3v1 stores title, artist, album and comment in 30-character fields (the comment in 28
-        ' beside a track) and the year in 4, so longer v2 text is cut. For example, "2004-05"
-        ' becomes "2004". The track keeps its number ("3/12" gives 3) when it is 1 to 255.
+        ' ID3v1 stores title, artist, album and comment in 30-character fields and the year in 4,
+        ' so longer v2 text is cut. For example, "2004-05" becomes "2004". Track is copied uncut.
         Me.txtAlbum_1.Text = Microsoft.VisualBasic.Left(Me.txtAlbum_2.Text, 30)
         Me.txtArtist_1.Text = Microsoft.VisualBasic.Left(Me.txtArtist_2.Text, 30)
-        Me.txtComment_1.Text = Microsoft.VisualBasic.Left(Me.txtComment_2.Text, If(Int(Val(Me.txtTrack_2.Text)) >= 1 And Val(Me.txtTrack_2.Text) < 256, 28, 30))
+        Me.txtComment_1.Text = Microsoft.VisualBasic.Left(Me.txtComment_2.Text, 30)
         Me.txtSongTitle_1.Text = Microsoft.VisualBasic.Left(Me.txtSongTitle_2.Text, 30)
-        Me.txtTrack_1.Text = If(Int(Val(Me.txtTrack_2.Text)) >= 1 And Val(Me.txtTrack_2.Text) < 256, CStr(Int(Val(Me.txtTrack_2.Text))), "")
+        Me.txtTrack_1.Text = Me.txtTrack_2.Text
         Me.txtYear_1.Text = Microsoft.VisualBasic.Left(Me.txtYear_2.Text, 4)
     End Sub
     Private Sub GoToPreviousFile(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFileBack.Click

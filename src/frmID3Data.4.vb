@@ -87,10 +87,9 @@ Partial Public Class frmID3Data
     ''' <summary>
     ''' Activated also fires when a child dialog closes and focus returns. Only the first activation
     ''' runs PopulateControls; the flag then stays set, so later activations keep the user's edits
-    ''' and the genre lists. Shown runs it too, because under Mono without a window manager a
-    ''' dialog is never activated.
+    ''' and the genre lists.
     ''' </summary>
-    Private Sub OnFormActivated(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated, Me.Shown
+    Private Sub OnFormActivated(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
         '----------------------------------------------------------------------
         ' Purpose   : Refresh the MP3 Info.
         '             

@@ -59,11 +59,9 @@ Public NotInheritable Class frmSelNamePart
         'Set start values
         SetFileInfo(1)
 
-        ' Split as written by cmdOK_Click: "", "S=<sep> ", "P=<n> ", "C=<0|1>".
-        args = Split(Me.TargetControl.Text, "/")
+        FileRenamer.SplitArgs((Me.TargetControl.Text), "/", args)
         If UBound(args) >= 1 Then
-            ' Only the blank written after the separator is cut, so a blank separator stays.
-            txtSeparator.Text = Mid(args(1), 3, Math.Max(0, Len(args(1)) - 3))
+            txtSeparator.Text = Replace(args(1), "S=", "")
         End If
         If UBound(args) >= 2 Then
             Try

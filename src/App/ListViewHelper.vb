@@ -10,8 +10,8 @@ Namespace Global.App
             Dim blnChecked As Boolean = item.Checked
 
             lv.Items.Remove(item)
-            lv.Items.Insert(Math.Max(0, Math.Min(newIndex, lv.Items.Count)), item)
-            If item.Checked <> blnChecked Then item.Checked = blnChecked
+            lv.Items.Insert(Math.Min(newIndex, lv.Items.Count), item)
+            item.Checked = blnChecked
             item.Selected = blnSelected
         End Sub
     End Module
