@@ -6,10 +6,6 @@ Imports App
 ''' </summary>
 Public NotInheritable Class frmEditMan
 
-    Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
-        Me.Close()
-    End Sub
-
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
         AppState.MainForm.lstFiles.Items(CInt(Me.Tag)).SubItems(3).Text = ControlHelper.StripIllegalCharacters(txtNewName.Text, "")
         AppState.MainForm.refreshPreview()

@@ -6,10 +6,6 @@ Imports App
 ''' </summary>
 Public NotInheritable Class frmEndTest
 
-    Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
-        Me.Close()
-    End Sub
-
     Private Sub frmEndTest_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         DialogHelper.TranslateForm(Me, "")
         ToolTipHelper.PositionForm(Me, -1, -1)

@@ -257,10 +257,6 @@ Partial Public NotInheritable Class frmMain
 
         If Not Me.bgwPreview.IsBusy Then
             Me.bgwPreview.RunWorkerAsync()
-        Else
-            ' The run under way may have passed before the rows now listed (under Mono it can run
-            ' while the form loads), so another pass follows.
-            Me.BeginInvoke(New ExifCallback(AddressOf Me.LoadPreviewImages))
         End If
 
     End Sub

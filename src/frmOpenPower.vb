@@ -463,10 +463,9 @@ Public NotInheritable Class frmOpenPower
         For intIncr = 0 To Me.lvwFiles.Items.Count - 1
 
             ' And binds tighter than Or: the item is selected, or "all files" is checked and
-            ' enabled and no subfolder walk from the listed folder follows (that walk takes its
-            ' files).
+            ' enabled.
             If Me.lvwFiles.Items(intIncr).Selected _
-                Or (Me.chkAllFiles.CheckState = CheckState.Checked) And Me.chkAllFiles.Enabled And Not (Me.chkSubFolders.Enabled And Me.chkSubFolders.CheckState = CheckState.Checked) Then
+                Or (Me.chkAllFiles.CheckState = CheckState.Checked) And Me.chkAllFiles.Enabled Then
 
                 Dim strFileItem As String = Me.lvwFiles.Items(intIncr).Name
                 ' -------------------------------------------------------------------

@@ -1,21 +1,18 @@
 ' Stand-in for the ExtendedOpenDialog library (ExtendedOpenDialog.OpenDialogMain, the base of
 ' frmOpenStandard), which hooked the native Windows Open dialog and docked the derived UserControl,
 ' holding add-on controls, to it. That library cannot be had, so this is a small managed dialog
-' with only the members frmOpenStandard and its designer use: a folder box with an up button, a
-' list of the folder's subfolders (shown with a trailing separator) and files, a file-name box, a
-' file-type box showing the one pattern listed, OK and Cancel, and the add-on control docked below
-' (AddonWindowLocation.Bottom) or to the right (Right). Hidden entries are not listed.
-' EventFileNameChanged is raised when a file or folder is selected in the list and when a folder is
-' entered. After OK, DlgFileName holds the chosen path and DlgFileNames every chosen path: the files
-' named in the name box (several as "a" "b"), or, when it names no existing file, the folder
-' selected in the list, else the folder shown. A name box naming a folder enters it instead.
-' DlgCheckFileExists refuses OK when the name box names no existing file; DlgAddExtension has no
-' effect, because the one file type ("*") has no extension to add.
+' with only the members frmOpenStandard and its designer use: the folder shown, with an up button,
+' a list of the folder's subfolders (shown with a trailing separator) and files, a file-name box,
+' a file-type box showing the one pattern listed, OK and Cancel, and the add-on control docked
+' below. Hidden entries are not listed. EventFileNameChanged is raised when a file or folder is
+' selected in the list and when a folder is entered. After OK, DlgFileName holds the chosen path
+' and DlgFileNames every chosen path: the files named in the name box (several as "a" "b"), or,
+' when it names no existing file, the folder selected in the list, else the folder shown. A name
+' box naming a folder enters it instead. The designer's settings (add-on below, no extension
+' added, no check that the file exists) are the only behaviour, so those properties do nothing.
 Namespace Global.ExtendedOpenDialog
 
     Public Enum AddonWindowLocation
-        None = 0
-        Right = 1
         Bottom = 2
     End Enum
 
@@ -29,7 +26,7 @@ Namespace Global.ExtendedOpenDialog
 
         Private mfrmHost As Form
         Private mlblLookIn As Label
-        Private WithEvents mtxtFolder As TextBox
+        Private mtxtFolder As TextBox
         Private WithEvents mcmdUp As Button
         Private WithEvents mlvwItems As ListView
         Private mlblFileName As Label
@@ -41,9 +38,9 @@ Namespace Global.ExtendedOpenDialog
         Private mstrFolder As String = ""
         Private mstrChosen() As String = New String() {}
 
-        Public Property DlgStartLocation As AddonWindowLocation = AddonWindowLocation.Bottom
-        Public Property DlgAddExtension As Boolean = True
-        Public Property DlgCheckFileExists As Boolean = True
+        Public Property DlgStartLocation As AddonWindowLocation
+        Public Property DlgAddExtension As Boolean
+        Public Property DlgCheckFileExists As Boolean
 
         Public Sub New()
             MyBase.New()
@@ -65,6 +62,7 @@ Namespace Global.ExtendedOpenDialog
             mlblLookIn.AutoSize = True
             mlblLookIn.Anchor = AnchorStyles.Left
             mtxtFolder.Dock = DockStyle.Fill
+            mtxtFolder.ReadOnly = True
             mcmdUp.Text = ".."
             mcmdUp.AutoSize = True
             tlpTop.ColumnCount = 3
@@ -113,6 +111,7 @@ Namespace Global.ExtendedOpenDialog
 
             ' Docking runs from the last control added to the first, so the list, added first,
             ' fills what the others leave.
+            Me.Dock = DockStyle.Bottom
             mfrmHost.Controls.Add(mlvwItems)
             mfrmHost.Controls.Add(tlpBottom)
             mfrmHost.Controls.Add(Me)
@@ -181,8 +180,6 @@ Namespace Global.ExtendedOpenDialog
         Public Function ShowDialog() As DialogResult
             Dim objResult As DialogResult
 
-            Me.Dock = If(DlgStartLocation = AddonWindowLocation.Right, DockStyle.Right, DockStyle.Bottom)
-            Me.Visible = (DlgStartLocation <> AddonWindowLocation.None)
             mstrChosen = New String() {}
             ShowFolder(If(IO.Directory.Exists(mstrLastFolder), mstrLastFolder, Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)))
             objResult = mfrmHost.ShowDialog()
@@ -223,13 +220,6 @@ Namespace Global.ExtendedOpenDialog
             If objParent IsNot Nothing Then ShowFolder(objParent.FullName)
         End Sub
 
-        Private Sub mtxtFolder_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles mtxtFolder.KeyDown
-            If e.KeyCode = Keys.Enter Then
-                e.SuppressKeyPress = True
-                If IO.Directory.Exists(mtxtFolder.Text) Then ShowFolder(IO.Path.GetFullPath(mtxtFolder.Text)) Else mtxtFolder.Text = mstrFolder
-            End If
-        End Sub
-
         Private Sub mlvwItems_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles mlvwItems.SelectedIndexChanged
             Dim strNames As New List(Of String)
             Dim objItem As ListViewItem
@@ -255,10 +245,6 @@ Namespace Global.ExtendedOpenDialog
             End If
         End Sub
 
-        Private Sub mlvwItems_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles mlvwItems.KeyDown
-            If e.KeyCode = Keys.Back Then mcmdUp_Click(mcmdUp, EventArgs.Empty)
-        End Sub
-
         Private Sub mcmdOK_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mcmdOK.Click
             Dim strText As String = mtxtFileName.Text.Trim
             Dim strNames As New List(Of String)
@@ -273,24 +259,15 @@ Namespace Global.ExtendedOpenDialog
                 strNames.Add(strText)
             End If
             For Each strName In strNames
-                Try
-                    strName = IO.Path.Combine(mstrFolder, strName)
-                Catch
-                    ' Characters no path may hold: the name names no file.
-                    strName = ""
-                End Try
+                strName = IO.Path.Combine(mstrFolder, strName)
                 If strNames.Count = 1 And IO.Directory.Exists(strName) Then
-                    ShowFolder(IO.Path.GetFullPath(strName))
                     mtxtFileName.Text = ""
+                    ShowFolder(IO.Path.GetFullPath(strName))
                     Exit Sub
                 End If
                 If IO.File.Exists(strName) Then strPaths.Add(strName)
             Next
             If strPaths.Count = 0 Then
-                If DlgCheckFileExists Then
-                    System.Media.SystemSounds.Beep.Play()
-                    Exit Sub
-                End If
                 If mlvwItems.SelectedItems.Count = 1 AndAlso IO.Directory.Exists(mlvwItems.SelectedItems(0).Name) Then
                     strPaths.Add(mlvwItems.SelectedItems(0).Name)
                 Else

@@ -11,13 +11,7 @@ Namespace Global.App
 		''' give an empty array.
 		''' </summary>
 		Friend Sub CommandLineArgs(ByRef arr() As String)
-			Dim strArgs() As String = Environment.GetCommandLineArgs()
-			Dim i As Integer
-
-			ReDim arr(strArgs.Length - 2)
-			For i = 1 To strArgs.Length - 1
-				arr(i - 1) = strArgs(i)
-			Next
+			arr = Environment.GetCommandLineArgs().Skip(1).ToArray()
 		End Sub
 
 		''' <summary>

@@ -113,7 +113,8 @@ Namespace Global.App
 
 		Private Sub AddPath(ByVal path As String, ByVal flag As Boolean, ByVal listed As HashSet(Of String))
 			Dim objRows As New List(Of ListViewItem)
-			Dim strFiles() As String
+			Dim strFiles() As String = New String() {}
+			Dim strFolders() As String = New String() {}
 			Dim strFolder As String
 			Dim i As Integer
 
@@ -123,10 +124,11 @@ Namespace Global.App
 				' An unreadable folder is skipped.
 				Try
 					strFiles = IO.Directory.GetFiles(path)
+					If flag Then strFolders = IO.Directory.GetDirectories(path)
 				Catch
-					strFiles = New String() {}
 				End Try
 				Array.Sort(strFiles)
+				Array.Sort(strFolders)
 				For i = 0 To strFiles.Length - 1
 					Dim objFile As New IO.FileInfo(strFiles(i))
 					If AppState.AutoStart Or (objFile.Attributes And IO.FileAttributes.Hidden) = 0 Then AddRow(objFile, listed, objRows)
@@ -137,19 +139,11 @@ Namespace Global.App
 			End If
 			AppState.MainForm.lstFiles.Items.AddRange(objRows.ToArray)
 
-			If flag And IO.Directory.Exists(path) And AppState.SelectedIndex <> 1 Then
-				Try
-					strFiles = IO.Directory.GetDirectories(path)
-				Catch
-					strFiles = New String() {}
-				End Try
-				Array.Sort(strFiles)
-				For Each strFolder In strFiles
-					Application.DoEvents()
-					If AppState.SelectedIndex = 1 Then Exit For
-					If AppState.AutoStart Or (New IO.DirectoryInfo(strFolder).Attributes And IO.FileAttributes.Hidden) = 0 Then AddPath(strFolder, True, listed)
-				Next
-			End If
+			For Each strFolder In strFolders
+				Application.DoEvents()
+				If AppState.SelectedIndex = 1 Then Exit For
+				If AppState.AutoStart Or (New IO.DirectoryInfo(strFolder).Attributes And IO.FileAttributes.Hidden) = 0 Then AddPath(strFolder, True, listed)
+			Next
 		End Sub
 
 		''' <summary>

@@ -5,23 +5,16 @@ Imports CydeDor
 Imports System.Drawing.Drawing2D
 
 Namespace Global.App
-    Partial Friend Module ImageScaler
+    Friend Module ImageScaler
         ''' <summary>
-        ''' Returns a new 24-bit copy of img that fits into maxWidth x maxHeight pixels; a smaller
-        ''' image keeps its size. With keepAspectRatio False each side is cut to its maximum on its
-        ''' own. The size of the copy comes back in width and height. img is left to the caller.
+        ''' Returns a new 24-bit copy of img that fits into maxWidth x maxHeight pixels with its
+        ''' aspect ratio kept (the one caller passes keepAspectRatio True); a smaller image keeps
+        ''' its size. The size of the copy comes back in width and height. img is left to the caller.
         ''' </summary>
         Friend Function resizePicAndMemStream(ByVal img As Image, ByVal maxWidth As Integer, ByVal maxHeight As Integer, ByRef width As Integer, ByRef height As Integer, ByVal keepAspectRatio As Boolean) As Image
-            width = img.Width
-            height = img.Height
-            If keepAspectRatio Then
-                Dim dblScale As Double = Math.Min(1, Math.Min(maxWidth / img.Width, maxHeight / img.Height))
-                width = Math.Max(1, CInt(img.Width * dblScale))
-                height = Math.Max(1, CInt(img.Height * dblScale))
-            Else
-                width = Math.Max(1, Math.Min(width, maxWidth))
-                height = Math.Max(1, Math.Min(height, maxHeight))
-            End If
+            Dim dblScale As Double = Math.Min(1, Math.Min(maxWidth / img.Width, maxHeight / img.Height))
+            width = Math.Max(1, CInt(img.Width * dblScale))
+            height = Math.Max(1, CInt(img.Height * dblScale))
             Dim bmp As New Bitmap(width, height, Imaging.PixelFormat.Format24bppRgb)
             Using g As Graphics = Graphics.FromImage(bmp)
                 g.Clear(Color.White)
@@ -29,6 +22,25 @@ Namespace Global.App
                 g.DrawImage(img, 0, 0, width, height)
             End Using
             Return bmp
+        End Function
+
+        ''' <summary>
+        ''' A size x size picture of the image file, scaled by resizePicAndMemStream and centred on
+        ''' a transparent square. A file that is not an image throws, and the caller then shows the
+        ''' placeholder.
+        ''' </summary>
+        Friend Function GetThumbnail(ByVal path As String, ByVal size As Integer) As Image
+            Dim bmpThumb As New Bitmap(size, size)
+            Dim intWidth, intHeight As Integer
+
+            ' The stream is read without locking the file against renames.
+            Using objStream As New IO.FileStream(path, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite Or IO.FileShare.Delete), _
+                  imgSource As Image = Image.FromStream(objStream), _
+                  imgScaled As Image = resizePicAndMemStream(imgSource, size, size, intWidth, intHeight, True), _
+                  g As Graphics = Graphics.FromImage(bmpThumb)
+                g.DrawImage(imgScaled, (size - intWidth) \ 2, (size - intHeight) \ 2, intWidth, intHeight)
+            End Using
+            Return bmpThumb
         End Function
     End Module
 End Namespace

@@ -11,18 +11,12 @@ Namespace Global.App
 		Friend Function Resolve(ByVal index As Integer) As String
 			Dim strDate As String = ""
 			Dim dtmTaken As Date
-			Dim objExif As clsEXIF = Nothing
+			Dim objExif As clsEXIF
 
 			With AppState.MainForm.lstFiles.Items(index)
-				Try
-					objExif = New clsEXIF(.Name)
-					If objExif.isLoaded Then strDate = objExif.DateTimeOriginal
-				Catch
-					strDate = ""
-				End Try
-				If Not objExif Is Nothing Then objExif.Dispose()
-				If strDate Is Nothing Then strDate = ""
-				strDate = strDate.Trim(ChrW(0), " "c)
+				objExif = New clsEXIF(.Name)
+				If objExif.isLoaded Then strDate = objExif.DateTimeOriginal
+				objExif.Dispose()
 				' EXIF writes "yyyy:MM:dd HH:mm:ss".
 				If Date.TryParseExact(strDate, "yyyy:MM:dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, dtmTaken) OrElse Date.TryParse(strDate, dtmTaken) Then strDate = Format(dtmTaken, "yyyy-MM-dd HH:mm:ss")
 				If strDate = "" Then strDate = StringTable.GetString(21163)

@@ -36,15 +36,13 @@ Namespace Global.App
         ''' today, -1 demo (the trial that frmMain runs), -2 the trial has ended (frmMain wrote key
         ''' 22030 into [key 12017] key 22011). The licence is the text frmInfo stores under
         ''' [Registration] Licence; it counts only when Decode_License accepts it, which it never
-        ''' does. Also sets Mode, OutputFolder (licensee) and LastMessage (serial).
+        ''' does. Also sets Mode.
         ''' </summary>
         Friend Function CheckRegistration() As Integer
             Dim intResult As Integer = -1
             Dim strLicence As String = PathTracker.fstrGetProfileString("Registration", "Licence", AppState.SearchPattern)
 
             Mode = SessionMode.EVALUATION_LICENCE
-            OutputFolder = ""
-            LastMessage = ""
             If strLicence <> "" Then
                 intResult = Decode_License(strLicence)
                 ' Only 25 (licensed) and 0 (expires today) are licence states; any error code
