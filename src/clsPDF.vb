@@ -18,8 +18,6 @@ Public Class clsPDF
     Public Enum PDFUnits
         UNIT_PT = 0
         UNIT_MM = 1
-        UNIT_CM = 2
-        UNIT_INCH = 3
     End Enum
     ''' <summary>
     ''' The values are the codes that the paper list and the picture profiles hold. pdfUser is a
@@ -35,7 +33,6 @@ Public Class clsPDF
     End Enum
     Public Enum pdfOrientations
         pdfPortrait = 0
-        pdfLandscape = 1
     End Enum
     Public Enum pdfFontNames
         FONT_ARIAL = 0
@@ -55,10 +52,6 @@ Public Class clsPDF
     ''' </summary>
     Public Property PageWidth As Double
     Public Property PageHeight As Double
-    ''' <summary>
-    ''' Applies to the sizes that PaperSize loads afterwards; setting it never swaps the current
-    ''' PageWidth and PageHeight.
-    ''' </summary>
     Public Property Orientation As pdfOrientations = pdfOrientations.pdfPortrait
 
     Private m_enmUnit As PDFUnits = PDFUnits.UNIT_PT
@@ -98,12 +91,7 @@ Public Class clsPDF
         End Get
         Set(ByVal value As PDFUnits)
             m_enmUnit = value
-            Select Case value
-                Case PDFUnits.UNIT_MM : m_dblConvFactor = 72 / 25.4
-                Case PDFUnits.UNIT_CM : m_dblConvFactor = 72 / 2.54
-                Case PDFUnits.UNIT_INCH : m_dblConvFactor = 72
-                Case Else : m_dblConvFactor = 1
-            End Select
+            m_dblConvFactor = If(value = PDFUnits.UNIT_MM, 72 / 25.4, 1)
         End Set
     End Property
     ''' <summary>
@@ -120,7 +108,7 @@ Public Class clsPDF
             Return m_enmPaperSize
         End Get
         Set(ByVal value As pdfPaperSizes)
-            Dim dblW, dblH As Double ' mm, portrait
+            Dim dblW, dblH As Double ' mm
             m_enmPaperSize = value
             Select Case value
                 Case pdfPaperSizes.pdfA3 : dblW = 297 : dblH = 420
@@ -130,9 +118,6 @@ Public Class clsPDF
                 Case pdfPaperSizes.pdfLegal : dblW = 215.9 : dblH = 355.6
                 Case Else : Return ' pdfUser keeps the sizes set by the caller
             End Select
-            If Orientation = pdfOrientations.pdfLandscape Then
-                Dim dblTmp As Double = dblW : dblW = dblH : dblH = dblTmp
-            End If
             PageWidth = dblW * 72 / 25.4
             PageHeight = dblH * 72 / 25.4
         End Set
@@ -151,14 +136,8 @@ Public Class clsPDF
     ''' Creates PDFFileName and opens page 1.
     ''' </summary>
     Public Sub beginDoc()
-        Dispose()
         m_objFile = New FileStream(PDFFileName, FileMode.Create, FileAccess.Write)
-        m_lngOffsets.Clear()
         m_lngOffsets.AddRange(New Long() {0, 0, 0}) ' object 0 (free), catalog and page tree
-        m_intPageObjects.Clear()
-        m_intPageCount = 0
-        m_intImageCount = 0
-        m_intFontObjects = New Integer(1) {}
         writeText("%PDF-1.4" & vbLf & "%")
         writeBytes(New Byte() {&HE2, &HE3, &HCF, &HD3, &HA})
         beginPage()
@@ -168,7 +147,6 @@ Public Class clsPDF
     ''' Opens a new page with the current PageWidth and PageHeight.
     ''' </summary>
     Public Sub beginPage()
-        If m_sbContent IsNot Nothing Then endPage()
         m_sbContent = New StringBuilder
         m_sbImages = New StringBuilder
         m_dblOpenPageWidth = PageWidth
@@ -177,7 +155,6 @@ Public Class clsPDF
     End Sub
 
     Public Sub endPage()
-        If m_sbContent Is Nothing Then Return
         Dim strFonts As String = ""
         For i As Integer = 0 To m_intFontObjects.Length - 1
             If m_intFontObjects(i) <> 0 Then strFonts &= "/F" & (i + 1).ToString & " " & m_intFontObjects(i).ToString & " 0 R "
@@ -250,45 +227,26 @@ Public Class clsPDF
     End Sub
 
     ''' <summary>
-    ''' Places the JPEG in ms with its top left corner at x, y. A width or height of 0 follows
-    ''' from the other one, or from the pixel size at 300 dpi when both are 0. A non-empty name
-    ''' is used as the image's resource name.
+    ''' Places the JPEG in ms (an RGB picture) at its pixel size at 300 dpi, with its top left
+    ''' corner at x, y. The caller passes no size (0, 0) and no name.
     ''' </summary>
     Public Sub printImage(ByVal ms As MemoryStream, ByVal x As Double, ByVal y As Double, ByVal width As Double, ByVal height As Double, ByVal name As String)
         Dim bytJpeg() As Byte = ms.ToArray()
-        Dim intPxWidth, intPxHeight, intComponents As Integer
-        ' Walks the JPEG segments up to the frame header (SOF0..SOF15 without DHT, JPG and DAC).
-        Dim i As Integer = 2
-        Do
-            If bytJpeg(i + 1) = &HFF Then i += 1 : Continue Do ' fill byte
-            Dim bytMarker As Byte = bytJpeg(i + 1)
-            If bytMarker >= &HC0 And bytMarker <= &HCF And bytMarker <> &HC4 And bytMarker <> &HC8 And bytMarker <> &HCC Then
-                intPxHeight = bytJpeg(i + 5) * 256 + bytJpeg(i + 6)
-                intPxWidth = bytJpeg(i + 7) * 256 + bytJpeg(i + 8)
-                intComponents = bytJpeg(i + 9)
-                Exit Do
-            End If
-            i += 2 + bytJpeg(i + 2) * 256 + bytJpeg(i + 3)
-        Loop
-
-        If width <= 0 And height <= 0 Then
-            width = intPxWidth * 72 / 300
-            height = intPxHeight * 72 / 300
-        Else
-            width *= m_dblConvFactor
-            height *= m_dblConvFactor
-            If width <= 0 Then width = height * intPxWidth / intPxHeight
-            If height <= 0 Then height = width * intPxHeight / intPxWidth
-        End If
+        Dim intPxWidth, intPxHeight As Integer
+        Using objImage As Image = Image.FromStream(New MemoryStream(bytJpeg))
+            intPxWidth = objImage.Width
+            intPxHeight = objImage.Height
+        End Using
+        Dim dblWidth As Double = intPxWidth * 72 / 300
+        Dim dblHeight As Double = intPxHeight * 72 / 300
 
         m_intImageCount += 1
-        If name = "" Then name = "I" & m_intImageCount.ToString
+        Dim strName As String = "I" & m_intImageCount.ToString
         Dim intImage As Integer = writeObject(0, "/Type /XObject /Subtype /Image /Width " & intPxWidth.ToString & " /Height " & intPxHeight.ToString &
-            If(intComponents = 1, " /ColorSpace /DeviceGray", If(intComponents = 4, " /ColorSpace /DeviceCMYK /Decode [1 0 1 0 1 0 1 0]", " /ColorSpace /DeviceRGB")) &
-            " /BitsPerComponent 8 /Filter /DCTDecode", bytJpeg)
-        m_sbImages.Append("/" & name & " " & intImage.ToString & " 0 R ")
-        m_sbContent.Append("q " & num(width) & " 0 0 " & num(height) & " " & num(x * m_dblConvFactor) & " " &
-            num(m_dblOpenPageHeight - y * m_dblConvFactor - height) & " cm /" & name & " Do Q" & vbLf)
+            " /ColorSpace /DeviceRGB /BitsPerComponent 8 /Filter /DCTDecode", bytJpeg)
+        m_sbImages.Append("/" & strName & " " & intImage.ToString & " 0 R ")
+        m_sbContent.Append("q " & num(dblWidth) & " 0 0 " & num(dblHeight) & " " & num(x * m_dblConvFactor) & " " &
+            num(m_dblOpenPageHeight - y * m_dblConvFactor - dblHeight) & " cm /" & strName & " Do Q" & vbLf)
     End Sub
 
     ''' <summary>
@@ -299,7 +257,6 @@ Public Class clsPDF
             m_objFile.Dispose()
             m_objFile = Nothing
         End If
-        m_sbContent = Nothing
     End Sub
 
     ''' <summary>

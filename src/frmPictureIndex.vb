@@ -419,6 +419,7 @@ Public Class frmPictureIndex
             m_objPDFDoc.endDoc()
             m_objPDFDoc.Dispose()
 
+            PathTracker.SaveValue(Me.Name, "LastPdfFile", strTempFile, AppState.SearchPattern)
             Me.Cursor = Cursors.Default
 
             ' The PDF is built in the temp file and then moved. An existing target is deleted
@@ -428,8 +429,6 @@ Public Class frmPictureIndex
                     File.Delete(strTempFile)
                 End If
                 File.Move(AppState.FolderPath & PDF_TEMP_DIR & PDF_TEMP_FILE, strTempFile)
-                PathTracker.SaveValue(Me.Name, "LastPdfFile", strTempFile, AppState.SearchPattern)
-                PathTracker.Flush(AppState.SearchPattern)
                 Try
                     Process.Start(strTempFile) ' Open PDF in PDF-Viewer
                 Catch exViewer As Exception

@@ -87,9 +87,6 @@ Public NotInheritable Class frmPreview
 
 		Text = Replace(My.Application.Info.ProductName & ": " & DialogHelper.GetText(Me.Name, StringTable.GetString(12876)), "&", "")
 
-		' Filled before the saved values are read, so a failed read still leaves the zoom steps.
-		ControlHelper.FillComboBox(CObj(cmbZoom), "", 1)
-
 		With Me
 
 			Try
@@ -115,6 +112,8 @@ Public NotInheritable Class frmPreview
 				Dim intAppTop As Integer = PathTracker.ReadIntKey(SP_Preview, "Top", AppState.SearchPattern)
 
 				.Top = IIf(intAppTop >= 20 - .Height And (intAppTop <> -1) And (intAppTop < Screen.PrimaryScreen.WorkingArea.Height - 20), intAppTop, 0)
+
+				ControlHelper.FillComboBox(CObj(cmbZoom), "", 1)
 
 				Dim intImgScale As Integer = PathTracker.ReadIntKey(SP_Preview, "imgScale", AppState.SearchPattern)
 

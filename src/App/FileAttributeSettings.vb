@@ -34,7 +34,7 @@ Namespace Global.App
 
                     ' A read-only file may refuse new dates, so read-only is cleared before them.
                     If ro = 3 Then SetAttributes(info, ro, hidden, archive)
-                    For row As Integer = 1 To Math.Min(3, dates.GetUpperBound(0))
+                    For row As Integer = 1 To 3
                         Dim oa As Double = dates(row).ToOADate()
                         If oa = 0 Then Continue For
                         Dim value As Date = dates(row)
@@ -88,12 +88,11 @@ Namespace Global.App
         ''' Adds an offset "+YY:MM:DD:hh:mm:ss" (or with "-" in front, subtracts it).
         ''' </summary>
         Private Function AddOffset(ByVal value As Date, ByVal offset As String) As Date
-            Dim parts() As String = offset.Trim().Split(":"c)
-            If parts.Length <> 6 Then Return value
-            Dim sign As Integer = If(offset.Trim().StartsWith("-"), -1, 1)
+            Dim parts() As String = offset.Split(":"c)
+            Dim sign As Integer = If(offset.StartsWith("-"), -1, 1)
             Dim n(5) As Integer
             For i As Integer = 0 To 5
-                n(i) = CInt(Math.Abs(Val(parts(i).Trim("+"c, "-"c, " "c))))
+                n(i) = CInt(Math.Abs(Val(parts(i))))
             Next
             Return value.AddYears(sign * n(0)).AddMonths(sign * n(1)).AddDays(sign * n(2)).AddHours(sign * n(3)).AddMinutes(sign * n(4)).AddSeconds(sign * n(5))
         End Function

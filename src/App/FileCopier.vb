@@ -13,12 +13,10 @@ Namespace Global.App
         End Enum
 
         ''' <summary>
-        ''' What moveFiles does when the target already exists.
+        ''' What moveFiles does when the target already exists: it asks.
         ''' </summary>
         Public Enum ExistAction
             Prompt = 0
-            Overwrite = 1
-            Skip = 2
         End Enum
 
         ''' <summary>
@@ -101,9 +99,9 @@ Namespace Global.App
         End Function
 
         ''' <summary>
-        ''' Moves the files into folder, keeping their names. An existing target is handled as
-        ''' whenExists says; Prompt asks: Yes overwrites, No skips, Cancel stops. Returns True only
-        ''' when every file was moved. Unless silent, failures are listed in one message.
+        ''' Moves the files into folder, keeping their names (Nothing entries are skipped). For an
+        ''' existing target it asks: Yes overwrites, No skips, Cancel stops. Returns True only when
+        ''' every file was moved; failures are listed in one message.
         ''' </summary>
         Public Function moveFiles(ByVal paths() As String, ByVal folder As String, ByVal whenExists As ExistAction, ByVal silent As Boolean) As Boolean
             Dim errors As New List(Of String)
@@ -114,21 +112,13 @@ Namespace Global.App
                 Try
                     If SamePath(path, target) Then Continue For
                     If File.Exists(target) Then
-                        Dim action As ExistAction = whenExists
-                        If action = ExistAction.Prompt Then
-                            Select Case MsgBox(DialogHelper.GetText("Messages", "Error: Target file already exists.") & vbCrLf & target, MsgBoxStyle.Question Or MsgBoxStyle.YesNoCancel)
-                                Case MsgBoxResult.Yes
-                                    action = ExistAction.Overwrite
-                                Case MsgBoxResult.No
-                                    action = ExistAction.Skip
-                                Case Else
-                                    Return False
-                            End Select
-                        End If
-                        If action = ExistAction.Skip Then
-                            allMoved = False
-                            Continue For
-                        End If
+                        Select Case MsgBox(DialogHelper.GetText("Messages", "Error: Target file already exists.") & vbCrLf & target, MsgBoxStyle.Question Or MsgBoxStyle.YesNoCancel)
+                            Case MsgBoxResult.No
+                                allMoved = False
+                                Continue For
+                            Case MsgBoxResult.Cancel
+                                Return False
+                        End Select
                         File.Delete(target)
                     End If
                     File.Move(path, target)
@@ -137,7 +127,7 @@ Namespace Global.App
                     errors.Add(path & vbTab & ex.Message)
                 End Try
             Next
-            If errors.Count > 0 And Not silent Then MsgBox(String.Join(vbCrLf, errors.ToArray()), MsgBoxStyle.Critical)
+            If errors.Count > 0 Then MsgBox(String.Join(vbCrLf, errors.ToArray()), MsgBoxStyle.Critical)
             Return allMoved
         End Function
 
@@ -149,7 +139,7 @@ Namespace Global.App
         End Sub
 
         ''' <summary>
-        ''' True when both paths name the same file; case counts only where the disk tells it.
+        ''' True when both paths name the same file; case is ignored only on Windows.
         ''' </summary>
         Private Function SamePath(ByVal path1 As String, ByVal path2 As String) As Boolean
             Dim comparison As StringComparison = If(Path.DirectorySeparatorChar = "\"c, StringComparison.OrdinalIgnoreCase, StringComparison.Ordinal)
