@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>Issue 12: options, assistant, about box and licence entry, update, image preview.</summary>
 <Collection("Program")>
 Public Class DialogsTests
@@ -88,7 +86,7 @@ Public Class DialogsTests
                        App.AppState.PreviewForm.cmbZoom.SelectedItem = "50%"
                        App.AppState.PreviewForm.Location = New Point(123, 134)
                        focus("24x16.png")
-                       GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(m.lstFiles, {EventArgs.Empty})
+                       Ui.Raise(m.lstFiles, "OnClick", EventArgs.Empty)
                    End Sub)
             Assert.Equal("24x16 12", shows())
             toggle()
@@ -129,7 +127,7 @@ Public Class DialogsTests
             Assert.Equal({"P-a.txt"}, Ui.Column(3))
             Ui.Run(Sub()
                        a.cmdNext.PerformClick()
-                       GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(a.lblTakeChanges, {EventArgs.Empty})
+                       Ui.Raise(a.lblTakeChanges, "OnClick", EventArgs.Empty)
                    End Sub)
             Assert.True(File.Exists(Path.Combine(dir, "P-a.txt")))
         Finally

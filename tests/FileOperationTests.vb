@@ -17,11 +17,6 @@ Public Class FileOperationTests
                End Sub)
     End Sub
 
-    ''' <summary>Clicks a control as the system does, through its protected OnClick.</summary>
-    Private Sub RaiseClick(c As Control)
-        c.GetType().GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {GetType(EventArgs)}, Nothing).Invoke(c, {EventArgs.Empty})
-    End Sub
-
     Private Sub Click(item As ToolStripMenuItem)
         Ui.Run(Sub() item.PerformClick())
     End Sub
@@ -102,7 +97,7 @@ Public Class FileOperationTests
                                        black = item.ForeColor = Color.Black
                                        ' Select the row as a click does, then undo (refused in the trial) and clear the log.
                                        item.Selected = True
-                                       RaiseClick(d.lstFiles)
+                                       Ui.Raise(d.lstFiles, "OnClick", EventArgs.Empty)
                                        d.cmdUndoRenaming.PerformClick()
                                        d.cmdDeleteHistory.PerformClick()
                                        d.cmdClose.PerformClick()
@@ -222,7 +217,7 @@ Public Class FileOperationTests
         Dim fixedDate = New Date(2001, 2, 3, 4, 5, 6)
         Ui.OnDialog(Of frmFileAttributes)(Sub(d)
                                               d.optReadOnly_2.Checked = True
-                                              RaiseClick(d.chkDate_3)
+                                              Ui.Raise(d.chkDate_3, "OnClick", EventArgs.Empty)
                                               d.dtp_3.Value = fixedDate
                                               d.cmdOK.PerformClick()
                                           End Sub)
@@ -239,9 +234,9 @@ Public Class FileOperationTests
                                   End Sub)
         Ui.OnDialog(Of frmFileAttributes)(Sub(d)
                                               d.optReadOnly_3.Checked = True
-                                              RaiseClick(d.chkDate_3)
+                                              Ui.Raise(d.chkDate_3, "OnClick", EventArgs.Empty)
                                               d.cmbDate_3.SelectedIndex = 3
-                                              RaiseClick(d.chkOffset_3)
+                                              Ui.Raise(d.chkOffset_3, "OnClick", EventArgs.Empty)
                                               d.cmdOffsetSel_3.PerformClick()
                                               d.cmdOffsetSel_3.PerformClick()
                                               d.cmdOK.PerformClick()

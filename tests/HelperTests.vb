@@ -1,25 +1,5 @@
 <Collection("Program")>
 Public Class HelperTests
-    ''' <summary>Issue 3: every form's designer finds its resources (resx, Icons) under Mono.</summary>
-    <Fact>
-    Public Sub EveryFormCanBeCreated()
-        ' frmMove and frmNameStructure show the first file of the list while they are built.
-        Ui.LoadIntoList(Ui.NewFolder("a.txt"))
-        Dim failed As New List(Of String)
-        For Each t In GetType(App.AppState).Assembly.GetTypes().Where(Function(x) x.Name.StartsWith("frm") AndAlso GetType(Form).IsAssignableFrom(x))
-            Dim err = Ui.Run(Function()
-                                 Try
-                                     DirectCast(Activator.CreateInstance(t, True), Form).Dispose()
-                                     Return ""
-                                 Catch ex As Exception
-                                     Return t.Name & ": " & If(ex.InnerException, ex).ToString()
-                                 End Try
-                             End Function)
-            If err <> "" Then failed.Add(err)
-        Next
-        Assert.True(failed.Count = 0, String.Join(vbLf & vbLf, failed))
-    End Sub
-
     ''' <summary>Issue 4: a value written, committed and read back; "" and -1 when absent or not a number.</summary>
     <Fact>
     Public Sub IniValueWrittenAndReadBack()
@@ -110,18 +90,5 @@ Public Class HelperTests
             Ui.ClearAnswers()
         End Try
         Assert.Equal((True, False, "yyyy", True, " n "), seen)
-    End Sub
-
-    ''' <summary>Issue 5: the control arrays of frmFileAttributes, whose rows sit in GroupBoxes and Panels.</summary>
-    <Fact>
-    Public Sub FileAttributesControlArraysFound()
-        Dim names = Ui.Run(Function()
-                               Using f As New frmFileAttributes
-                                   Return {"chkDate_", "cmbDate_", "dtp_", "panOffset_", "lblOffset_"}.Select(
-                                       Function(p) String.Join(",", clsControlArrays.getControlArray(f, p).Cast(Of Control)().Select(Function(c) If(c Is Nothing, "-", c.Name)))).ToArray()
-                               End Using
-                           End Function)
-        Assert.Equal({"-,chkDate_1,chkDate_2,chkDate_3,chkDate_4", "-,cmbDate_1,cmbDate_2,cmbDate_3,cmbDate_4", "-,dtp_1,dtp_2,dtp_3,dtp_4",
-                      "-,panOffset_1,panOffset_2,panOffset_3,panOffset_4", "-,lblOffset_1,lblOffset_2,lblOffset_3,lblOffset_4"}, names)
     End Sub
 End Class

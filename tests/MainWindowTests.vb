@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports App
 
 ''' <summary>
@@ -12,11 +11,6 @@ Public Class MainWindowTests
             Return AppState.MainForm
         End Get
     End Property
-
-    ''' <summary>Raises a control's event as Windows Forms does, through its protected On... method.</summary>
-    Private Shared Sub Raise(target As Object, onName As String, args As EventArgs)
-        target.GetType().GetMethod(onName, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
-    End Sub
 
     ''' <summary>Waits for the list's background workers (thumbnails, EXIF dates) to finish.</summary>
     Private Shared Sub WaitForWorkers()
@@ -41,7 +35,7 @@ Public Class MainWindowTests
                    AppState.AssistantForm.Close()
                    If Not first.mnuGridLines.Checked Then first.mnuGridLines.PerformClick()
                    first.mnuViewIcons.PerformClick()
-                   Raise(first, "OnFormClosing", New FormClosingEventArgs(CloseReason.UserClosing, False))
+                   Ui.Raise(first, "OnFormClosing", New FormClosingEventArgs(CloseReason.UserClosing, False))
                End Sub)
         Assert.Equal("1", PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(21445), AppState.SearchPattern))
 
@@ -155,17 +149,7 @@ Public Class MainWindowTests
         Dim dir = Ui.NewFolder("a.txt", "b.txt", "c.txt")
         Dim list = Path.Combine(dir, "list.lst")
         File.WriteAllLines(list, {"a.txt", """" & Path.Combine(dir, "c.txt") & """", ""})
-        ' Mono's Open dialog, on a desktop folder that does not exist here: the folder typed into its
-        ' name box and opened, then the list file.
-        Assert.Equal("a.txt,c.txt", OpenWith(Main.mnuOpenFromList,
-            Function(f)
-                If f.GetType().Name <> "DialogForm" Then Return False
-                For Each typed In {dir, list}
-                    Ui.AllControls(f).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = typed
-                    Ui.AllControls(f).OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
-                Next
-                Return True
-            End Function))
+        Assert.Equal("a.txt,c.txt", OpenWith(Main.mnuOpenFromList, Ui.FileDialogAnswer(list)))
     End Sub
 
     <Fact>
@@ -173,7 +157,7 @@ Public Class MainWindowTests
         Dim many = Ui.NewFolder(Enumerable.Range(0, 150).Select(Function(i) i.ToString("000") & ".txt").ToArray())
         Dim other = Ui.NewFolder("z.txt")
         Ui.LoadIntoList(Ui.NewFolder())
-        Dim drop = Sub(paths() As String) Raise(Main.lstFiles, "OnDragDrop", New DragEventArgs(New DataObject(DataFormats.FileDrop, paths), 0, 0, 0, DragDropEffects.All, DragDropEffects.All))
+        Dim drop = Sub(paths() As String) Ui.Raise(Main.lstFiles, "OnDragDrop", New DragEventArgs(New DataObject(DataFormats.FileDrop, paths), 0, 0, 0, DragDropEffects.All, DragDropEffects.All))
         Ui.Run(Sub() drop({Path.Combine(other, "z.txt"), many}))
         Assert.Equal(151, Ui.Column(2).Length)
         ' The cancel button, pressed while the first folder loads, stops the drop.
@@ -257,8 +241,8 @@ Public Class MainWindowTests
         Ui.Run(Sub()
                    Main.mnuViewIcons.PerformClick()
                    Main.lstFiles.FocusedItem = Main.lstFiles.Items(0)
-                   Raise(Main.lstFiles, "OnAfterLabelEdit", New LabelEditEventArgs(0, Nothing))
-                   Raise(Main.lstFiles, "OnAfterLabelEdit", New LabelEditEventArgs(0, "d*.txt"))
+                   Ui.Raise(Main.lstFiles, "OnAfterLabelEdit", New LabelEditEventArgs(0, Nothing))
+                   Ui.Raise(Main.lstFiles, "OnAfterLabelEdit", New LabelEditEventArgs(0, "d*.txt"))
                    Main.mnuViewDetails.PerformClick()
                End Sub)
         Assert.Equal("d.txt,c.txt", String.Join(",", Ui.Column(3)))
@@ -275,9 +259,9 @@ Public Class MainWindowTests
                                   Dim dst = lst.Items(onto).GetBounds(ItemBoundsPortion.Entire)
                                   Dim y = If(below, dst.Bottom - 2, dst.Top + 2)
                                   lst.FocusedItem = lst.Items(from)
-                                  Raise(lst, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, src.Left + 5, src.Top + 2, 0))
-                                  Raise(lst, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, src.Left + 5, y, 0))
-                                  Raise(lst, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, src.Left + 5, y, 0))
+                                  Ui.Raise(lst, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, src.Left + 5, src.Top + 2, 0))
+                                  Ui.Raise(lst, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, src.Left + 5, y, 0))
+                                  Ui.Raise(lst, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, src.Left + 5, y, 0))
                               End Sub)
                    End Sub
         drag(0, 2, True)
@@ -308,7 +292,7 @@ Public Class MainWindowTests
         Ui.LoadIntoList(Ui.NewFolder("a.txt", "b.txt", "c.txt"))
         Dim press = Function(k As Keys) As String
                        Return Ui.Run(Function()
-                                         Raise(Main, "OnKeyDown", New KeyEventArgs(Keys.Control Or k))
+                                         Ui.Raise(Main, "OnKeyDown", New KeyEventArgs(Keys.Control Or k))
                                          Return String.Join("", Main.lstFiles.Items.Cast(Of ListViewItem)().Select(Function(i) If(i.Selected, "1", "0")))
                                      End Function)
                    End Function
@@ -324,7 +308,7 @@ Public Class MainWindowTests
     Public Sub SortsByHeaderAndFromMenu()
         ' Sizes: a 5, bbb 7, cc 6 bytes.
         Ui.LoadIntoList(Ui.NewFolder("cc.txt", "a.txt", "bbb.txt"))
-        Dim header = Sub(c As Integer) Ui.Run(Sub() Raise(Main.lstFiles, "OnColumnClick", New ColumnClickEventArgs(c)))
+        Dim header = Sub(c As Integer) Ui.Run(Sub() Ui.Raise(Main.lstFiles, "OnColumnClick", New ColumnClickEventArgs(c)))
         header(2)
         Assert.Equal("a.txt,bbb.txt,cc.txt", Names())
         header(2)

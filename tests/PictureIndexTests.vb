@@ -7,18 +7,7 @@ Public Class PictureIndexTests
     ''' the save dialog with target (Nothing: no save dialog expected).
     ''' </summary>
     Private Sub RunDialog(setup As Action(Of frmPictureIndex), Optional target As String = Nothing)
-        If target IsNot Nothing Then
-            Ui.Answer(Function(f)
-                          ' The save dialog is a common-dialog form: type the path, press its accept button.
-                          If TypeOf f Is frmPictureIndex OrElse f.AcceptButton Is Nothing OrElse Not Ui.AllControls(f).OfType(Of ComboBox).Any(Function(c) c.Text.EndsWith(".pdf")) Then Return False
-                          ' It opens on the desktop folder, which does not exist here: first to the home folder.
-                          Dim home = Ui.AllControls(f).First(Function(c) c.Text = "Personal")
-                          GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(home, {EventArgs.Empty})
-                          Ui.AllControls(f).OfType(Of ComboBox).First(Function(c) c.Text.EndsWith(".pdf")).Text = target
-                          f.AcceptButton.PerformClick()
-                          Return True
-                      End Function)
-        End If
+        If target IsNot Nothing Then Ui.Answer(Ui.FileDialogAnswer(target))
         Ui.OnDialog(Of frmPictureIndex)(Sub(d)
                                             setup(d)
                                             If d.Visible Then d.Close()

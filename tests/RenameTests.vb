@@ -9,12 +9,11 @@ Public Class RenameTests
 
     ''' <summary>
     ''' Loads files into the main list, sets the Apply-to scope (the given rows selected), opens a
-    ''' rename dialog through its menu handler and lets use fill it in and press its buttons.
-    ''' Returns the folder of the files.
+    ''' rename dialog through its menu handler, lets use fill it in and press its buttons, presses
+    ''' OK if the dialog is still open, and returns the new names (column 3).
     ''' </summary>
-    Private Function Open(Of T As Form)(files() As String, scope As Integer, selected() As Integer, handler As Action(Of frmMain), use As Action(Of T)) As String
-        Dim folder = Ui.NewFolder(files)
-        Ui.LoadIntoList(folder)
+    Private Function Open(Of T As Form)(files() As String, scope As Integer, selected() As Integer, handler As Action(Of frmMain), use As Action(Of T)) As String()
+        Ui.LoadIntoList(Ui.NewFolder(files))
         Ui.Run(Sub()
                    AppState.MainForm.tlsMain_lstApplyTo.SelectedIndex = scope
                    For Each item As ListViewItem In AppState.MainForm.lstFiles.Items
@@ -23,6 +22,7 @@ Public Class RenameTests
                End Sub)
         Ui.OnDialog(Of T)(Sub(d)
                               use(d)
+                              If d.Visible Then Press(d, "cmdOK")
                               If d.Visible Then d.Close()
                           End Sub)
         Try
@@ -30,53 +30,46 @@ Public Class RenameTests
         Finally
             Ui.ClearAnswers()
         End Try
-        Return folder
-    End Function
-
-    ''' <summary>Column 3 of the main list (call on the UI thread).</summary>
-    Private Shared Function Names() As String()
-        Return AppState.MainForm.lstFiles.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(3).Text).ToArray()
+        Return Ui.Column(3)
     End Function
 
     Private Shared Sub Press(d As Form, name As String)
         DirectCast(Ui.AllControls(d).First(Function(c) c.Name = name), Button).PerformClick()
     End Sub
 
+    ''' <summary>What a test noted along the way (xunit makes a new instance for each test).</summary>
+    Private ReadOnly steps As New List(Of String)
+
     ''' <summary>Presses a button of the dialog and notes the first row's new name.</summary>
-    Private Shared Sub Note(d As Form, name As String, steps As List(Of String))
+    Private Sub Note(d As Form, name As String)
         Press(d, name)
-        steps.Add(Names()(0))
+        steps.Add(AppState.MainForm.lstFiles.Items(0).SubItems(3).Text)
     End Sub
 
     <Fact>
     Public Sub NumberingPutsNumbersBeforeSelectedNames()
-        Open(Of frmNumber)({"a.txt", "b.txt", "c.txt"}, 1, {0, 2}, Sub(m) m.mnuRename01_Click(m.mnuRename01, EventArgs.Empty),
+        Assert.Equal({"5-a.txt", "b.txt", "7-c.txt"}, Open(Of frmNumber)({"a.txt", "b.txt", "c.txt"}, 1, {0, 2}, Sub(m) m.mnuRename01_Click(m.mnuRename01, EventArgs.Empty),
             Sub(d)
                 d.txtInit.Text = "5"
                 d.txtInc.Text = "2"
                 d.optPrefix.Checked = True
                 d.chkIntChr.Checked = True
                 d.cmbIChr.SelectedIndex = 1
-                Press(d, "cmdOK")
-            End Sub)
-        Assert.Equal({"5-a.txt", "b.txt", "7-c.txt"}, Ui.Column(3))
+            End Sub))
     End Sub
 
     <Fact>
     Public Sub RenumberingRenumbersTheSuffixesOfSelectedRows()
-        Open(Of frmRenumber)({"x1.txt", "x2.txt", "x3.txt"}, 1, {1, 2}, Sub(m) m.mnuRename02_Click(m.mnuRename02, EventArgs.Empty),
+        Assert.Equal({"x1.txt", "x10.txt", "x15.txt"}, Open(Of frmRenumber)({"x1.txt", "x2.txt", "x3.txt"}, 1, {1, 2}, Sub(m) m.mnuRename02_Click(m.mnuRename02, EventArgs.Empty),
             Sub(d)
                 Assert.True(d.optSuffix.Checked)
                 d.txtInit.Text = "10"
                 d.txtInc.Text = "5"
-                Press(d, "cmdOK")
-            End Sub)
-        Assert.Equal({"x1.txt", "x10.txt", "x15.txt"}, Ui.Column(3))
+            End Sub))
     End Sub
 
     <Fact>
     Public Sub DateTimeStampsTheModifiedDateAndReplacesTheName()
-        Dim steps As New List(Of String)
         Open(Of frmDateTime)({"a.txt"}, 0, Nothing, Sub(m)
                                                        File.SetLastWriteTime(m.lstFiles.Items(0).SubItems(1).Text & "a.txt", New Date(2020, 1, 2))
                                                        m.mnuRename09_Click(m.mnuRename09, EventArgs.Empty)
@@ -87,88 +80,82 @@ Public Class RenameTests
                 d.optPrefix.Checked = True
                 d.chkIntChr.Checked = True
                 d.cmbIntChr.SelectedIndex = 0
-                Note(d, "cmdApply", steps)
+                Note(d, "cmdApply")
                 d.optSuffix.Checked = True
                 d.chkIntChr.Checked = False
                 d.chkReplace.Checked = True
                 d.txtRepName.Text = "n"
-                Note(d, "cmdOK", steps)
+                Note(d, "cmdOK")
             End Sub)
         Assert.Equal({"2020-01-02 a.txt", "n2020-01-02.txt"}, steps)
     End Sub
 
     <Fact>
     Public Sub ExtensionIsReplacedKeptOrRemoved()
-        Dim steps As New List(Of String)
         Open(Of frmFileExtension)({"a.txt"}, 0, Nothing, Sub(m) m.mnuRename03_Click(m.mnuRename03, EventArgs.Empty),
             Sub(d)
                 d.txtFE.Text = "bak"
-                Note(d, "cmdApply", steps)
+                Note(d, "cmdApply")
                 d.chkAddOldFE.Checked = True
                 d.txtFE.Text = "md"
-                Note(d, "cmdApply", steps)
+                Note(d, "cmdApply")
                 d._optFE_2.Checked = True
-                Note(d, "cmdOK", steps)
+                Note(d, "cmdOK")
             End Sub)
         Assert.Equal({"a.bak", "a.bak.md", "a.bak"}, steps)
     End Sub
 
     <Fact>
     Public Sub CaseChangesNameExtensionOrBoth()
-        Dim steps As New List(Of String)
         Open(Of frmULCase)({"ab cd.Txt"}, 0, Nothing, Sub(m) m.mnuRename04_Click(m.mnuRename04, EventArgs.Empty),
             Sub(d)
                 d.optOption_4.Checked = True
                 d.optApplyTo_1.Checked = True
-                Note(d, "cmdApply", steps)
+                Note(d, "cmdApply")
                 d.optOption_1.Checked = True
                 d.optApplyTo_2.Checked = True
-                Note(d, "cmdApply", steps)
+                Note(d, "cmdApply")
                 d.optOption_2.Checked = True
                 d.optApplyTo_3.Checked = True
-                Note(d, "cmdOK", steps)
+                Note(d, "cmdOK")
             End Sub)
         Assert.Equal({"Ab Cd.Txt", "Ab Cd.txt", "AB CD.TXT"}, steps)
     End Sub
 
     <Fact>
     Public Sub PrefixAndSuffixGoToUnselectedNames()
-        Open(Of frmPrefixSuffix)({"a.txt", "b.txt", "c.txt"}, 2, {1}, Sub(m) m.mnuRename05_Click(m.mnuRename05, EventArgs.Empty),
+        Assert.Equal({"P-a-S.txt", "b.txt", "P-c-S.txt"}, Open(Of frmPrefixSuffix)({"a.txt", "b.txt", "c.txt"}, 2, {1}, Sub(m) m.mnuRename05_Click(m.mnuRename05, EventArgs.Empty),
             Sub(d)
                 d.txtPrefix.Text = "P-"
                 d.txtSuffix.Text = "-S"
-                Press(d, "cmdOK")
-            End Sub)
-        Assert.Equal({"P-a-S.txt", "b.txt", "P-c-S.txt"}, Ui.Column(3))
+            End Sub))
     End Sub
 
     <Fact>
     Public Sub ReplaceChangesTextThenRemovesARange()
-        Dim steps As New List(Of String)
         Open(Of frmReplace)({"abcabc.txt"}, 0, Nothing, Sub(m) m.mnuRename06_Click(m.mnuRename06, EventArgs.Empty),
             Sub(d)
                 d.txtToRep.Text = "b"
                 d.txtRepBy.Text = "X"
-                Note(d, "cmdApply", steps)
+                Note(d, "cmdApply")
                 d.optChr2Repl.Checked = True
                 d.optChrFromTo.Checked = True
                 d.nudFrom.Value = 2
                 d.nudTo.Value = 3
                 d.optRemove.Checked = True
-                Note(d, "cmdOK", steps)
+                Note(d, "cmdOK")
             End Sub)
         Assert.Equal({"aXcaXc.txt", "aaXc.txt"}, steps)
     End Sub
 
     <Fact>
     Public Sub InsertPutsTextAtEachPosition()
-        Dim steps As New List(Of String)
         Open(Of frmInsert)({"ab_cd.txt"}, 0, Nothing, Sub(m) m.mnuRename07_Click(m.mnuRename07, EventArgs.Empty),
             Sub(d)
                 Dim insert = Sub(text As String, opt As RadioButton)
                                  d.txtIns.Text = text
                                  opt.Checked = True
-                                 Note(d, "cmdApply", steps)
+                                 Note(d, "cmdApply")
                              End Sub
                 d.nudPos.Value = 1
                 insert("1", d.opt1_1)
@@ -186,25 +173,22 @@ Public Class RenameTests
 
     <Fact>
     Public Sub MoveShiftsTheSelectedCharactersInAllNames()
-        Open(Of frmMove)({"abcdef.txt", "uvwxyz.txt"}, 0, Nothing, Sub(m) m.mnuRename08_Click(m.mnuRename08, EventArgs.Empty),
+        Assert.Equal({"abefcd.txt", "uvyzwx.txt"}, Open(Of frmMove)({"abcdef.txt", "uvwxyz.txt"}, 0, Nothing, Sub(m) m.mnuRename08_Click(m.mnuRename08, EventArgs.Empty),
             Sub(d)
                 d.txtFileName.Select(2, 2)
-                GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(d.txtFileName, {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
+                Ui.Raise(d.txtFileName, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
                 d.HScrollMove.Value = 2
                 Assert.Equal("abefcd", d.txtPreview.Text)
-                Press(d, "cmdOK")
-            End Sub)
-        Assert.Equal({"abefcd.txt", "uvyzwx.txt"}, Ui.Column(3))
+            End Sub))
     End Sub
 
     <Fact>
     Public Sub TrimCutsEachWay()
-        Dim steps As New List(Of String)
-        Dim folder = Open(Of frmTrim)({"ab+cdéfgh.txt"}, 0, Nothing, Sub(m) m.mnuRename10_Click(m.mnuRename10, EventArgs.Empty),
+        Open(Of frmTrim)({"ab+cdéfgh.txt"}, 0, Nothing, Sub(m) m.mnuRename10_Click(m.mnuRename10, EventArgs.Empty),
             Sub(d)
                 Dim trim = Sub(opt As RadioButton)
                                opt.Checked = True
-                               Note(d, "cmdApply", steps)
+                               Note(d, "cmdApply")
                            End Sub
                 trim(d.optDosName)
                 d.nudPos_0.Value = 2
@@ -222,22 +206,20 @@ Public Class RenameTests
 
     <Fact>
     Public Sub NameStructureBuildsNamesFromCounterAndName()
-        Open(Of frmNameStructure)({"a.txt", "b.txt"}, 0, Nothing, Sub(m) m.mnuRename99_Click(m.mnuRenameStructure, EventArgs.Empty),
+        Assert.Equal({"01_a.txt", "02_b.txt"}, Open(Of frmNameStructure)({"a.txt", "b.txt"}, 0, Nothing, Sub(m) m.mnuRename99_Click(m.mnuRenameStructure, EventArgs.Empty),
             Sub(d)
                 Press(d, "cmdStructureAdd")
                 d.txtStructure.Text = "(Counter)01(/Counter)_(Name)"
                 Press(d, "cmdStructureOK")
                 Assert.Equal("01_a.txt", d.txtResult.Text)
-                Press(d, "cmdOK")
-            End Sub)
-        Assert.Equal({"01_a.txt", "02_b.txt"}, Ui.Column(3))
+            End Sub))
     End Sub
 
     <Fact>
     Public Sub NewNamesComeFromADelimitedFile()
         Dim list = Path.Combine(Ui.NewFolder(), "names.csv")
         File.WriteAllText(list, "old,new,tag" & vbLf & "a.txt,x,1" & vbLf & "b.txt,y,2" & vbLf)
-        Open(Of frmNewNamesFromFile)({"a.txt", "b.txt"}, 1, {1}, Sub(m) m.mnuNewNamesFromFile_Click(m.mnuNewNamesFromFile, EventArgs.Empty),
+        Assert.Equal({"a.txt", "y-2.txt"}, Open(Of frmNewNamesFromFile)({"a.txt", "b.txt"}, 1, {1}, Sub(m) m.mnuNewNamesFromFile_Click(m.mnuNewNamesFromFile, EventArgs.Empty),
             Sub(d)
                 d.txtFile.Text = list
                 d.cmbSeparator.SelectedIndex = 1
@@ -246,14 +228,11 @@ Public Class RenameTests
                 d.cmbNewFNopt_1.SelectedIndex = 2
                 d.txtStructure.Text = "<1>-<2>"
                 d.chkKeepFileExtension.Checked = True
-                Press(d, "cmdOK")
-            End Sub)
-        Assert.Equal({"a.txt", "y-2.txt"}, Ui.Column(3))
+            End Sub))
     End Sub
 
     <Fact>
     Public Sub GetPosPicksARangeForTrimAndACaretForInsert()
-        Dim steps As New List(Of String)
         Open(Of frmTrim)({"abcdef.txt"}, 0, Nothing, Sub(m) m.mnuRename10_Click(m.mnuRename10, EventArgs.Empty),
             Sub(d)
                 d.optChrFromTo.Checked = True

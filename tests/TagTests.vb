@@ -17,7 +17,7 @@ Public Class TagTests
                                         d.cmbSeparator.SelectedIndex = 1    ' ";"
                                         d.cmdOK.PerformClick()
                                     End Sub)
-        SaveAs(csv)
+        Ui.Answer(Ui.FileDialogAnswer(csv))
         Menu(Sub(m) m.mnuMP3List_Click(m.mnuMP3List, EventArgs.Empty))
 
         Dim lines = File.ReadAllLines(csv)
@@ -107,21 +107,6 @@ Public Class TagTests
         Ui.LoadIntoList(dir)
         Return dir
     End Function
-
-    ''' <summary>Answers the save dialog (Mono's own form) with path.</summary>
-    Private Shared Sub SaveAs(path As String)
-        Dim done = False
-        Ui.Answer(Function(f)
-                      If done OrElse f.GetType().Name <> "DialogForm" Then Return False
-                      done = True
-                      ' It opens on the desktop folder, which does not exist here: first to the home folder.
-                      Dim home = Ui.AllControls(f).First(Function(c) c.Text = "Personal")
-                      GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(home, {EventArgs.Empty})
-                      Ui.AllControls(f).OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso Not c.Text.Contains("*")).Text = path
-                      Ui.AllControls(f).OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
-                      Return True
-                  End Function)
-    End Sub
 
     ''' <summary>Runs a main-window menu handler, then drops the answers left registered.</summary>
     Private Shared Sub Menu(handler As Action(Of frmMain))

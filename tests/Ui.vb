@@ -184,6 +184,29 @@ Public Module Ui
         f.DialogResult = result
     End Sub
 
+    ''' <summary>Raises an event of target as Windows Forms does, through its protected On... method.</summary>
+    Public Sub Raise(target As Object, onName As String, args As EventArgs)
+        target.GetType().GetMethod(onName, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
+    End Sub
+
+    ''' <summary>
+    ''' An answer for the next file dialog (Mono's own form): from the home folder (it opens on the
+    ''' desktop folder, which does not exist here), each path typed into its name box and accepted.
+    ''' </summary>
+    Public Function FileDialogAnswer(ParamArray paths() As String) As Func(Of Form, Boolean)
+        Dim done = False
+        Return Function(f)
+                   If done OrElse f.GetType().Name <> "DialogForm" Then Return False
+                   done = True
+                   Raise(AllControls(f).First(Function(c) c.Text = "Personal"), "OnClick", EventArgs.Empty)
+                   For Each p In paths
+                       AllControls(f).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = p
+                       f.AcceptButton.PerformClick()
+                   Next
+                   Return True
+               End Function
+    End Function
+
     Public Iterator Function AllControls(parent As Control) As IEnumerable(Of Control)
         For Each c As Control In parent.Controls
             Yield c
