@@ -36,6 +36,8 @@ Public Class frmScript
     End Sub
 
     Private Sub frmScript_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Load
+        ' startRunScripts runs after every close, so only Start may leave a replay mode set.
+        FormatOptions.Columns = 0
         DialogHelper.TranslateForm(Me, "")
         Call ToolTipHelper.SetToolTips(ToolTip1, New System.Windows.Forms.Control() {cmdCancel, cmdStart})
         Call ToolTipHelper.PositionForm(Me, -1, -1)

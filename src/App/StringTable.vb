@@ -8,5 +8,10 @@ Namespace Global.App
         Public Function GetString(ByVal key As Integer) As String
             Return CStr(key)
         End Function
+
+        ''' <summary>The name App/LocalizedMessages.vb calls; that file stays as written.</summary>
+        Public Function gv(ByVal key As Integer) As String
+            Return GetString(key)
+        End Function
     End Module
 End Namespace
