@@ -151,22 +151,22 @@ Public NotInheritable Class frmMove
 
             'this ends initialazation
             OnInit = False
-        ' The rest runs on the first activation only as well, so the caption prefix is added once.
-        ' Without a focused row the first file is shown.
-        If AppState.MainForm.lstFiles.FocusedItem IsNot Nothing Then VScrollFile.Value = AppState.MainForm.lstFiles.FocusedItem.Index + 1
-        ' Called directly because setting Value to the value it already has does not raise
-        ' ValueChanged, and the shown name must still refresh.
-        VScrollFile_ValueChanged(VScrollFile, Nothing)
-        Select Case FormatOptions.Columns
-            Case 1, 2
-                Text = DialogHelper.GetText(StringTable.GetString(2100), StringTable.GetString(2119)) & StringTable.GetString(2146) & Text
-                'Give the default command button to the most bassic button on the form
-                Dim DummyAsix As Boolean = cmdOK.Focus()
-                If FormatOptions.Columns = 1 Then
-                    ' With this setting the dialog applies and closes as soon as it is shown.
-                    cmdOK_Click(cmdOK, New System.EventArgs())
-                End If
-        End Select
+            ' The rest runs on the first activation only as well, so the caption prefix is added once.
+            ' Without a focused row the first file is shown.
+            If AppState.MainForm.lstFiles.FocusedItem IsNot Nothing Then VScrollFile.Value = AppState.MainForm.lstFiles.FocusedItem.Index + 1
+            ' Called directly because setting Value to the value it already has does not raise
+            ' ValueChanged, and the shown name must still refresh.
+            VScrollFile_ValueChanged(VScrollFile, Nothing)
+            Select Case FormatOptions.Columns
+                Case 1, 2
+                    Text = DialogHelper.GetText(StringTable.GetString(2100), StringTable.GetString(2119)) & StringTable.GetString(2146) & Text
+                    'Give the default command button to the most bassic button on the form
+                    Dim DummyAsix As Boolean = cmdOK.Focus()
+                    If FormatOptions.Columns = 1 Then
+                        ' With this setting the dialog applies and closes as soon as it is shown.
+                        cmdOK_Click(cmdOK, New System.EventArgs())
+                    End If
+            End Select
         End If
     End Sub
     Private Sub frmMove_KeyUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp

@@ -3,7 +3,7 @@ Imports App
 
 
 Public Class frmNewNamesFromFile
-    Private strFormHelpfile As String = AppState.NameSuffix & "html/dlgnewnamesfromfile.htm"
+    Private strFormHelpfile As String = AppState.NameSuffix & ""
     Private strSeparator As String
     Private cboNewFileNames() As ComboBox
     Private lblNewFNopt() As Label

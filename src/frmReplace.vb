@@ -238,14 +238,14 @@ Public Class frmReplace
                 nudFrom.Value = nudTo.Value
                 nudTo.Value = decHelp
             End If
-        ' This runs on the first activation only, so the caption prefix is added once. When
-        ' Columns is 1, the dialog applies and closes itself without user input.
-        Select Case FormatOptions.Columns
-            Case 1, 2
-                Me.Text = DialogHelper.GetText(StringTable.GetString(2100), StringTable.GetString(2119)) & StringTable.GetString(2146) & Me.Text
-                cmdOK.Focus()
-                If FormatOptions.Columns = 1 Then cmdOK_Click(cmdOK, New System.EventArgs)
-        End Select
+            ' This runs on the first activation only, so the caption prefix is added once. When
+            ' Columns is 1, the dialog applies and closes itself without user input.
+            Select Case FormatOptions.Columns
+                Case 1, 2
+                    Me.Text = DialogHelper.GetText(StringTable.GetString(2100), StringTable.GetString(2119)) & StringTable.GetString(2146) & Me.Text
+                    cmdOK.Focus()
+                    If FormatOptions.Columns = 1 Then cmdOK_Click(cmdOK, New System.EventArgs)
+            End Select
         End If
     End Sub
 

@@ -3,7 +3,7 @@ Imports App
 Public Class frmTrim
     ' Класс формы для функции "Обрезка".
 #Region "Методы"
-    Private HelpFile As String = AppState.NameSuffix & "html/dlgtrim.htm"
+    Private HelpFile As String = AppState.NameSuffix & "HelpFiles.ini"
     Private bInit As Boolean = True
     Private Sub cmdApply_Click(
         ByVal Sender As Object,
@@ -96,16 +96,16 @@ Public Class frmTrim
             End If
             bInit = False
 
-        Select Case FormatOptions.Columns
-            Case 1, 2
-                Me.Text = DialogHelper.GetText(StringTable.GetString(2100), StringTable.GetString(2119)) & " | " & Me.Text
-                Dim Temp As Boolean = cmdOK.Focus()
-                ' With Columns = 1 the dialog applies the trim and closes without user input.
-                If FormatOptions.Columns = 1 Then
-                    cmdOK_Click(cmdOK, New System.EventArgs)
-                End If
+            Select Case FormatOptions.Columns
+                Case 1, 2
+                    Me.Text = DialogHelper.GetText(StringTable.GetString(2100), StringTable.GetString(2119)) & " | " & Me.Text
+                    Dim Temp As Boolean = cmdOK.Focus()
+                    ' With Columns = 1 the dialog applies the trim and closes without user input.
+                    If FormatOptions.Columns = 1 Then
+                        cmdOK_Click(cmdOK, New System.EventArgs)
+                    End If
 
-        End Select
+            End Select
         End If
 
     End Sub

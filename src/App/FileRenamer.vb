@@ -239,13 +239,14 @@ Namespace Global.App
                     Return Now
                 Case 3
                     Dim taken As Date
-                    If ParseExifDate(ExifValue(path, "DateTimeOriginal"), taken) Then Return taken
+                    If ExifTaken(item, taken) Then Return taken
             End Select
             Return IO.File.GetLastWriteTime(path)
         End Function
 
-        Private Function ParseExifDate(ByVal text As String, ByRef result As Date) As Boolean
-            Return Date.TryParseExact(text, "yyyy:MM:dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, result) OrElse Date.TryParse(text, result)
+        ''' <summary>The EXIF date taken of a row, as NameResolver writes it into column 6; False when the file has none.</summary>
+        Private Function ExifTaken(ByVal item As ListViewItem, ByRef taken As Date) As Boolean
+            Return Date.TryParseExact(NameResolver.Resolve(item.Index), "yyyy-MM-dd HH:mm:ss", Nothing, Globalization.DateTimeStyles.None, taken)
         End Function
 
         ''' <summary>A property of the file's EXIF data (clsEXIF), "" when it has none.</summary>
@@ -297,7 +298,7 @@ Namespace Global.App
                     Return SourceDate(item, 1).ToString(fmt)
                 Case "$XD2("
                     Dim taken As Date
-                    If ParseExifDate(ExifValue(FilePathOf(item), "DateTimeOriginal"), taken) Then Return taken.ToString(fmt)
+                    If ExifTaken(item, taken) Then Return taken.ToString(fmt)
                     Return ""
                 Case "$XG5("
                     value = ExifValue(FilePathOf(item), "GPSLatitude")
@@ -462,7 +463,7 @@ Namespace Global.App
         ''' latitude / longitude) or a code of the EXIFname / MP3TAGname lists. posOption 1 inserts
         ''' at pos, counted from the align side; 2 / 3 before / after each character selected in lst
         ''' (the first only when chkOnlyOnce is checked); 4 / 5 at the start / end. sep joins the text
-        ''' to the name (gstrINSERTCHAR_DEFAULT = a blank).
+        ''' to the name.
         ''' </summary>
         Public Sub subAddChangeCommand_2(ByVal posOption As Integer, ByVal spec As String, ByVal sep As String, ByVal pos As Integer, ByVal align As Integer, ByVal lst As ListBox, ByVal chkOnlyOnce As CheckBox)
             Dim chars As New List(Of String)
@@ -470,7 +471,6 @@ Namespace Global.App
             Dim isExif, isMp3 As Boolean
             Dim dateCode As String = Nothing
 
-            If sep = gstrINSERTCHAR_DEFAULT Then sep = " "
             If spec.Length >= 2 AndAlso spec.StartsWith("~") AndAlso spec.EndsWith("~") Then spec = spec.Substring(1, spec.Length - 2)
             For Each entry As Object In lst.SelectedItems
                 chars.Add(entry.ToString())
@@ -577,10 +577,7 @@ Namespace Global.App
             Select Case prefix
                 Case MyConsts.FUNCTION_FILE_NAME
                     If n = 1 Then Return SplitPath(item.SubItems(3).Text)
-                    If n = 2 Then
-                        Dim folder As String = item.SubItems(1).Text.TrimEnd("\"c, "/"c)
-                        Return folder.Substring(Math.Max(folder.LastIndexOf("\"c), folder.LastIndexOf("/"c)) + 1)
-                    End If
+                    If n = 2 Then Return IO.Path.GetFileName(ControlHelper.RemoveBackslash(item.SubItems(1).Text))
                 Case MyConsts.FUNCTION_FILE_DATE_TIME
                     If n >= 1 AndAlso n <= 12 Then Return SourceDate(item, If(n > 6, 0, 1)).ToString(DateParts((n - 1) Mod 6))
                 Case MyConsts.FUNCTION_DATE_TIME
@@ -599,7 +596,7 @@ Namespace Global.App
                     If n >= 1 AndAlso n <= 5 Then Return Mp3Value(path, Mp3Properties(n - 1))
                     If n = 6 Then
                         Dim taken As Date
-                        If ParseExifDate(ExifValue(path, "DateTimeOriginal"), taken) Then Return taken.ToString("yyyy-MM-dd")
+                        If ExifTaken(item, taken) Then Return taken.ToString("yyyy-MM-dd")
                     End If
             End Select
             Return ""
@@ -741,8 +738,8 @@ Namespace Global.App
                     Dim code As String = Strings.Left(entry, InStr(entry, separator) - 1)
                     If result.Contains(code) Then result = result.Replace(code, Mp3Value(FilePathOf(item), code))
                 End If
-                entry = DialogHelper.GetText(section, StringTable.GetString(11108) & n.ToString())
-                If n <= CaseKeys.Length AndAlso InStr(entry, separator) > 1 Then
+                entry = If(n <= CaseKeys.Length, DialogHelper.GetText(section, StringTable.GetString(11108) & n.ToString()), "")
+                If InStr(entry, separator) > 1 Then
                     Dim code As String = Strings.Left(entry, InStr(entry, separator) - 1)
                     Dim mark As String = StringTable.GetString(2172) & code & StringTable.GetString(11145) & code & StringTable.GetString(8360)
                     If result.Contains(mark) Then

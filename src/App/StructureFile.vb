@@ -35,7 +35,6 @@ Namespace Global.App
                 Next
                 rootElement.AppendChild(document.CreateElement(XML_ROW)).InnerText = String.Join(valueSeparator, values)
             Next
-            Directory.CreateDirectory(System.IO.Path.GetDirectoryName(System.IO.Path.GetFullPath(path)))
             document.Save(path)
         End Sub
 
@@ -61,17 +60,15 @@ Namespace Global.App
 
         ''' <summary>
         ''' The separator of a delimited file: whichever of "|", Tab and "," its first line holds most
-        ''' often ("" when none, or when the file cannot be read).
+        ''' often ("" when none).
         ''' </summary>
         Public Function GetSeparator(ByVal path As String) As String
-            Dim firstLine As String = ""
+            Dim firstLine As String
             Dim best As String = ""
             Dim bestCount As Integer = 0
-            If File.Exists(path) Then
-                Using reader As New StreamReader(path, True)
-                    firstLine = reader.ReadLine()
-                End Using
-            End If
+            Using reader As New StreamReader(path, True)
+                firstLine = reader.ReadLine()
+            End Using
             If firstLine Is Nothing Then Return ""
             For Each candidate As String In New String() {"|", vbTab, ","}
                 Dim count As Integer = firstLine.Split(candidate(0)).Length - 1
