@@ -30,7 +30,6 @@ Public Class frmGetPos
     End Function
 
     Private Sub SetValue(ByVal nud As NumericUpDown, ByVal value As Integer)
-        If nud Is Nothing Then Exit Sub
         nud.Value = Math.Max(nud.Minimum, Math.Min(nud.Maximum, CDec(value)))
     End Sub
 
@@ -66,17 +65,17 @@ Public Class frmGetPos
         Dim item As ListViewItem = AppState.MainForm.lstFiles.FocusedItem
 
         DialogHelper.TranslateForm(Me, "")
-        If item Is Nothing AndAlso AppState.MainForm.lstFiles.Items.Count > 0 Then item = AppState.MainForm.lstFiles.Items(0)
-        If item IsNot Nothing Then txtName.Text = FileRenamer.SplitPath(item.SubItems(3).Text)
+        If item Is Nothing Then item = AppState.MainForm.lstFiles.Items(0)
+        txtName.Text = FileRenamer.SplitPath(item.SubItems(3).Text)
 
         ' Start with the pick the caller's boxes hold.
         Select Case PickMode()
             Case 1
-                If nudPos IsNot Nothing Then txtName.Select(Math.Max(0, CInt(nudPos.Value) - 1), 1)
+                txtName.Select(Math.Max(0, CInt(nudPos.Value) - 1), 1)
             Case 2
-                If nudPos IsNot Nothing Then txtName.Select(Math.Max(0, txtName.TextLength - CInt(nudPos.Value)), 1)
+                txtName.Select(Math.Max(0, txtName.TextLength - CInt(nudPos.Value)), 1)
             Case 3
-                If nudFrom IsNot Nothing AndAlso nudTo IsNot Nothing Then txtName.Select(Math.Max(0, CInt(nudFrom.Value) - 1), Math.Max(1, CInt(nudTo.Value - nudFrom.Value) + 1))
+                txtName.Select(Math.Max(0, CInt(nudFrom.Value) - 1), CInt(nudTo.Value - nudFrom.Value) + 1)
         End Select
     End Sub
 

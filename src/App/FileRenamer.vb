@@ -118,11 +118,6 @@ Namespace Global.App
             ChangeFullNames(Function(item, index, fullName) change(item, index, SplitPath(fullName)) & GetFileExtension(fullName, True))
         End Sub
 
-        ''' <summary>Folder (column 1, which ends in a separator) and name on disk (column 2).</summary>
-        Private Function FilePathOf(ByVal item As ListViewItem) As String
-            Return item.SubItems(1).Text & item.SubItems(2).Text
-        End Function
-
 #End Region
 
 #Region "Text pieces"
@@ -132,7 +127,7 @@ Namespace Global.App
         ''' right (align 1); sep goes between text and name on each side where they meet.
         ''' </summary>
         Private Function InsertAt(ByVal name As String, ByVal text As String, ByVal sep As String, ByVal pos As Integer, ByVal align As Integer) As String
-            Dim at As Integer = Math.Max(0, Math.Min(pos, name.Length))
+            Dim at As Integer = Math.Min(pos, name.Length)
             If align = 1 Then at = name.Length - at
             Dim head As String = name.Substring(0, at)
             Dim tail As String = name.Substring(at)
@@ -231,7 +226,7 @@ Namespace Global.App
         ''' when the file has none).
         ''' </summary>
         Private Function SourceDate(ByVal item As ListViewItem, ByVal source As Integer) As Date
-            Dim path As String = FilePathOf(item)
+            Dim path As String = item.Name
             Select Case source
                 Case 0
                     Return IO.File.GetCreationTime(path)
@@ -275,19 +270,6 @@ Namespace Global.App
         End Function
 
         ''' <summary>
-        ''' The codes of an EXIFname / MP3TAGname list of the language file (g_strAdvanced, entries
-        ''' 1-99 = "code:caption"); a code is the property name of clsEXIF / clsMP3Infos.
-        ''' </summary>
-        Private Function TagCodes(ByVal listName As String) As List(Of String)
-            Dim codes As New List(Of String)
-            For n As Integer = 1 To 99
-                Dim entry As String = DialogHelper.GetText(g_strAdvanced, listName & n.ToString())
-                If InStr(entry, ":") > 1 Then codes.Add(Strings.Left(entry, InStr(entry, ":") - 1))
-            Next
-            Return codes
-        End Function
-
-        ''' <summary>
         ''' A date source of frmInsert ("$D" file date, "$XD2" EXIF taken, "$XG5"/"$XG7" GPS latitude
         ''' / longitude) in format fmt.
         ''' </summary>
@@ -301,9 +283,9 @@ Namespace Global.App
                     If ExifTaken(item, taken) Then Return taken.ToString(fmt)
                     Return ""
                 Case "$XG5("
-                    value = ExifValue(FilePathOf(item), "GPSLatitude")
+                    value = ExifValue(item.Name, "GPSLatitude")
                 Case Else
-                    value = ExifValue(FilePathOf(item), "GPSLongitude")
+                    value = ExifValue(item.Name, "GPSLongitude")
             End Select
             Dim number As Double
             If fmt <> "" AndAlso Double.TryParse(value, number) Then Return number.ToString(fmt)
@@ -397,13 +379,13 @@ Namespace Global.App
 
         ''' <summary>
         ''' frmULCase. command is a case code (one of CaseKeys) wrapped by frmULCase for the name, the
-        ''' extension or both; a bare code changes the name.
+        ''' extension or both.
         ''' </summary>
         Public Sub AddCommand(ByVal command As String)
             For Each key As Integer In CaseKeys
                 Dim caseKey As Integer = key
                 Dim code As String = StringTable.GetString(caseKey)
-                Dim forName As Boolean = command = code OrElse command = "AddField(" & code & StringTable.GetString(33883) & code & StringTable.GetString(33902)
+                Dim forName As Boolean = command = "AddField(" & code & StringTable.GetString(33883) & code & StringTable.GetString(33902)
                 Dim forExtension As Boolean = command = StringTable.GetString(33917) & code & StringTable.GetString(33932) & code & StringTable.GetString(8360)
                 If command = "AddField(" & code & StringTable.GetString(33883) & code & StringTable.GetString(33951) & code & StringTable.GetString(33932) & code & StringTable.GetString(8360) Then
                     forName = True
@@ -425,7 +407,7 @@ Namespace Global.App
         ''' <summary>frmPrefixSuffix. names is "prefix|suffix|".</summary>
         Public Sub ValidateTextboxes(ByVal names As String)
             Dim parts() As String = names.Split("|"c)
-            ChangeNames(Function(item, index, name) parts(0) & name & If(parts.Length > 1, parts(1), ""))
+            ChangeNames(Function(item, index, name) parts(0) & name & parts(1))
         End Sub
 
         ''' <summary>
@@ -439,7 +421,7 @@ Namespace Global.App
             ChangeNames(Function(item, index, name)
                             Select Case fromType
                                 Case 1
-                                    If search <> "" Then Return name.Replace(search, replacement)
+                                    Return name.Replace(search, replacement)
                                 Case 2
                                     Select Case posMode
                                         Case 1 : Return ReplaceRange(name, 1, firstN, replacement)
@@ -471,7 +453,7 @@ Namespace Global.App
             Dim isExif, isMp3 As Boolean
             Dim dateCode As String = Nothing
 
-            If spec.Length >= 2 AndAlso spec.StartsWith("~") AndAlso spec.EndsWith("~") Then spec = spec.Substring(1, spec.Length - 2)
+            spec = spec.Substring(1, spec.Length - 2)
             For Each entry As Object In lst.SelectedItems
                 chars.Add(entry.ToString())
             Next
@@ -479,8 +461,8 @@ Namespace Global.App
                 If spec.StartsWith(code) AndAlso spec.EndsWith(")") Then dateCode = code
             Next
             If dateCode Is Nothing AndAlso spec <> "%@&0%" Then
-                isExif = TagCodes("EXIFname").Contains(spec)
-                isMp3 = Not isExif AndAlso TagCodes("MP3TAGname").Contains(spec)
+                isExif = AppState.InsertForm.cmbEXIF.Items.Cast(Of clsListWithItemData)().Any(Function(tag) tag.ItemTag = spec)
+                isMp3 = Not isExif AndAlso AppState.InsertForm.cmbMP3Tag.Items.Cast(Of clsListWithItemData)().Any(Function(tag) tag.ItemTag = spec)
                 If Not (isExif OrElse isMp3) Then spec = spec.Replace(StringTable.GetString(13271), " ")
             End If
             ChangeNames(Function(item, index, name)
@@ -490,9 +472,9 @@ Namespace Global.App
                             ElseIf dateCode IsNot Nothing Then
                                 text = SourceText(item, dateCode, spec.Substring(dateCode.Length, spec.Length - dateCode.Length - 1))
                             ElseIf isExif Then
-                                text = ExifValue(FilePathOf(item), spec)
+                                text = ExifValue(item.Name, spec)
                             ElseIf isMp3 Then
-                                text = Mp3Value(FilePathOf(item), spec)
+                                text = Mp3Value(item.Name, spec)
                             End If
                             Select Case posOption
                                 Case 1 : Return InsertAt(name, text, sep, pos, align)
@@ -573,7 +555,7 @@ Namespace Global.App
         ''' 6 EXIF date taken (yyyy-MM-dd).
         ''' </summary>
         Private Function ElementValue(ByVal prefix As String, ByVal n As Integer, ByVal item As ListViewItem) As String
-            Dim path As String = FilePathOf(item)
+            Dim path As String = item.Name
             Select Case prefix
                 Case MyConsts.FUNCTION_FILE_NAME
                     If n = 1 Then Return SplitPath(item.SubItems(3).Text)
@@ -665,12 +647,10 @@ Namespace Global.App
         Public Function GetFileName(ByVal row As Integer, ByVal nameStructure As String) As String
             Dim items As List(Of ListViewItem) = ScopeItems()
             Dim elements As List(Of Tuple(Of String, String, Integer)) = StructureElements()
-            Dim item As ListViewItem
+            Dim item As ListViewItem = AppState.MainForm.lstFiles.Items(row)
             Dim counter As Integer = 0
             Dim duplicate As Integer = 0
 
-            If row < 0 OrElse row >= AppState.MainForm.lstFiles.Items.Count Then Return ""
-            item = AppState.MainForm.lstFiles.Items(row)
             ' A row outside the scope counts as if it followed the scope rows above it.
             Do While counter < items.Count AndAlso items(counter).Index < row
                 counter += 1
@@ -736,7 +716,7 @@ Namespace Global.App
                 Dim entry As String = DialogHelper.GetText(section, StringTable.GetString(6769) & n.ToString())
                 If InStr(entry, separator) > 1 Then
                     Dim code As String = Strings.Left(entry, InStr(entry, separator) - 1)
-                    If result.Contains(code) Then result = result.Replace(code, Mp3Value(FilePathOf(item), code))
+                    If result.Contains(code) Then result = result.Replace(code, Mp3Value(item.Name, code))
                 End If
                 entry = If(n <= CaseKeys.Length, DialogHelper.GetText(section, StringTable.GetString(11108) & n.ToString()), "")
                 If InStr(entry, separator) > 1 Then
