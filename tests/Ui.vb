@@ -118,7 +118,7 @@ Public Module Ui
 
     Private _seen As New Dictionary(Of Form, Date)
     Private _busy As New HashSet(Of Form)
-    Private _raised As New HashSet(Of Form)
+    Private _active As New HashSet(Of Form)
 
     ''' <summary>
     ''' Answers each modal dialog once the window manager has activated it (so its Activated
@@ -129,13 +129,16 @@ Public Module Ui
         Dim open = Application.OpenForms.Cast(Of Form)().ToList()
         For Each f In _seen.Keys.Except(open).ToList()
             _seen.Remove(f)
-            _raised.Remove(f)
+            _active.Remove(f)
         Next
         For Each f As Form In open
             If Not f.Visible OrElse Not f.Modal OrElse _busy.Contains(f) Then Continue For
             If Not _seen.ContainsKey(f) Then _seen(f) = Now
-            Dim inactive = Form.ActiveForm IsNot f
-            If inactive Then
+            If Form.ActiveForm Is f Then
+                ' Mono reports the form active a moment before it raises Activated: answer from the next tick.
+                If _active.Add(f) Then Continue For
+            Else
+                _active.Remove(f)
                 ' Not activated by the window manager within a second: click into it, as a user would.
                 If (Now - _seen(f)).TotalSeconds > 1 Then f.Activate()
                 If (Now - _seen(f)).TotalSeconds < 3 Then Continue For
@@ -144,8 +147,6 @@ Public Module Ui
             Dim dialog = f
             _host.BeginInvoke(New MethodInvoker(Sub()
                                                     Try
-                                                        ' Still not active: its Activated handlers run once, as on a desktop.
-                                                        If inactive AndAlso _raised.Add(dialog) Then Raise(dialog, "OnActivated", EventArgs.Empty)
                                                         AnswerDialog(dialog)
                                                     Finally
                                                         _busy.Remove(dialog)
