@@ -448,7 +448,6 @@ Namespace Global.App
         ''' </summary>
         Friend Function FlattenItems(ByVal items() As Object) As List(Of Object)
             Dim colItems As New List(Of Object)
-            If items Is Nothing Then Return colItems
             For Each objItem As Object In items
                 If TypeOf objItem Is Array Then
                     Dim objInner(DirectCast(objItem, Array).Length - 1) As Object
