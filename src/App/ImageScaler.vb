@@ -8,7 +8,7 @@ Namespace Global.App
     Friend Module ImageScaler
         ''' <summary>
         ''' Returns a new 24-bit copy of img that fits into maxWidth x maxHeight pixels with its
-        ''' aspect ratio kept (the one caller passes keepAspectRatio True); a smaller image keeps
+        ''' aspect ratio kept (both callers pass keepAspectRatio True); a smaller image keeps
         ''' its size. The size of the copy comes back in width and height. img is left to the caller.
         ''' </summary>
         Friend Function resizePicAndMemStream(ByVal img As Image, ByVal maxWidth As Integer, ByVal maxHeight As Integer, ByRef width As Integer, ByRef height As Integer, ByVal keepAspectRatio As Boolean) As Image

@@ -51,10 +51,7 @@ Namespace Global.App
             If valueSeparator = "" Then valueSeparator = document.DocumentElement.GetAttribute(XML_SEPARATOR)
             For Each row As XmlNode In document.DocumentElement.SelectNodes(XML_ROW)
                 Dim values() As String = If(valueSeparator = "", New String() {row.InnerText}, row.InnerText.Split(New String() {valueSeparator}, StringSplitOptions.None))
-                Dim item As ListViewItem = lv.Items.Add(values(0))
-                For i As Integer = 1 To values.Length - 1
-                    item.SubItems.Add(values(i))
-                Next
+                lv.Items.Add(New ListViewItem(values))
             Next
         End Sub
 
@@ -98,11 +95,7 @@ Namespace Global.App
                     parser.HasFieldsEnclosedInQuotes = True
                 End If
                 Do Until parser.EndOfData
-                    Dim fields() As String = parser.ReadFields()
-                    Dim item As ListViewItem = lv.Items.Add(fields(0))
-                    For i As Integer = 1 To fields.Length - 1
-                        item.SubItems.Add(fields(i))
-                    Next
+                    lv.Items.Add(New ListViewItem(parser.ReadFields()))
                 Loop
             End Using
         End Sub
