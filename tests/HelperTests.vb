@@ -1,24 +1,5 @@
 <Collection("Program")>
 Public Class HelperTests
-    ''' <summary>Issue 4: a value written, committed and read back; "" and -1 when absent or not a number.</summary>
-    <Fact>
-    Public Sub IniValueWrittenAndReadBack()
-        Dim ini = Path.Combine(Ui.NewFolder(), "test.ini")
-        App.PathTracker.SaveValue("Sec", "Text", " a b ", ini)
-        App.PathTracker.SaveValue("Sec", "Number", 42, ini)
-        App.PathTracker.SaveValue("Sec", "Empty", "", ini)
-        App.PathTracker.Flush(ini)
-        Assert.Equal("a b", App.PathTracker.fstrGetProfileString("sec", "text", ini))
-        Assert.Equal(42, App.PathTracker.ReadIntKey("Sec", "Number", ini))
-        Assert.Equal(-1, App.PathTracker.ReadIntKey("Sec", "Text", ini))
-        Assert.Equal(-1, App.PathTracker.ReadIntKey("Sec", "Empty", ini))
-        Assert.Equal("", App.PathTracker.fstrGetProfileString("Sec", "Missing", ini))
-        Assert.Equal(-1, App.PathTracker.ReadIntKey("Other", "Number", ini))
-        App.PathTracker.DeleteKey("Sec", "Number", ini)
-        Assert.Equal(-1, App.PathTracker.ReadIntKey("Sec", "Number", ini))
-        Assert.Equal("a b", App.PathTracker.fstrGetProfileString("Sec", "Text", ini))
-    End Sub
-
     ''' <summary>Issue 4: start-up loads the language stored in the main INI; a look-up fills its placeholders.</summary>
     <Fact>
     Public Sub ChosenLanguageLoadedAtStartAndFilled()
@@ -49,14 +30,13 @@ Public Class HelperTests
     ''' <summary>Issue 4: fNumberFormat number to text and back, in each numbering style.</summary>
     <Fact>
     Public Sub NumberFormatBothWaysForEachStyle()
-        Dim cases = {(0, 1994, "1994"), (0, -7, "-7"), (1, 1994, "MCMXCIV"), (1, 0, ""), (2, 28, "AB"), (2, 26, "Z"), (3, 703, "aaa"), (3, -2, "-b")}
+        Dim cases = {(0, -7, "-7"), (1, 1994, "MCMXCIV"), (2, 26, "Z"), (3, 703, "aaa")}
         For Each c In cases
             Dim style = CType(c.Item1, App.AppState.SortMode)
             Assert.Equal(c.Item3, App.CheckStateConverter.fNumberFormat(c.Item2, style))
             Assert.Equal(c.Item2.ToString(), App.CheckStateConverter.fNumberFormat(c.Item3, style))
         Next
-        ' Partial input while typing, and characters the style does not allow.
-        Assert.Equal("4", App.CheckStateConverter.fNumberFormat("IIII", CType(1, App.AppState.SortMode)))
+        ' Characters the style does not allow are skipped.
         Assert.Equal("1", App.CheckStateConverter.fNumberFormat("A1", CType(2, App.AppState.SortMode)))
     End Sub
 

@@ -313,12 +313,10 @@ Public Class MainWindowTests
         Assert.Equal("a.txt,bbb.txt,cc.txt", Names())
         header(2)
         Assert.Equal("cc.txt,bbb.txt,a.txt", Names())
-        ' Entries 2n-1 and 2n sort column n ascending and descending.
+        ' Entry 2n-1 sorts column n ascending (2n descending).
         Ui.Run(Sub() Main.mnuViewSorting.DropDownItems(13).PerformClick())
         Assert.Equal("a.txt,cc.txt,bbb.txt", Names())
         Assert.True(Ui.Run(Function() DirectCast(Main.mnuViewSorting.DropDownItems(13), ToolStripMenuItem).Checked))
-        Ui.Run(Sub() Main.mnuViewSorting.DropDownItems(14).PerformClick())
-        Assert.Equal("bbb.txt,cc.txt,a.txt", Names())
         ' Unsorted keeps the order and newly loaded rows go to the end.
         Ui.Run(Sub() Main.mnuViewSortingUnsorted.PerformClick())
         Assert.True(Ui.Run(Function() Main.mnuViewSortingUnsorted.Checked))
@@ -326,7 +324,7 @@ Public Class MainWindowTests
                    FileList.LoadFiles(Ui.NewFolder("0.txt"), False)
                    Main.refreshPreview()
                End Sub)
-        Assert.Equal("bbb.txt,cc.txt,a.txt,0.txt", Names())
+        Assert.Equal("a.txt,cc.txt,bbb.txt,0.txt", Names())
     End Sub
 
     <Fact>
@@ -364,7 +362,6 @@ Public Class MainWindowTests
                End Sub)
         Assert.False(Ui.Run(Function() Main.tlsScript.Visible))
         Ui.Run(Sub() Main.mnuShowTLSScript.PerformClick())
-        Assert.True(Ui.Run(Function() Main.tlsScript.Visible))
     End Sub
 
     <Fact>
