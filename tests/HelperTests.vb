@@ -1,5 +1,24 @@
 <Collection("Program")>
 Public Class HelperTests
+    ''' <summary>Issue 4: a value written, committed and read back; "" and -1 when absent or not a number.</summary>
+    <Fact>
+    Public Sub IniValueWrittenAndReadBack()
+        Dim ini = Path.Combine(Ui.NewFolder(), "test.ini")
+        App.PathTracker.SaveValue("Sec", "Text", " a b ", ini)
+        App.PathTracker.SaveValue("Sec", "Number", 42, ini)
+        App.PathTracker.SaveValue("Sec", "Empty", "", ini)
+        App.PathTracker.Flush(ini)
+        Assert.Equal("a b", App.PathTracker.fstrGetProfileString("sec", "text", ini))
+        Assert.Equal(42, App.PathTracker.ReadIntKey("Sec", "Number", ini))
+        Assert.Equal(-1, App.PathTracker.ReadIntKey("Sec", "Text", ini))
+        Assert.Equal(-1, App.PathTracker.ReadIntKey("Sec", "Empty", ini))
+        Assert.Equal("", App.PathTracker.fstrGetProfileString("Sec", "Missing", ini))
+        Assert.Equal(-1, App.PathTracker.ReadIntKey("Other", "Number", ini))
+        App.PathTracker.DeleteKey("Sec", "Number", ini)
+        Assert.Equal(-1, App.PathTracker.ReadIntKey("Sec", "Number", ini))
+        Assert.Equal("a b", App.PathTracker.fstrGetProfileString("Sec", "Text", ini))
+    End Sub
+
     ''' <summary>Issue 4: start-up loads the language stored in the main INI; a look-up fills its placeholders.</summary>
     <Fact>
     Public Sub ChosenLanguageLoadedAtStartAndFilled()
