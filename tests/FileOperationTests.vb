@@ -244,7 +244,7 @@ Public Class FileOperationTests
         Ui.Run(Sub() AppState.MainForm.mnuFileAttributes_Click(AppState.MainForm.mnuFileAttributes, EventArgs.Empty))
         Assert.Equal(fixedDate.AddDays(1), File.GetLastWriteTime(file1))
         Assert.False(File.GetAttributes(file1).HasFlag(FileAttributes.ReadOnly))
-        Assert.Equal(CStr(fixedDate.AddDays(1)), Ui.Column(5)(0))
+        Assert.Equal(Format(fixedDate.AddDays(1), "yyyy-MM-dd HH:mm:ss"), Ui.Column(5)(0))
     End Sub
 
     <Fact>

@@ -53,8 +53,8 @@ Namespace Global.App
                     If ro <> 3 Then SetAttributes(info, ro, hidden, archive)
 
                     info.Refresh()
-                    item.SubItems(4).Text = CStr(info.CreationTime)
-                    item.SubItems(5).Text = CStr(info.LastWriteTime)
+                    item.SubItems(4).Text = Format(info.CreationTime, "yyyy-MM-dd HH:mm:ss")
+                    item.SubItems(5).Text = Format(info.LastWriteTime, "yyyy-MM-dd HH:mm:ss")
                 Catch ex As Exception
                     errors.Add(filePath & vbTab & ex.Message)
                 End Try
