@@ -64,7 +64,10 @@ Public Class DialogsTests
     Public Sub PreviewShowsFocusedFileAndKeepsZoom()
         Dim dir = Ui.NewFolder()
         For Each size In {"40x30", "24x16"}
-            Process.Start("convert", "-size " & size & " xc:red " & Path.Combine(dir, size & ".png")).WaitForExit()
+            Dim wh = size.Split("x"c)
+            Using bmp As New Bitmap(CInt(wh(0)), CInt(wh(1)))
+                bmp.Save(Path.Combine(dir, size & ".png"), Imaging.ImageFormat.Png)
+            End Using
         Next
         Ui.LoadIntoList(dir)
         Dim m = App.AppState.MainForm
