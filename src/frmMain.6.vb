@@ -316,6 +316,25 @@ Partial Public NotInheritable Class frmMain
 
         Me.Text = AppHost.AssemblyInfo.Info.ProductName & StringTable.GetString(2097) & AppState.NamePrefix
 
+        'resize
+        objGraphics = Me.CreateGraphics
+        ' Finally disposes the Graphics object even if measuring fails. For example, items
+        ' measuring 96.7 and 120.3 pixels give a width of 120 + 40 = 160.
+        Try
+            'calculate the width required to hold the largest item
+            MaxExtent = 0
+            For Each varItem In Me.tlsMain_lstApplyTo.Items
+                MaxExtent = Math.Max(CInt(Math.Truncate(objGraphics.MeasureString(varItem.ToString, Me.tlsMain_lstApplyTo.Font).Width)), MaxExtent)
+            Next varItem
+
+            'and set the combo width to this value (plus a little margin)
+            Me.tlsMain_lstApplyTo.Width = MaxExtent + 40
+
+        Finally
+            'destroy the Graphics object
+            If Not (objGraphics Is Nothing) Then CType(objGraphics, IDisposable).Dispose()
+        End Try
+
         If SessionState.ProcessedCount = -1 Then
             'enterprise show our notices:
             Dim sExpiryDate As String = PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(22011) _
@@ -410,25 +429,6 @@ Partial Public NotInheritable Class frmMain
             End If
         Else
             Me.Show()
-
-            'resize
-            objGraphics = Me.CreateGraphics
-            ' Finally disposes the Graphics object even if measuring fails. For example, items
-            ' measuring 96.7 and 120.3 pixels give a width of 120 + 40 = 160.
-            Try
-                'calculate the width required to hold the largest item
-                MaxExtent = 0
-                For Each varItem In Me.tlsMain_lstApplyTo.Items
-                    MaxExtent = Math.Max(CInt(Math.Truncate(objGraphics.MeasureString(varItem.ToString, Me.tlsMain_lstApplyTo.Font).Width)), MaxExtent)
-                Next varItem
-
-                'and set the combo width to this value (plus a little margin)
-                Me.tlsMain_lstApplyTo.Width = MaxExtent + 40
-
-            Finally
-                'destroy the Graphics object
-                If Not (objGraphics Is Nothing) Then CType(objGraphics, IDisposable).Dispose()
-            End Try
 
             'Check to see if we need to show splash
             FormState = PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21556), AppState.SearchPattern)

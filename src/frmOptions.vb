@@ -136,8 +136,8 @@ Public NotInheritable Class frmOptions
     End Sub
 
     Private Sub cmdReset_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdReset.Click
-        picColor_0.BackColor = System.Drawing.ColorTranslator.FromOle(-2147483633)
-        picColor_1.BackColor = System.Drawing.ColorTranslator.FromOle(-2147483630)
+        picColor_0.BackColor = System.Drawing.SystemColors.Control
+        picColor_1.BackColor = System.Drawing.SystemColors.ControlText
         ' The font style is not reset, so a bold style stays bold after Reset.
         fontNewDialogSize = 9
         fontNewDialog = "Arial"

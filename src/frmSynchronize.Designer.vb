@@ -558,7 +558,6 @@ Me.actionNo.Visible = False
 '
 Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
 Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-Me.AutoSize = True
 Me.CancelButton = Me.cmdCancel
 Me.ClientSize = New System.Drawing.Size(704, 353)
 Me.Controls.Add(Me.panBottom)

@@ -74,25 +74,31 @@ Public Class FileOperationTests
     End Sub
 
     <Fact>
-    Public Sub LoggedRenameShowsInHistoryAndTheTrialRefusesItsUndo()
+    Public Sub LoggedRenamesShowInHistoryNewestFirstAndTheTrialRefusesTheirUndo()
         Dim log = AppState.FolderPath & "History.txt"
         File.Delete(log)
-        Dim dir = Ui.NewFolder("a.txt")
+        Dim dir = Ui.NewFolder("a.txt", "b.txt")
         Ui.LoadIntoList(dir)
         Dim keep = AppState.KeepExtension
         Try
             AppState.KeepExtension = True
             SetNewNames("a1.txt")
             Click(AppState.MainForm.mnuTakeChanges1)
+            ' The timestamp has seconds: the second rename is logged a second later.
+            Threading.Thread.Sleep(1000)
+            SetNewNames("a1.txt", "b1.txt")
+            Click(AppState.MainForm.mnuTakeChanges1)
         Finally
             AppState.KeepExtension = keep
         End Try
         Assert.Equal(4, File.ReadAllLines(log)(0).Split(ControlChars.Tab).Length)
 
+        Dim rows As String() = Nothing
         Dim row As String() = Nothing
         Dim black As Boolean
         Ui.OnDialog(Of frmHistory)(Sub(d)
-                                       Dim item = d.lstFiles.Items(0)
+                                       rows = d.lstFiles.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(2).Text & " " & IsDate(i.Text)).ToArray()
+                                       Dim item = d.lstFiles.Items(1)
                                        row = {item.SubItems(2).Text, item.SubItems(3).Text}
                                        black = item.ForeColor = Color.Black
                                        ' Select the row as a click does, then undo (refused in the trial) and clear the log.
@@ -103,6 +109,7 @@ Public Class FileOperationTests
                                        d.cmdClose.PerformClick()
                                    End Sub)
         Click(AppState.MainForm.mnuHistory)
+        Assert.Equal({"b.txt True", "a.txt True"}, rows)
         Assert.Equal({"a.txt", "a1.txt"}, row)
         Assert.True(black)
         Assert.True(File.Exists(Path.Combine(dir, "a1.txt")))

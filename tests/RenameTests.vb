@@ -132,6 +132,18 @@ Public Class RenameTests
     End Sub
 
     <Fact>
+    Public Sub ApplyToBoxOnTheToolbarLimitsARenameToTheSelectedRows()
+        ' The user clicks the apply-to box where it shows on the toolbar, picks "selected" and renames from the toolbar.
+        Assert.Equal({"P-a.txt", "b.txt", "P-c.txt"}, Open(Of frmPrefixSuffix)({"a.txt", "b.txt", "c.txt"}, 0, {0, 2},
+            Sub(m)
+                Dim box = m.tlsMain_lstApplyTo.Bounds
+                DirectCast(m.tlsMain.GetItemAt(box.X + box.Width \ 2, box.Y + box.Height \ 2), ToolStripComboBox).SelectedIndex = 1
+                m.tlsMain_Rename05.PerformClick()
+            End Sub,
+            Sub(d) d.txtPrefix.Text = "P-"))
+    End Sub
+
+    <Fact>
     Public Sub ReplaceChangesTextThenRemovesARange()
         Open(Of frmReplace)({"abcabc.txt"}, 0, Nothing, Sub(m) m.mnuRename06_Click(m.mnuRename06, EventArgs.Empty),
             Sub(d)

@@ -47,10 +47,12 @@ Namespace Global.App
 
                     If AppState.KeepExtension Then
                         Try
-                            ' One line per rename: raw timestamp, folder, original name, new name.
-                            File.AppendAllText(AppState.FolderPath & "History.txt", _
-                                Now.ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & vbTab & folder & vbTab & oldName & vbTab & newName & Environment.NewLine, _
-                                System.Text.Encoding.Default)
+                            ' One line per rename: raw timestamp, folder, original name, new name,
+                            ' written as frmHistory writes and reads the file.
+                            Dim intFile As Integer = FreeFile()
+                            FileOpen(intFile, AppState.FolderPath & "History.txt", OpenMode.Append)
+                            PrintLine(intFile, Now.ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & vbTab & folder & vbTab & oldName & vbTab & newName)
+                            FileClose(intFile)
                         Catch ex As Exception
                             failed.Add(New String() {AppState.FolderPath & "History.txt", ex.Message})
                         End Try
