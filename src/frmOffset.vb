@@ -48,4 +48,8 @@ Public NotInheritable Class frmOffset
 		setOffset()
 	End Sub
 
+	Private Sub nudOffset_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles nudOffset_1.LostFocus, nudOffset_2.LostFocus, nudOffset_3.LostFocus, nudOffset_4.LostFocus, nudOffset_5.LostFocus, nudOffset_6.LostFocus
+		ControlHelper.ValidateNumber(eventSender)
+	End Sub
+
 End Class

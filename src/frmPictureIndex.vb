@@ -480,6 +480,9 @@ Public Class frmPictureIndex
             ' Nothing
         End Try
     End Sub
+    Private Sub Number_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudPaperHeight.LostFocus, nudPaperWidth.LostFocus, nudPicsHorizontal.LostFocus, nudPicsVertical.LostFocus, nudMinDistanceX.LostFocus, nudMinDistanceY.LostFocus, nudMarginTop.LostFocus, nudMarginBottom.LostFocus, nudMarginLeft.LostFocus, nudMarginRight.LostFocus
+        ControlHelper.ValidateNumber(sender)
+    End Sub
     Private Sub PaperSize_Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nudPaperWidth.LostFocus, nudPaperHeight.LostFocus
         Try
             ' If the sizes still equal the selected format's page size, only an orientation check

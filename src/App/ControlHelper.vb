@@ -86,6 +86,15 @@ Namespace Global.App
         End Sub
 
         ''' <summary>
+        ''' Takes the number typed into a number box into its value, as the box does on Windows when
+        ''' it loses the focus. Mono's box can take a typed change for its own text update and then
+        ''' keeps the old value behind the typed text; its ValidateEditText reads the text.
+        ''' </summary>
+        Public Sub ValidateNumber(ByVal box As NumericUpDown)
+            GetType(UpDownBase).GetMethod("ValidateEditText", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(box, Nothing)
+        End Sub
+
+        ''' <summary>
         ''' Ties an option button to its inputs: entering one of the inputs checks the option.
         ''' </summary>
         Public Sub LinkOption(ByVal opt As RadioButton, ByVal ParamArray items() As Object)
