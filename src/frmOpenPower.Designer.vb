@@ -369,7 +369,6 @@ Partial Class frmOpenPower
         Me.lvwFiles.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lvwFiles.FullRowSelect = True
         Me.lvwFiles.HideSelection = False
-        Me.lvwFiles.LabelEdit = True
         Me.lvwFiles.Location = New System.Drawing.Point(4, 35)
         Me.lvwFiles.Margin = New System.Windows.Forms.Padding(2)
         Me.lvwFiles.Name = "lvwFiles"

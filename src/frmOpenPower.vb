@@ -699,7 +699,7 @@ Public NotInheritable Class frmOpenPower
 
     Private Sub lvwFiles_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvwFiles.Click
 
-        Dim strFiles As String = "**ListView1_Click**"
+        Dim strFiles As String = ""
         Dim intIncr As Integer
         If Me.lvwFiles.Items.Count > 0 Then
             Me.mbolSelectAll_MainListView = True

@@ -52,9 +52,14 @@ Public Class MainWindowTests
                                        endTag = d.Tag
                                        d.cmdClose.PerformClick()
                                    End Sub)
+        ' A fault in the start fails the test (without a handler Mono ends the UI thread's loop).
+        Dim fault As Threading.ThreadExceptionEventHandler = Sub(s, e) Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(e.Exception).Throw()
+        AddHandler Application.ThreadException, fault
         Dim read() As Boolean
         Try
             read = Ui.Run(Function()
+                              ' A new process starts with no column titles.
+                              Array.Clear(AppState.ColumnTitles, 0, AppState.ColumnTitles.Length)
                               Dim nextStart As New frmMain
                               AppState.MainForm = nextStart
                               nextStart.Show()
@@ -69,6 +74,7 @@ Public Class MainWindowTests
                        first.mnuViewDetails.PerformClick()
                    End Sub)
             Ui.ClearAnswers()
+            RemoveHandler Application.ThreadException, fault
         End Try
         Assert.Equal({True, True, True}, read)
         Assert.True(nag)

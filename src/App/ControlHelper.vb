@@ -178,7 +178,7 @@ Namespace Global.App
         ''' (DialogHelper.GetText fills its texts through it).
         ''' </summary>
         Public Function FormatText(ByVal template As String, ByVal ParamArray args() As Object) As String
-            Dim strResult As String = template
+            Dim strResult As String = If(template, "")
             ' Highest number first, so %1 does not eat the start of %10.
             For i As Integer = args.Length To 1 Step -1
                 strResult = strResult.Replace("%" & CStr(i), Convert.ToString(args(i - 1)))
