@@ -116,6 +116,7 @@ Public NotInheritable Class clsImageCombo
         Using iBrush As New Drawing.SolidBrush(iForeColor)
             e.Graphics.DrawString(iCustomItem.Text, iFont, iBrush, iRectangle, iFormat)
         End Using
+        iFormat.Dispose()
         MyBase.OnDrawItem(e)
         ' Applies the height worked out in OnMeasureItem.
         If iMaxDropDownHeight <> 0 Then DropDownHeight = iMaxDropDownHeight
