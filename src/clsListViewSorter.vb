@@ -42,14 +42,14 @@ Public NotInheritable Class clsListViewSorter
 		' ------------------------------------------------------
 		' Determine which SUBITEM should be used in comparision
 		' ------------------------------------------------------
-		strItemX = IIf(myItemX.SubItems.Count <= mintColumnNumber, "", myItemX.SubItems(mintColumnNumber).Text).ToString
-		strItemy = IIf(myItemY.SubItems.Count <= mintColumnNumber, "", myItemY.SubItems(mintColumnNumber).Text).ToString
+		strItemX = If(myItemX.SubItems.Count <= mintColumnNumber, "", myItemX.SubItems(mintColumnNumber).Text)
+		strItemy = If(myItemY.SubItems.Count <= mintColumnNumber, "", myItemY.SubItems(mintColumnNumber).Text)
 
 		If mSortOrder = SortOrder.Ascending Then							' If the order of sorting (managed by the Column Click function) 
 			' is 'Ascending' then the following runs.
 			If IsNumeric(strItemX) And IsNumeric(strItemy) Then
-				iItemX = Val(strItemX)
-				iItemY = Val(strItemy)
+				iItemX = CDbl(strItemX)
+				iItemY = CDbl(strItemy)
 				Return iItemX.CompareTo(iItemY)
 			ElseIf IsDate(strItemX) And IsDate(strItemy) Then
 				dItemX = DateTime.Parse(strItemX)
@@ -68,8 +68,8 @@ Public NotInheritable Class clsListViewSorter
 			If IsNumeric(strItemX) And IsNumeric(strItemy) Then
 				' Descending swaps the operands instead of negating the result, so 2 against 10
 				' returns 1.
-				iItemX = Val(strItemy)
-				iItemY = Val(strItemX)
+				iItemX = CDbl(strItemy)
+				iItemY = CDbl(strItemX)
 				Return iItemX.CompareTo(iItemY)
 			ElseIf IsDate(strItemX) And IsDate(strItemy) Then
 				dItemX = DateTime.Parse(strItemy)
