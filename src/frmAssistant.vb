@@ -121,7 +121,7 @@ Public NotInheritable Class frmAssistant
         cmbAction_SelectedIndexChanged(cmbAction, New System.EventArgs())
         ' make the form visible
         Me.Show()
-        cmdNext.Enabled = AppState.MainForm.mnuTakeChanges.Enabled
+        cmdNext.Enabled = intCurrentStep < 3 AndAlso AppState.MainForm.mnuTakeChanges.Enabled
         If cmdNext.Enabled Then cmdNext.Focus()
     End Sub
 

@@ -128,10 +128,15 @@ Public Class DialogsTests
                        a.cmdOK.PerformClick()
                    End Sub)
             Assert.Equal({"P-a.txt"}, Ui.Column(3))
+            ' Back, then the manual action: step 3 again, where Next stays off.
             Ui.Run(Sub()
                        a.cmdNext.PerformClick()
-                       Ui.Raise(a.lblTakeChanges, "OnClick", EventArgs.Empty)
+                       a.cmdBack.PerformClick()
+                       a.cmbAction.SelectedIndex = 13
+                       a.cmdOK.PerformClick()
                    End Sub)
+            Assert.Equal("3 False", Ui.Run(Function() a.intCurrentStep & " " & a.cmdNext.Enabled))
+            Ui.Run(Sub() Ui.Raise(a.lblTakeChanges, "OnClick", EventArgs.Empty))
             Assert.True(File.Exists(Path.Combine(dir, "P-a.txt")))
         Finally
             Ui.ClearAnswers()
