@@ -145,9 +145,9 @@ Public NotInheritable Class frmDateTimeFormat
 
 
     Private Sub frmDateTimeFormat_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
-        ' Runs on every activation, so the list is rebuilt and reselected from the parent each
-        ' time.
-        cmbType_SelectedIndexChanged(cmbType, New System.EventArgs())
+        ' Runs on every activation; unless a pattern is being added or edited, the list is
+        ' rebuilt and reselected from the parent each time.
+        If Not fraEdit.Visible Then cmbType_SelectedIndexChanged(cmbType, New System.EventArgs())
     End Sub
 
     Private Sub frmDateTimeFormat_Load(ByVal sender As Object, ByVal eventArgs As EventArgs) Handles MyBase.Load
