@@ -557,6 +557,7 @@ Public NotInheritable Class frmNameStructure
         panEdit.Visible = False
         panMain.Visible = True
         panMain.BringToFront()
+        lstStructures_Click(lstStructures, New EventArgs)
     End Sub
 
     Private Sub cmdEditElementRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdStructureRemove.Click

@@ -224,6 +224,10 @@ Public Class RenameTests
                 d.txtStructure.Text = "(Counter)01(/Counter)_(Name)"
                 Press(d, "cmdStructureOK")
                 Assert.Equal("01_a.txt", d.txtResult.Text)
+                ' A structure started and cancelled is not applied.
+                Press(d, "cmdStructureAdd")
+                d.txtStructure.Text = "(Name)x"
+                Press(d, "cmdStructureCancel")
             End Sub))
     End Sub
 
