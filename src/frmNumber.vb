@@ -105,6 +105,7 @@ Public NotInheritable Class frmNumber
         'Tag muss hinzugefügt werden, da es noch benötigt wird
         Dialog.Tag = StringTable.GetString(7557)
         Dim dr As System.Windows.Forms.DialogResult = Dialog.ShowDialog()
+        Dialog.Dispose()
         Dialog = Nothing
     End Sub
 
