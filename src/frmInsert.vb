@@ -183,6 +183,7 @@ Public Class frmInsert
         frmNew.Tag = "insert"
 
         rc = frmNew.ShowDialog()
+        frmNew.Dispose()
         frmNew = Nothing
 
     End Sub

@@ -200,6 +200,7 @@ Public Class frmReplace
             End Select
             ' show edit dialog
             .ShowDialog()
+            .Dispose()
         End With
         fGetPos = Nothing
 
