@@ -262,7 +262,7 @@ Partial Public Class frmMain
         Next i
     End Sub
 
-    Private Sub RefreshFileStates()
+    Private Sub LoadExifDates()
         Dim i As Integer = 0
         For i = CInt(0) To Me.lstFiles.Items.Count - 1
             ' Waits for _isBusy2 to clear, pumping messages meanwhile, before each item is

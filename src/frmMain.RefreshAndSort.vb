@@ -415,13 +415,13 @@ Partial Public NotInheritable Class frmMain
 #Region "Events Form and Controls"
 
     ''' <summary>
-    ''' This handles bgwEXIFDates and runs RefreshFileStates on the UI thread through Invoke. The
+    ''' This handles bgwEXIFDates and runs LoadExifDates on the UI thread through Invoke. The
     ''' worker thread only waits, and errors are ignored.
     ''' </summary>
-    Private Sub PreviewWorkerDoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgwEXIFDates.DoWork
+    Private Sub ExifWorkerDoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgwEXIFDates.DoWork
 
         Try
-            Dim m As Object = Me.Invoke(New PreviewCallback(AddressOf Me.RefreshFileStates))
+            Dim m As Object = Me.Invoke(New ExifCallback(AddressOf Me.LoadExifDates))
         Catch ex As Exception
         End Try
 
@@ -431,10 +431,10 @@ Partial Public NotInheritable Class frmMain
     ''' This handles bgwPreview and runs LoadPreviewImages on the UI thread through Invoke. The
     ''' worker thread only waits, and errors are ignored.
     ''' </summary>
-    Private Sub ExifWorkerDoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgwPreview.DoWork
+    Private Sub PreviewWorkerDoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgwPreview.DoWork
 
         Try
-            Dim m As Object = Me.Invoke(New ExifCallback(AddressOf Me.LoadPreviewImages))
+            Dim m As Object = Me.Invoke(New PreviewCallback(AddressOf Me.LoadPreviewImages))
         Catch ex As Exception
         End Try
 
