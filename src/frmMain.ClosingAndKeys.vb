@@ -139,7 +139,7 @@ Partial Public NotInheritable Class frmMain
 
             If lngCounter = vbYes Then
                 'stop recording
-                Call RunScript(mnuStopRecordScript, New System.EventArgs)
+                Call StopScriptRecording(mnuStopRecordScript, New System.EventArgs)
             End If
 
             'ask for saving changed names

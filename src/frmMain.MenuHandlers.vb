@@ -632,14 +632,14 @@ Partial Public NotInheritable Class frmMain
 
     End Sub
 
-    Private Sub ShowAboutScreen(ByVal e As Object, _
+    Private Sub StartScriptRecording(ByVal e As Object, _
                                            ByVal h As System.EventArgs) Handles mnuStartRecordScript.Click, tlsScript_StartRecord.Click
 
         FormatOptions.startRecordingScript()
 
     End Sub
 
-    Private Sub ShowScriptEditor(ByVal e As Object, _
+    Private Sub SelectAndRunScripts(ByVal e As Object, _
                                         ByVal h As System.EventArgs) Handles mnuStartRunScript.Click, tlsScript_StartRun.Click
 
         Dim objFormScript As frmScript = New frmScript
@@ -652,7 +652,7 @@ Partial Public NotInheritable Class frmMain
 
     End Sub
 
-    Private Sub RunScript(ByVal e As Object, _
+    Private Sub StopScriptRecording(ByVal e As Object, _
                                           ByVal h As System.EventArgs) Handles mnuStopRecordScript.Click, tlsScript_StopRecord.Click
 
         FormatOptions.stopRecordingScript()
