@@ -337,7 +337,7 @@ Partial Public NotInheritable Class frmMain
 
     End Sub
 
-    Private Sub RunScriptAction(ByVal e As Object, _
+    Private Sub OpenFromList(ByVal e As Object, _
                                       ByVal h As System.EventArgs) Handles mnuOpenFromList.Click
 
         FileList.loadFromList()
@@ -871,7 +871,7 @@ Partial Public NotInheritable Class frmMain
 
     End Sub
 
-    Private Sub DisableConfirmation(ByVal e As Object, _
+    Private Sub CancelRunningAction(ByVal e As Object, _
                                            ByVal h As System.EventArgs) Handles tlsLeft_CancelAction.Click
 
         AppState.SelectedIndex = 1
