@@ -88,7 +88,7 @@ Partial Public NotInheritable Class frmMain
         _pendingText = ""
     End Sub
 
-    Private Sub CopyFileName(ByVal e As Object, _
+    Private Sub CopyFullPath(ByVal e As Object, _
                                           ByVal h As System.EventArgs) Handles mnuContext_CopyLink.Click
 
         AppHost.Computer.Clipboard.Clear()
@@ -97,7 +97,7 @@ Partial Public NotInheritable Class frmMain
 
     End Sub
 
-    Private Sub CopyColumnTwoText(ByVal e As Object, _
+    Private Sub CopyOriginalName(ByVal e As Object, _
                                            ByVal h As System.EventArgs) Handles mnuContext_CopyName1.Click
 
         AppHost.Computer.Clipboard.Clear()
@@ -107,7 +107,7 @@ Partial Public NotInheritable Class frmMain
 
     End Sub
 
-    Private Sub CopyColumnThreeText(ByVal e As Object, _
+    Private Sub CopyNewName(ByVal e As Object, _
                                            ByVal h As System.EventArgs) Handles mnuContext_CopyName2.Click
 
         AppHost.Computer.Clipboard.Clear()
