@@ -600,7 +600,7 @@ Partial Public NotInheritable Class frmMain
     ''' By key-up, the arrow key has already moved the focus, so the details shown belong to the new
     ''' item.
     ''' </summary>
-    Private Sub HandleKeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles lstFiles.KeyUp
+    Private Sub HandleArrowKeyUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles lstFiles.KeyUp
 
         If eventArgs.KeyCode = Keys.Down Or eventArgs.KeyCode = Keys.Up Then
             Call UpdateSelectedFileInfo(Nothing, Nothing)
