@@ -675,8 +675,8 @@ Partial Public NotInheritable Class frmMain
                 OverItem = lstFiles.GetItemAt(0, MovetoY)
                 If OverItem Is Nothing Then Exit Sub
                 ' The marker is redrawn only when the hovered item changes.
-                If _pendingText = OverItem.Name Then Exit Sub
-                _pendingText = OverItem.Name
+                If _dropMarkerItemName = OverItem.Name Then Exit Sub
+                _dropMarkerItemName = OverItem.Name
 
                 'To avoid flicker, only set this if it has changed...
                 Dim tempbounds As Rectangle = OverItem.GetBounds(ItemBoundsPortion.Entire)

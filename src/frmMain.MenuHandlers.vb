@@ -85,7 +85,7 @@ Partial Public NotInheritable Class frmMain
         ' Cleared after every mouse-up in Details view, so a later release cannot move a stale
         ' item and the next drag draws its marker again.
         _currentItem = Nothing
-        _pendingText = ""
+        _dropMarkerItemName = ""
     End Sub
 
     Private Sub CopyFullPath(ByVal e As Object, _

@@ -40,6 +40,6 @@ Partial Public NotInheritable Class frmMain
     ''' <summary>
     ''' Name of the row the drop marker was last drawn at while dragging.
     ''' </summary>
-    Private _pendingText As String = ""
+    Private _dropMarkerItemName As String = ""
 #End Region
 End Class
