@@ -497,7 +497,7 @@ Partial Public NotInheritable Class frmMain
             refreshPreview()
         End If
         ' Resetting this flag lets a later second click on the same item begin another edit.
-        _isCancelled = False
+        _isEditingLabel = False
     End Sub
 
     ''' <summary>
@@ -612,7 +612,7 @@ Partial Public NotInheritable Class frmMain
 
         ' This keeps the index of the last left-clicked item between calls. A value of -1 means
         ' none.
-        Static _pendingTotal As Integer = -1
+        Static lastClickedIndex As Integer = -1
 
         If (eventArgs.Button = System.Windows.Forms.MouseButtons.Right _
             And Not IsNothing(lstFiles.FocusedItem)) Then
@@ -631,16 +631,16 @@ Partial Public NotInheritable Class frmMain
                 ' A second click on the already focused item begins an edit, but only in LargeIcon
                 ' view with a real sender. The flag blocks another edit until AfterLabelEdit
                 ' clears it.
-                If _pendingTotal = .FocusedItem.Index Then
+                If lastClickedIndex = .FocusedItem.Index Then
 
-                    If .View = View.LargeIcon And Not _isCancelled And Not IsNothing(eventSender) Then
-                        _isCancelled = True
+                    If .View = View.LargeIcon And Not _isEditingLabel And Not IsNothing(eventSender) Then
+                        _isEditingLabel = True
                         .FocusedItem.BeginEdit()
 
-                        _pendingTotal = -1
+                        lastClickedIndex = -1
                     End If
                 Else
-                    _pendingTotal = .FocusedItem.Index
+                    lastClickedIndex = .FocusedItem.Index
                 End If
 
             End With

@@ -11,7 +11,7 @@ Partial Public NotInheritable Class frmMain
     ''' start as False until code sets them.
     ''' </summary>
     Dim _isBusy As Boolean
-    Dim _isCancelled As Boolean
+    Dim _isEditingLabel As Boolean
     ''' <summary>
     ''' Unlike the two flags above, this one is Friend, so any type in the assembly can read or
     ''' change it.
