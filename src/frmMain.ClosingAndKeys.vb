@@ -26,7 +26,7 @@ Partial Public NotInheritable Class frmMain
         Dim lngColumnWidth As Integer                'width of one column
 
         ' While busy, the form closes with nothing saved and no questions asked.
-        If _isBusy = False Then
+        If _isLoading = False Then
 
             'save rename options
             strSection = StringTable.GetString(3309)

@@ -29,7 +29,7 @@ Partial Public NotInheritable Class frmMain
 
         ' While this flag is set, Resize events do not call resizeForm as the saved size and
         ' position are applied. It is cleared near the end, followed by one explicit resizeForm.
-        _isBusy = True
+        _isLoading = True
 
         _currentItem = Nothing
 
@@ -449,7 +449,7 @@ Partial Public NotInheritable Class frmMain
 
         ' The flag is cleared before the last resizeForm so that later Resize events are handled
         ' again.
-        _isBusy = False
+        _isLoading = False
 
         resizeForm()
 
@@ -460,7 +460,7 @@ Partial Public NotInheritable Class frmMain
     ''' </summary>
     Private Sub HandleResizeIfIdle(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles Me.Resize
 
-        If Not _isBusy Then resizeForm()
+        If Not _isLoading Then resizeForm()
 
     End Sub
 

@@ -10,7 +10,7 @@ Partial Public NotInheritable Class frmMain
     ''' Dim at class level makes these two flags Private, so only this class can see them. Both
     ''' start as False until code sets them.
     ''' </summary>
-    Dim _isBusy As Boolean
+    Dim _isLoading As Boolean
     Dim _isEditingLabel As Boolean
     ''' <summary>
     ''' Unlike the two flags above, this one is Friend, so any type in the assembly can read or
