@@ -819,23 +819,23 @@ Partial Public NotInheritable Class frmMain
                                      ByVal h As System.EventArgs)
 
         Dim MnuItm As System.Windows.Forms.ToolStripMenuItem
-        Dim intImageSize As Integer
+        Dim intColumn As Integer
 
         MnuItm = e
-        intImageSize = Replace(MnuItm.Name, StringTable.GetString(22338), "")
+        intColumn = Replace(MnuItm.Name, StringTable.GetString(22338), "")
 
         MnuItm.Checked = Not MnuItm.Checked
 
         If Not MnuItm.Checked Then
             ' A hidden column keeps its index, with width 0, so the sub-item positions used
             ' elsewhere stay the same.
-            lstFiles.Columns(intImageSize).Width = 0
+            lstFiles.Columns(intColumn).Width = 0
         Else
 
             ' A column shown again gets a fixed width, 150 for column 7 and 200 for all others;
             ' the width it had before hiding is not restored.
-            If intImageSize <> 7 Then lstFiles.Columns(intImageSize).Width = 200
-            If intImageSize = 7 Then lstFiles.Columns(intImageSize).Width = 150
+            If intColumn <> 7 Then lstFiles.Columns(intColumn).Width = 200
+            If intColumn = 7 Then lstFiles.Columns(intColumn).Width = 150
 
         End If
 
