@@ -555,7 +555,7 @@ Partial Public NotInheritable Class frmMain
         Dim intUB As Integer
         Dim intLB As Integer
         Dim intThis As Integer
-        Dim intImageslize As Integer
+        Dim intIconSize As Integer
 
         ' A Nothing sender means a call from code that reapplies the current setting without
         ' toggling it.
@@ -565,7 +565,7 @@ Partial Public NotInheritable Class frmMain
 
         ' 32 or 16 is appended to each button's resource name, after a separator, to pick the
         ' image of that size.
-        intImageslize = IIf(mnuShowLargeIcons.Checked, 32, 16)
+        intIconSize = IIf(mnuShowLargeIcons.Checked, 32, 16)
         intLB = 0
         intUB = tlsMain.Items.Count - 1
 
@@ -575,13 +575,13 @@ Partial Public NotInheritable Class frmMain
                 objTSButton = DirectCast(tlsMain.Items(intThis), clsExtToolStripButton)
                 ' Buttons with an empty ResourceName keep their current image.
                 If objTSButton.ResourceName <> "" Then _
-                        objTSButton.Image = Icons.ResourceManager.GetObject(objTSButton.ResourceName & StringTable.GetString(4916) & intImageslize.ToString)
+                        objTSButton.Image = Icons.ResourceManager.GetObject(objTSButton.ResourceName & StringTable.GetString(4916) & intIconSize.ToString)
             End If
 
             If TypeOf (tlsMain.Items(intThis)) Is clsExtToolStripSplitButton Then
                 objTSSButton = DirectCast(tlsMain.Items(intThis), clsExtToolStripSplitButton)
                 If objTSSButton.ResourceName <> "" Then _
-                        objTSSButton.Image = Icons.ResourceManager.GetObject(objTSSButton.ResourceName & StringTable.GetString(4916) & intImageslize.ToString)
+                        objTSSButton.Image = Icons.ResourceManager.GetObject(objTSSButton.ResourceName & StringTable.GetString(4916) & intIconSize.ToString)
             End If
 
         Next
@@ -595,13 +595,13 @@ Partial Public NotInheritable Class frmMain
             If TypeOf (tlsScript.Items(intThis)) Is clsExtToolStripButton Then
                 objTSButton = DirectCast(tlsScript.Items(intThis), clsExtToolStripButton)
                 If objTSButton.ResourceName <> "" Then _
-                        objTSButton.Image = Icons.ResourceManager.GetObject(objTSButton.ResourceName & StringTable.GetString(4916) & intImageslize.ToString)
+                        objTSButton.Image = Icons.ResourceManager.GetObject(objTSButton.ResourceName & StringTable.GetString(4916) & intIconSize.ToString)
             End If
 
             If TypeOf (tlsScript.Items(intThis)) Is clsExtToolStripSplitButton Then
                 objTSSButton = DirectCast(tlsScript.Items(intThis), clsExtToolStripSplitButton)
                 If objTSSButton.ResourceName <> "" Then _
-                        objTSSButton.Image = Icons.ResourceManager.GetObject(objTSSButton.ResourceName & StringTable.GetString(4916) & intImageslize.ToString)
+                        objTSSButton.Image = Icons.ResourceManager.GetObject(objTSSButton.ResourceName & StringTable.GetString(4916) & intIconSize.ToString)
             End If
 
         Next
