@@ -11,7 +11,7 @@ Partial Public NotInheritable Class frmMain
 
     Public Sub refreshPreview()
 
-        Dim bln1, bln3 As Boolean
+        Dim bln1 As Boolean
         Dim stepIndex, i, j As Integer
         Dim flNames As New Collections.Generic.List(Of String)
 
@@ -29,9 +29,7 @@ Partial Public NotInheritable Class frmMain
         Me.ChangedNameCount = 0
         App.AppState.PaddingWidth = 0
 
-        bln3 = False
-
-        App.ControlHelper.SetEnabled(bln3, Me.tlsScript_cmbSelected, Me.tlsScript_RunSelected, _
+        App.ControlHelper.SetEnabled(False, Me.tlsScript_cmbSelected, Me.tlsScript_RunSelected, _
                        Me.tlsScript_StartRecord, Me.tlsScript_StartRun, Me.tlsMain_lstApplyTo, _
                        Me.mnuDelList, Me.mnuEdit, Me.mnuFindDuplications, Me.mnuSpecial, _
                        Me.mnuRejectChanges, Me.mnuRename, Me.mnuScript, Me.mnuTakeChanges, Me.mnuUndo)
@@ -99,8 +97,7 @@ Partial Public NotInheritable Class frmMain
         End If
 
         If Me.ChangedNameCount > 0 Then
-            bln3 = True
-            App.ControlHelper.SetEnabled(bln3, Me.mnuTakeChanges, Me.mnuRejectChanges, Me.tlsMain_TakeChanges, Me.tlsMain_RejectChanges)
+            App.ControlHelper.SetEnabled(True, Me.mnuTakeChanges, Me.mnuRejectChanges, Me.tlsMain_TakeChanges, Me.tlsMain_RejectChanges)
         End If
 
         If Me.lstFiles.Items.Count > 0 Then
@@ -113,8 +110,7 @@ Partial Public NotInheritable Class frmMain
                 Me.bgwEXIFDates.RunWorkerAsync()
             End If
 
-            bln3 = True
-            App.ControlHelper.SetEnabled(bln3, Me.tlsMain_lstApplyTo, Me.mnuDelList, Me.mnuEdit, Me.mnuFindDuplications, Me.mnuSpecial, Me.mnuScript, Me.mnuRename, Me.tlsScript_cmbSelected, Me.tlsScript_StartRun)
+            App.ControlHelper.SetEnabled(True, Me.tlsMain_lstApplyTo, Me.mnuDelList, Me.mnuEdit, Me.mnuFindDuplications, Me.mnuSpecial, Me.mnuScript, Me.mnuRename, Me.tlsScript_cmbSelected, Me.tlsScript_StartRun)
             If App.FormatOptions.Width = 0 Then Me.tlsScript_StartRecord.Enabled = True
             If Me.tlsScript_cmbSelected.SelectedIndex > 0 Then Me.tlsScript_RunSelected.Enabled = True
 
