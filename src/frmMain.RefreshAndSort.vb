@@ -11,11 +11,11 @@ Partial Public NotInheritable Class frmMain
 
     Public Sub refreshPreview()
 
-        Dim bln1 As Boolean
+        Dim blnRecordHistory As Boolean
         Dim stepIndex, i, j As Integer
         Dim flNames As New Collections.Generic.List(Of String)
 
-        bln1 = False
+        blnRecordHistory = False
 
         HideExtraColumns()
 
@@ -70,7 +70,7 @@ Partial Public NotInheritable Class frmMain
 
                 'get the original file name if the name is changing
                 If Not Me.lstFiles.Items(i).SubItems(3).Text = Me.lstFiles.Items(i).SubItems(9).Text Then
-                    bln1 = True
+                    blnRecordHistory = True
                 End If
 
             Else
@@ -83,7 +83,7 @@ Partial Public NotInheritable Class frmMain
         Me.FolderCount = flNames.Count
         flNames = Nothing
 
-        If bln1 Then
+        If blnRecordHistory Then
             For j = 0 To Me.lstFiles.Items.Count - 1
 
                 ' Shifts the name history one step right, going from column 19 down to 10 so each
