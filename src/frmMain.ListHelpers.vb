@@ -167,7 +167,7 @@ Partial Public Class frmMain
     tlsMain_DelList_All.Click, tlsMain_DelList_Selected.Click, tlsMain_DelList_Unselected.Click,
     tlsMain_DelList_Changed.Click, tlsMain_DelList_Unchanged.Click
         Dim dlgMsg As MsgBoxResult
-        Dim blnTMP As Boolean
+        Dim blnRemoveSelected As Boolean
         Dim i As Integer
         Dim strDelListAction As String = ""
         ' A string sender lets the action be run by name instead of from a menu item.
@@ -195,7 +195,7 @@ Partial Public Class frmMain
                 Me.lstFiles.Items.Clear()
 
             Case StringTable.GetString(13540), StringTable.GetString(13580)
-                blnTMP = strDelListAction = StringTable.GetString(13540)
+                blnRemoveSelected = strDelListAction = StringTable.GetString(13540)
                 ' No is the default, so items are removed without committing when none of the
                 ' affected items has a pending change.
                 dlgMsg = MsgBoxResult.No
@@ -203,7 +203,7 @@ Partial Public Class frmMain
                     ' An item has a pending change when subitem 2 differs from subitem 3; the
                     ' prompt is shown once, at the first such item, and its answer then applies to
                     ' every removed item.
-                    If Me.lstFiles.Items(i).Selected = blnTMP And Me.lstFiles.Items(i).SubItems(2).Text <> Me.lstFiles.Items(i).SubItems(3).Text Then
+                    If Me.lstFiles.Items(i).Selected = blnRemoveSelected And Me.lstFiles.Items(i).SubItems(2).Text <> Me.lstFiles.Items(i).SubItems(3).Text Then
                         dlgMsg = CType(MsgBox(DialogHelper.GetText(StringTable.GetString(1524), "One.ormore.recordings.from.your.list.will.be.deleted" + vbNewLine + "Do.you.really.want.to.take.these.changes.now." + vbNewLine + vbNewLine + vbNewLine + "Click.No.to.delete.the.single.items.one.by.one"), MsgBoxStyle.Question Or MsgBoxStyle.YesNoCancel Or MsgBoxStyle.DefaultButton3, DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(21128))), MsgBoxResult)
                         If dlgMsg = MsgBoxResult.Cancel Then Exit Sub
                         Exit For
@@ -215,7 +215,7 @@ Partial Public Class frmMain
                 ' down; Commit(i) runs before RemoveAt, so i still points at the item being
                 ' removed.
                 Do While i < Me.lstFiles.Items.Count
-                    If Me.lstFiles.Items(i).Selected = blnTMP Then
+                    If Me.lstFiles.Items(i).Selected = blnRemoveSelected Then
                         If dlgMsg = MsgBoxResult.Yes Then ChangeHistory.Commit(i)
                         Me.lstFiles.Items.RemoveAt(i)
                     Else
