@@ -37,28 +37,28 @@ Partial Public NotInheritable Class frmMain
         AppStartup.Initialize()
 
         'use this for alls sorts of settings
-        Dim sectYukonMode As String = StringTable.GetString(3309)
-        Dim sYukonMode As String = StringTable.GetString(21292)
+        Dim strSection As String = StringTable.GetString(3309)
+        Dim strKey As String = StringTable.GetString(21292)
 
-        AppState.CaseFormat = PathTracker.fstrGetProfileString(sectYukonMode, sYukonMode, AppState.SearchPattern)
+        AppState.CaseFormat = PathTracker.fstrGetProfileString(strSection, strKey, AppState.SearchPattern)
         If AppState.CaseFormat = "" Then AppState.CaseFormat = StringTable.GetString(182)
-        sectYukonMode = StringTable.GetString(3309)
-        sYukonMode = StringTable.GetString(21309)
-        AppState.SortOrder = PathTracker.ReadIntKey(sectYukonMode, sYukonMode, AppState.SearchPattern)
+        strSection = StringTable.GetString(3309)
+        strKey = StringTable.GetString(21309)
+        AppState.SortOrder = PathTracker.ReadIntKey(strSection, strKey, AppState.SearchPattern)
         ' Here -1 means nothing is stored, and the default replaces it.
         If AppState.SortOrder = -1 Then AppState.SortOrder = 9
-        sectYukonMode = StringTable.GetString(3309)
-        sYukonMode = StringTable.GetString(21326)
-        AppState.FileCount = PathTracker.ReadIntKey(sectYukonMode, sYukonMode, AppState.SearchPattern)
+        strSection = StringTable.GetString(3309)
+        strKey = StringTable.GetString(21326)
+        AppState.FileCount = PathTracker.ReadIntKey(strSection, strKey, AppState.SearchPattern)
         If AppState.FileCount = -1 Then AppState.FileCount = 0
 
         'Clear all files from lists:
         ToolTipHelper.ClearAll(Me)
 
         'Get Last Window State
-        sectYukonMode = StringTable.GetString(3309)
-        sYukonMode = StringTable.GetString(21345)
-        FormState = PathTracker.ReadIntKey(sectYukonMode, sYukonMode, AppState.SearchPattern) 'Normal or maximized?
+        strSection = StringTable.GetString(3309)
+        strKey = StringTable.GetString(21345)
+        FormState = PathTracker.ReadIntKey(strSection, strKey, AppState.SearchPattern) 'Normal or maximized?
         ' Only Normal (0) and Maximized (2) are applied. A stored Minimized or any other value
         ' keeps the default window state.
         If FormState = 0 Or FormState = 2 Then
@@ -70,22 +70,22 @@ Partial Public NotInheritable Class frmMain
             Dim intSize As Integer
 
             'Set the size of the form to whatever it was last time
-            sectYukonMode = StringTable.GetString(3309)
-            sYukonMode = StringTable.GetString(21356)
-            intSize = PathTracker.ReadIntKey(sectYukonMode, sYukonMode, AppState.SearchPattern)
+            strSection = StringTable.GetString(3309)
+            strKey = StringTable.GetString(21356)
+            intSize = PathTracker.ReadIntKey(strSection, strKey, AppState.SearchPattern)
             ' A stored width is used only if it exceeds the minimum width and fits the primary
             ' working area. Otherwise the designer size stays.
             If intSize > Me.MinimumSize.Width And intSize <= Screen.PrimaryScreen.WorkingArea.Width Then Me.Width = intSize
 
-            sectYukonMode = StringTable.GetString(3309)
-            sYukonMode = StringTable.GetString(21359)
-            intSize = PathTracker.ReadIntKey(sectYukonMode, sYukonMode, AppState.SearchPattern)
+            strSection = StringTable.GetString(3309)
+            strKey = StringTable.GetString(21359)
+            intSize = PathTracker.ReadIntKey(strSection, strKey, AppState.SearchPattern)
             If intSize > Me.MinimumSize.Height And intSize <= Screen.PrimaryScreen.WorkingArea.Height Then Me.Height = intSize
 
             'And set location to whatever it was last time
-            sectYukonMode = StringTable.GetString(3309)
-            sYukonMode = StringTable.GetString(21350)
-            intSize = PathTracker.ReadIntKey(sectYukonMode, sYukonMode, AppState.SearchPattern)
+            strSection = StringTable.GetString(3309)
+            strKey = StringTable.GetString(21350)
+            intSize = PathTracker.ReadIntKey(strSection, strKey, AppState.SearchPattern)
             ' The position is restored only if at least 20 pixels of the window stay on the
             ' primary working area. This check reads Me.Width and Me.Height, so the size must be
             ' restored first. For example, with a width of 800 and a working area 1920 wide, a
@@ -93,9 +93,9 @@ Partial Public NotInheritable Class frmMain
             ' -1, which counts as no stored value even though it lies in range.
             Me.Left = IIf(intSize >= 20 - Me.Width And intSize <> -1 And intSize < Screen.PrimaryScreen.WorkingArea.Width - 20, intSize, 0)
 
-            sectYukonMode = StringTable.GetString(3309)
-            sYukonMode = StringTable.GetString(21353)
-            intSize = PathTracker.ReadIntKey(sectYukonMode, sYukonMode, AppState.SearchPattern)
+            strSection = StringTable.GetString(3309)
+            strKey = StringTable.GetString(21353)
+            intSize = PathTracker.ReadIntKey(strSection, strKey, AppState.SearchPattern)
             Me.Top = IIf(intSize >= 20 - Me.Height And intSize <> -1 And intSize < Screen.PrimaryScreen.WorkingArea.Height - 20, intSize, 0)
 
         End If
@@ -105,10 +105,10 @@ Partial Public NotInheritable Class frmMain
         ' default, so it keeps its current width. A width of 0 for columns 5 to 8 also unchecks
         ' preview menu items 3 to 6.
         For Ctr = 1 To 8
-            sectYukonMode = StringTable.GetString(3309)
-            sYukonMode = StringTable.GetString(21362) & Ctr.ToString
+            strSection = StringTable.GetString(3309)
+            strKey = StringTable.GetString(21362) & Ctr.ToString
 
-            i = PathTracker.ReadIntKey(sectYukonMode, sYukonMode, AppState.SearchPattern)
+            i = PathTracker.ReadIntKey(strSection, strKey, AppState.SearchPattern)
 
             If i >= 0 And i <= Me.Width Then
                 Me.lstFiles.Columns(Ctr - 1).Width = i
