@@ -52,7 +52,7 @@ Partial Public Class frmMain
                 If i > 0 And i <= 3 Then
                     With lblCaptions(i - 1)
                         .Text = Me.lstFiles.Columns(i).Text
-                        If .Width > j Then j = CInt(.Width)
+                        If .Width > j Then j = .Width
                     End With
                     ' The visibility toggles for columns 0 to 2 are disabled, so those columns
                     ' cannot be hidden from the menu.
@@ -95,8 +95,8 @@ Partial Public Class frmMain
         For i = 1 To 3
             lblValues(i - 1).Left = j + 10
         Next i
-        Me.mnuEditMan.Text = CStr(tlsLeft_EditMan.ToolTipText)
-        Me.mnuID3Data1.Text = CStr(Me.mnuContext_ID3Data.Text)
+        Me.mnuEditMan.Text = tlsLeft_EditMan.ToolTipText
+        Me.mnuID3Data1.Text = Me.mnuContext_ID3Data.Text
         ' Replace with count -1 removes every occurrence of the string, starting at position 1,
         ' case-sensitive.
         Me.tlsMain_OpenFile.ToolTipText = Replace(Me.mnuOpenFile.Text + " " + DialogHelper.GetText(StringTable.GetString(10590), Me.tlsMain_OpenFile.Tag.ToString) + StringTable.GetString(21026), StringTable.GetString(11008), "", 1, -1, CompareMethod.Binary)
@@ -118,7 +118,7 @@ Partial Public Class frmMain
         Dim blnError As Boolean
         Dim strKey As String
         Dim imgPreview As Image
-        For i = CInt(0) To Me.lstFiles.Items.Count - 1
+        For i = 0 To Me.lstFiles.Items.Count - 1
             blnError = False
             strKey = Me.lstFiles.Items(i).Name
 
@@ -143,10 +143,10 @@ Partial Public Class frmMain
                     Dim k As Integer
                     Me.lstFiles.SmallImageList = Me.imgListPreviewDummy
                     Me.lstFiles.LargeImageList = Me.imgListPreviewDummy
-                    For k = 0 To CInt(Me.lstFiles.Items.Count - 1)
+                    For k = 0 To Me.lstFiles.Items.Count - 1
                         Me.lstFiles.Items(k).ImageKey = StringTable.GetString(20087)
                     Next k
-                    Me.lstFiles.Columns(CInt(0)).Width = 0
+                    Me.lstFiles.Columns(0).Width = 0
                     Me.lstFiles.SmallImageList = Nothing
                     Me.lstFiles.LargeImageList = Nothing
                 End If
@@ -157,7 +157,7 @@ Partial Public Class frmMain
                     Me.lstFiles.SmallImageList = Me.imgListPreview
                     Me.lstFiles.LargeImageList = Me.imgListPreview
                 End If
-                Me.lstFiles.Items(i).ImageKey = CStr(IIf(blnError = False, strKey, StringTable.GetString(20087))).ToString
+                Me.lstFiles.Items(i).ImageKey = CStr(IIf(blnError = False, strKey, StringTable.GetString(20087)))
             End If
         Next i
     End Sub
@@ -199,7 +199,7 @@ Partial Public Class frmMain
                 ' No is the default, so items are removed without committing when none of the
                 ' affected items has a pending change.
                 dlgMsg = MsgBoxResult.No
-                For i = 0 To CInt(Me.lstFiles.Items.Count - 1)
+                For i = 0 To Me.lstFiles.Items.Count - 1
                     ' An item has a pending change when subitem 2 differs from subitem 3; the
                     ' prompt is shown once, at the first such item, and its answer then applies to
                     ' every removed item.
@@ -257,14 +257,14 @@ Partial Public Class frmMain
         Dim i As Integer
         ' Columns from index 8 on are hidden by zero width; nothing happens with 8 or fewer
         ' columns.
-        For i = intCounter To CInt(Me.lstFiles.Columns.Count - 1)
+        For i = intCounter To Me.lstFiles.Columns.Count - 1
             Me.lstFiles.Columns(i).Width = 0
         Next i
     End Sub
 
     Private Sub LoadExifDates()
         Dim i As Integer = 0
-        For i = CInt(0) To Me.lstFiles.Items.Count - 1
+        For i = 0 To Me.lstFiles.Items.Count - 1
             ' Waits for _isBusy2 to clear, pumping messages meanwhile, before each item is
             ' checked.
             Do While _isBusy2
@@ -287,7 +287,7 @@ Partial Public Class frmMain
         _nameIndex = New SortedList
         Dim i As Integer = 0
         Dim lviTMP As ListViewItem
-        For i = CInt(0) To Me.lstFiles.Items.Count - 1
+        For i = 0 To Me.lstFiles.Items.Count - 1
             lviTMP = Me.lstFiles.Items(i)
             ' Apply-to index 0 means all items, 1 only selected items and 2 only unselected ones,
             ' matching the order the combo box is filled in.
@@ -309,7 +309,7 @@ Partial Public Class frmMain
                 End Select
                 ' SortedList.Add throws on a duplicate key, so in mode -1 item names must be
                 ' unique; the other modes append the item index to keep keys distinct.
-                _nameIndex.Add(strName, CType(i, Integer))
+                _nameIndex.Add(strName, i)
                 CollectionBuilder.AddItem(aodFilesSelected, strName, (i.ToString))
             End If
 
