@@ -273,7 +273,7 @@ Partial Public Class frmMain
             ' An empty EXIF column is not loaded yet; Resolve writes the date, or key 21163's text
             ' when the file has none.
             If Me.lstFiles.Items(i).SubItems(6).Text = "" Then
-                Dim tmpStr As String = NameResolver.Resolve(i)
+                NameResolver.Resolve(i)
             End If
             Application.DoEvents()
         Next i

@@ -417,7 +417,7 @@ Partial Public NotInheritable Class frmMain
     Private Sub ExifWorkerDoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgwEXIFDates.DoWork
 
         Try
-            Dim m As Object = Me.Invoke(New ExifCallback(AddressOf Me.LoadExifDates))
+            Me.Invoke(New ExifCallback(AddressOf Me.LoadExifDates))
         Catch ex As Exception
         End Try
 
@@ -430,7 +430,7 @@ Partial Public NotInheritable Class frmMain
     Private Sub PreviewWorkerDoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgwPreview.DoWork
 
         Try
-            Dim m As Object = Me.Invoke(New PreviewCallback(AddressOf Me.LoadPreviewImages))
+            Me.Invoke(New PreviewCallback(AddressOf Me.LoadPreviewImages))
         Catch ex As Exception
         End Try
 
