@@ -132,17 +132,13 @@ Partial Public NotInheritable Class frmMain
 
     Public Sub mnuDeleteFiles1_Click(eventSender As Object, eventArgs As System.EventArgs) Handles mnuDeleteFiles1.Click
 
-        Dim blnTemp As Boolean
-        blnTemp = True
-        FileCopier.delFiles(blnTemp)
+        FileCopier.delFiles(True)
 
     End Sub
 
     Public Sub mnuDeleteFiles2_Click(eventSender As Object, eventArgs As System.EventArgs) Handles mnuDeleteFiles2.Click
 
-        Dim blnTemp As Boolean
-        blnTemp = False
-        FileCopier.delFiles(blnTemp)
+        FileCopier.delFiles(False)
 
     End Sub
 
