@@ -168,7 +168,7 @@ Partial Public NotInheritable Class frmMain
         If Not AppState.PreviewEnabled Then
             If MsgBox(DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(22072)) & _
                        StringTable.GetString(11855) & _
-                       DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(22107)), 292, _
+                       DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(22107)), MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, _
                        DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(6318))) = MsgBoxResult.Yes Then
                 AppState.PreviewEnabled = True
                 setExpertMode()
@@ -377,9 +377,9 @@ Partial Public NotInheritable Class frmMain
         Dim intThis As Integer
         Dim intTemp As Integer
 
-        ' When panel 3 is hidden, the confirmation is skipped and treated as Yes. 292 is Yes/No
+        ' When panel 3 is hidden, the confirmation is skipped and treated as Yes. The style is Yes/No
         ' with a question icon and No as the default button.
-        If AppState.PanelVisibility(3) Then intTemp = MsgBox(DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(22216)), 292, _
+        If AppState.PanelVisibility(3) Then intTemp = MsgBox(DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(22216)), MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, _
                                                      DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(22249))) _
                 Else _
                 intTemp = vbYes
@@ -885,11 +885,11 @@ Partial Public NotInheritable Class frmMain
         If lstFiles.Items(intThisFile).SubItems(2).Text <> _
            lstFiles.Items(intThisFile).SubItems(3).Text Then
 
-            ' 547 is Yes/No/Cancel with a question icon and Cancel as the default. Yes restores
+            ' The style is Yes/No/Cancel with a question icon and Cancel as the default. Yes restores
             ' the old name before removal, No removes the entry with its pending name, and Cancel
             ' keeps it.
             Dim ObjResult As MsgBoxResult = MsgBox(DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(22361)), _
-                                                    547, DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(21128)))
+                                                    MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton3, DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(21128)))
 
             If ObjResult = vbCancel Then
                 Exit Sub
