@@ -17,8 +17,8 @@ Public NotInheritable Class clsAppManager
     Public Shared Sub AppInit()
         Dim i As Integer
         Dim tmpChar As String
-        Dim tmpCategoryName As String
-        Dim tmpRegistrationInfo As String
+        Dim tmpKeyName As String
+        Dim tmpUserFormat As String
 
         'determine path to configuration repository
 
@@ -140,12 +140,12 @@ Public NotInheritable Class clsAppManager
         ' repeated value is added only once.
         Do
             k = k + 1
-            tmpCategoryName = StringTable.GetString(2094) + k.ToString
-            tmpRegistrationInfo = PathTracker.fstrGetProfileString(StringTable.GetString(2075), tmpCategoryName, AppState.SearchPattern)
-            If (tmpRegistrationInfo <> "") Then
-                CollectionBuilder.AddItem(AppState.OperationLists(4), tmpRegistrationInfo, tmpRegistrationInfo)
+            tmpKeyName = StringTable.GetString(2094) + k.ToString
+            tmpUserFormat = PathTracker.fstrGetProfileString(StringTable.GetString(2075), tmpKeyName, AppState.SearchPattern)
+            If (tmpUserFormat <> "") Then
+                CollectionBuilder.AddItem(AppState.OperationLists(4), tmpUserFormat, tmpUserFormat)
             End If
-        Loop While tmpRegistrationInfo <> ""
+        Loop While tmpUserFormat <> ""
     End Sub
 
     Public Shared Sub checkIfPirateCopy()
