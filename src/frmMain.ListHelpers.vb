@@ -41,7 +41,7 @@ Partial Public Class frmMain
                 ' (even) entries of column i + 1 are the last two; e.g. i = 2 needs 7 entries and
                 ' uses indexes 5 and 6.
                 Do While varMenuItems.Count < i * 2 + 3
-                    varMenuItems.Add(New ToolStripMenuItem(Chr(45), Nothing, AddressOf Me.SortByColumn))
+                    varMenuItems.Add(New ToolStripMenuItem(Chr(45), Nothing, AddressOf Me.SortByMenuEntry))
                     varMenuItems.Item(varMenuItems.Count - 1).Name = (StringTable.GetString(20767) + CStr((varMenuItems.Count - 1)))
                 Loop
                 varMenuItems.Item(varMenuItems.Count - 2).Text = (mnuViewPreview.DropDownItems(i).Text + " " + DialogHelper.GetText(StringTable.GetString(10590), "ascending"))

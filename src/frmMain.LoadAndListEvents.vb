@@ -264,7 +264,7 @@ Partial Public NotInheritable Class frmMain
         ' so startup continues with the current order. A stored 0 or -1 resets the sort.
         Try
             If i > 0 Then
-                Me.SortByColumn(Me.mnuViewSorting.DropDownItems(i), DirectCast(Nothing, System.EventArgs))
+                Me.SortByMenuEntry(Me.mnuViewSorting.DropDownItems(i), DirectCast(Nothing, System.EventArgs))
             Else
                 Me.ResetSort(Nothing, Nothing)
             End If
@@ -545,7 +545,7 @@ Partial Public NotInheritable Class frmMain
 #Region "lstFiles headers"
 
 
-    Private Sub SortByColumn(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lstFiles.ColumnClick
+    Private Sub SortByClickedColumn(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lstFiles.ColumnClick
         SortByColumn(lstFiles.Columns.Item(e.Column).Index, Windows.Forms.SortOrder.None)
     End Sub
 

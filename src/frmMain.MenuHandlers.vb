@@ -837,7 +837,7 @@ Partial Public NotInheritable Class frmMain
 
     End Sub
 
-    Private Sub SortByColumn(ByVal e As Object, _
+    Private Sub SortByMenuEntry(ByVal e As Object, _
                                   ByVal h As System.EventArgs)
 
         Dim intTemp As Integer
