@@ -955,7 +955,7 @@ Partial Public NotInheritable Class frmMain
         mnuOpenFile_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub TakeChangesShortcut(ByVal e As Object, _
+    Private Sub TakeChangesButtonClick(ByVal e As Object, _
                                                 ByVal h As System.EventArgs) Handles tlsMain_TakeChanges.ButtonClick
 
         ' Runs with whatever mode the last menu choice left in the Tag.
