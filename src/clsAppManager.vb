@@ -44,7 +44,7 @@ Public NotInheritable Class clsAppManager
             AppState.FolderPath = Path.Combine(System.Environment.GetFolderPath(System.Environment.SpecialFolder.LocalApplicationData), My.Application.Info.ProductName) & Path.DirectorySeparatorChar
             If Directory.Exists(AppState.FolderPath) = False Then
                 ' create configuration repository
-                Dim di As DirectoryInfo = Directory.CreateDirectory(AppState.FolderPath)
+                Directory.CreateDirectory(AppState.FolderPath)
             End If
             ' The copies below fill the new per-user folder from files still in the application
             ' folder. Each one runs only when the target is missing and the source exists, so
