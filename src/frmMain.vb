@@ -10,8 +10,8 @@ Partial Public NotInheritable Class frmMain
     ''' Dim at class level makes these two flags Private, so only this class can see them. Both
     ''' start as False until code sets them.
     ''' </summary>
-    Dim _isBusy As Boolean
-    Dim _isCancelled As Boolean
+    Dim _isLoading As Boolean
+    Dim _isEditingLabel As Boolean
     ''' <summary>
     ''' Unlike the two flags above, this one is Friend, so any type in the assembly can read or
     ''' change it.
@@ -40,6 +40,6 @@ Partial Public NotInheritable Class frmMain
     ''' <summary>
     ''' Name of the row the drop marker was last drawn at while dragging.
     ''' </summary>
-    Private _pendingText As String = ""
+    Private _dropMarkerItemName As String = ""
 #End Region
 End Class

@@ -85,10 +85,10 @@ Partial Public NotInheritable Class frmMain
         ' Cleared after every mouse-up in Details view, so a later release cannot move a stale
         ' item and the next drag draws its marker again.
         _currentItem = Nothing
-        _pendingText = ""
+        _dropMarkerItemName = ""
     End Sub
 
-    Private Sub CopyFileName(ByVal e As Object, _
+    Private Sub CopyFullPath(ByVal e As Object, _
                                           ByVal h As System.EventArgs) Handles mnuContext_CopyLink.Click
 
         AppHost.Computer.Clipboard.Clear()
@@ -97,7 +97,7 @@ Partial Public NotInheritable Class frmMain
 
     End Sub
 
-    Private Sub CopyColumnTwoText(ByVal e As Object, _
+    Private Sub CopyOriginalName(ByVal e As Object, _
                                            ByVal h As System.EventArgs) Handles mnuContext_CopyName1.Click
 
         AppHost.Computer.Clipboard.Clear()
@@ -107,7 +107,7 @@ Partial Public NotInheritable Class frmMain
 
     End Sub
 
-    Private Sub CopyColumnThreeText(ByVal e As Object, _
+    Private Sub CopyNewName(ByVal e As Object, _
                                            ByVal h As System.EventArgs) Handles mnuContext_CopyName2.Click
 
         AppHost.Computer.Clipboard.Clear()
@@ -132,17 +132,13 @@ Partial Public NotInheritable Class frmMain
 
     Public Sub mnuDeleteFiles1_Click(eventSender As Object, eventArgs As System.EventArgs) Handles mnuDeleteFiles1.Click
 
-        Dim blnTemp As Boolean
-        blnTemp = True
-        FileCopier.delFiles(blnTemp)
+        FileCopier.delFiles(True)
 
     End Sub
 
     Public Sub mnuDeleteFiles2_Click(eventSender As Object, eventArgs As System.EventArgs) Handles mnuDeleteFiles2.Click
 
-        Dim blnTemp As Boolean
-        blnTemp = False
-        FileCopier.delFiles(blnTemp)
+        FileCopier.delFiles(False)
 
     End Sub
 
@@ -172,7 +168,7 @@ Partial Public NotInheritable Class frmMain
         If Not AppState.PreviewEnabled Then
             If MsgBox(DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(22072)) & _
                        StringTable.GetString(11855) & _
-                       DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(22107)), 292, _
+                       DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(22107)), MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, _
                        DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(6318))) = MsgBoxResult.Yes Then
                 AppState.PreviewEnabled = True
                 setExpertMode()
@@ -337,7 +333,7 @@ Partial Public NotInheritable Class frmMain
 
     End Sub
 
-    Private Sub RunScriptAction(ByVal e As Object, _
+    Private Sub OpenFromList(ByVal e As Object, _
                                       ByVal h As System.EventArgs) Handles mnuOpenFromList.Click
 
         FileList.loadFromList()
@@ -381,9 +377,9 @@ Partial Public NotInheritable Class frmMain
         Dim intThis As Integer
         Dim intTemp As Integer
 
-        ' When panel 3 is hidden, the confirmation is skipped and treated as Yes. 292 is Yes/No
+        ' When panel 3 is hidden, the confirmation is skipped and treated as Yes. The style is Yes/No
         ' with a question icon and No as the default button.
-        If AppState.PanelVisibility(3) Then intTemp = MsgBox(DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(22216)), 292, _
+        If AppState.PanelVisibility(3) Then intTemp = MsgBox(DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(22216)), MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, _
                                                      DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(22249))) _
                 Else _
                 intTemp = vbYes
@@ -555,7 +551,7 @@ Partial Public NotInheritable Class frmMain
         Dim intUB As Integer
         Dim intLB As Integer
         Dim intThis As Integer
-        Dim intImageslize As Integer
+        Dim intIconSize As Integer
 
         ' A Nothing sender means a call from code that reapplies the current setting without
         ' toggling it.
@@ -565,7 +561,7 @@ Partial Public NotInheritable Class frmMain
 
         ' 32 or 16 is appended to each button's resource name, after a separator, to pick the
         ' image of that size.
-        intImageslize = IIf(mnuShowLargeIcons.Checked, 32, 16)
+        intIconSize = IIf(mnuShowLargeIcons.Checked, 32, 16)
         intLB = 0
         intUB = tlsMain.Items.Count - 1
 
@@ -575,13 +571,13 @@ Partial Public NotInheritable Class frmMain
                 objTSButton = DirectCast(tlsMain.Items(intThis), clsExtToolStripButton)
                 ' Buttons with an empty ResourceName keep their current image.
                 If objTSButton.ResourceName <> "" Then _
-                        objTSButton.Image = Icons.ResourceManager.GetObject(objTSButton.ResourceName & StringTable.GetString(4916) & intImageslize.ToString)
+                        objTSButton.Image = Icons.ResourceManager.GetObject(objTSButton.ResourceName & StringTable.GetString(4916) & intIconSize.ToString)
             End If
 
             If TypeOf (tlsMain.Items(intThis)) Is clsExtToolStripSplitButton Then
                 objTSSButton = DirectCast(tlsMain.Items(intThis), clsExtToolStripSplitButton)
                 If objTSSButton.ResourceName <> "" Then _
-                        objTSSButton.Image = Icons.ResourceManager.GetObject(objTSSButton.ResourceName & StringTable.GetString(4916) & intImageslize.ToString)
+                        objTSSButton.Image = Icons.ResourceManager.GetObject(objTSSButton.ResourceName & StringTable.GetString(4916) & intIconSize.ToString)
             End If
 
         Next
@@ -595,13 +591,13 @@ Partial Public NotInheritable Class frmMain
             If TypeOf (tlsScript.Items(intThis)) Is clsExtToolStripButton Then
                 objTSButton = DirectCast(tlsScript.Items(intThis), clsExtToolStripButton)
                 If objTSButton.ResourceName <> "" Then _
-                        objTSButton.Image = Icons.ResourceManager.GetObject(objTSButton.ResourceName & StringTable.GetString(4916) & intImageslize.ToString)
+                        objTSButton.Image = Icons.ResourceManager.GetObject(objTSButton.ResourceName & StringTable.GetString(4916) & intIconSize.ToString)
             End If
 
             If TypeOf (tlsScript.Items(intThis)) Is clsExtToolStripSplitButton Then
                 objTSSButton = DirectCast(tlsScript.Items(intThis), clsExtToolStripSplitButton)
                 If objTSSButton.ResourceName <> "" Then _
-                        objTSSButton.Image = Icons.ResourceManager.GetObject(objTSSButton.ResourceName & StringTable.GetString(4916) & intImageslize.ToString)
+                        objTSSButton.Image = Icons.ResourceManager.GetObject(objTSSButton.ResourceName & StringTable.GetString(4916) & intIconSize.ToString)
             End If
 
         Next
@@ -632,14 +628,14 @@ Partial Public NotInheritable Class frmMain
 
     End Sub
 
-    Private Sub ShowAboutScreen(ByVal e As Object, _
+    Private Sub StartScriptRecording(ByVal e As Object, _
                                            ByVal h As System.EventArgs) Handles mnuStartRecordScript.Click, tlsScript_StartRecord.Click
 
         FormatOptions.startRecordingScript()
 
     End Sub
 
-    Private Sub ShowScriptEditor(ByVal e As Object, _
+    Private Sub SelectAndRunScripts(ByVal e As Object, _
                                         ByVal h As System.EventArgs) Handles mnuStartRunScript.Click, tlsScript_StartRun.Click
 
         Dim objFormScript As frmScript = New frmScript
@@ -652,7 +648,7 @@ Partial Public NotInheritable Class frmMain
 
     End Sub
 
-    Private Sub RunScript(ByVal e As Object, _
+    Private Sub StopScriptRecording(ByVal e As Object, _
                                           ByVal h As System.EventArgs) Handles mnuStopRecordScript.Click, tlsScript_StopRecord.Click
 
         FormatOptions.stopRecordingScript()
@@ -819,29 +815,29 @@ Partial Public NotInheritable Class frmMain
                                      ByVal h As System.EventArgs)
 
         Dim MnuItm As System.Windows.Forms.ToolStripMenuItem
-        Dim intImageSize As Integer
+        Dim intColumn As Integer
 
         MnuItm = e
-        intImageSize = Replace(MnuItm.Name, StringTable.GetString(22338), "")
+        intColumn = Replace(MnuItm.Name, StringTable.GetString(22338), "")
 
         MnuItm.Checked = Not MnuItm.Checked
 
         If Not MnuItm.Checked Then
             ' A hidden column keeps its index, with width 0, so the sub-item positions used
             ' elsewhere stay the same.
-            lstFiles.Columns(intImageSize).Width = 0
+            lstFiles.Columns(intColumn).Width = 0
         Else
 
             ' A column shown again gets a fixed width, 150 for column 7 and 200 for all others;
             ' the width it had before hiding is not restored.
-            If intImageSize <> 7 Then lstFiles.Columns(intImageSize).Width = 200
-            If intImageSize = 7 Then lstFiles.Columns(intImageSize).Width = 150
+            If intColumn <> 7 Then lstFiles.Columns(intColumn).Width = 200
+            If intColumn = 7 Then lstFiles.Columns(intColumn).Width = 150
 
         End If
 
     End Sub
 
-    Private Sub SortByColumn(ByVal e As Object, _
+    Private Sub SortByMenuEntry(ByVal e As Object, _
                                   ByVal h As System.EventArgs)
 
         Dim intTemp As Integer
@@ -871,7 +867,7 @@ Partial Public NotInheritable Class frmMain
 
     End Sub
 
-    Private Sub DisableConfirmation(ByVal e As Object, _
+    Private Sub CancelRunningAction(ByVal e As Object, _
                                            ByVal h As System.EventArgs) Handles tlsLeft_CancelAction.Click
 
         AppState.SelectedIndex = 1
@@ -889,11 +885,11 @@ Partial Public NotInheritable Class frmMain
         If lstFiles.Items(intThisFile).SubItems(2).Text <> _
            lstFiles.Items(intThisFile).SubItems(3).Text Then
 
-            ' 547 is Yes/No/Cancel with a question icon and Cancel as the default. Yes restores
+            ' The style is Yes/No/Cancel with a question icon and Cancel as the default. Yes restores
             ' the old name before removal, No removes the entry with its pending name, and Cancel
             ' keeps it.
             Dim ObjResult As MsgBoxResult = MsgBox(DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(22361)), _
-                                                    547, DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(21128)))
+                                                    MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton3, DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(21128)))
 
             If ObjResult = vbCancel Then
                 Exit Sub
@@ -959,7 +955,7 @@ Partial Public NotInheritable Class frmMain
         mnuOpenFile_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub TakeChangesShortcut(ByVal e As Object, _
+    Private Sub TakeChangesButtonClick(ByVal e As Object, _
                                                 ByVal h As System.EventArgs) Handles tlsMain_TakeChanges.ButtonClick
 
         ' Runs with whatever mode the last menu choice left in the Tag.

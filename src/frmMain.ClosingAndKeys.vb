@@ -26,7 +26,7 @@ Partial Public NotInheritable Class frmMain
         Dim lngColumnWidth As Integer                'width of one column
 
         ' While busy, the form closes with nothing saved and no questions asked.
-        If _isBusy = False Then
+        If _isLoading = False Then
 
             'save rename options
             strSection = StringTable.GetString(3309)
@@ -139,7 +139,7 @@ Partial Public NotInheritable Class frmMain
 
             If lngCounter = vbYes Then
                 'stop recording
-                Call RunScript(mnuStopRecordScript, New System.EventArgs)
+                Call StopScriptRecording(mnuStopRecordScript, New System.EventArgs)
             End If
 
             'ask for saving changed names

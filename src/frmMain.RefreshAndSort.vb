@@ -11,11 +11,11 @@ Partial Public NotInheritable Class frmMain
 
     Public Sub refreshPreview()
 
-        Dim bln1, bln3 As Boolean
+        Dim blnRecordHistory As Boolean
         Dim stepIndex, i, j As Integer
         Dim flNames As New Collections.Generic.List(Of String)
 
-        bln1 = False
+        blnRecordHistory = False
 
         HideExtraColumns()
 
@@ -29,9 +29,7 @@ Partial Public NotInheritable Class frmMain
         Me.ChangedNameCount = 0
         App.AppState.PaddingWidth = 0
 
-        bln3 = False
-
-        App.ControlHelper.SetEnabled(bln3, Me.tlsScript_cmbSelected, Me.tlsScript_RunSelected, _
+        App.ControlHelper.SetEnabled(False, Me.tlsScript_cmbSelected, Me.tlsScript_RunSelected, _
                        Me.tlsScript_StartRecord, Me.tlsScript_StartRun, Me.tlsMain_lstApplyTo, _
                        Me.mnuDelList, Me.mnuEdit, Me.mnuFindDuplications, Me.mnuSpecial, _
                        Me.mnuRejectChanges, Me.mnuRename, Me.mnuScript, Me.mnuTakeChanges, Me.mnuUndo)
@@ -72,7 +70,7 @@ Partial Public NotInheritable Class frmMain
 
                 'get the original file name if the name is changing
                 If Not Me.lstFiles.Items(i).SubItems(3).Text = Me.lstFiles.Items(i).SubItems(9).Text Then
-                    bln1 = True
+                    blnRecordHistory = True
                 End If
 
             Else
@@ -85,7 +83,7 @@ Partial Public NotInheritable Class frmMain
         Me.FolderCount = flNames.Count
         flNames = Nothing
 
-        If bln1 Then
+        If blnRecordHistory Then
             For j = 0 To Me.lstFiles.Items.Count - 1
 
                 ' Shifts the name history one step right, going from column 19 down to 10 so each
@@ -99,8 +97,7 @@ Partial Public NotInheritable Class frmMain
         End If
 
         If Me.ChangedNameCount > 0 Then
-            bln3 = True
-            App.ControlHelper.SetEnabled(bln3, Me.mnuTakeChanges, Me.mnuRejectChanges, Me.tlsMain_TakeChanges, Me.tlsMain_RejectChanges)
+            App.ControlHelper.SetEnabled(True, Me.mnuTakeChanges, Me.mnuRejectChanges, Me.tlsMain_TakeChanges, Me.tlsMain_RejectChanges)
         End If
 
         If Me.lstFiles.Items.Count > 0 Then
@@ -113,8 +110,7 @@ Partial Public NotInheritable Class frmMain
                 Me.bgwEXIFDates.RunWorkerAsync()
             End If
 
-            bln3 = True
-            App.ControlHelper.SetEnabled(bln3, Me.tlsMain_lstApplyTo, Me.mnuDelList, Me.mnuEdit, Me.mnuFindDuplications, Me.mnuSpecial, Me.mnuScript, Me.mnuRename, Me.tlsScript_cmbSelected, Me.tlsScript_StartRun)
+            App.ControlHelper.SetEnabled(True, Me.tlsMain_lstApplyTo, Me.mnuDelList, Me.mnuEdit, Me.mnuFindDuplications, Me.mnuSpecial, Me.mnuScript, Me.mnuRename, Me.tlsScript_cmbSelected, Me.tlsScript_StartRun)
             If App.FormatOptions.Width = 0 Then Me.tlsScript_StartRecord.Enabled = True
             If Me.tlsScript_cmbSelected.SelectedIndex > 0 Then Me.tlsScript_RunSelected.Enabled = True
 
@@ -415,13 +411,13 @@ Partial Public NotInheritable Class frmMain
 #Region "Events Form and Controls"
 
     ''' <summary>
-    ''' This handles bgwEXIFDates and runs RefreshFileStates on the UI thread through Invoke. The
+    ''' This handles bgwEXIFDates and runs LoadExifDates on the UI thread through Invoke. The
     ''' worker thread only waits, and errors are ignored.
     ''' </summary>
-    Private Sub PreviewWorkerDoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgwEXIFDates.DoWork
+    Private Sub ExifWorkerDoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgwEXIFDates.DoWork
 
         Try
-            Dim m As Object = Me.Invoke(New PreviewCallback(AddressOf Me.RefreshFileStates))
+            Me.Invoke(New ExifCallback(AddressOf Me.LoadExifDates))
         Catch ex As Exception
         End Try
 
@@ -431,10 +427,10 @@ Partial Public NotInheritable Class frmMain
     ''' This handles bgwPreview and runs LoadPreviewImages on the UI thread through Invoke. The
     ''' worker thread only waits, and errors are ignored.
     ''' </summary>
-    Private Sub ExifWorkerDoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgwPreview.DoWork
+    Private Sub PreviewWorkerDoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgwPreview.DoWork
 
         Try
-            Dim m As Object = Me.Invoke(New ExifCallback(AddressOf Me.LoadPreviewImages))
+            Me.Invoke(New PreviewCallback(AddressOf Me.LoadPreviewImages))
         Catch ex As Exception
         End Try
 

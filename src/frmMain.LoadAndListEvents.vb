@@ -29,7 +29,7 @@ Partial Public NotInheritable Class frmMain
 
         ' While this flag is set, Resize events do not call resizeForm as the saved size and
         ' position are applied. It is cleared near the end, followed by one explicit resizeForm.
-        _isBusy = True
+        _isLoading = True
 
         _currentItem = Nothing
 
@@ -37,28 +37,28 @@ Partial Public NotInheritable Class frmMain
         AppStartup.Initialize()
 
         'use this for alls sorts of settings
-        Dim sectYukonMode As String = StringTable.GetString(3309)
-        Dim sYukonMode As String = StringTable.GetString(21292)
+        Dim strSection As String = StringTable.GetString(3309)
+        Dim strKey As String = StringTable.GetString(21292)
 
-        AppState.CaseFormat = PathTracker.fstrGetProfileString(sectYukonMode, sYukonMode, AppState.SearchPattern)
+        AppState.CaseFormat = PathTracker.fstrGetProfileString(strSection, strKey, AppState.SearchPattern)
         If AppState.CaseFormat = "" Then AppState.CaseFormat = StringTable.GetString(182)
-        sectYukonMode = StringTable.GetString(3309)
-        sYukonMode = StringTable.GetString(21309)
-        AppState.SortOrder = PathTracker.ReadIntKey(sectYukonMode, sYukonMode, AppState.SearchPattern)
+        strSection = StringTable.GetString(3309)
+        strKey = StringTable.GetString(21309)
+        AppState.SortOrder = PathTracker.ReadIntKey(strSection, strKey, AppState.SearchPattern)
         ' Here -1 means nothing is stored, and the default replaces it.
         If AppState.SortOrder = -1 Then AppState.SortOrder = 9
-        sectYukonMode = StringTable.GetString(3309)
-        sYukonMode = StringTable.GetString(21326)
-        AppState.FileCount = PathTracker.ReadIntKey(sectYukonMode, sYukonMode, AppState.SearchPattern)
+        strSection = StringTable.GetString(3309)
+        strKey = StringTable.GetString(21326)
+        AppState.FileCount = PathTracker.ReadIntKey(strSection, strKey, AppState.SearchPattern)
         If AppState.FileCount = -1 Then AppState.FileCount = 0
 
         'Clear all files from lists:
         ToolTipHelper.ClearAll(Me)
 
         'Get Last Window State
-        sectYukonMode = StringTable.GetString(3309)
-        sYukonMode = StringTable.GetString(21345)
-        FormState = PathTracker.ReadIntKey(sectYukonMode, sYukonMode, AppState.SearchPattern) 'Normal or maximized?
+        strSection = StringTable.GetString(3309)
+        strKey = StringTable.GetString(21345)
+        FormState = PathTracker.ReadIntKey(strSection, strKey, AppState.SearchPattern) 'Normal or maximized?
         ' Only Normal (0) and Maximized (2) are applied. A stored Minimized or any other value
         ' keeps the default window state.
         If FormState = 0 Or FormState = 2 Then
@@ -70,22 +70,22 @@ Partial Public NotInheritable Class frmMain
             Dim intSize As Integer
 
             'Set the size of the form to whatever it was last time
-            sectYukonMode = StringTable.GetString(3309)
-            sYukonMode = StringTable.GetString(21356)
-            intSize = PathTracker.ReadIntKey(sectYukonMode, sYukonMode, AppState.SearchPattern)
+            strSection = StringTable.GetString(3309)
+            strKey = StringTable.GetString(21356)
+            intSize = PathTracker.ReadIntKey(strSection, strKey, AppState.SearchPattern)
             ' A stored width is used only if it exceeds the minimum width and fits the primary
             ' working area. Otherwise the designer size stays.
             If intSize > Me.MinimumSize.Width And intSize <= Screen.PrimaryScreen.WorkingArea.Width Then Me.Width = intSize
 
-            sectYukonMode = StringTable.GetString(3309)
-            sYukonMode = StringTable.GetString(21359)
-            intSize = PathTracker.ReadIntKey(sectYukonMode, sYukonMode, AppState.SearchPattern)
+            strSection = StringTable.GetString(3309)
+            strKey = StringTable.GetString(21359)
+            intSize = PathTracker.ReadIntKey(strSection, strKey, AppState.SearchPattern)
             If intSize > Me.MinimumSize.Height And intSize <= Screen.PrimaryScreen.WorkingArea.Height Then Me.Height = intSize
 
             'And set location to whatever it was last time
-            sectYukonMode = StringTable.GetString(3309)
-            sYukonMode = StringTable.GetString(21350)
-            intSize = PathTracker.ReadIntKey(sectYukonMode, sYukonMode, AppState.SearchPattern)
+            strSection = StringTable.GetString(3309)
+            strKey = StringTable.GetString(21350)
+            intSize = PathTracker.ReadIntKey(strSection, strKey, AppState.SearchPattern)
             ' The position is restored only if at least 20 pixels of the window stay on the
             ' primary working area. This check reads Me.Width and Me.Height, so the size must be
             ' restored first. For example, with a width of 800 and a working area 1920 wide, a
@@ -93,9 +93,9 @@ Partial Public NotInheritable Class frmMain
             ' -1, which counts as no stored value even though it lies in range.
             Me.Left = IIf(intSize >= 20 - Me.Width And intSize <> -1 And intSize < Screen.PrimaryScreen.WorkingArea.Width - 20, intSize, 0)
 
-            sectYukonMode = StringTable.GetString(3309)
-            sYukonMode = StringTable.GetString(21353)
-            intSize = PathTracker.ReadIntKey(sectYukonMode, sYukonMode, AppState.SearchPattern)
+            strSection = StringTable.GetString(3309)
+            strKey = StringTable.GetString(21353)
+            intSize = PathTracker.ReadIntKey(strSection, strKey, AppState.SearchPattern)
             Me.Top = IIf(intSize >= 20 - Me.Height And intSize <> -1 And intSize < Screen.PrimaryScreen.WorkingArea.Height - 20, intSize, 0)
 
         End If
@@ -105,10 +105,10 @@ Partial Public NotInheritable Class frmMain
         ' default, so it keeps its current width. A width of 0 for columns 5 to 8 also unchecks
         ' preview menu items 3 to 6.
         For Ctr = 1 To 8
-            sectYukonMode = StringTable.GetString(3309)
-            sYukonMode = StringTable.GetString(21362) & Ctr.ToString
+            strSection = StringTable.GetString(3309)
+            strKey = StringTable.GetString(21362) & Ctr.ToString
 
-            i = PathTracker.ReadIntKey(sectYukonMode, sYukonMode, AppState.SearchPattern)
+            i = PathTracker.ReadIntKey(strSection, strKey, AppState.SearchPattern)
 
             If i >= 0 And i <= Me.Width Then
                 Me.lstFiles.Columns(Ctr - 1).Width = i
@@ -264,7 +264,7 @@ Partial Public NotInheritable Class frmMain
         ' so startup continues with the current order. A stored 0 or -1 resets the sort.
         Try
             If i > 0 Then
-                Me.SortByColumn(Me.mnuViewSorting.DropDownItems(i), DirectCast(Nothing, System.EventArgs))
+                Me.SortByMenuEntry(Me.mnuViewSorting.DropDownItems(i), DirectCast(Nothing, System.EventArgs))
             Else
                 Me.ResetSort(Nothing, Nothing)
             End If
@@ -449,7 +449,7 @@ Partial Public NotInheritable Class frmMain
 
         ' The flag is cleared before the last resizeForm so that later Resize events are handled
         ' again.
-        _isBusy = False
+        _isLoading = False
 
         resizeForm()
 
@@ -460,7 +460,7 @@ Partial Public NotInheritable Class frmMain
     ''' </summary>
     Private Sub HandleResizeIfIdle(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles Me.Resize
 
-        If Not _isBusy Then resizeForm()
+        If Not _isLoading Then resizeForm()
 
     End Sub
 
@@ -497,7 +497,7 @@ Partial Public NotInheritable Class frmMain
             refreshPreview()
         End If
         ' Resetting this flag lets a later second click on the same item begin another edit.
-        _isCancelled = False
+        _isEditingLabel = False
     End Sub
 
     ''' <summary>
@@ -545,7 +545,7 @@ Partial Public NotInheritable Class frmMain
 #Region "lstFiles headers"
 
 
-    Private Sub SortByColumn(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lstFiles.ColumnClick
+    Private Sub SortByClickedColumn(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lstFiles.ColumnClick
         SortByColumn(lstFiles.Columns.Item(e.Column).Index, Windows.Forms.SortOrder.None)
     End Sub
 
@@ -600,7 +600,7 @@ Partial Public NotInheritable Class frmMain
     ''' By key-up, the arrow key has already moved the focus, so the details shown belong to the new
     ''' item.
     ''' </summary>
-    Private Sub HandleKeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles lstFiles.KeyUp
+    Private Sub HandleArrowKeyUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles lstFiles.KeyUp
 
         If eventArgs.KeyCode = Keys.Down Or eventArgs.KeyCode = Keys.Up Then
             Call UpdateSelectedFileInfo(Nothing, Nothing)
@@ -612,7 +612,7 @@ Partial Public NotInheritable Class frmMain
 
         ' This keeps the index of the last left-clicked item between calls. A value of -1 means
         ' none.
-        Static _pendingTotal As Integer = -1
+        Static lastClickedIndex As Integer = -1
 
         If (eventArgs.Button = System.Windows.Forms.MouseButtons.Right _
             And Not IsNothing(lstFiles.FocusedItem)) Then
@@ -631,16 +631,16 @@ Partial Public NotInheritable Class frmMain
                 ' A second click on the already focused item begins an edit, but only in LargeIcon
                 ' view with a real sender. The flag blocks another edit until AfterLabelEdit
                 ' clears it.
-                If _pendingTotal = .FocusedItem.Index Then
+                If lastClickedIndex = .FocusedItem.Index Then
 
-                    If .View = View.LargeIcon And Not _isCancelled And Not IsNothing(eventSender) Then
-                        _isCancelled = True
+                    If .View = View.LargeIcon And Not _isEditingLabel And Not IsNothing(eventSender) Then
+                        _isEditingLabel = True
                         .FocusedItem.BeginEdit()
 
-                        _pendingTotal = -1
+                        lastClickedIndex = -1
                     End If
                 Else
-                    _pendingTotal = .FocusedItem.Index
+                    lastClickedIndex = .FocusedItem.Index
                 End If
 
             End With
@@ -675,8 +675,8 @@ Partial Public NotInheritable Class frmMain
                 OverItem = lstFiles.GetItemAt(0, MovetoY)
                 If OverItem Is Nothing Then Exit Sub
                 ' The marker is redrawn only when the hovered item changes.
-                If _pendingText = OverItem.Name Then Exit Sub
-                _pendingText = OverItem.Name
+                If _dropMarkerItemName = OverItem.Name Then Exit Sub
+                _dropMarkerItemName = OverItem.Name
 
                 'To avoid flicker, only set this if it has changed...
                 Dim tempbounds As Rectangle = OverItem.GetBounds(ItemBoundsPortion.Entire)

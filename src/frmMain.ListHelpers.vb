@@ -41,7 +41,7 @@ Partial Public Class frmMain
                 ' (even) entries of column i + 1 are the last two; e.g. i = 2 needs 7 entries and
                 ' uses indexes 5 and 6.
                 Do While varMenuItems.Count < i * 2 + 3
-                    varMenuItems.Add(New ToolStripMenuItem(Chr(45), Nothing, AddressOf Me.SortByColumn))
+                    varMenuItems.Add(New ToolStripMenuItem(Chr(45), Nothing, AddressOf Me.SortByMenuEntry))
                     varMenuItems.Item(varMenuItems.Count - 1).Name = (StringTable.GetString(20767) + CStr((varMenuItems.Count - 1)))
                 Loop
                 varMenuItems.Item(varMenuItems.Count - 2).Text = (mnuViewPreview.DropDownItems(i).Text + " " + DialogHelper.GetText(StringTable.GetString(10590), "ascending"))
@@ -52,7 +52,7 @@ Partial Public Class frmMain
                 If i > 0 And i <= 3 Then
                     With lblCaptions(i - 1)
                         .Text = Me.lstFiles.Columns(i).Text
-                        If .Width > j Then j = CInt(.Width)
+                        If .Width > j Then j = .Width
                     End With
                     ' The visibility toggles for columns 0 to 2 are disabled, so those columns
                     ' cannot be hidden from the menu.
@@ -95,8 +95,8 @@ Partial Public Class frmMain
         For i = 1 To 3
             lblValues(i - 1).Left = j + 10
         Next i
-        Me.mnuEditMan.Text = CStr(tlsLeft_EditMan.ToolTipText)
-        Me.mnuID3Data1.Text = CStr(Me.mnuContext_ID3Data.Text)
+        Me.mnuEditMan.Text = tlsLeft_EditMan.ToolTipText
+        Me.mnuID3Data1.Text = Me.mnuContext_ID3Data.Text
         ' Replace with count -1 removes every occurrence of the string, starting at position 1,
         ' case-sensitive.
         Me.tlsMain_OpenFile.ToolTipText = Replace(Me.mnuOpenFile.Text + " " + DialogHelper.GetText(StringTable.GetString(10590), Me.tlsMain_OpenFile.Tag.ToString) + StringTable.GetString(21026), StringTable.GetString(11008), "", 1, -1, CompareMethod.Binary)
@@ -118,7 +118,7 @@ Partial Public Class frmMain
         Dim blnError As Boolean
         Dim strKey As String
         Dim imgPreview As Image
-        For i = CInt(0) To Me.lstFiles.Items.Count - 1
+        For i = 0 To Me.lstFiles.Items.Count - 1
             blnError = False
             strKey = Me.lstFiles.Items(i).Name
 
@@ -143,10 +143,10 @@ Partial Public Class frmMain
                     Dim k As Integer
                     Me.lstFiles.SmallImageList = Me.imgListPreviewDummy
                     Me.lstFiles.LargeImageList = Me.imgListPreviewDummy
-                    For k = 0 To CInt(Me.lstFiles.Items.Count - 1)
+                    For k = 0 To Me.lstFiles.Items.Count - 1
                         Me.lstFiles.Items(k).ImageKey = StringTable.GetString(20087)
                     Next k
-                    Me.lstFiles.Columns(CInt(0)).Width = 0
+                    Me.lstFiles.Columns(0).Width = 0
                     Me.lstFiles.SmallImageList = Nothing
                     Me.lstFiles.LargeImageList = Nothing
                 End If
@@ -157,7 +157,7 @@ Partial Public Class frmMain
                     Me.lstFiles.SmallImageList = Me.imgListPreview
                     Me.lstFiles.LargeImageList = Me.imgListPreview
                 End If
-                Me.lstFiles.Items(i).ImageKey = CStr(IIf(blnError = False, strKey, StringTable.GetString(20087))).ToString
+                Me.lstFiles.Items(i).ImageKey = CStr(IIf(blnError = False, strKey, StringTable.GetString(20087)))
             End If
         Next i
     End Sub
@@ -167,7 +167,7 @@ Partial Public Class frmMain
     tlsMain_DelList_All.Click, tlsMain_DelList_Selected.Click, tlsMain_DelList_Unselected.Click,
     tlsMain_DelList_Changed.Click, tlsMain_DelList_Unchanged.Click
         Dim dlgMsg As MsgBoxResult
-        Dim blnTMP As Boolean
+        Dim blnRemoveSelected As Boolean
         Dim i As Integer
         Dim strDelListAction As String = ""
         ' A string sender lets the action be run by name instead of from a menu item.
@@ -195,15 +195,15 @@ Partial Public Class frmMain
                 Me.lstFiles.Items.Clear()
 
             Case StringTable.GetString(13540), StringTable.GetString(13580)
-                blnTMP = strDelListAction = StringTable.GetString(13540)
+                blnRemoveSelected = strDelListAction = StringTable.GetString(13540)
                 ' No is the default, so items are removed without committing when none of the
                 ' affected items has a pending change.
                 dlgMsg = MsgBoxResult.No
-                For i = 0 To CInt(Me.lstFiles.Items.Count - 1)
+                For i = 0 To Me.lstFiles.Items.Count - 1
                     ' An item has a pending change when subitem 2 differs from subitem 3; the
                     ' prompt is shown once, at the first such item, and its answer then applies to
                     ' every removed item.
-                    If Me.lstFiles.Items(i).Selected = blnTMP And Me.lstFiles.Items(i).SubItems(2).Text <> Me.lstFiles.Items(i).SubItems(3).Text Then
+                    If Me.lstFiles.Items(i).Selected = blnRemoveSelected And Me.lstFiles.Items(i).SubItems(2).Text <> Me.lstFiles.Items(i).SubItems(3).Text Then
                         dlgMsg = CType(MsgBox(DialogHelper.GetText(StringTable.GetString(1524), "One.ormore.recordings.from.your.list.will.be.deleted" + vbNewLine + "Do.you.really.want.to.take.these.changes.now." + vbNewLine + vbNewLine + vbNewLine + "Click.No.to.delete.the.single.items.one.by.one"), MsgBoxStyle.Question Or MsgBoxStyle.YesNoCancel Or MsgBoxStyle.DefaultButton3, DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(21128))), MsgBoxResult)
                         If dlgMsg = MsgBoxResult.Cancel Then Exit Sub
                         Exit For
@@ -215,7 +215,7 @@ Partial Public Class frmMain
                 ' down; Commit(i) runs before RemoveAt, so i still points at the item being
                 ' removed.
                 Do While i < Me.lstFiles.Items.Count
-                    If Me.lstFiles.Items(i).Selected = blnTMP Then
+                    If Me.lstFiles.Items(i).Selected = blnRemoveSelected Then
                         If dlgMsg = MsgBoxResult.Yes Then ChangeHistory.Commit(i)
                         Me.lstFiles.Items.RemoveAt(i)
                     Else
@@ -257,14 +257,14 @@ Partial Public Class frmMain
         Dim i As Integer
         ' Columns from index 8 on are hidden by zero width; nothing happens with 8 or fewer
         ' columns.
-        For i = intCounter To CInt(Me.lstFiles.Columns.Count - 1)
+        For i = intCounter To Me.lstFiles.Columns.Count - 1
             Me.lstFiles.Columns(i).Width = 0
         Next i
     End Sub
 
-    Private Sub RefreshFileStates()
+    Private Sub LoadExifDates()
         Dim i As Integer = 0
-        For i = CInt(0) To Me.lstFiles.Items.Count - 1
+        For i = 0 To Me.lstFiles.Items.Count - 1
             ' Waits for _isBusy2 to clear, pumping messages meanwhile, before each item is
             ' checked.
             Do While _isBusy2
@@ -273,7 +273,7 @@ Partial Public Class frmMain
             ' An empty EXIF column is not loaded yet; Resolve writes the date, or key 21163's text
             ' when the file has none.
             If Me.lstFiles.Items(i).SubItems(6).Text = "" Then
-                Dim tmpStr As String = NameResolver.Resolve(i)
+                NameResolver.Resolve(i)
             End If
             Application.DoEvents()
         Next i
@@ -287,7 +287,7 @@ Partial Public Class frmMain
         _nameIndex = New SortedList
         Dim i As Integer = 0
         Dim lviTMP As ListViewItem
-        For i = CInt(0) To Me.lstFiles.Items.Count - 1
+        For i = 0 To Me.lstFiles.Items.Count - 1
             lviTMP = Me.lstFiles.Items(i)
             ' Apply-to index 0 means all items, 1 only selected items and 2 only unselected ones,
             ' matching the order the combo box is filled in.
@@ -309,7 +309,7 @@ Partial Public Class frmMain
                 End Select
                 ' SortedList.Add throws on a duplicate key, so in mode -1 item names must be
                 ' unique; the other modes append the item index to keep keys distinct.
-                _nameIndex.Add(strName, CType(i, Integer))
+                _nameIndex.Add(strName, i)
                 CollectionBuilder.AddItem(aodFilesSelected, strName, (i.ToString))
             End If
 
