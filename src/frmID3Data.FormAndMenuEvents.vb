@@ -124,7 +124,7 @@ Partial Public Class frmID3Data
     ''' <summary>
     ''' KeyData includes modifier keys, so only F1 pressed alone opens help.
     ''' </summary>
-    Private Sub OnHelpKeyDown(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+    Private Sub OnHelpKeyUp(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         '----------------------------------------------------------------------
         ' Purpose   : Handles KeyUP Event
         '             
@@ -293,7 +293,7 @@ Partial Public Class frmID3Data
     ''' <summary>
     ''' On each timer tick, pending changes are checked unless intMode is 2.
     ''' </summary>
-    Private Sub OnPanelEnter(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
+    Private Sub CheckPendingChangesOnTick(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
         If intMode <> 2 Then _
             HasPendingChanges(False)
     End Sub
@@ -314,7 +314,7 @@ Partial Public Class frmID3Data
         End With
     End Sub
 
-    Private Sub OnControlEnter(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles txtCopyright_2.TextChanged, txtOrgAlbum_2.TextChanged, _
+    Private Sub ColorFieldOnChange(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles txtCopyright_2.TextChanged, txtOrgAlbum_2.TextChanged, _
                                                                                                txtOrgArtist_2.TextChanged, txtLyricist_2.TextChanged, txtComposer_2.TextChanged, txtTrack_2.TextChanged, txtArtist_2.TextChanged, txtSongTitle_2.TextChanged, _
                                                                                                txtAlbum_2.TextChanged, txtComment_2.TextChanged, txtYear_2.TextChanged, cmbGenre_2.SelectedIndexChanged, cmbGenre_1.SelectedIndexChanged, _
                                                                                                txtYear_1.TextChanged, txtComment_1.TextChanged, txtAlbum_1.TextChanged, txtSongTitle_1.TextChanged, txtArtist_1.TextChanged, txtTrack_1.TextChanged
