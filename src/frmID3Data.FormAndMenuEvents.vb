@@ -321,8 +321,8 @@ Partial Public Class frmID3Data
         ' State colours are set only in mode 2. Both text boxes and genre combo boxes raise this
         ' handler, hence the cast to Control.
         If intMode = 2 Then
-            Dim objFocusedControl As System.Windows.Forms.Control = CType(eventSender, System.Windows.Forms.Control)
-            SetControlStateColor(objFocusedControl)
+            Dim objChangedControl As System.Windows.Forms.Control = CType(eventSender, System.Windows.Forms.Control)
+            SetControlStateColor(objChangedControl)
         End If
 
     End Sub
