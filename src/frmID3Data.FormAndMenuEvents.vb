@@ -134,7 +134,7 @@ Partial Public Class frmID3Data
         '             
         '----------------------------------------------------------------------
         If eventArgs.KeyData = System.Windows.Forms.Keys.F1 Then _
-            ControlHelper.ShowHelp(Me, _currentFileName)
+            ControlHelper.ShowHelp(Me, _helpFileName)
     End Sub
 
     Private Sub OnFormLoad(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load

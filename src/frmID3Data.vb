@@ -7,7 +7,7 @@ Partial Public NotInheritable Class frmID3Data
     'Wird vom Windows Form-Designer benötigt.
     Private _components As System.ComponentModel.IContainer
 
-    Private _currentFileName As String
+    Private _helpFileName As String
     Private _controlArray As Button()
     ''' <summary>
     ''' Field initializers run before the constructor body. This instance therefore exists before
