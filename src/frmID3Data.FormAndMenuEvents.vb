@@ -100,13 +100,13 @@ Partial Public Class frmID3Data
         '----------------------------------------------------------------------
 
         'Don't Refresh after all kind of AutoChanges.
-        If Not _isUpdating Then
+        If Not _isPopulated Then
             'Update Info on the Form.
             PopulateControls()
         End If
 
         'Populate only once.
-        _isUpdating = True
+        _isPopulated = True
 
     End Sub
 
@@ -237,7 +237,7 @@ Partial Public Class frmID3Data
 
     Public Sub mnuNamePart_Click(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles mnuNamePart.Click
         'Lazy Call to Form.
-        _isUpdating = True
+        _isPopulated = True
 
         Dim Create_Control As New frmSelNamePart
         Create_Control.colFiles = _entryCollection

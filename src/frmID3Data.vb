@@ -21,7 +21,7 @@ Partial Public NotInheritable Class frmID3Data
     ''' </summary>
     Private _entryCollection As Collection
     Private _entryIndex As Integer
-    Private _isUpdating As Boolean
+    Private _isPopulated As Boolean
     Private _formClosed As Boolean = False
 #End Region
 
