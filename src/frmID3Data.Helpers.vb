@@ -106,7 +106,7 @@ Partial Public NotInheritable Class frmID3Data
 		
 		Dim blnDataChanged As Boolean
 		Dim intResult As MsgBoxResult
-		Dim vntFileInfos As clsMP3Infos.GenreConstants
+		Dim objGenre As clsMP3Infos.GenreConstants
 		Dim strPrompt As String
 		Dim strPromptLabel As String
 		Dim strReturnCode As String
@@ -139,16 +139,16 @@ Partial Public NotInheritable Class frmID3Data
 			
 			' A non-numeric stored genre is treated as Unknown. An empty combo selection then
 			' matches it.
-			vntFileInfos = clsMP3Infos.GenreConstants.Unknown
+			objGenre = clsMP3Infos.GenreConstants.Unknown
 			If IsNumeric(_mp3Infos.ID3_Genre_v1) Then
-				vntFileInfos = CType(CInt(_mp3Infos.ID3_Genre_v1), clsMP3Infos.GenreConstants)
+				objGenre = CType(CInt(_mp3Infos.ID3_Genre_v1), clsMP3Infos.GenreConstants)
 			End If
 			If cmbGenre_1.SelectedIndex > -1 Then
-				If CType(cmbGenre_1.SelectedItem, clsListWithItemData).ItemData <> CInt(vntFileInfos) Then
+				If CType(cmbGenre_1.SelectedItem, clsListWithItemData).ItemData <> CInt(objGenre) Then
 					blnDataChanged = True
 				End If
 			Else
-				If vntFileInfos <> clsMP3Infos.GenreConstants.Unknown Then
+				If objGenre <> clsMP3Infos.GenreConstants.Unknown Then
 					blnDataChanged = True
 				End If
 			End If
@@ -167,16 +167,16 @@ Partial Public NotInheritable Class frmID3Data
 				blnDataChanged = True
 			End If
 			
-			vntFileInfos = clsMP3Infos.GenreConstants.Unknown
+			objGenre = clsMP3Infos.GenreConstants.Unknown
 			If IsNumeric(_mp3Infos.ID3_Genre_v2) Then
-				vntFileInfos = CType(CInt(_mp3Infos.ID3_Genre_v2), clsMP3Infos.GenreConstants)
+				objGenre = CType(CInt(_mp3Infos.ID3_Genre_v2), clsMP3Infos.GenreConstants)
 			End If
 			If cmbGenre_2.SelectedIndex > -1 Then
-				If CType(cmbGenre_2.SelectedItem, clsListWithItemData).ItemData <> CInt(vntFileInfos) Then
+				If CType(cmbGenre_2.SelectedItem, clsListWithItemData).ItemData <> CInt(objGenre) Then
 					blnDataChanged = True
 				End If
 			Else
-				If vntFileInfos <> clsMP3Infos.GenreConstants.Unknown Then
+				If objGenre <> clsMP3Infos.GenreConstants.Unknown Then
 					blnDataChanged = True
 				End If
 			End If
