@@ -92,7 +92,7 @@ Partial Public NotInheritable Class frmID3Data
 		If _entryCollection.Count > 0 Then
 			' In mode 1 the dialog opens at the focused file when it was collected; otherwise it
 			' opens at the first collected file.
-			_entryIndex = CInt(IIf(intMode = 1 And lngBreakOn > 0, lngBreakOn, 1))
+			_entryIndex = If(intMode = 1 And lngBreakOn > 0, lngBreakOn, 1)
 			Call LoadCurrentFile()
 		End If
 		

@@ -94,12 +94,12 @@ Partial Public NotInheritable Class frmID3Data
             AddInfoRow(DialogHelper.GetText(Me.Name, StringTable.GetString(10727)), Format(_mp3Infos.SamplingFrequency, StringTable.GetString(10754)) & StringTable.GetString(10765) & _mp3Infos.ChannelModeText)
             AddInfoRow(DialogHelper.GetText(Me.Name, StringTable.GetString(10776)), _mp3Infos.BitrateKB.ToString() & StringTable.GetString(10799))
 
-            AddInfoRow(DialogHelper.GetText(Me.Name, StringTable.GetString(10810)), IIf(_mp3Infos.BitrateVBR = True, StringTable.GetString(10825), StringTable.GetString(10828)).ToString)
+            AddInfoRow(DialogHelper.GetText(Me.Name, StringTable.GetString(10810)), If(_mp3Infos.BitrateVBR = True, StringTable.GetString(10825), StringTable.GetString(10828)))
 
-            AddInfoRow(DialogHelper.GetText(Me.Name, StringTable.GetString(10831)), IIf(_mp3Infos.Copyright = True, StringTable.GetString(10825), StringTable.GetString(10828)).ToString)
+            AddInfoRow(DialogHelper.GetText(Me.Name, StringTable.GetString(10831)), If(_mp3Infos.Copyright = True, StringTable.GetString(10825), StringTable.GetString(10828)))
 
 
-            AddInfoRow(DialogHelper.GetText(Me.Name, StringTable.GetString(10858)), IIf(_mp3Infos.CRCProtected = True, StringTable.GetString(10825), StringTable.GetString(10828)).ToString)
+            AddInfoRow(DialogHelper.GetText(Me.Name, StringTable.GetString(10858)), If(_mp3Infos.CRCProtected = True, StringTable.GetString(10825), StringTable.GetString(10828)))
 
             AddInfoRow(DialogHelper.GetText(Me.Name, StringTable.GetString(10885)), _mp3Infos.EmphasisText)
 
@@ -294,7 +294,7 @@ Partial Public NotInheritable Class frmID3Data
         If intMode = 2 Then
             ' In mode 2 a checked box fills every field with the keep text and an unchecked one
             ' fills them with the delete text. Either way this replaces whatever the user typed.
-            Dim strValue As String = IIf(chkID3v1.CheckState = CheckState.Checked, StringTable.GetString(2172) & Me.mnuKeep.Text & StringTable.GetString(8360), StringTable.GetString(2172) & Me.mnuDelete.Text & StringTable.GetString(8360)).ToString
+            Dim strValue As String = If(chkID3v1.CheckState = CheckState.Checked, StringTable.GetString(2172) & Me.mnuKeep.Text & StringTable.GetString(8360), StringTable.GetString(2172) & Me.mnuDelete.Text & StringTable.GetString(8360))
 
             ControlHelper.SetControlsText(strValue, Me.txtTrack_1, Me.txtArtist_1, Me.txtSongTitle_1, Me.txtAlbum_1, Me.cmbGenre_1, Me.txtYear_1, Me.txtComment_1)
         End If
@@ -304,7 +304,7 @@ Partial Public NotInheritable Class frmID3Data
         ControlHelper.SetEnabled(CheckStateConverter.ToBoolean(Me.chkID3v2.CheckState, False), Me.cmbGenre_2, Me.cmdCopyData_2, Me.lblAlbum_2, Me.lblArtist_2, Me.lblComment_2, Me.lblComposer_2, Me.lblCopyright1, Me.lblCopyright_2, Me.lblGenre_2, Me.lblLyricist_2, Me.lblOrgAlbum_2, Me.lblOrgArtist_2, Me.lblSongTitle_2, Me.lblTrack_2, Me.lblYear_2, Me.txtAlbum_2, Me.txtArtist_2, Me.txtComment_2, Me.txtComposer_2, Me.txtCopyright_2, Me.txtLyricist_2, Me.txtOrgAlbum_2, Me.txtOrgArtist_2, Me.txtSongTitle_2, Me.txtTrack_2, Me.txtYear_2, Me.cmdSelectEntry_7, Me.cmdSelectEntry_8, Me.cmdSelectEntry_9, Me.cmdSelectEntry_10, Me.cmdSelectEntry_11, Me.cmdSelectEntry_12, Me.cmdSelectEntry_13, Me.cmdSelectEntry_14, Me.cmdSelectEntry_15, Me.cmdSelectEntry_16, Me.cmdSelectEntry_17)
 
         If intMode = 2 Then
-            Dim strValue As String = IIf(chkID3v2.CheckState = CheckState.Checked, StringTable.GetString(2172) & Me.mnuKeep.Text & StringTable.GetString(8360), StringTable.GetString(2172) & Me.mnuDelete.Text & StringTable.GetString(8360)).ToString
+            Dim strValue As String = If(chkID3v2.CheckState = CheckState.Checked, StringTable.GetString(2172) & Me.mnuKeep.Text & StringTable.GetString(8360), StringTable.GetString(2172) & Me.mnuDelete.Text & StringTable.GetString(8360))
 
             ControlHelper.SetControlsText(strValue, Me.txtTrack_2, Me.txtArtist_2, Me.txtSongTitle_2, Me.txtAlbum_2, Me.cmbGenre_2, Me.txtYear_2, Me.txtComment_2, Me.txtComposer_2, Me.txtLyricist_2, Me.txtOrgArtist_2, Me.txtOrgAlbum_2, Me.txtCopyright_2)
 
