@@ -284,7 +284,7 @@ Partial Public Class frmID3Data
 
 
         'Show the Form.
-        Dim DialogResult As System.Windows.Forms.DialogResult = Create_Control.ShowDialog()
+        Create_Control.ShowDialog()
 
         'Free Resources.
         Create_Control.Dispose()
