@@ -60,11 +60,11 @@ Partial Public NotInheritable Class frmID3Data
 	Private Sub CollectTargetFiles()
 		
 		Dim lngCounter As Integer
-		Dim lngBreakOn As Integer
+		Dim lngFocusedEntry As Integer
 		
 		_entryCollection = New Collection 'First create the New object table
 		
-		lngBreakOn = 0
+		lngFocusedEntry = 0
 		For lngCounter = 0 To AppState.MainForm.lstFiles.Items.Count - 1
 			' SelectedIndex 0 takes every file, 1 only selected files and 2 only unselected files.
 			' Any other value collects nothing.
@@ -73,14 +73,14 @@ Partial Public NotInheritable Class frmID3Data
 				' Keyed by item Name, so a file is added once. The VB Collection is 1-based, which
 				' is why _entryIndex counts from 1.
 				Call CollectionBuilder.AddIfDoesNotExist(_entryCollection, AppState.MainForm.lstFiles.Items(lngCounter).Name, AppState.MainForm.lstFiles.Items(lngCounter).Name)
-				' FocusedItem can be Nothing, and the exception is swallowed. lngBreakOn then
+				' FocusedItem can be Nothing, and the exception is swallowed. lngFocusedEntry then
 				' stays 0 and the first collected file is loaded.
 				Try
 					If lngCounter = AppState.MainForm.lstFiles.FocusedItem.Index Then
 						' Records the focused file's 1-based position in the collected set. For
 						' example, with files 0 to 4, "selected" mode, 1 and 3 selected and 3
 						' focused, this gives 2.
-						lngBreakOn = _entryCollection.Count
+						lngFocusedEntry = _entryCollection.Count
 					End If
 				Catch ex As Exception
 				End Try
@@ -92,7 +92,7 @@ Partial Public NotInheritable Class frmID3Data
 		If _entryCollection.Count > 0 Then
 			' In mode 1 the dialog opens at the focused file when it was collected; otherwise it
 			' opens at the first collected file.
-			_entryIndex = If(intMode = 1 And lngBreakOn > 0, lngBreakOn, 1)
+			_entryIndex = If(intMode = 1 And lngFocusedEntry > 0, lngFocusedEntry, 1)
 			Call LoadCurrentFile()
 		End If
 		
