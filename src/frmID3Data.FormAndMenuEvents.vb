@@ -148,7 +148,7 @@ Partial Public Class frmID3Data
         '----------------------------------------------------------------------
 
         'Get ButtonArray: the buttons cmdSelectEntry_0 to _17, index = name suffix.
-        _controlArray = New System.Windows.Forms.Button() {cmdSelectEntry_0, cmdSelectEntry_1, cmdSelectEntry_2, cmdSelectEntry_3, cmdSelectEntry_4, cmdSelectEntry_5, cmdSelectEntry_6, cmdSelectEntry_7, cmdSelectEntry_8, cmdSelectEntry_9, cmdSelectEntry_10, cmdSelectEntry_11, cmdSelectEntry_12, cmdSelectEntry_13, cmdSelectEntry_14, cmdSelectEntry_15, cmdSelectEntry_16, cmdSelectEntry_17}
+        _selectEntryButtons = New System.Windows.Forms.Button() {cmdSelectEntry_0, cmdSelectEntry_1, cmdSelectEntry_2, cmdSelectEntry_3, cmdSelectEntry_4, cmdSelectEntry_5, cmdSelectEntry_6, cmdSelectEntry_7, cmdSelectEntry_8, cmdSelectEntry_9, cmdSelectEntry_10, cmdSelectEntry_11, cmdSelectEntry_12, cmdSelectEntry_13, cmdSelectEntry_14, cmdSelectEntry_15, cmdSelectEntry_16, cmdSelectEntry_17}
 
         Dim i As Integer
         Dim strSetting As String

@@ -228,8 +228,8 @@ Partial Public NotInheritable Class frmID3Data
 
         Call ControlHelper.SetVisible(False, Me.cmdCopyData_1, Me.cmdCopyData_2, Me.cmdApply, Me.cmdUpdate, Me.cmdSettings, Me.cmdRefresh, Me.fraAdditionalInfo, Me.fraCurrentFile, Me.optPrompt_1, Me.optPrompt_2)
         ' Index 0 is never touched. The rest are shown only in mode 2.
-        For c As Integer = 1 To _controlArray.Count - 1
-            _controlArray(c).Visible = (intMode = 2)
+        For c As Integer = 1 To _selectEntryButtons.Count - 1
+            _selectEntryButtons(c).Visible = (intMode = 2)
         Next
 
         Select Case intMode
@@ -443,7 +443,7 @@ Partial Public NotInheritable Class frmID3Data
     ''' for v2 also composer, lyricist, original artist, original album, copyright).
     ''' </summary>
     Private Function TargetKey(ByVal objButton As Object) As String
-        Return StringTable.GetString(New Integer() {0, 9856, 9823, 9790, 9757, 9724, 9691, 8998, 8965, 8932, 8897, 8862, 8827, 8792, 8757, 8722, 8687, 8462}(Array.IndexOf(_controlArray, objButton)))
+        Return StringTable.GetString(New Integer() {0, 9856, 9823, 9790, 9757, 9724, 9691, 8998, 8965, 8932, 8897, 8862, 8827, 8792, 8757, 8722, 8687, 8462}(Array.IndexOf(_selectEntryButtons, objButton)))
     End Function
     Private Sub EnterEditMode(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSettings.Click
         intMode = 2

@@ -8,7 +8,7 @@ Partial Public NotInheritable Class frmID3Data
     Private _components As System.ComponentModel.IContainer
 
     Private _helpFileName As String
-    Private _controlArray As Button()
+    Private _selectEntryButtons As Button()
     ''' <summary>
     ''' Field initializers run before the constructor body. This instance therefore exists before
     ''' InitializeComponent creates any control.
