@@ -31,7 +31,7 @@ Public NotInheritable Class frmAssistant
             Case 1 ' open some files
                 ControlHelper.SetEnabled(True, cmdNext, lblOpenFiles)
                 ' Step 1 can only advance once the main form has at least one file listed.
-                cmdNext.Enabled = CBool(IIf(AppState.MainForm.lstFiles.Items.Count > 0, True, False))
+                cmdNext.Enabled = AppState.MainForm.lstFiles.Items.Count > 0
             Case 2 ' choose a renaming action
                 ControlHelper.SetEnabled(True, cmbAction, cmdBack, cmdNext, cmdOK, lblRenamingAction)
                 ' Step 2 can only advance while the main form's take-changes menu item is enabled.
@@ -169,7 +169,7 @@ Public NotInheritable Class frmAssistant
         ' do the action
         Me.Hide()
         AppState.MainForm.mnuOpenFile_Click(Nothing, New System.EventArgs())
-        cmdNext.Enabled = CBool(IIf(AppState.MainForm.lstFiles.Items.Count > 0, True, False))
+        cmdNext.Enabled = AppState.MainForm.lstFiles.Items.Count > 0
         Me.Show()
         If cmdNext.Enabled Then cmdNext.Focus()
     End Sub
