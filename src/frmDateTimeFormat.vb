@@ -86,12 +86,10 @@ Public NotInheritable Class frmDateTimeFormat
 
     Private Sub cmdFormatDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFormatDel.Click
         'Remove selected format
-        Dim iHandle As Integer
-        ' 292 is 4 + 32 + 256: Yes/No buttons, question icon, and No as the default button. A
-        ' return of 6 means Yes.
-        iHandle = MsgBox(App.DialogHelper.GetText(App.StringTable.GetString(1524), App.StringTable.GetString(2853)), 292, App.DialogHelper.GetText(App.StringTable.GetString(1524), App.StringTable.GetString(2884)))
+        Dim iAnswer As MsgBoxResult
+        iAnswer = MsgBox(App.DialogHelper.GetText(App.StringTable.GetString(1524), App.StringTable.GetString(2853)), MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, App.DialogHelper.GetText(App.StringTable.GetString(1524), App.StringTable.GetString(2884)))
 
-        If iHandle <> 6 Then Exit Sub
+        If iAnswer <> MsgBoxResult.Yes Then Exit Sub
         ' OperationLists holds VB Collections, which are 1-based, so list index + 1 addresses the
         ' matching entry. The same offset is used wherever the list index reads the collection.
         App.AppState.OperationLists(4).Remove(lstFormat.SelectedIndex + 1)
