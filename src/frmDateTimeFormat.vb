@@ -17,7 +17,6 @@ Public NotInheritable Class frmDateTimeFormat
     Private Sub cmbType_SelectedIndexChanged(ByVal sender As Object, ByVal eventArgs As EventArgs) Handles cmbType.SelectedIndexChanged
         Dim i As Integer
         Dim iTmpLstIndex As Integer
-        Dim D As DateTime
         Dim objTmpColl As Microsoft.VisualBasic.Collection
 
         'Save overview indexes
@@ -32,7 +31,7 @@ Public NotInheritable Class frmDateTimeFormat
 
         For i = 1 To objTmpColl.Count
 
-            lstFormat.Items.Add(D.Now.ToString(objTmpColl.Item(i).ToString, New CultureInfo(App.StringTable.GetString(2255))))
+            lstFormat.Items.Add(DateTime.Now.ToString(objTmpColl.Item(i).ToString, New CultureInfo(App.StringTable.GetString(2255))))
             ' Preselects the pattern the parent already holds. With duplicates the last match
             ' wins, and with no match the first entry is selected.
             If objTmpColl.Item(i).ToString = CType(myParentForm.Controls.Item(App.StringTable.GetString(1615)), TextBox).Text Then
