@@ -56,7 +56,7 @@ Public NotInheritable Class frmDateTime
 
 
     Private Sub cmdApply_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdApply.Click
-        Dim filetype As Integer
+        Dim intStampPosition As Integer
         Dim intchr As String
         ' "" (chkReplace unchecked) keeps the name.
         Dim rplto As String = ""
@@ -85,11 +85,11 @@ Public NotInheritable Class frmDateTime
         'call setting functions
         PathTracker.SaveValue(StringTable.GetString(2075), StringTable.GetString(2094) & intLoopCounter.ToString(), "", AppState.SearchPattern)
 
-        ' filetype is 1 for prefix and 2 for suffix. It stays 0 if neither option is checked.
+        ' intStampPosition is 1 for prefix and 2 for suffix. It stays 0 if neither option is checked.
         If optPrefix.Checked Then
-            filetype = 1
+            intStampPosition = 1
         ElseIf optSuffix.Checked Then
-            filetype = 2
+            intStampPosition = 2
         End If
 
         If chkIntChr.CheckState = CheckState.Unchecked Then
@@ -120,7 +120,7 @@ Public NotInheritable Class frmDateTime
 
 
         'Call the Apply Date/Time Routine
-        FileRenamer.Apply_DateTime_Date(cmbSource.SelectedIndex, txtFormat.Text, filetype, intchr, rplto)
+        FileRenamer.Apply_DateTime_Date(cmbSource.SelectedIndex, txtFormat.Text, intStampPosition, intchr, rplto)
 
         ControlHelper.SetEnabled(True, cmdApply, cmdOK)
 
