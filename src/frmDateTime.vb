@@ -156,7 +156,7 @@ Public NotInheritable Class frmDateTime
         ' coordinates.
         AppState.DateTimeFormatForm.Location = cmdSelFormat.PointToScreen(Point.Empty)
 
-        Dim dlResult As DialogResult = AppState.DateTimeFormatForm.ShowDialog()
+        AppState.DateTimeFormatForm.ShowDialog()
 
         ' The shared reference is held only while the modal picker is open.
         AppState.DateTimeFormatForm = Nothing
@@ -206,7 +206,7 @@ Public NotInheritable Class frmDateTime
                         cmdSelFormat)
 
         ToolTipHelper.PositionForm(Me, -1, -1)
-        Call ControlHelper.FillComboBox(CObj(cmbIntChr), StringTable.GetString(2172) & DialogHelper.GetText("Replace", StringTable.GetString(2175)) & StringTable.GetString(2192), 1)
+        Call ControlHelper.FillComboBox(cmbIntChr, StringTable.GetString(2172) & DialogHelper.GetText("Replace", StringTable.GetString(2175)) & StringTable.GetString(2192), 1)
 
         ' The dialog state is loaded from the form name's section with mode 1 for Columns = 0,
         ' and from the script step Priority with mode 2 for Columns 1 or 2.
@@ -227,7 +227,7 @@ Public NotInheritable Class frmDateTime
     Private Sub txtFormat_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtFormat.TextChanged
 
         ' The preview always uses en-US culture, whatever the machine's settings.
-        txtFormatPreview.Text = CDate(Now).ToString(txtFormat.Text, New System.Globalization.CultureInfo("en-US"))
+        txtFormatPreview.Text = Now.ToString(txtFormat.Text, New System.Globalization.CultureInfo("en-US"))
 
     End Sub
 
