@@ -1,12 +1,12 @@
 Imports App
 
 Partial Class frmAutoUpdate
-	Dim FormIsInMode As Boolean = True
+	Dim blnModePending As Boolean = True
 
 	Public Sub setFormMode()
 		Dim yPos As Integer
 
-		FormIsInMode = False
+		blnModePending = False
 		ControlHelper.SetVisible(False, cmdCancel, cmdOptUpdate, cmdUpdate, lblOptUpdateInfo, lblProgress1, lblProgress2, lblUpdateInfo, pgbMain)
 
 
@@ -114,7 +114,7 @@ Partial Class frmAutoUpdate
 	End Sub
 
 	Private Sub formAutoUpdate_Activated(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles MyBase.Activated
-		If FormIsInMode = True Then
+		If blnModePending = True Then
 			Call setFormMode()
 		End If
 	End Sub
