@@ -94,14 +94,14 @@ Partial Class frmAutoUpdate
 	End Sub
 
 	Private Sub cmdUpdate_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdUpdate.Click, cmdOptUpdate.Click
-		Dim BtnCaption As String
+		Dim strDownloadUrl As String
 
 		Me.Tag = "Download"
 		Call setFormMode()
 
-		BtnCaption = ToolTip1.GetToolTip(CType(eventSender, Button))
+		strDownloadUrl = ToolTip1.GetToolTip(CType(eventSender, Button))
 
-		StatusReporter.downloadFile(BtnCaption, FolderPath & "setup.exe", pgbMain)
+		StatusReporter.downloadFile(strDownloadUrl, FolderPath & "setup.exe", pgbMain)
 
 		' A failed download leaves no file (FolderPath ends in a separator).
 		If System.IO.File.Exists(FolderPath & "setup.exe") AndAlso New System.IO.FileInfo(FolderPath & "setup.exe").Length > 100 Then
