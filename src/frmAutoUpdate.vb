@@ -106,7 +106,7 @@ Partial Class frmAutoUpdate
 		' A failed download leaves no file (FolderPath ends in a separator).
 		If System.IO.File.Exists(FolderPath & "setup.exe") AndAlso New System.IO.FileInfo(FolderPath & "setup.exe").Length > 100 Then
 			Dim msg As String = DialogHelper.GetText("2004", "2005")
-			Dim response As MsgBoxResult = MsgBox(msg, MsgBoxStyle.Information, DialogHelper.GetText("2004", "2006"))
+			MsgBox(msg, MsgBoxStyle.Information, DialogHelper.GetText("2004", "2006"))
 			Process.Start(FolderPath & "setup.exe")
 			End
 		End If
