@@ -13,9 +13,9 @@ Public Class frmFileAttributes
     ''' These hold the index (1 to 3) of the checked radio button, not a Boolean. The start value 1
     ''' matches the _1 buttons the designer marks as checked.
     ''' </summary>
-    Private blnReadOnly As Integer = 1
-    Private blnHidden As Integer = 1
-    Private blnArchive As Integer = 1
+    Private intReadOnly As Integer = 1
+    Private intHidden As Integer = 1
+    Private intArchive As Integer = 1
     Public dateNow As Date = Now
     Public dtmCreation As Date
     Public dtmLastAccess As Date
@@ -115,7 +115,7 @@ Public Class frmFileAttributes
                 lblOffset(i).Text = "+00:00:00:00:00:00"
             End If
         Next i
-        Call App.FileAttributeSettings.Apply(blnReadOnly, blnHidden, blnArchive, dtmSuggestion, lblOffset)
+        Call App.FileAttributeSettings.Apply(intReadOnly, intHidden, intArchive, dtmSuggestion, lblOffset)
         'Point of no return
         Me.Close()
     End Sub
@@ -176,17 +176,17 @@ Public Class frmFileAttributes
         ' Acts only on the button that became checked. The button being unchecked in the same
         ' group also raises this event.
         If CType(eventSender, RadioButton).Checked And CType(eventSender, Control).Name <> "" Then
-            blnReadOnly = clsControlArrays.getIndexOfEventSender(eventSender)
+            intReadOnly = clsControlArrays.getIndexOfEventSender(eventSender)
         End If
     End Sub
     Private Sub optAttributes3State_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles optHidden_1.CheckedChanged, optHidden_2.CheckedChanged, optHidden_3.CheckedChanged
         If CType(eventSender, RadioButton).Checked And CType(eventSender, Control).Name <> "" Then
-            blnHidden = clsControlArrays.getIndexOfEventSender(eventSender)
+            intHidden = clsControlArrays.getIndexOfEventSender(eventSender)
         End If
     End Sub
     Private Sub optArchive3State_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles optArchive_1.CheckedChanged, optArchive_2.CheckedChanged, optArchive_3.CheckedChanged
         If CType(eventSender, RadioButton).Checked And CType(eventSender, Control).Name <> "" Then
-            blnArchive = clsControlArrays.getIndexOfEventSender(eventSender)
+            intArchive = clsControlArrays.getIndexOfEventSender(eventSender)
         End If
     End Sub
 #End Region
