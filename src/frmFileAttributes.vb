@@ -31,15 +31,15 @@ Public Class frmFileAttributes
         App.ControlHelper.SetEnabled(blnChecked, chkOffset(Index), cmbDate(Index), cmdOffset(Index), dtp(Index), lblOffset(Index))
         'Enable picker if it has not been previously hidden
         If cmbDate(Index).Enabled Then
-            Call fme_attOffset_CheckedStateChanged(Index)
+            Call ApplyOffsetState(Index)
         End If
     End Sub
-    Private Sub fme_attOffset_CheckedStateChanged(ByVal intIndex As Integer)
+    Private Sub ApplyOffsetState(ByVal intIndex As Integer)
         Dim blnChecked As Boolean = App.CheckStateConverter.ToBoolean(CInt(chkOffset(intIndex).CheckState), False)
         App.ControlHelper.SetEnabled(blnChecked, cmdOffset(intIndex), lblOffset(intIndex))
     End Sub
     Private Sub fme_attOffset_CheckedStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkOffset_1.CheckStateChanged, chkOffset_4.CheckStateChanged, chkOffset_3.CheckStateChanged, chkOffset_2.CheckStateChanged
-        Call fme_attOffset_CheckedStateChanged(clsControlArrays.getIndexOfEventSender(eventSender))
+        Call ApplyOffsetState(clsControlArrays.getIndexOfEventSender(eventSender))
     End Sub
     Private Sub attDTP_Toggle(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbDate_4.SelectedIndexChanged, cmbDate_2.SelectedIndexChanged, cmbDate_3.SelectedIndexChanged, cmbDate_1.SelectedIndexChanged
         Dim Index As Integer = clsControlArrays.getIndexOfEventSender(eventSender)
