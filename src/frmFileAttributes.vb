@@ -128,22 +128,22 @@ Public Class frmFileAttributes
 #Region "Form Initializer and helper subs"
     Private Sub loadcmbDate()
         Dim strCaption As String = ""
-        Dim dblTime As Integer = 1
+        Dim intCaptionNo As Integer = 1
         Dim i As Integer
         For i = 1 To cmbDate.Count - 1 Step 1
             'Reload combobox w/attribute specific header
             cmbDate(i).Items.Clear()
             cmbDate(i).Items.Add(App.DialogHelper.GetText("frmFileAttributes", App.StringTable.GetString(4858)))
             'Load combobox with offset values
-            dblTime = 1
+            intCaptionNo = 1
             ' Adds numbered captions until a lookup returns empty, and the empty one is not added.
             ' If the first lookup is empty, only the header entry exists.
             Do
-                strCaption = App.DialogHelper.GetText(App.StringTable.GetString(1960), App.StringTable.GetString(4895) & CStr(dblTime))
+                strCaption = App.DialogHelper.GetText(App.StringTable.GetString(1960), App.StringTable.GetString(4895) & CStr(intCaptionNo))
                 If strCaption <> "" Then
                     cmbDate(i).Items.Add(strCaption)
                 End If
-                dblTime += 1
+                intCaptionNo += 1
             Loop While strCaption <> ""
             ' Setting the selection fires attDTP_Toggle, which indexes dtp and panOffset. Those
             ' arrays must be built before loadcmbDate is called.
