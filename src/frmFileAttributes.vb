@@ -67,7 +67,6 @@ Public Class frmFileAttributes
     End Sub
     Private Sub frmFileAttributes_OffsetFromSelector(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOffsetSel_4.Click, cmdOffsetSel_3.Click, cmdOffsetSel_1.Click, cmdOffsetSel_2.Click
         Dim Index As Integer = clsControlArrays.getIndexOfEventSender(eventSender)
-        Dim rsp As DialogResult
         'Create offset selector control and pass index to it
         Dim frmOffSel As New frmOffset
         With frmOffSel
@@ -79,7 +78,7 @@ Public Class frmFileAttributes
             'Identity sender of offset
             .Tag = Index
             'Set +/- value (the label's sign was written from the combo's own entries)
-            .cmbPlusMinus.SelectedIndex = CInt(IIf(Strings.Left(lblOffset(Index).Text, 1) = .cmbPlusMinus.Items(0).ToString, 0, 1))
+            .cmbPlusMinus.SelectedIndex = If(Strings.Left(lblOffset(Index).Text, 1) = .cmbPlusMinus.Items(0).ToString, 0, 1)
             'Set numerics for displayed offset
             Dim i As Integer
             For i = 1 To 6 Step 1
@@ -88,7 +87,7 @@ Public Class frmFileAttributes
                 .nudOffset(i).Value = CInt(Mid(lblOffset(Index).Text, (i - 1) * 3 + 2, 2))
             Next
             .blnInit = False
-            rsp = .ShowDialog
+            .ShowDialog()
         End With
         frmOffSel.Dispose()
     End Sub
