@@ -109,7 +109,7 @@ Public Class frmFileList
 
         ' The dialog closes before the confirmation, so the message shows over the main window.
         Me.Close()
-        MsgBox(DialogHelper.GetText(Main.strLANGSECTION_MSGBOX, Main.MsgBoxCopy2Clipboard_Text, AppState.MainForm.tlsMain_lstApplyTo.Text), 64, DialogHelper.GetText(Main.strLANGSECTION_MSGBOX, Main.MsgBoxCopy2Clipboard_Title))
+        MsgBox(DialogHelper.GetText(Main.strLANGSECTION_MSGBOX, Main.MsgBoxCopy2Clipboard_Text, AppState.MainForm.tlsMain_lstApplyTo.Text), MsgBoxStyle.Information, DialogHelper.GetText(Main.strLANGSECTION_MSGBOX, Main.MsgBoxCopy2Clipboard_Title))
 
     End Sub
     ''' <summary>
@@ -217,7 +217,7 @@ Public Class frmFileList
         Next iFile
 
         If oCollection.Count = 0 Then
-            MsgBox(DialogHelper.GetText(Main.strLANGSECTION_MSGBOX, Main.MsgBoxExportNoElement_Text, Main.MsgBoxExport2File_Param), 48, DialogHelper.GetText(Main.strLANGSECTION_MSGBOX, Main.strMsgBoxExport2FileNoFilename_Title))
+            MsgBox(DialogHelper.GetText(Main.strLANGSECTION_MSGBOX, Main.MsgBoxExportNoElement_Text, Main.MsgBoxExport2File_Param), MsgBoxStyle.Exclamation, DialogHelper.GetText(Main.strLANGSECTION_MSGBOX, Main.strMsgBoxExport2FileNoFilename_Title))
             ' Reruns initialization so the list is reloaded from the language file and saved
             ' settings, restoring the removed items.
             bIsInit = True
@@ -245,7 +245,7 @@ Public Class frmFileList
                 End If
             End With
             If vFilePath = "" Then 'Cancelling if user pressed Cancel
-                MsgBox(DialogHelper.GetText(Main.strLANGSECTION_MSGBOX, Main.strMsgBoxExport2FileNoFilename_Text, Main.MsgBoxExport2File_Param), 48, DialogHelper.GetText(Main.strLANGSECTION_MSGBOX, Main.strMsgBoxExport2FileNoFilename_Title))
+                MsgBox(DialogHelper.GetText(Main.strLANGSECTION_MSGBOX, Main.strMsgBoxExport2FileNoFilename_Text, Main.MsgBoxExport2File_Param), MsgBoxStyle.Exclamation, DialogHelper.GetText(Main.strLANGSECTION_MSGBOX, Main.strMsgBoxExport2FileNoFilename_Title))
                 bIsInit = True
                 frmFileList_Activated(Me, New System.EventArgs())
             Else
