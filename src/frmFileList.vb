@@ -26,7 +26,7 @@ Public Class frmFileList
     End Sub
     Private Sub CopyFileInfosToClipboard()
         Dim vOutput As String
-        Dim vCurrVol As String = ""
+        Dim vCurrDir As String = ""
         Dim bFormatted As Boolean
         Dim iFile As Integer
         Dim i, iMax As Integer
@@ -64,11 +64,11 @@ Public Class frmFileList
                 ElseIf optOutputFullPath.Checked Then
                     vOutput = vOutput & Main.strHtml_Tab & RtfText(.Item(iFile).Text, bFormatted)
                 ElseIf optOutputPathOnce.Checked Then
-                    ' vCurrVol starts empty, so the first file always gets a header unless its
+                    ' vCurrDir starts empty, so the first file always gets a header unless its
                     ' directory text is empty.
-                    If Not vCurrVol = .Item(iFile).SubItems(1).Text Then
+                    If Not vCurrDir = .Item(iFile).SubItems(1).Text Then
                         vOutput = vOutput & Main.strHtml_Path & RtfText(ControlHelper.OptimizePath(.Item(iFile).SubItems(1).Text), bFormatted)
-                        vCurrVol = .Item(iFile).SubItems(1).Text
+                        vCurrDir = .Item(iFile).SubItems(1).Text
                     End If
                     vOutput = vOutput & Main.strHtml_Path_2 & RtfText(.Item(iFile).SubItems(2).Text, bFormatted)
                 End If
