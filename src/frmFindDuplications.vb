@@ -62,7 +62,7 @@ Public Class frmFindDuplications
     Private Sub fill_lstIdentical()
         Dim i, j As Integer
         Dim temp As String
-        Dim strInverted As String
+        Dim strGroup As String
 
         ident = New Collection
         Do While lstFiles.Items.Count > 0
@@ -70,7 +70,7 @@ Public Class frmFindDuplications
             ' set reference file
             temp = lstFiles.Items.Item(i).ToString
             ' get the file name (ignore the size)
-            strInverted = Mid(temp, 13)
+            strGroup = Mid(temp, 13)
             ' Going downward means RemoveAt(j) never shifts the entries still to be checked. The
             ' reference also stays at Count - 1.
             For j = i - 1 To 0 Step -1
@@ -79,7 +79,7 @@ Public Class frmFindDuplications
                 ' perform binary comparison only if raw comparison gives the same size
                 If CompareHash(Mid(temp, 13), Mid(lstFiles.Items.Item(j).ToString, 13)) Then
                     ' add the name of the identical file to ident(i)(x), where x is not known in advance so a string is used.
-                    strInverted = strInverted & Messages.frmFindDuplications_vbTab_0 & Mid(lstFiles.Items.Item(j).ToString, 13)
+                    strGroup = strGroup & Messages.frmFindDuplications_vbTab_0 & Mid(lstFiles.Items.Item(j).ToString, 13)
                     ' remove file from original list.
                     lstFiles.Items.RemoveAt(j)
                 End If
@@ -90,8 +90,8 @@ Public Class frmFindDuplications
             lstFiles.Items.RemoveAt(lstFiles.Items.Count - 1)
             ' The string only grew if at least one duplicate was appended, so single files never
             ' form a group.
-            If strInverted <> Mid(temp, 13) Then
-                ident.Add(strInverted)
+            If strGroup <> Mid(temp, 13) Then
+                ident.Add(strGroup)
             End If
         Loop
         ' if code arrives here, all identical files have been moved to collection
