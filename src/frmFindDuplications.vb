@@ -95,12 +95,7 @@ Public Class frmFindDuplications
             End If
         Loop
         ' if code arrives here, all identical files have been moved to collection
-        Dim re As String = Me.Name
-        Dim fmt As String = Messages.frmFindDuplications_vbLf_1
-        Dim msgBoxFormat As String = DialogHelper.GetText(re, fmt)
-        Me.Name = re
-
-        Dim prefix As String = msgBoxFormat
+        Dim prefix As String = DialogHelper.GetText(Me.Name, Messages.frmFindDuplications_vbLf_1)
         'sets the name of each node
         tvwIdentical.Nodes.Clear()
         For i = 1 To ident.Count
