@@ -175,8 +175,8 @@ Public Class frmHistory
 
     Private Sub cmdUndoRenaming_Click(sender As System.Object, e As System.EventArgs) Handles cmdUndoRenaming.Click
         Dim intIndex As Integer
-        Dim strOriginalPath As String
-        Dim strNewPath As String
+        Dim strRenamedPath As String
+        Dim strRestoredPath As String
         Dim strText As String
 
         ' A count of -1 means no preset has been chosen, and undo is refused.
@@ -206,14 +206,14 @@ Public Class frmHistory
                         If .Item(intIndex).Selected And .Item(intIndex).ForeColor = Color.Black Then
                             ' Columns 1 to 3 are raw history fields: the file is moved from field
                             ' 3's name back to field 2's name, both in field 1's folder.
-                            strOriginalPath = ControlHelper.GetFolderName(.Item(intIndex).SubItems(1).Text) & .Item(intIndex).SubItems(3).Text
-                            strNewPath = ControlHelper.GetFolderName(.Item(intIndex).SubItems(1).Text) & .Item(intIndex).SubItems(2).Text
-                            File.Move(strOriginalPath, strNewPath)
+                            strRenamedPath = ControlHelper.GetFolderName(.Item(intIndex).SubItems(1).Text) & .Item(intIndex).SubItems(3).Text
+                            strRestoredPath = ControlHelper.GetFolderName(.Item(intIndex).SubItems(1).Text) & .Item(intIndex).SubItems(2).Text
+                            File.Move(strRenamedPath, strRestoredPath)
                             ' After a failed move, the error handler sets this flag and Resume
                             ' Next lands here, so the failed row stays in the list and the flag is
                             ' reset for the next row.
                             If Not blnAlreadyMessageShown Then
-                                UpdateMainList(strOriginalPath, strNewPath)
+                                UpdateMainList(strRenamedPath, strRestoredPath)
                                 .RemoveAt(intIndex)
                                 ' The next row has moved into this index; stepping back keeps it
                                 ' from being skipped.
@@ -244,7 +244,7 @@ ErrorMessage:
             Case Else
                 strText = DialogHelper.GetText("Messages", "Error while renaming:") & vbCrLf & Err.Description
         End Select
-        strText = ControlHelper.FormatText(strText, Chr(9) & strOriginalPath & Chr(9), Chr(9) & strNewPath & Chr(9))
+        strText = ControlHelper.FormatText(strText, Chr(9) & strRenamedPath & Chr(9), Chr(9) & strRestoredPath & Chr(9))
         MsgBox(strText, vbExclamation)
         Err.Clear()
         blnAlreadyMessageShown = True
