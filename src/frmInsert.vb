@@ -5,7 +5,7 @@ Public Class frmInsert
 
     Private strF1URL As String
     Private blnInitialised As Boolean
-    Private blnOKClicked As Boolean
+    Private blnValidationFailed As Boolean
     Private intOptIndexCurrent As Integer
 
     Private intPosOptIndexCurrent As Integer
@@ -92,7 +92,7 @@ Public Class frmInsert
 
         ' Reset on every run so that an earlier failed check cannot keep a later OK from closing
         ' the form.
-        blnOKClicked = False
+        blnValidationFailed = False
 
         If (AppState.IncludeSubfolders Or AppState.CounterStart <> -1) And FormatOptions.Columns = 0 Then
             Call ControlHelper.SaveDialogState(Me, Me.Name, 1)
@@ -109,7 +109,7 @@ Public Class frmInsert
                     Dim x = MsgBox(DialogHelper.GetText("Messages", "lng_FRM_INSERT_VALIDATION487raxu"), vbInformation + vbOKOnly, DialogHelper.GetText("Messages", "lng_ERROR"))
                     ' This flag tells cmdOK_Click not to close the form after a failed check. The
                     ' form is shown again because OK hid it before calling this routine.
-                    blnOKClicked = True
+                    blnValidationFailed = True
                     If Not Me.Visible Then Me.Show()
                     blnOK = txtIns.Focus()
                     Exit Sub
@@ -199,7 +199,7 @@ Public Class frmInsert
         Me.Hide()
         Call cmdApply_Click(Nothing, Nothing)
 
-        If Not blnOKClicked Then Call Me.Close()
+        If Not blnValidationFailed Then Call Me.Close()
 
     End Sub
 
