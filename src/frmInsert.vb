@@ -106,7 +106,7 @@ Public Class frmInsert
         Select Case intOptIndexCurrent
             Case 1
                 If txtIns.Text = "" Then
-                    Dim x = MsgBox(DialogHelper.GetText("Messages", "lng_FRM_INSERT_VALIDATION487raxu"), vbInformation + vbOKOnly, DialogHelper.GetText("Messages", "lng_ERROR"))
+                    MsgBox(DialogHelper.GetText("Messages", "lng_FRM_INSERT_VALIDATION487raxu"), vbInformation + vbOKOnly, DialogHelper.GetText("Messages", "lng_ERROR"))
                     ' This flag tells cmdOK_Click not to close the form after a failed check. The
                     ' form is shown again because OK hid it before calling this routine.
                     blnValidationFailed = True
@@ -152,7 +152,7 @@ Public Class frmInsert
         If chkIntChr.CheckState = System.Windows.Forms.CheckState.Checked Then
             ' Index 0 stands for the default insert character. Any other entry is passed on as its
             ' displayed text.
-            strInsCharType = IIf(cmbIntChr.SelectedIndex = 0, gstrINSERTCHAR_DEFAULT, cmbIntChr.Text).ToString
+            strInsCharType = If(cmbIntChr.SelectedIndex = 0, gstrINSERTCHAR_DEFAULT, cmbIntChr.Text)
         End If
 
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
@@ -178,11 +178,10 @@ Public Class frmInsert
     Private Sub cmdGetPos_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdGetPos.Click
 
         Dim frmNew As New frmGetPos
-        Dim rc As DialogResult
 
         frmNew.Tag = "insert"
 
-        rc = frmNew.ShowDialog()
+        frmNew.ShowDialog()
         frmNew.Dispose()
         frmNew = Nothing
 
@@ -217,7 +216,7 @@ Public Class frmInsert
         ' position frmDateTimeFormat over this form at top-left position of cmdSelFormat button...
         AppState.DateTimeFormatForm.Location = cmdSelFormat.PointToScreen(Point.Empty)
 
-        Dim rc = AppState.DateTimeFormatForm.ShowDialog
+        AppState.DateTimeFormatForm.ShowDialog()
         AppState.DateTimeFormatForm = Nothing
 
     End Sub
