@@ -87,7 +87,6 @@ Public Class frmInsert
     Private Sub cmdApply_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdApply.Click
 
         Dim strInsert As String = ""
-        Dim blnOK As Boolean
         Dim strInsCharType As String = ""
 
         ' Reset on every run so that an earlier failed check cannot keep a later OK from closing
@@ -111,7 +110,7 @@ Public Class frmInsert
                     ' form is shown again because OK hid it before calling this routine.
                     blnValidationFailed = True
                     If Not Me.Visible Then Me.Show()
-                    blnOK = txtIns.Focus()
+                    txtIns.Focus()
                     Exit Sub
                 End If
                 strInsert = txtIns.Text
@@ -158,14 +157,12 @@ Public Class frmInsert
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 
         ' Disable controls to prevent problems if button pressed twice, or OK pressed etc...
-        blnOK = False
-        Call ControlHelper.SetEnabled(blnOK, cmdApply, cmdOK)
+        Call ControlHelper.SetEnabled(False, cmdApply, cmdOK)
         ' nudPos is limited to 0 to 200 by the designer, so CInt cannot overflow here.
         Call FileRenamer.subAddChangeCommand_2(intPosOptIndexCurrent, strInsert, strInsCharType, CInt(nudPos.Value), cmbAlign.SelectedIndex, lstBeforeAfter, chkOnlyOnce)
 
         ' Re-enable disabled controls...
-        blnOK = True
-        Call ControlHelper.SetEnabled(blnOK, cmdApply, cmdOK)
+        Call ControlHelper.SetEnabled(True, cmdApply, cmdOK)
 
         Me.Cursor = System.Windows.Forms.Cursors.Default
 
