@@ -58,10 +58,10 @@ Public NotInheritable Class clsExtListView
         End If
     End Sub
     Private Sub DrawDropLine(ByVal intLeft As Int32, ByVal intRight As Int32, ByVal lngTop As Int32)
-        Using GETBOUNDS As Drawing.Graphics = CreateGraphics()
+        Using objGraphics As Drawing.Graphics = CreateGraphics()
             ' The line runs along the row's top (LineBefore) or bottom (LineAfter) edge. Right is
             ' exclusive, hence the -1.
-            GETBOUNDS.DrawLine(Drawing.Pens.Blue, intLeft, lngTop, intRight - 1, lngTop)
+            objGraphics.DrawLine(Drawing.Pens.Blue, intLeft, lngTop, intRight - 1, lngTop)
         End Using
     End Sub
 
