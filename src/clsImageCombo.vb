@@ -46,7 +46,6 @@ Public NotInheritable Class clsImageCombo
     Protected Overrides Sub OnDrawItem(ByVal e As System.Windows.Forms.DrawItemEventArgs)
         Dim iImage As Drawing.Image = Nothing
         Dim iCustomItem As clsImageComboItem
-        Dim iItemIndex As Integer = 0
         ' Index -1 is the edit portion with no list item, so the selected item or the control's
         ' text is drawn there.
         If e.Index = -1 Then
@@ -58,7 +57,6 @@ Public NotInheritable Class clsImageCombo
         Else
             If TypeOf Items(e.Index) Is clsImageComboItem Then
                 iCustomItem = CType(Items(e.Index), clsImageComboItem)
-                iItemIndex = 1
             Else
                 iCustomItem = New clsImageComboItem(Me.GetItemText(Items(e.Index)))
             End If
