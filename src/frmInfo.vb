@@ -67,9 +67,7 @@ Public NotInheritable Class frmInfo
     End Sub
 
     Private Sub lblTWSoftware_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblTWSoftware.LinkClicked
-        Dim psi As Process
-
-        psi = Process.Start("http://www.caldatecsoftware.com/products/bravinia?link=2")
+        Process.Start("http://www.caldatecsoftware.com/products/bravinia?link=2")
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
