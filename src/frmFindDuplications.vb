@@ -39,18 +39,18 @@ Public Class frmFindDuplications
     ''' the size part is exactly 12 characters.
     ''' </summary>
     Private Sub fill_lstFiles()
-        For an_fill_lstFiles = 0 To AppState.MainForm.lstFiles.Items.Count() - 1
+        For intItem = 0 To AppState.MainForm.lstFiles.Items.Count() - 1
             'Fill lstFiles with the main form's lstFiles
             If (AppState.MainForm.tlsMain_lstApplyTo.SelectedIndex = 0) Or _
-            (AppState.MainForm.tlsMain_lstApplyTo.SelectedIndex = 1 And AppState.MainForm.lstFiles.Items.Item(an_fill_lstFiles).Selected = True) Or _
-            (AppState.MainForm.tlsMain_lstApplyTo.SelectedIndex = 2 And AppState.MainForm.lstFiles.Items.Item(an_fill_lstFiles).Selected = False) Then
+            (AppState.MainForm.tlsMain_lstApplyTo.SelectedIndex = 1 And AppState.MainForm.lstFiles.Items.Item(intItem).Selected = True) Or _
+            (AppState.MainForm.tlsMain_lstApplyTo.SelectedIndex = 2 And AppState.MainForm.lstFiles.Items.Item(intItem).Selected = False) Then
                 ' A file that no longer exists has no content to compare.
-                If Not File.Exists(AppState.MainForm.lstFiles.Items.Item(an_fill_lstFiles).Name) Then Continue For
-                Dim fi As New FileInfo(AppState.MainForm.lstFiles.Items.Item(an_fill_lstFiles).Name)
+                If Not File.Exists(AppState.MainForm.lstFiles.Items.Item(intItem).Name) Then Continue For
+                Dim fi As New FileInfo(AppState.MainForm.lstFiles.Items.Item(intItem).Name)
                 Dim lFileSize As Long = fi.Length
-                lstFiles.Items.Add(Format(lFileSize, Messages.frmFindDuplications_SizeFormat) & AppState.MainForm.lstFiles.Items.Item(an_fill_lstFiles).Name)
+                lstFiles.Items.Add(Format(lFileSize, Messages.frmFindDuplications_SizeFormat) & AppState.MainForm.lstFiles.Items.Item(intItem).Name)
             End If
-        Next an_fill_lstFiles
+        Next intItem
     End Sub
 
 
