@@ -43,13 +43,13 @@ Partial Public NotInheritable Class frmID3Data
 	''
 	Private Sub AddInfoRow(ByVal strCategory As String, ByVal strValue As String)
 		
-		Dim vntCategory As ListViewItem
+		Dim objRow As ListViewItem
 		
-		vntCategory = New ListViewItem
-		vntCategory.Text = strCategory
-		Call vntCategory.SubItems.Add(strValue)
-		Call lstAI.Items.Add(vntCategory)
-		vntCategory = Nothing
+		objRow = New ListViewItem
+		objRow.Text = strCategory
+		Call objRow.SubItems.Add(strValue)
+		Call lstAI.Items.Add(objRow)
+		objRow = Nothing
 		
 	End Sub
 	
