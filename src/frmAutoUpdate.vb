@@ -1,12 +1,12 @@
 Imports App
 
 Partial Class frmAutoUpdate
-	Dim FormIsInMode As Boolean = True
+	Dim blnModePending As Boolean = True
 
 	Public Sub setFormMode()
 		Dim yPos As Integer
 
-		FormIsInMode = False
+		blnModePending = False
 		ControlHelper.SetVisible(False, cmdCancel, cmdOptUpdate, cmdUpdate, lblOptUpdateInfo, lblProgress1, lblProgress2, lblUpdateInfo, pgbMain)
 
 
@@ -94,19 +94,19 @@ Partial Class frmAutoUpdate
 	End Sub
 
 	Private Sub cmdUpdate_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdUpdate.Click, cmdOptUpdate.Click
-		Dim BtnCaption As String
+		Dim strDownloadUrl As String
 
 		Me.Tag = "Download"
 		Call setFormMode()
 
-		BtnCaption = ToolTip1.GetToolTip(CType(eventSender, Button))
+		strDownloadUrl = ToolTip1.GetToolTip(CType(eventSender, Button))
 
-		StatusReporter.downloadFile(BtnCaption, FolderPath & "setup.exe", pgbMain)
+		StatusReporter.downloadFile(strDownloadUrl, FolderPath & "setup.exe", pgbMain)
 
 		' A failed download leaves no file (FolderPath ends in a separator).
 		If System.IO.File.Exists(FolderPath & "setup.exe") AndAlso New System.IO.FileInfo(FolderPath & "setup.exe").Length > 100 Then
 			Dim msg As String = DialogHelper.GetText("2004", "2005")
-			Dim response As MsgBoxResult = MsgBox(msg, MsgBoxStyle.Information, DialogHelper.GetText("2004", "2006"))
+			MsgBox(msg, MsgBoxStyle.Information, DialogHelper.GetText("2004", "2006"))
 			Process.Start(FolderPath & "setup.exe")
 			End
 		End If
@@ -114,7 +114,7 @@ Partial Class frmAutoUpdate
 	End Sub
 
 	Private Sub formAutoUpdate_Activated(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles MyBase.Activated
-		If FormIsInMode = True Then
+		If blnModePending = True Then
 			Call setFormMode()
 		End If
 	End Sub

@@ -17,7 +17,6 @@ Public NotInheritable Class frmDateTimeFormat
     Private Sub cmbType_SelectedIndexChanged(ByVal sender As Object, ByVal eventArgs As EventArgs) Handles cmbType.SelectedIndexChanged
         Dim i As Integer
         Dim iTmpLstIndex As Integer
-        Dim D As DateTime
         Dim objTmpColl As Microsoft.VisualBasic.Collection
 
         'Save overview indexes
@@ -32,7 +31,7 @@ Public NotInheritable Class frmDateTimeFormat
 
         For i = 1 To objTmpColl.Count
 
-            lstFormat.Items.Add(D.Now.ToString(objTmpColl.Item(i).ToString, New CultureInfo(App.StringTable.GetString(2255))))
+            lstFormat.Items.Add(DateTime.Now.ToString(objTmpColl.Item(i).ToString, New CultureInfo(App.StringTable.GetString(2255))))
             ' Preselects the pattern the parent already holds. With duplicates the last match
             ' wins, and with no match the first entry is selected.
             If objTmpColl.Item(i).ToString = CType(myParentForm.Controls.Item(App.StringTable.GetString(1615)), TextBox).Text Then
@@ -86,12 +85,10 @@ Public NotInheritable Class frmDateTimeFormat
 
     Private Sub cmdFormatDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFormatDel.Click
         'Remove selected format
-        Dim iHandle As Integer
-        ' 292 is 4 + 32 + 256: Yes/No buttons, question icon, and No as the default button. A
-        ' return of 6 means Yes.
-        iHandle = MsgBox(App.DialogHelper.GetText(App.StringTable.GetString(1524), App.StringTable.GetString(2853)), 292, App.DialogHelper.GetText(App.StringTable.GetString(1524), App.StringTable.GetString(2884)))
+        Dim iAnswer As MsgBoxResult
+        iAnswer = MsgBox(App.DialogHelper.GetText(App.StringTable.GetString(1524), App.StringTable.GetString(2853)), MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, App.DialogHelper.GetText(App.StringTable.GetString(1524), App.StringTable.GetString(2884)))
 
-        If iHandle <> 6 Then Exit Sub
+        If iAnswer <> MsgBoxResult.Yes Then Exit Sub
         ' OperationLists holds VB Collections, which are 1-based, so list index + 1 addresses the
         ' matching entry. The same offset is used wherever the list index reads the collection.
         App.AppState.OperationLists(4).Remove(lstFormat.SelectedIndex + 1)

@@ -13,9 +13,9 @@ Public Class frmFileAttributes
     ''' These hold the index (1 to 3) of the checked radio button, not a Boolean. The start value 1
     ''' matches the _1 buttons the designer marks as checked.
     ''' </summary>
-    Private blnReadOnly As Integer = 1
-    Private blnHidden As Integer = 1
-    Private blnArchive As Integer = 1
+    Private intReadOnly As Integer = 1
+    Private intHidden As Integer = 1
+    Private intArchive As Integer = 1
     Public dateNow As Date = Now
     Public dtmCreation As Date
     Public dtmLastAccess As Date
@@ -31,15 +31,15 @@ Public Class frmFileAttributes
         App.ControlHelper.SetEnabled(blnChecked, chkOffset(Index), cmbDate(Index), cmdOffset(Index), dtp(Index), lblOffset(Index))
         'Enable picker if it has not been previously hidden
         If cmbDate(Index).Enabled Then
-            Call fme_attOffset_CheckedStateChanged(Index)
+            Call ApplyOffsetState(Index)
         End If
     End Sub
-    Private Sub fme_attOffset_CheckedStateChanged(ByVal intIndex As Integer)
+    Private Sub ApplyOffsetState(ByVal intIndex As Integer)
         Dim blnChecked As Boolean = App.CheckStateConverter.ToBoolean(CInt(chkOffset(intIndex).CheckState), False)
         App.ControlHelper.SetEnabled(blnChecked, cmdOffset(intIndex), lblOffset(intIndex))
     End Sub
     Private Sub fme_attOffset_CheckedStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkOffset_1.CheckStateChanged, chkOffset_4.CheckStateChanged, chkOffset_3.CheckStateChanged, chkOffset_2.CheckStateChanged
-        Call fme_attOffset_CheckedStateChanged(clsControlArrays.getIndexOfEventSender(eventSender))
+        Call ApplyOffsetState(clsControlArrays.getIndexOfEventSender(eventSender))
     End Sub
     Private Sub attDTP_Toggle(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbDate_4.SelectedIndexChanged, cmbDate_2.SelectedIndexChanged, cmbDate_3.SelectedIndexChanged, cmbDate_1.SelectedIndexChanged
         Dim Index As Integer = clsControlArrays.getIndexOfEventSender(eventSender)
@@ -67,7 +67,6 @@ Public Class frmFileAttributes
     End Sub
     Private Sub frmFileAttributes_OffsetFromSelector(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOffsetSel_4.Click, cmdOffsetSel_3.Click, cmdOffsetSel_1.Click, cmdOffsetSel_2.Click
         Dim Index As Integer = clsControlArrays.getIndexOfEventSender(eventSender)
-        Dim rsp As DialogResult
         'Create offset selector control and pass index to it
         Dim frmOffSel As New frmOffset
         With frmOffSel
@@ -79,7 +78,7 @@ Public Class frmFileAttributes
             'Identity sender of offset
             .Tag = Index
             'Set +/- value (the label's sign was written from the combo's own entries)
-            .cmbPlusMinus.SelectedIndex = CInt(IIf(Strings.Left(lblOffset(Index).Text, 1) = .cmbPlusMinus.Items(0).ToString, 0, 1))
+            .cmbPlusMinus.SelectedIndex = If(Strings.Left(lblOffset(Index).Text, 1) = .cmbPlusMinus.Items(0).ToString, 0, 1)
             'Set numerics for displayed offset
             Dim i As Integer
             For i = 1 To 6 Step 1
@@ -88,7 +87,7 @@ Public Class frmFileAttributes
                 .nudOffset(i).Value = CInt(Mid(lblOffset(Index).Text, (i - 1) * 3 + 2, 2))
             Next
             .blnInit = False
-            rsp = .ShowDialog
+            .ShowDialog()
         End With
         frmOffSel.Dispose()
     End Sub
@@ -115,7 +114,7 @@ Public Class frmFileAttributes
                 lblOffset(i).Text = "+00:00:00:00:00:00"
             End If
         Next i
-        Call App.FileAttributeSettings.Apply(blnReadOnly, blnHidden, blnArchive, dtmSuggestion, lblOffset)
+        Call App.FileAttributeSettings.Apply(intReadOnly, intHidden, intArchive, dtmSuggestion, lblOffset)
         'Point of no return
         Me.Close()
     End Sub
@@ -128,22 +127,22 @@ Public Class frmFileAttributes
 #Region "Form Initializer and helper subs"
     Private Sub loadcmbDate()
         Dim strCaption As String = ""
-        Dim dblTime As Integer = 1
+        Dim intCaptionNo As Integer = 1
         Dim i As Integer
         For i = 1 To cmbDate.Count - 1 Step 1
             'Reload combobox w/attribute specific header
             cmbDate(i).Items.Clear()
             cmbDate(i).Items.Add(App.DialogHelper.GetText("frmFileAttributes", App.StringTable.GetString(4858)))
             'Load combobox with offset values
-            dblTime = 1
+            intCaptionNo = 1
             ' Adds numbered captions until a lookup returns empty, and the empty one is not added.
             ' If the first lookup is empty, only the header entry exists.
             Do
-                strCaption = App.DialogHelper.GetText(App.StringTable.GetString(1960), App.StringTable.GetString(4895) & CStr(dblTime))
+                strCaption = App.DialogHelper.GetText(App.StringTable.GetString(1960), App.StringTable.GetString(4895) & CStr(intCaptionNo))
                 If strCaption <> "" Then
                     cmbDate(i).Items.Add(strCaption)
                 End If
-                dblTime += 1
+                intCaptionNo += 1
             Loop While strCaption <> ""
             ' Setting the selection fires attDTP_Toggle, which indexes dtp and panOffset. Those
             ' arrays must be built before loadcmbDate is called.
@@ -176,17 +175,17 @@ Public Class frmFileAttributes
         ' Acts only on the button that became checked. The button being unchecked in the same
         ' group also raises this event.
         If CType(eventSender, RadioButton).Checked And CType(eventSender, Control).Name <> "" Then
-            blnReadOnly = clsControlArrays.getIndexOfEventSender(eventSender)
+            intReadOnly = clsControlArrays.getIndexOfEventSender(eventSender)
         End If
     End Sub
     Private Sub optAttributes3State_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles optHidden_1.CheckedChanged, optHidden_2.CheckedChanged, optHidden_3.CheckedChanged
         If CType(eventSender, RadioButton).Checked And CType(eventSender, Control).Name <> "" Then
-            blnHidden = clsControlArrays.getIndexOfEventSender(eventSender)
+            intHidden = clsControlArrays.getIndexOfEventSender(eventSender)
         End If
     End Sub
     Private Sub optArchive3State_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles optArchive_1.CheckedChanged, optArchive_2.CheckedChanged, optArchive_3.CheckedChanged
         If CType(eventSender, RadioButton).Checked And CType(eventSender, Control).Name <> "" Then
-            blnArchive = clsControlArrays.getIndexOfEventSender(eventSender)
+            intArchive = clsControlArrays.getIndexOfEventSender(eventSender)
         End If
     End Sub
 #End Region

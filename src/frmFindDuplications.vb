@@ -39,18 +39,18 @@ Public Class frmFindDuplications
     ''' the size part is exactly 12 characters.
     ''' </summary>
     Private Sub fill_lstFiles()
-        For an_fill_lstFiles = 0 To AppState.MainForm.lstFiles.Items.Count() - 1
+        For intItem = 0 To AppState.MainForm.lstFiles.Items.Count() - 1
             'Fill lstFiles with the main form's lstFiles
             If (AppState.MainForm.tlsMain_lstApplyTo.SelectedIndex = 0) Or _
-            (AppState.MainForm.tlsMain_lstApplyTo.SelectedIndex = 1 And AppState.MainForm.lstFiles.Items.Item(an_fill_lstFiles).Selected = True) Or _
-            (AppState.MainForm.tlsMain_lstApplyTo.SelectedIndex = 2 And AppState.MainForm.lstFiles.Items.Item(an_fill_lstFiles).Selected = False) Then
+            (AppState.MainForm.tlsMain_lstApplyTo.SelectedIndex = 1 And AppState.MainForm.lstFiles.Items.Item(intItem).Selected = True) Or _
+            (AppState.MainForm.tlsMain_lstApplyTo.SelectedIndex = 2 And AppState.MainForm.lstFiles.Items.Item(intItem).Selected = False) Then
                 ' A file that no longer exists has no content to compare.
-                If Not File.Exists(AppState.MainForm.lstFiles.Items.Item(an_fill_lstFiles).Name) Then Continue For
-                Dim fi As New FileInfo(AppState.MainForm.lstFiles.Items.Item(an_fill_lstFiles).Name)
+                If Not File.Exists(AppState.MainForm.lstFiles.Items.Item(intItem).Name) Then Continue For
+                Dim fi As New FileInfo(AppState.MainForm.lstFiles.Items.Item(intItem).Name)
                 Dim lFileSize As Long = fi.Length
-                lstFiles.Items.Add(Format(lFileSize, Messages.frmFindDuplications_SizeFormat) & AppState.MainForm.lstFiles.Items.Item(an_fill_lstFiles).Name)
+                lstFiles.Items.Add(Format(lFileSize, Messages.frmFindDuplications_SizeFormat) & AppState.MainForm.lstFiles.Items.Item(intItem).Name)
             End If
-        Next an_fill_lstFiles
+        Next intItem
     End Sub
 
 
@@ -62,7 +62,7 @@ Public Class frmFindDuplications
     Private Sub fill_lstIdentical()
         Dim i, j As Integer
         Dim temp As String
-        Dim strInverted As String
+        Dim strGroup As String
 
         ident = New Collection
         Do While lstFiles.Items.Count > 0
@@ -70,7 +70,7 @@ Public Class frmFindDuplications
             ' set reference file
             temp = lstFiles.Items.Item(i).ToString
             ' get the file name (ignore the size)
-            strInverted = Mid(temp, 13)
+            strGroup = Mid(temp, 13)
             ' Going downward means RemoveAt(j) never shifts the entries still to be checked. The
             ' reference also stays at Count - 1.
             For j = i - 1 To 0 Step -1
@@ -79,7 +79,7 @@ Public Class frmFindDuplications
                 ' perform binary comparison only if raw comparison gives the same size
                 If CompareHash(Mid(temp, 13), Mid(lstFiles.Items.Item(j).ToString, 13)) Then
                     ' add the name of the identical file to ident(i)(x), where x is not known in advance so a string is used.
-                    strInverted = strInverted & Messages.frmFindDuplications_vbTab_0 & Mid(lstFiles.Items.Item(j).ToString, 13)
+                    strGroup = strGroup & Messages.frmFindDuplications_vbTab_0 & Mid(lstFiles.Items.Item(j).ToString, 13)
                     ' remove file from original list.
                     lstFiles.Items.RemoveAt(j)
                 End If
@@ -90,17 +90,12 @@ Public Class frmFindDuplications
             lstFiles.Items.RemoveAt(lstFiles.Items.Count - 1)
             ' The string only grew if at least one duplicate was appended, so single files never
             ' form a group.
-            If strInverted <> Mid(temp, 13) Then
-                ident.Add(strInverted)
+            If strGroup <> Mid(temp, 13) Then
+                ident.Add(strGroup)
             End If
         Loop
         ' if code arrives here, all identical files have been moved to collection
-        Dim re As String = Me.Name
-        Dim fmt As String = Messages.frmFindDuplications_vbLf_1
-        Dim msgBoxFormat As String = DialogHelper.GetText(re, fmt)
-        Me.Name = re
-
-        Dim prefix As String = msgBoxFormat
+        Dim prefix As String = DialogHelper.GetText(Me.Name, Messages.frmFindDuplications_vbLf_1)
         'sets the name of each node
         tvwIdentical.Nodes.Clear()
         For i = 1 To ident.Count

@@ -7,8 +7,8 @@ Partial Public NotInheritable Class frmID3Data
     'Wird vom Windows Form-Designer benötigt.
     Private _components As System.ComponentModel.IContainer
 
-    Private _currentFileName As String
-    Private _controlArray As Button()
+    Private _helpFileName As String
+    Private _selectEntryButtons As Button()
     ''' <summary>
     ''' Field initializers run before the constructor body. This instance therefore exists before
     ''' InitializeComponent creates any control.
@@ -21,7 +21,7 @@ Partial Public NotInheritable Class frmID3Data
     ''' </summary>
     Private _entryCollection As Collection
     Private _entryIndex As Integer
-    Private _isUpdating As Boolean
+    Private _isPopulated As Boolean
     Private _formClosed As Boolean = False
 #End Region
 

@@ -5,7 +5,7 @@ Public Class frmInsert
 
     Private strF1URL As String
     Private blnInitialised As Boolean
-    Private blnOKClicked As Boolean
+    Private blnValidationFailed As Boolean
     Private intOptIndexCurrent As Integer
 
     Private intPosOptIndexCurrent As Integer
@@ -87,12 +87,11 @@ Public Class frmInsert
     Private Sub cmdApply_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdApply.Click
 
         Dim strInsert As String = ""
-        Dim blnOK As Boolean
         Dim strInsCharType As String = ""
 
         ' Reset on every run so that an earlier failed check cannot keep a later OK from closing
         ' the form.
-        blnOKClicked = False
+        blnValidationFailed = False
 
         If (AppState.IncludeSubfolders Or AppState.CounterStart <> -1) And FormatOptions.Columns = 0 Then
             Call ControlHelper.SaveDialogState(Me, Me.Name, 1)
@@ -106,12 +105,12 @@ Public Class frmInsert
         Select Case intOptIndexCurrent
             Case 1
                 If txtIns.Text = "" Then
-                    Dim x = MsgBox(DialogHelper.GetText("Messages", "lng_FRM_INSERT_VALIDATION487raxu"), vbInformation + vbOKOnly, DialogHelper.GetText("Messages", "lng_ERROR"))
+                    MsgBox(DialogHelper.GetText("Messages", "lng_FRM_INSERT_VALIDATION487raxu"), vbInformation + vbOKOnly, DialogHelper.GetText("Messages", "lng_ERROR"))
                     ' This flag tells cmdOK_Click not to close the form after a failed check. The
                     ' form is shown again because OK hid it before calling this routine.
-                    blnOKClicked = True
+                    blnValidationFailed = True
                     If Not Me.Visible Then Me.Show()
-                    blnOK = txtIns.Focus()
+                    txtIns.Focus()
                     Exit Sub
                 End If
                 strInsert = txtIns.Text
@@ -152,20 +151,18 @@ Public Class frmInsert
         If chkIntChr.CheckState = System.Windows.Forms.CheckState.Checked Then
             ' Index 0 stands for the default insert character. Any other entry is passed on as its
             ' displayed text.
-            strInsCharType = IIf(cmbIntChr.SelectedIndex = 0, gstrINSERTCHAR_DEFAULT, cmbIntChr.Text).ToString
+            strInsCharType = If(cmbIntChr.SelectedIndex = 0, gstrINSERTCHAR_DEFAULT, cmbIntChr.Text)
         End If
 
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 
         ' Disable controls to prevent problems if button pressed twice, or OK pressed etc...
-        blnOK = False
-        Call ControlHelper.SetEnabled(blnOK, cmdApply, cmdOK)
+        Call ControlHelper.SetEnabled(False, cmdApply, cmdOK)
         ' nudPos is limited to 0 to 200 by the designer, so CInt cannot overflow here.
         Call FileRenamer.subAddChangeCommand_2(intPosOptIndexCurrent, strInsert, strInsCharType, CInt(nudPos.Value), cmbAlign.SelectedIndex, lstBeforeAfter, chkOnlyOnce)
 
         ' Re-enable disabled controls...
-        blnOK = True
-        Call ControlHelper.SetEnabled(blnOK, cmdApply, cmdOK)
+        Call ControlHelper.SetEnabled(True, cmdApply, cmdOK)
 
         Me.Cursor = System.Windows.Forms.Cursors.Default
 
@@ -178,11 +175,10 @@ Public Class frmInsert
     Private Sub cmdGetPos_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdGetPos.Click
 
         Dim frmNew As New frmGetPos
-        Dim rc As DialogResult
 
         frmNew.Tag = "insert"
 
-        rc = frmNew.ShowDialog()
+        frmNew.ShowDialog()
         frmNew.Dispose()
         frmNew = Nothing
 
@@ -199,7 +195,7 @@ Public Class frmInsert
         Me.Hide()
         Call cmdApply_Click(Nothing, Nothing)
 
-        If Not blnOKClicked Then Call Me.Close()
+        If Not blnValidationFailed Then Call Me.Close()
 
     End Sub
 
@@ -217,7 +213,7 @@ Public Class frmInsert
         ' position frmDateTimeFormat over this form at top-left position of cmdSelFormat button...
         AppState.DateTimeFormatForm.Location = cmdSelFormat.PointToScreen(Point.Empty)
 
-        Dim rc = AppState.DateTimeFormatForm.ShowDialog
+        AppState.DateTimeFormatForm.ShowDialog()
         AppState.DateTimeFormatForm = Nothing
 
     End Sub

@@ -94,12 +94,12 @@ Partial Public NotInheritable Class frmID3Data
             AddInfoRow(DialogHelper.GetText(Me.Name, StringTable.GetString(10727)), Format(_mp3Infos.SamplingFrequency, StringTable.GetString(10754)) & StringTable.GetString(10765) & _mp3Infos.ChannelModeText)
             AddInfoRow(DialogHelper.GetText(Me.Name, StringTable.GetString(10776)), _mp3Infos.BitrateKB.ToString() & StringTable.GetString(10799))
 
-            AddInfoRow(DialogHelper.GetText(Me.Name, StringTable.GetString(10810)), IIf(_mp3Infos.BitrateVBR = True, StringTable.GetString(10825), StringTable.GetString(10828)).ToString)
+            AddInfoRow(DialogHelper.GetText(Me.Name, StringTable.GetString(10810)), If(_mp3Infos.BitrateVBR = True, StringTable.GetString(10825), StringTable.GetString(10828)))
 
-            AddInfoRow(DialogHelper.GetText(Me.Name, StringTable.GetString(10831)), IIf(_mp3Infos.Copyright = True, StringTable.GetString(10825), StringTable.GetString(10828)).ToString)
+            AddInfoRow(DialogHelper.GetText(Me.Name, StringTable.GetString(10831)), If(_mp3Infos.Copyright = True, StringTable.GetString(10825), StringTable.GetString(10828)))
 
 
-            AddInfoRow(DialogHelper.GetText(Me.Name, StringTable.GetString(10858)), IIf(_mp3Infos.CRCProtected = True, StringTable.GetString(10825), StringTable.GetString(10828)).ToString)
+            AddInfoRow(DialogHelper.GetText(Me.Name, StringTable.GetString(10858)), If(_mp3Infos.CRCProtected = True, StringTable.GetString(10825), StringTable.GetString(10828)))
 
             AddInfoRow(DialogHelper.GetText(Me.Name, StringTable.GetString(10885)), _mp3Infos.EmphasisText)
 
@@ -228,15 +228,15 @@ Partial Public NotInheritable Class frmID3Data
 
         Call ControlHelper.SetVisible(False, Me.cmdCopyData_1, Me.cmdCopyData_2, Me.cmdApply, Me.cmdUpdate, Me.cmdSettings, Me.cmdRefresh, Me.fraAdditionalInfo, Me.fraCurrentFile, Me.optPrompt_1, Me.optPrompt_2)
         ' Index 0 is never touched. The rest are shown only in mode 2.
-        For c As Integer = 1 To _controlArray.Count - 1
-            _controlArray(c).Visible = (intMode = 2)
+        For c As Integer = 1 To _selectEntryButtons.Count - 1
+            _selectEntryButtons(c).Visible = (intMode = 2)
         Next
 
         Select Case intMode
             Case 2
                 ControlHelper.SetVisible(True, Me.cmdApply, Me.optPrompt_1, Me.optPrompt_2)
                 ' Modes 2 and 0 use the same help name, and mode 1 uses a different one.
-                _currentFileName = AppState.NameSuffix & StringTable.GetString(10910)
+                _helpFileName = AppState.NameSuffix & StringTable.GetString(10910)
 
                 Me.Text = Replace(AppState.MainForm.mnuID3Data2.Text, StringTable.GetString(11008), "") & StringTable.GetString(6189) & AppState.MainForm.tlsMain_lstApplyTo.Text & StringTable.GetString(6216)
 
@@ -257,10 +257,10 @@ Partial Public NotInheritable Class frmID3Data
 
                 If intMode = 0 Then
                     Me.cmdSettings.Visible = True
-                    _currentFileName = AppState.NameSuffix & StringTable.GetString(10910)
+                    _helpFileName = AppState.NameSuffix & StringTable.GetString(10910)
                 ElseIf intMode = 1 Then
                     Me.cmdRefresh.Visible = True
-                    _currentFileName = AppState.NameSuffix & StringTable.GetString(10963)
+                    _helpFileName = AppState.NameSuffix & StringTable.GetString(10963)
                 End If
 
                 Call ControlHelper.SetFormWidth(50, Me.txtTrack_1, Me.txtTrack_2, Me.txtYear_1, Me.txtYear_2)
@@ -294,7 +294,7 @@ Partial Public NotInheritable Class frmID3Data
         If intMode = 2 Then
             ' In mode 2 a checked box fills every field with the keep text and an unchecked one
             ' fills them with the delete text. Either way this replaces whatever the user typed.
-            Dim strValue As String = IIf(chkID3v1.CheckState = CheckState.Checked, StringTable.GetString(2172) & Me.mnuKeep.Text & StringTable.GetString(8360), StringTable.GetString(2172) & Me.mnuDelete.Text & StringTable.GetString(8360)).ToString
+            Dim strValue As String = If(chkID3v1.CheckState = CheckState.Checked, StringTable.GetString(2172) & Me.mnuKeep.Text & StringTable.GetString(8360), StringTable.GetString(2172) & Me.mnuDelete.Text & StringTable.GetString(8360))
 
             ControlHelper.SetControlsText(strValue, Me.txtTrack_1, Me.txtArtist_1, Me.txtSongTitle_1, Me.txtAlbum_1, Me.cmbGenre_1, Me.txtYear_1, Me.txtComment_1)
         End If
@@ -304,7 +304,7 @@ Partial Public NotInheritable Class frmID3Data
         ControlHelper.SetEnabled(CheckStateConverter.ToBoolean(Me.chkID3v2.CheckState, False), Me.cmbGenre_2, Me.cmdCopyData_2, Me.lblAlbum_2, Me.lblArtist_2, Me.lblComment_2, Me.lblComposer_2, Me.lblCopyright1, Me.lblCopyright_2, Me.lblGenre_2, Me.lblLyricist_2, Me.lblOrgAlbum_2, Me.lblOrgArtist_2, Me.lblSongTitle_2, Me.lblTrack_2, Me.lblYear_2, Me.txtAlbum_2, Me.txtArtist_2, Me.txtComment_2, Me.txtComposer_2, Me.txtCopyright_2, Me.txtLyricist_2, Me.txtOrgAlbum_2, Me.txtOrgArtist_2, Me.txtSongTitle_2, Me.txtTrack_2, Me.txtYear_2, Me.cmdSelectEntry_7, Me.cmdSelectEntry_8, Me.cmdSelectEntry_9, Me.cmdSelectEntry_10, Me.cmdSelectEntry_11, Me.cmdSelectEntry_12, Me.cmdSelectEntry_13, Me.cmdSelectEntry_14, Me.cmdSelectEntry_15, Me.cmdSelectEntry_16, Me.cmdSelectEntry_17)
 
         If intMode = 2 Then
-            Dim strValue As String = IIf(chkID3v2.CheckState = CheckState.Checked, StringTable.GetString(2172) & Me.mnuKeep.Text & StringTable.GetString(8360), StringTable.GetString(2172) & Me.mnuDelete.Text & StringTable.GetString(8360)).ToString
+            Dim strValue As String = If(chkID3v2.CheckState = CheckState.Checked, StringTable.GetString(2172) & Me.mnuKeep.Text & StringTable.GetString(8360), StringTable.GetString(2172) & Me.mnuDelete.Text & StringTable.GetString(8360))
 
             ControlHelper.SetControlsText(strValue, Me.txtTrack_2, Me.txtArtist_2, Me.txtSongTitle_2, Me.txtAlbum_2, Me.cmbGenre_2, Me.txtYear_2, Me.txtComment_2, Me.txtComposer_2, Me.txtLyricist_2, Me.txtOrgArtist_2, Me.txtOrgAlbum_2, Me.txtCopyright_2)
 
@@ -406,7 +406,7 @@ Partial Public NotInheritable Class frmID3Data
         Call LoadCurrentFile()
     End Sub
     Private Sub ShowHelp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHelp.Click
-        ControlHelper.ShowHelp(Me, _currentFileName)
+        ControlHelper.ShowHelp(Me, _helpFileName)
     End Sub
     Private Sub ReloadCurrentFile(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRefresh.Click
         Call LoadCurrentFile()
@@ -443,7 +443,7 @@ Partial Public NotInheritable Class frmID3Data
     ''' for v2 also composer, lyricist, original artist, original album, copyright).
     ''' </summary>
     Private Function TargetKey(ByVal objButton As Object) As String
-        Return StringTable.GetString(New Integer() {0, 9856, 9823, 9790, 9757, 9724, 9691, 8998, 8965, 8932, 8897, 8862, 8827, 8792, 8757, 8722, 8687, 8462}(Array.IndexOf(_controlArray, objButton)))
+        Return StringTable.GetString(New Integer() {0, 9856, 9823, 9790, 9757, 9724, 9691, 8998, 8965, 8932, 8897, 8862, 8827, 8792, 8757, 8722, 8687, 8462}(Array.IndexOf(_selectEntryButtons, objButton)))
     End Function
     Private Sub EnterEditMode(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSettings.Click
         intMode = 2

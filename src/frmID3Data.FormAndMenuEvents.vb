@@ -100,13 +100,13 @@ Partial Public Class frmID3Data
         '----------------------------------------------------------------------
 
         'Don't Refresh after all kind of AutoChanges.
-        If Not _isUpdating Then
+        If Not _isPopulated Then
             'Update Info on the Form.
             PopulateControls()
         End If
 
         'Populate only once.
-        _isUpdating = True
+        _isPopulated = True
 
     End Sub
 
@@ -124,7 +124,7 @@ Partial Public Class frmID3Data
     ''' <summary>
     ''' KeyData includes modifier keys, so only F1 pressed alone opens help.
     ''' </summary>
-    Private Sub OnHelpKeyDown(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+    Private Sub OnHelpKeyUp(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         '----------------------------------------------------------------------
         ' Purpose   : Handles KeyUP Event
         '             
@@ -134,7 +134,7 @@ Partial Public Class frmID3Data
         '             
         '----------------------------------------------------------------------
         If eventArgs.KeyData = System.Windows.Forms.Keys.F1 Then _
-            ControlHelper.ShowHelp(Me, _currentFileName)
+            ControlHelper.ShowHelp(Me, _helpFileName)
     End Sub
 
     Private Sub OnFormLoad(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
@@ -148,7 +148,7 @@ Partial Public Class frmID3Data
         '----------------------------------------------------------------------
 
         'Get ButtonArray: the buttons cmdSelectEntry_0 to _17, index = name suffix.
-        _controlArray = New System.Windows.Forms.Button() {cmdSelectEntry_0, cmdSelectEntry_1, cmdSelectEntry_2, cmdSelectEntry_3, cmdSelectEntry_4, cmdSelectEntry_5, cmdSelectEntry_6, cmdSelectEntry_7, cmdSelectEntry_8, cmdSelectEntry_9, cmdSelectEntry_10, cmdSelectEntry_11, cmdSelectEntry_12, cmdSelectEntry_13, cmdSelectEntry_14, cmdSelectEntry_15, cmdSelectEntry_16, cmdSelectEntry_17}
+        _selectEntryButtons = New System.Windows.Forms.Button() {cmdSelectEntry_0, cmdSelectEntry_1, cmdSelectEntry_2, cmdSelectEntry_3, cmdSelectEntry_4, cmdSelectEntry_5, cmdSelectEntry_6, cmdSelectEntry_7, cmdSelectEntry_8, cmdSelectEntry_9, cmdSelectEntry_10, cmdSelectEntry_11, cmdSelectEntry_12, cmdSelectEntry_13, cmdSelectEntry_14, cmdSelectEntry_15, cmdSelectEntry_16, cmdSelectEntry_17}
 
         Dim i As Integer
         Dim strSetting As String
@@ -237,7 +237,7 @@ Partial Public Class frmID3Data
 
     Public Sub mnuNamePart_Click(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles mnuNamePart.Click
         'Lazy Call to Form.
-        _isUpdating = True
+        _isPopulated = True
 
         Dim Create_Control As New frmSelNamePart
         Create_Control.colFiles = _entryCollection
@@ -284,7 +284,7 @@ Partial Public Class frmID3Data
 
 
         'Show the Form.
-        Dim DialogResult As System.Windows.Forms.DialogResult = Create_Control.ShowDialog()
+        Create_Control.ShowDialog()
 
         'Free Resources.
         Create_Control.Dispose()
@@ -293,7 +293,7 @@ Partial Public Class frmID3Data
     ''' <summary>
     ''' On each timer tick, pending changes are checked unless intMode is 2.
     ''' </summary>
-    Private Sub OnPanelEnter(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
+    Private Sub CheckPendingChangesOnTick(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
         If intMode <> 2 Then _
             HasPendingChanges(False)
     End Sub
@@ -314,15 +314,15 @@ Partial Public Class frmID3Data
         End With
     End Sub
 
-    Private Sub OnControlEnter(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles txtCopyright_2.TextChanged, txtOrgAlbum_2.TextChanged, _
+    Private Sub ColorFieldOnChange(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles txtCopyright_2.TextChanged, txtOrgAlbum_2.TextChanged, _
                                                                                                txtOrgArtist_2.TextChanged, txtLyricist_2.TextChanged, txtComposer_2.TextChanged, txtTrack_2.TextChanged, txtArtist_2.TextChanged, txtSongTitle_2.TextChanged, _
                                                                                                txtAlbum_2.TextChanged, txtComment_2.TextChanged, txtYear_2.TextChanged, cmbGenre_2.SelectedIndexChanged, cmbGenre_1.SelectedIndexChanged, _
                                                                                                txtYear_1.TextChanged, txtComment_1.TextChanged, txtAlbum_1.TextChanged, txtSongTitle_1.TextChanged, txtArtist_1.TextChanged, txtTrack_1.TextChanged
         ' State colours are set only in mode 2. Both text boxes and genre combo boxes raise this
         ' handler, hence the cast to Control.
         If intMode = 2 Then
-            Dim objFocusedControl As System.Windows.Forms.Control = CType(eventSender, System.Windows.Forms.Control)
-            SetControlStateColor(objFocusedControl)
+            Dim objChangedControl As System.Windows.Forms.Control = CType(eventSender, System.Windows.Forms.Control)
+            SetControlStateColor(objChangedControl)
         End If
 
     End Sub
