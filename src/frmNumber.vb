@@ -44,7 +44,7 @@ Public NotInheritable Class frmNumber
         End With
     End Sub
 
-    Private Sub cmbIChr_SelectedIndexChanged_Renamed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbNumberWith.SelectedIndexChanged
+    Private Sub cmbNumberWith_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbNumberWith.SelectedIndexChanged
         '-Meldungsfeld für Numerisches Dateiformat
         ControlHelper.SetVisible((cmbNumberWith.SelectedIndex <> 0), lbl1, txtInitFormat)
         ' Style 1 allows no negative start value (txtInit_KeyPress also refuses "-" in that
@@ -59,7 +59,7 @@ Public NotInheritable Class frmNumber
         txtInitFormat.Text = CheckStateConverter.fNumberFormat(CInt(txtInit.Text), CType(cmbNumberWith.SelectedIndex, AppState.SortMode))
     End Sub
 
-    Private Sub cmdApply_Click_Renamed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdApply.Click
+    Private Sub cmdApply_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdApply.Click
         Dim strIChar As String = ""
         If (AppState.IncludeSubfolders Or AppState.CounterStart <> -1) And FormatOptions.Columns = 0 Then
             ControlHelper.SaveDialogState(Me, Me.Name, 1)
@@ -96,11 +96,11 @@ Public NotInheritable Class frmNumber
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub cmdCancel_Click_Renamed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
+    Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
         Close()
     End Sub
 
-    Private Sub cmdGetPos_Click_Renamed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdGetPos.Click
+    Private Sub cmdGetPos_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdGetPos.Click
         Dim Dialog As New frmGetPos()
         'Tag muss hinzugefügt werden, da es noch benötigt wird
         Dialog.Tag = StringTable.GetString(7557)
@@ -109,18 +109,18 @@ Public NotInheritable Class frmNumber
         Dialog = Nothing
     End Sub
 
-    Private Sub cmdHelp_Click_Renamed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdHelp.Click
+    Private Sub cmdHelp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdHelp.Click
         ControlHelper.ShowHelp(Me, mstrFile)
     End Sub
 
-    Private Sub cmdOK_Click_Renamed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
+    Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
         ' OK runs the same apply step, then closes. The apply handler never reads its arguments,
         ' so Nothing is passed.
-        cmdApply_Click_Renamed(Nothing, Nothing)
+        cmdApply_Click(Nothing, Nothing)
         Close()
     End Sub
 
-    Private Sub chkInsertChar_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkIntChr.CheckStateChanged
+    Private Sub chkIntChr_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkIntChr.CheckStateChanged
         cmbIChr.Enabled = chkIntChr.CheckState = CheckState.Checked
     End Sub
 
@@ -128,12 +128,12 @@ Public NotInheritable Class frmNumber
         txtRepName.Enabled = chkReplace.CheckState = CheckState.Checked
     End Sub
 
-    Private Sub chkStart_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkRestartNumbering.CheckedChanged
+    Private Sub chkRestartNumbering_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkRestartNumbering.CheckedChanged
         '-Anmelden bei neuem Startpunkt oder Datentyp
         ControlHelper.SetEnabled(chkRestartNumbering.CheckState = CheckState.Checked, cmbRestartAt, cmbSource)
     End Sub
 
-    Private Sub Dialog_Onload(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
+    Private Sub frmNumber_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
         If mblnFirstTime Then
             ' With Columns 0, history is read under the same condition that writes it in cmdApply.
             ' With 1 or 2, settings are read from the history slot keyed by Priority. With 1, the
@@ -147,7 +147,7 @@ Public NotInheritable Class frmNumber
                     cmdOK.Focus()
 
                     If FormatOptions.Columns = 1 Then
-                        cmdOK_Click_Renamed(cmdOK, New EventArgs)
+                        cmdOK_Click(cmdOK, New EventArgs)
                     End If
 
             End Select
@@ -177,7 +177,7 @@ Public NotInheritable Class frmNumber
     ''' Replacing the name cannot be combined with "insert at", so it is cleared and locked while
     ''' that option is chosen.
     ''' </summary>
-    Private Sub optPosition_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles optInsertAt.CheckedChanged
+    Private Sub optInsertAt_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles optInsertAt.CheckedChanged
         With optInsertAt
             ControlHelper.SetEnabled(.Checked, nudPos, cmdGetPos, cmbAlign)
 
@@ -211,7 +211,7 @@ Public NotInheritable Class frmNumber
         End If
     End Sub
 
-    Private Sub txtInc_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtInc.Leave
+    Private Sub txtInc_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtInc.Leave
         If (txtInc.Text = "") Or (txtInc.Text = ChrW(45)) Then
             txtInc.Text = "0"
         End If
@@ -244,7 +244,7 @@ Public NotInheritable Class frmNumber
         End If
     End Sub
 
-    Private Sub txtInit_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtInit.Leave
+    Private Sub txtInit_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtInit.Leave
         If (txtInit.Text = "") Or (txtInit.Text = ChrW(45)) Then
             txtInit.Text = "0"
         End If
@@ -304,7 +304,7 @@ Public NotInheritable Class frmNumber
         End If
     End Sub
 
-    Private Sub txtInitFormat_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtInitFormat.Leave
+    Private Sub txtInitFormat_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtInitFormat.Leave
         ' Editing txtInitFormat can leave txtInit empty, and the apply step needs a number there.
         If txtInit.Text = "" Then txtInit.Text = "0"
     End Sub
