@@ -7,7 +7,7 @@ Imports App
 ''' </summary>
 Public NotInheritable Class frmNumber
 
-    Private mstrFile As String
+    Private mstrHelpFile As String
     Private mblnFirstTime As Boolean
 
     ''' <summary>
@@ -25,7 +25,7 @@ Public NotInheritable Class frmNumber
             instances.Add(New WeakReference(Me))
         End SyncLock
 
-        mstrFile = AppState.NameSuffix & ".chm::/html/dlgnumber.htm"
+        mstrHelpFile = AppState.NameSuffix & ".chm::/html/dlgnumber.htm"
 
         ' The Activated handler fires on every activation; this flag limits its setup to the first
         ' one.
@@ -104,13 +104,13 @@ Public NotInheritable Class frmNumber
         Dim Dialog As New frmGetPos()
         'Tag muss hinzugefügt werden, da es noch benötigt wird
         Dialog.Tag = StringTable.GetString(7557)
-        Dim dr As System.Windows.Forms.DialogResult = Dialog.ShowDialog()
+        Dialog.ShowDialog()
         Dialog.Dispose()
         Dialog = Nothing
     End Sub
 
     Private Sub cmdHelp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdHelp.Click
-        ControlHelper.ShowHelp(Me, mstrFile)
+        ControlHelper.ShowHelp(Me, mstrHelpFile)
     End Sub
 
     Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
@@ -156,7 +156,7 @@ Public NotInheritable Class frmNumber
     End Sub
 
     Private Sub frmNumber_KeyUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
-        If eventArgs.KeyData = Keys.F1 Then ControlHelper.ShowHelp(Me, mstrFile)
+        If eventArgs.KeyData = Keys.F1 Then ControlHelper.ShowHelp(Me, mstrHelpFile)
     End Sub
 
     Private Sub frmNumber_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
