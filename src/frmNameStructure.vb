@@ -26,7 +26,7 @@ Public NotInheritable Class frmNameStructure
     ''' The index of the character at screen point (x, y); right of the last character it is the
     ''' text length, so a drop there appends.
     ''' </summary>
-    Private Function GetFocusedControlMargins(ByVal ctlText As TextBox, ByVal x As Integer, ByVal y As Integer) As Integer
+    Private Function GetCharIndexAtPoint(ByVal ctlText As TextBox, ByVal x As Integer, ByVal y As Integer) As Integer
         Dim ptTextCord As Point
         Dim intIndex As Integer
         ' Wandle die Bildschirmkoordinaten in Koordinaten des Clients um
@@ -373,7 +373,7 @@ Public NotInheritable Class frmNameStructure
 
         ' This runs after the flag is cleared so the first preview is computed once everything is
         ' loaded.
-        frmNameStructure_ValueChanged(Nothing, Nothing)
+        VScrollFile_ValueChanged(Nothing, Nothing)
 
     End Sub
 
@@ -381,7 +381,7 @@ Public NotInheritable Class frmNameStructure
     ''' The scroll value is 1-based and the file list is 0-based. This handler is also called
     ''' directly with Nothing arguments to refresh the preview.
     ''' </summary>
-    Private Sub frmNameStructure_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VScrollFile.ValueChanged
+    Private Sub VScrollFile_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VScrollFile.ValueChanged
         ' Set file name
         txtFileName.Text = App.AppState.MainForm.lstFiles.Items(VScrollFile.Value - 1).SubItems(3).Text
 
@@ -440,7 +440,7 @@ Public NotInheritable Class frmNameStructure
 
             txtName.Text = lstStructures.FocusedItem.Text
             txtStructure.Text = lstStructures.FocusedItem.SubItems(1).Text
-            frmNameStructure_ValueChanged(Nothing, Nothing)
+            VScrollFile_ValueChanged(Nothing, Nothing)
         Else
             cmdStructureEdit.Enabled = False
             cmdStructureRemove.Enabled = False
@@ -464,7 +464,7 @@ Public NotInheritable Class frmNameStructure
             With txtStructure
                 ' Moving the caret to the character under the pointer shows where the drop will
                 ' insert. The drop handler reads this SelectionStart.
-                .Select(GetFocusedControlMargins(txtStructure, e.X, e.Y), 0)
+                .Select(GetCharIndexAtPoint(txtStructure, e.X, e.Y), 0)
             End With
             e.Effect = DragDropEffects.Copy
 
@@ -477,7 +477,7 @@ Public NotInheritable Class frmNameStructure
 
 #Region "Events cmdStructure"
 
-    Private Sub txtEditElement_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtName.TextChanged, txtStructure.TextChanged
+    Private Sub txtNameOrStructure_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtName.TextChanged, txtStructure.TextChanged
         ' OK is enabled only when both the name and the structure contain non-blank text.
         cmdStructureOK.Enabled = txtName.Text.Trim <> "" And txtStructure.Text.Trim <> ""
     End Sub
@@ -536,7 +536,7 @@ Public NotInheritable Class frmNameStructure
 #End Region
 
 #Region "Events cmdStructureEdit"
-    Private Sub cmdAdd_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdStructureAdd.Click
+    Private Sub cmdStructureAdd_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdStructureAdd.Click
         ' The default name suffix is the current count plus one. For example, with 3 templates the
         ' suffix is 4.
         txtName.Text = MyConsts.TEMPLATE_STRUCTURE_NAME & CStr(lstStructures.Items.Count + 1)
@@ -553,14 +553,14 @@ Public NotInheritable Class frmNameStructure
         cmdStructureOK.Tag = MyConsts.ACTION_NEW
     End Sub
 
-    Private Sub cmdEditElementCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdStructureCancel.Click
+    Private Sub cmdStructureCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdStructureCancel.Click
         panEdit.Visible = False
         panMain.Visible = True
         panMain.BringToFront()
         lstStructures_Click(lstStructures, New EventArgs)
     End Sub
 
-    Private Sub cmdEditElementRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdStructureRemove.Click
+    Private Sub cmdStructureRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdStructureRemove.Click
         Dim iResult As Integer
 
         iResult = MsgBox(App.DialogHelper.GetText(MyConsts.LANGUAGE_SECTION_MESSAGES, MyConsts.QUESTION_STRUCTURE_DELETE), MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, App.DialogHelper.GetText(MyConsts.LANGUAGE_SECTION_MESSAGES, MyConsts.MESSAGE_CAPTION_QUESTION_BEFORE_DELETE))
@@ -573,7 +573,7 @@ Public NotInheritable Class frmNameStructure
             lstStructures_Click(lstStructures, New EventArgs)
         End If
     End Sub
-    Private Sub cmdEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdStructureEdit.Click
+    Private Sub cmdStructureEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdStructureEdit.Click
         panMain.Visible = False
         panEdit.Visible = True
         panEdit.BringToFront()
@@ -584,7 +584,7 @@ Public NotInheritable Class frmNameStructure
 #End Region
 
 #Region "Events cmdStructureOK"
-    Private Sub cmdEditElement_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdStructureOK.Click
+    Private Sub cmdStructureOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdStructureOK.Click
         If CheckName() Then
             Select Case cmdStructureOK.Tag.ToString
                 Case MyConsts.ACTION_NEW
@@ -608,7 +608,7 @@ Public NotInheritable Class frmNameStructure
             panMain.BringToFront()
 
             ' The preview is refreshed so it reflects the saved structure.
-            frmNameStructure_ValueChanged(Nothing, Nothing)
+            VScrollFile_ValueChanged(Nothing, Nothing)
         Else
             ' The check has already shown its message, so the editor stays open with focus on the
             ' structure.
