@@ -50,7 +50,7 @@ Public NotInheritable Class frmMove
         ' Inclusive end: From=3 with a length of 2 gives To=4.
         txtTo.Text = CStr(CType(txtFrom.Text, Short) + txtFileName.SelectionLength - 1)
         'Ensure that the control maintains focus on the control displaying information
-        Dim DummyAxis As Boolean = txtFileName.Focus()
+        txtFileName.Focus()
         'define the limits for char moving
         HScrollMove.Minimum = (1 - CInt(txtFrom.Text))
         ' A scroll bar can only reach Maximum - LargeChange + 1, so the largest offset is Len -
@@ -161,7 +161,7 @@ Public NotInheritable Class frmMove
                 Case 1, 2
                     Text = DialogHelper.GetText(StringTable.GetString(2100), StringTable.GetString(2119)) & StringTable.GetString(2146) & Text
                     'Give the default command button to the most bassic button on the form
-                    Dim DummyAsix As Boolean = cmdOK.Focus()
+                    cmdOK.Focus()
                     If FormatOptions.Columns = 1 Then
                         ' With this setting the dialog applies and closes as soon as it is shown.
                         cmdOK_Click(cmdOK, New System.EventArgs())
@@ -209,7 +209,7 @@ Public NotInheritable Class frmMove
         ' The preview is display only; any click or key there rebuilds it and sends focus back to
         ' the name box.
         OnMovement()
-        Dim DummyAxis As Boolean = txtFileName.Focus()
+        txtFileName.Focus()
     End Sub
     Private Sub VScrollFile_ValueChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles VScrollFile.ValueChanged
 
@@ -219,7 +219,7 @@ Public NotInheritable Class frmMove
         'the param is the exact index of the file without the header
         txtFileName.Text = FileRenamer.SplitPath(AppState.MainForm.lstFiles.Items.Item(VScrollFile.Value - 1).SubItems(3).Text)
 
-        Dim DummyAxis As Boolean = txtFileName.Focus()
+        txtFileName.Focus()
 
         ' Assigning new text resets the selection, so the previous range is put back before being
         ' clamped to the new name (the designer's From "0" counts as 1).

@@ -147,7 +147,6 @@ Public NotInheritable Class frmOptions
     End Sub
 
     Private Sub cmdSelColor_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles cmdSelColor_0.Click, cmdSelColor_1.Click
-        Dim retVal As System.Windows.Forms.DialogResult
         Dim j As Integer
 
         j = -1
@@ -157,7 +156,7 @@ Public NotInheritable Class frmOptions
 
         If j <> -1 Then
             dlgColor.Color = myPicColor(j).BackColor
-            retVal = dlgColor.ShowDialog()
+            dlgColor.ShowDialog()
             myPicColor(j).BackColor = dlgColor.Color
         End If
 

@@ -42,19 +42,18 @@ Public Class frmPictureIndex
     End Sub
     Private Sub loadProfiles(Optional ByVal strSel As String = "0")
         Dim i As Integer
-        Dim intIdx As Integer
         Dim strTmp As String
 
         m_strProfiles = PathTracker.getProfileList(m_strProfDir)
 
         cmbProfile.Items.Clear()
         ' The static entry sits at index 0, so profile i is at index i + 1.
-        intIdx = cmbProfile.Items.Add(New clsListWithItemData(DialogHelper.GetText(Me.Name, "581"), ITEM_TAG_STATIC))
+        cmbProfile.Items.Add(New clsListWithItemData(DialogHelper.GetText(Me.Name, "581"), ITEM_TAG_STATIC))
         For i = 0 To m_strProfiles.Count - 1
             strTmp = PathTracker.fstrGetProfileString(m_strProfiles(i), KEY_XMLNAME & AppState.NameSuffix, m_strProfDir)
             ' Falls back from the language-specific name to the plain name.
             If strTmp = "" Then strTmp = PathTracker.fstrGetProfileString(m_strProfiles(i), KEY_NAME, m_strProfDir)
-            intIdx = cmbProfile.Items.Add(New clsListWithItemData(strTmp, m_strProfiles(i)))
+            cmbProfile.Items.Add(New clsListWithItemData(strTmp, m_strProfiles(i)))
             ' For handling the default selection
             If strSel = m_strProfiles(i) Then cmbProfile.SelectedIndex = i + 1 ' Add one for the static entries
         Next
@@ -139,7 +138,7 @@ Public Class frmPictureIndex
         PathTracker.Flush(m_strProfDir)
 
         If panEdit.Tag.ToString = "NEW" Then
-            Dim intItemIdx As Integer = cmbProfile.Items.Add(New clsListWithItemData(txtProfileName.Text, strProfSection))
+            cmbProfile.Items.Add(New clsListWithItemData(txtProfileName.Text, strProfSection))
             ' Selecting the new entry fires cmbProfile_SelectedIndexChanged, which reloads the
             ' dialog from the profile just written.
             cmbProfile.SelectedIndex = cmbProfile.Items.Count - 1

@@ -47,7 +47,7 @@ Partial Public NotInheritable Class frmPrefixSuffix
         Select Case App.FormatOptions.Columns
             Case 1, 2
                 Me.Text = App.DialogHelper.GetText(App.StringTable.GetString(2100), App.StringTable.GetString(2119)) & App.StringTable.GetString(2146) & Text
-                Dim blnFocused As Boolean = cmdOK.Focus()
+                cmdOK.Focus()
                 ' When Columns is 1, activating the form applies and closes it at once, with
                 ' no input from the user.
                 If App.FormatOptions.Columns = 1 Then Call cmdOK_Click(Nothing, Nothing)

@@ -421,7 +421,7 @@ Public NotInheritable Class frmRenumber
                 destination.SelectedIndex = idx
             Else
                 'insert at end
-                idx = destination.Items.Add(itm)
+                destination.Items.Add(itm)
                 destination.SelectedIndex = destination.Items.Count - 1
             End If
         End If
@@ -433,10 +433,9 @@ Public NotInheritable Class frmRenumber
     End Sub
     Private Sub lstFilesSorted_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lstFilesUnsorted.MouseDown, lstFilesSorted.MouseDown
         Dim sourceListbox As ListBox = CType(sender, ListBox)
-        Dim effect As DragDropEffects
         'mouse was pressed over a valid entry
         If e.Button = System.Windows.Forms.MouseButtons.Left And sourceListbox.SelectedIndex <> -1 Then
-            effect = sourceListbox.DoDragDrop(sourceListbox.Items.Item(sourceListbox.SelectedIndex), DragDropEffects.Move)
+            sourceListbox.DoDragDrop(sourceListbox.Items.Item(sourceListbox.SelectedIndex), DragDropEffects.Move)
         End If
     End Sub
 

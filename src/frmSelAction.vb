@@ -49,13 +49,13 @@ Public Class frmSelAction
                         For iCounter2 = iCounter + 1 To .Count - 1
                             If optRenOriginal.Checked Then
                                 If .Item(iCounter).SubItems(2).Text = .Item(iCounter2).SubItems(2).Text Then
-                                    Dim answer As MsgBoxResult = MsgBox(DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(32043)), MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(6318)))
+                                    MsgBox(DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(32043)), MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(6318)))
                                     Me.Cursor = System.Windows.Forms.Cursors.Default
                                     Exit Sub
                                 End If
                             Else
                                 If .Item(iCounter).SubItems(3).Text = .Item(iCounter2).SubItems(3).Text Then
-                                    Dim answer As MsgBoxResult = MsgBox(DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(32043)), MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(6318)))
+                                    MsgBox(DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(32043)), MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(6318)))
                                     Me.Cursor = System.Windows.Forms.Cursors.Default
                                     Exit Sub
                                 End If
@@ -83,7 +83,7 @@ Public Class frmSelAction
                     'Display message if cancelled
                     If AppState.SelectedIndex = 1 Then
                         AppState.SelectedIndex = 0
-                        Dim answer As MsgBoxResult = MsgBox(DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(32082)), MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(6318)))
+                        MsgBox(DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(32082)), MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(6318)))
                         Exit Sub
                     End If
 
@@ -118,7 +118,7 @@ Public Class frmSelAction
                         (AppState.MainForm.tlsMain_lstApplyTo.SelectedIndex = 2 And Not .Item(iCounter).Selected) Then
                             For iCounter2 = iCounter + 1 To .Count - 1
                                 If .Item(iCounter).SubItems(2).Text = .Item(iCounter2).SubItems(2).Text Then
-                                    Dim answer As MsgBoxResult = MsgBox(DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(32043)), MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(6318)))
+                                    MsgBox(DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(32043)), MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(6318)))
                                     Me.Cursor = System.Windows.Forms.Cursors.Default
                                     Exit Sub
                                 End If

@@ -578,7 +578,7 @@ Public Class frmSynchronize
                 '--- Prüfen, ob Unterverzeichnis vorhanden ist
                 If Directory.Exists(IO.Path.GetDirectoryName(tmpOut2(i))) = False Then
                     '--- Wenn NEIN -> Anlegen
-                    Dim subDirInfo As DirectoryInfo = System.IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(tmpOut2(i)))
+                    System.IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(tmpOut2(i)))
                 End If
 
                 ' Existing targets are overwritten. A failed copy is noted and the rest go on.

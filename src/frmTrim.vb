@@ -58,7 +58,7 @@ Public Class frmTrim
         End Select
 
         ' A form shown with ShowDialog is not disposed on close, hence the Dispose below.
-        Dim dlgResult As DialogResult = frmTemp.ShowDialog
+        frmTemp.ShowDialog()
         frmTemp.Dispose()
     End Sub
     Private Sub cmdHelp_Click(
@@ -99,7 +99,7 @@ Public Class frmTrim
             Select Case FormatOptions.Columns
                 Case 1, 2
                     Me.Text = DialogHelper.GetText(StringTable.GetString(2100), StringTable.GetString(2119)) & " | " & Me.Text
-                    Dim Temp As Boolean = cmdOK.Focus()
+                    cmdOK.Focus()
                     ' With Columns = 1 the dialog applies the trim and closes without user input.
                     If FormatOptions.Columns = 1 Then
                         cmdOK_Click(cmdOK, New System.EventArgs)
