@@ -3,32 +3,32 @@ Imports App
 Public NotInheritable Class frmOpenStandard
     Inherits ExtendedOpenDialog.OpenDialogMain
 
-    Private s64AllFiles As String
-    Private b31StartUp As Boolean
+    Private mstrAllFilesText As String
+    Private mblnClearOnUncheck As Boolean
 
     Public Sub New()
-        s64AllFiles = DialogHelper.GetText(DialogHelper.sRegTexts, "s32AllFiles")
-        b31StartUp = True
+        mstrAllFilesText = DialogHelper.GetText(DialogHelper.sRegTexts, "s32AllFiles")
+        mblnClearOnUncheck = True
 
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
 
     End Sub
 
-    Private Sub chkAllFiles_Routine(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkAllFiles.CheckStateChanged
+    Private Sub chkAllFiles_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkAllFiles.CheckStateChanged
         If chkAllFiles.CheckState = CheckState.Checked Then
             chkSubFolders.Enabled = True
-            DlgFileName = s64AllFiles
+            DlgFileName = mstrAllFilesText
         Else
             chkSubFolders.Enabled = False
-            If b31StartUp Then DlgFileName = ""
+            If mblnClearOnUncheck Then DlgFileName = ""
         End If
     End Sub
 
-    Private Sub EventFileNameChanged_Routine(ByVal owner As System.Windows.Forms.IWin32Window, ByVal newPath As String) Handles MyBase.EventFileNameChanged
+    Private Sub frmOpenStandard_EventFileNameChanged(ByVal owner As System.Windows.Forms.IWin32Window, ByVal newPath As String) Handles MyBase.EventFileNameChanged
         ' Off while this handler sets the box, so unchecking All keeps the path just entered
         ' rather than blanking it.
-        b31StartUp = False
+        mblnClearOnUncheck = False
 
         ' An existing file or blank name unchecks All; anything else, such as a folder, checks it
         ' and puts the all-files text in the name.
@@ -38,7 +38,7 @@ Public NotInheritable Class frmOpenStandard
             chkAllFiles.CheckState = CheckState.Checked
         End If
         ' Back on so unticking All by hand clears the name.
-        b31StartUp = True
+        mblnClearOnUncheck = True
 
     End Sub
 
@@ -51,15 +51,15 @@ Public NotInheritable Class frmOpenStandard
         DlgLblFileTypeCaption = DialogHelper.GetText(sRegTexts, "DlgLblFileTypeCaption")
         DlgLblLookInCaption = DialogHelper.GetText(sRegTexts, "DlgLblLookInCaption")
 
-        Dim s32Ap_Temp As Integer
-        s32Ap_Temp = PathTracker.ReadIntKey(sRegTexts, "b16ChkAllFiles",
+        Dim intStored As Integer
+        intStored = PathTracker.ReadIntKey(sRegTexts, "b16ChkAllFiles",
                                     AppState.SearchPattern)
         ' -1 means nothing stored; a stored value is used as a CheckState and runs
-        ' chkAllFiles_Routine when it differs.
-        If s32Ap_Temp <> -1 Then chkAllFiles.CheckState = s32Ap_Temp
-        s32Ap_Temp = PathTracker.ReadIntKey(sRegTexts, "b16ChkSubDlgState",
+        ' chkAllFiles_CheckStateChanged when it differs.
+        If intStored <> -1 Then chkAllFiles.CheckState = intStored
+        intStored = PathTracker.ReadIntKey(sRegTexts, "b16ChkSubDlgState",
                                     AppState.SearchPattern)
-        If s32Ap_Temp <> -1 Then chkSubFolders.CheckState = s32Ap_Temp
+        If intStored <> -1 Then chkSubFolders.CheckState = intStored
 
     End Sub
 
