@@ -3,7 +3,7 @@ Imports App
 Public NotInheritable Class frmMove
 	Inherits System.Windows.Forms.Form
 
-    Private OnFullPath As String
+    Private mstrHelpFile As String
     Private OnInit As Boolean
     Private MoveFrom As Integer
     Private MoveTo As Integer
@@ -12,7 +12,7 @@ Public NotInheritable Class frmMove
 #Region "Windows Form Designer generated code "
 	Public Sub New()
 		MyBase.New()
-        OnFullPath = AppState.NameSuffix & StringTable.GetString(22576)
+        mstrHelpFile = AppState.NameSuffix & StringTable.GetString(22576)
         ' Keeps OnMovement from building a preview until the first Activated has run.
         OnInit = True
         'This call is required by the Windows Form Designer.
@@ -126,7 +126,7 @@ Public NotInheritable Class frmMove
         Me.Close()
     End Sub
     Private Sub cmdHelp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdHelp.Click
-        ControlHelper.ShowHelp(Me, OnFullPath)
+        ControlHelper.ShowHelp(Me, mstrHelpFile)
     End Sub
     Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
         cmdApply_Click(Nothing, Nothing)
@@ -173,7 +173,7 @@ Public NotInheritable Class frmMove
 
         ' KeyPreview is set on the form, so F1 is caught here even while a child control has
         ' focus.
-        If eventArgs.KeyData = System.Windows.Forms.Keys.F1 Then ControlHelper.ShowHelp(Me, OnFullPath)
+        If eventArgs.KeyData = System.Windows.Forms.Keys.F1 Then ControlHelper.ShowHelp(Me, mstrHelpFile)
 
     End Sub
     Private Sub frmMove_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load

@@ -6,7 +6,7 @@ Imports App
 ''' </summary>
 Public Class frmReplace
 
-    Private sAboutText As String
+    Private sHelpFile As String
     ''' <summary>
     ''' Activated fires on every activation, so this limits the first-time setup to one run.
     ''' </summary>
@@ -34,7 +34,7 @@ Public Class frmReplace
 
         MyBase.New()
 
-        sAboutText = AppState.NameSuffix & StringTable.GetString(31436)
+        sHelpFile = AppState.NameSuffix & StringTable.GetString(31436)
         bLoading = True
         InitializeComponent()
     End Sub
@@ -207,7 +207,7 @@ Public Class frmReplace
     End Sub
 
     Private Sub cmdHelp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdHelp.Click
-        ControlHelper.ShowHelp(Me, sAboutText)
+        ControlHelper.ShowHelp(Me, sHelpFile)
     End Sub
 
     Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
@@ -252,7 +252,7 @@ Public Class frmReplace
 
     Private Sub frmReplace_KeyUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
         If eventArgs.KeyData = Keys.F1 Then
-            ControlHelper.ShowHelp(Me, sAboutText)
+            ControlHelper.ShowHelp(Me, sHelpFile)
         End If
     End Sub
 
