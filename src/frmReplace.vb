@@ -14,7 +14,7 @@ Public Class frmReplace
     ''' <summary>
     ''' True after an Apply that stopped on a missing entry, so OK keeps the dialog open.
     ''' </summary>
-    Private bApplied As Boolean
+    Private bEntryMissing As Boolean
     ''' <summary>
     ''' Text mode. 1 is text, 2 is characters by position, 3 is the following characters and 4 is
     ''' all characters except. Each value is set by its option button's CheckedChanged handler.
@@ -98,7 +98,7 @@ Public Class frmReplace
 
         ' Set before validation and cleared only when both checks pass, because cmdOK_Click reads
         ' it right after this call.
-        bApplied = True
+        bEntryMissing = True
 
         If iFromCharType = 1 And txtToRep.Text = "" Then
             MsgBox(DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(31074)), MsgBoxStyle.Information, DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(13139)))
@@ -111,7 +111,7 @@ Public Class frmReplace
             If Not Me.Visible Then Me.Show()
             txtRepBy.Focus()
         Else
-            bApplied = False
+            bEntryMissing = False
 
             If (AppState.IncludeSubfolders Or AppState.CounterStart <> -1) And FormatOptions.Columns = 0 Then
                 ControlHelper.SaveDialogState(Me, Me.Name, 1)
@@ -213,7 +213,7 @@ Public Class frmReplace
     Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
         ' Apply runs synchronously, and the dialog closes only if validation passed.
         cmdApply_Click(Nothing, Nothing)
-        If Not bApplied Then Me.Close()
+        If Not bEntryMissing Then Me.Close()
     End Sub
 
     Private Sub cmdSelectEntry_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdSelectEntry.Click
