@@ -76,7 +76,7 @@ Public NotInheritable Class frmOptions
         AppState.IncludeSubfolders = CheckStateConverter.ToBoolean(chkSaveSettings.CheckState, False)
 
         ' Autocomplete
-        AppState.CounterStart = CInt(IIf(chkAutoComplete.CheckState = CheckState.Checked, 100, -1))
+        AppState.CounterStart = If(chkAutoComplete.CheckState = CheckState.Checked, 100, -1)
         PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(21960), AppState.CounterStart.ToString, AppState.SearchPattern)
 
         ' Experts

@@ -113,7 +113,7 @@ Public NotInheritable Class frmPreview
 
 				.Top = IIf(intAppTop >= 20 - .Height And (intAppTop <> -1) And (intAppTop < Screen.PrimaryScreen.WorkingArea.Height - 20), intAppTop, 0)
 
-				ControlHelper.FillComboBox(CObj(cmbZoom), "", 1)
+				ControlHelper.FillComboBox(cmbZoom, "", 1)
 
 				Dim intImgScale As Integer = PathTracker.ReadIntKey(SP_Preview, "imgScale", AppState.SearchPattern)
 

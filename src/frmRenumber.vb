@@ -293,7 +293,7 @@ Public NotInheritable Class frmRenumber
         lstPrefix.Items.Clear()
         lstSuffix.Items.Clear()
         cmbAvailableNumbering.Items.Clear()
-        ControlHelper.FillComboBox(CObj(cmbAnzahl), StringTable.GetString(25067), 1)
+        ControlHelper.FillComboBox(cmbAnzahl, StringTable.GetString(25067), 1)
         'fill lstTemp with filenames
         For entry As Integer = 0 To AppState.MainForm.lstFiles.Items.Count - 1
             ' Apply-to index 0 takes every row, 1 only selected rows, and 2 only unselected rows.
@@ -326,9 +326,9 @@ Public NotInheritable Class frmRenumber
                 'let's first find a possible prefix
                 Do While somethingLeft
                     'detect prefix
-                    If Asc(CStr(Strings.Left(tempString, 1))) >= Asc("0") And Asc(CStr(Strings.Left(tempString, 1))) <= Asc("9") Then
+                    If Asc(Strings.Left(tempString, 1)) >= Asc("0") And Asc(Strings.Left(tempString, 1)) <= Asc("9") Then
                         'numbers
-                        newLvItem.SubItems(4).Text = newLvItem.SubItems(4).Text & CStr(Strings.Left(tempString, 1))
+                        newLvItem.SubItems(4).Text = newLvItem.SubItems(4).Text & Strings.Left(tempString, 1)
                         tempString = Mid(tempString, 2)
                         If tempString = "" Then somethingLeft = False
                     Else
@@ -350,9 +350,9 @@ Public NotInheritable Class frmRenumber
                 If tempString <> "" Then somethingLeft = True
                 Do While somethingLeft
                     'detect suffix
-                    If Asc(CStr(Strings.Right(tempString, 1))) >= Asc("0") And Asc(CStr(Strings.Right(tempString, 1))) <= Asc("9") Then
+                    If Asc(Strings.Right(tempString, 1)) >= Asc("0") And Asc(Strings.Right(tempString, 1)) <= Asc("9") Then
                         'numbers
-                        newLvItem.SubItems(5).Text = CStr(Strings.Right(tempString, 1)) & newLvItem.SubItems(5).Text
+                        newLvItem.SubItems(5).Text = Strings.Right(tempString, 1) & newLvItem.SubItems(5).Text
                         tempString = Strings.Left(tempString, tempString.Length - 1)
                         If tempString = "" Then somethingLeft = False
                     Else

@@ -80,7 +80,7 @@ Public Class frmReplace
 
     Private Sub chkExceptions_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkExceptions.CheckStateChanged
 
-        txtExceptions.Enabled = IIf(chkExceptions.CheckState = System.Windows.Forms.CheckState.Checked, True, False)
+        txtExceptions.Enabled = chkExceptions.CheckState = System.Windows.Forms.CheckState.Checked
 
     End Sub
 

@@ -48,7 +48,7 @@ Public NotInheritable Class frmSelNamePart
 
         DialogHelper.TranslateForm(Me, "")
         ControlHelper.SetFormColors(Me, 12936202, 16777215)
-        ControlHelper.FillComboBox((Me.cmbPartCount), "", 1)
+        ControlHelper.FillComboBox(Me.cmbPartCount, "", 1)
         ' With LargeChange 1 the highest value a scroll can reach is Maximum - LargeChange + 1, so
         ' this caps it at colFiles.Count (e.g. 5 files gives values 1 to 5).
         VScroll1.Maximum = colFiles.Count + VScroll1.LargeChange - 1
@@ -59,7 +59,7 @@ Public NotInheritable Class frmSelNamePart
         'Set start values
         SetFileInfo(1)
 
-        FileRenamer.SplitArgs((Me.TargetControl.Text), "/", args)
+        FileRenamer.SplitArgs(Me.TargetControl.Text, "/", args)
         If UBound(args) >= 1 Then
             txtSeparator.Text = Replace(args(1), "S=", "")
         End If
@@ -89,7 +89,7 @@ Public NotInheritable Class frmSelNamePart
             txtResult.Text = ""
         Else
             cmdOK.Enabled = True
-            txtResult.Text = FileRenamer.SelNamePart(FileRenamer.SplitPath((txtFileName.Text)), txtSeparator.Text, CInt(cmbPartCount.Text), CheckStateConverter.ToBoolean(CType(chkRemoveBlanks.CheckState, Integer), False))
+            txtResult.Text = FileRenamer.SelNamePart(FileRenamer.SplitPath(txtFileName.Text), txtSeparator.Text, CInt(cmbPartCount.Text), CheckStateConverter.ToBoolean(CType(chkRemoveBlanks.CheckState, Integer), False))
         End If
     End Sub
 
