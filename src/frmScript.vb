@@ -10,12 +10,11 @@ Public Class frmScript
 	End Sub
 	
 	Private Sub cmdStart_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdStart.Click
-        Dim mstrFile As String
+        Dim strMessage As String
 		
 		If optDelete.Checked Then
-            mstrFile = DialogHelper.GetText("Delete", "frmScript_1", New String() {lstScript.Text})
-            ' 292 is YesNo + Question + DefaultButton2, so No is the default answer.
-            If MsgBox(mstrFile, 292, DialogHelper.GetText("Delete", "frmScript_2", New String() {})) = MsgBoxResult.Yes Then
+            strMessage = DialogHelper.GetText("Delete", "frmScript_1", New String() {lstScript.Text})
+            If MsgBox(strMessage, MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, DialogHelper.GetText("Delete", "frmScript_2", New String() {})) = MsgBoxResult.Yes Then
                 ' Read the selected item's path before RemoveAt, which changes the selection.
                 File.Delete(CType(lstScript.SelectedItem, clsListWithItemData).ItemTag)
                 lstScript.Items.RemoveAt(lstScript.SelectedIndex)
