@@ -17,12 +17,12 @@ Public NotInheritable Class frmOptions
     Dim fontNewDialogStyle As Integer = AppState.FileCount
     Dim myPicColor() As PictureBox
     Dim updPrgLng As String
-    Dim loaded As Boolean
+    Dim loading As Boolean
 	
-	Private Sub chkExperts_ClickStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkExperts.CheckStateChanged
-        ' Load sets loaded to True while it fills the check boxes, so this warning appears only
+	Private Sub chkExperts_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkExperts.CheckStateChanged
+        ' Load sets loading to True while it fills the check boxes, so this warning appears only
         ' when the user ticks the box, not when the saved state is loaded.
-        If chkExperts.CheckState = CheckState.Checked And Not loaded Then
+        If chkExperts.CheckState = CheckState.Checked And Not loading Then
             MsgBox(DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(22072)), MsgBoxStyle.Exclamation, DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(6318)))
         End If
     End Sub
@@ -186,7 +186,7 @@ Public NotInheritable Class frmOptions
     End Sub
 
     Private Sub frmOptions_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        loaded = True
+        loading = True
 
         ' Load all myPicColor's
         myPicColor = clsControlArrays.getControlArray(Me, "picColor_")
@@ -251,7 +251,7 @@ Public NotInheritable Class frmOptions
         cmdSelColor_Click(Nothing, New EventArgs)
         cmdSelColor_Click(Nothing, New EventArgs)
 
-        loaded = False
+        loading = False
 
     End Sub
 
