@@ -16,7 +16,7 @@ Public NotInheritable Class frmOptions
     Dim fontNewDialogSize As Integer = AppState.SortOrder
     Dim fontNewDialogStyle As Integer = AppState.FileCount
     Dim myPicColor() As PictureBox
-    Dim updPrgLng As String
+    Dim mstrStartLanguage As String
     Dim loading As Boolean
 	
 	Private Sub chkExperts_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkExperts.CheckStateChanged
@@ -57,8 +57,8 @@ Public NotInheritable Class frmOptions
     End Sub
 
     Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
-        PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(27494), Strings.Left(updPrgLng, 100).Trim, AppState.SearchPattern)
-        If updPrgLng <> "" Then DialogHelper.LanguageFile = Mid(updPrgLng, 100).Trim
+        PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(27494), Strings.Left(mstrStartLanguage, 100).Trim, AppState.SearchPattern)
+        If mstrStartLanguage <> "" Then DialogHelper.LanguageFile = Mid(mstrStartLanguage, 100).Trim
 
         Me.Close()
     End Sub
@@ -193,9 +193,9 @@ Public NotInheritable Class frmOptions
 
         ' Ermitteln aller Sprachen (Language)
         Dim lstIndex As Integer
-        Dim acklngid, strFile As String
+        Dim strSavedLanguage, strFile As String
 
-        acklngid = PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(27494), AppState.SearchPattern)
+        strSavedLanguage = PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(27494), AppState.SearchPattern)
 
         Me.cmbLngSel.Items.Clear()
         Dim strtmp As String
@@ -210,7 +210,7 @@ Public NotInheritable Class frmOptions
             Me.cmbLngSel.Items.Add(New clsListWithItemData(PathTracker.fstrGetProfileString(StringTable.GetString(3309), StringTable.GetString(27580), strFile) & Space(100) & strFile, lstIndex))
             ' This holds the full text of the item whose name matches the saved language. The list
             ' is sorted afterwards, so the item is found again by text, not by position.
-            If PathTracker.fstrGetProfileString(StringTable.GetString(3309), StringTable.GetString(27580), strFile) = acklngid Then updPrgLng = Me.cmbLngSel.Items(Me.cmbLngSel.Items.Count - 1).ToString
+            If PathTracker.fstrGetProfileString(StringTable.GetString(3309), StringTable.GetString(27580), strFile) = strSavedLanguage Then mstrStartLanguage = Me.cmbLngSel.Items(Me.cmbLngSel.Items.Count - 1).ToString
         Next
 
         ' Sortieren
@@ -219,12 +219,12 @@ Public NotInheritable Class frmOptions
         ' setzen der aktuellen ComboPos
         Dim i As Integer
         For i = 0 To (Me.cmbLngSel.Items.Count - 1)
-            If Me.cmbLngSel.Items(i).ToString = updPrgLng Then
+            If Me.cmbLngSel.Items(i).ToString = mstrStartLanguage Then
                 Me.cmbLngSel.SelectedIndex = i
             End If
         Next
-        ' From here on, updPrgLng holds the language chosen at load time, which Cancel restores.
-        updPrgLng = Me.cmbLngSel.Text
+        ' From here on, mstrStartLanguage holds the language chosen at load time, which Cancel restores.
+        mstrStartLanguage = Me.cmbLngSel.Text
 
         ' Special Configuration
         chkExperts.CheckState = CType(CheckStateConverter.ToCheckState(AppState.PreviewEnabled), CheckState)
