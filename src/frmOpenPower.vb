@@ -21,13 +21,13 @@ Public NotInheritable Class frmOpenPower
     ''' Re-entry guard. While FillCmbPathSel sets cmbPathSel.SelectedIndex, the SelectedIndexChanged
     ''' handler sees False and does not start a nested refill.
     ''' </summary>
-    Private mbolInstanceInitialized As Boolean = True
+    Private mbolRefillAllowed As Boolean = True
     ''' <summary>
     ''' False while code changes check states, so lstFilters_ItemCheck ignores the ItemCheck events
     ''' raised by SetItemChecked and SetItemCheckState.
     ''' </summary>
     Private mbolFilters As Boolean
-    Private mbolSelectAll_MainListView As Boolean
+    Private mbolAllSelected As Boolean
 
     '------------------------------------------------------------------------------------------
     '	REGION: CONSTRUCTEURS.
@@ -176,7 +176,7 @@ Public NotInheritable Class frmOpenPower
         Dim fiLoop As System.IO.FileInfo
         Dim intFiltersCount As Integer
         Dim intIncr2 As Integer
-        Dim bolAccepted As Boolean
+        Dim bolRejected As Boolean
 
         Do While intIncr >= 0
             fiLoop = New System.IO.FileInfo(arrFiles(intIncr))
@@ -191,10 +191,10 @@ Public NotInheritable Class frmOpenPower
 
             ' And binds tighter than Or, so this reads: no filter matched, or (the file is hidden
             ' and AutoStart is off). A true result blanks the entry.
-            bolAccepted = (intIncr2 = Me.lstFilters.Items.Count) Or
+            bolRejected = (intIncr2 = Me.lstFilters.Items.Count) Or
                 ((fiLoop.Attributes And IO.FileAttributes.Hidden) <> 0) And
                 Not AppState.AutoStart
-            If bolAccepted Then
+            If bolRejected Then
                 arrFiles(intIncr) = ""
             End If
 
@@ -416,11 +416,11 @@ Public NotInheritable Class frmOpenPower
 
         ' La commande joue si la valeur sélectionné du combo est différente de celle chargée.
         If strPathRoot <> Me.mstrSelRepDefault Then
-            If Me.mbolInstanceInitialized Then
-                Me.mbolInstanceInitialized = False
+            If Me.mbolRefillAllowed Then
+                Me.mbolRefillAllowed = False
                 Me.FillCmbPathSel(strPathRoot)
             End If
-            Me.mbolInstanceInitialized = True
+            Me.mbolRefillAllowed = True
         End If
 
     End Sub
@@ -702,7 +702,7 @@ Public NotInheritable Class frmOpenPower
         Dim strFiles As String = ""
         Dim intIncr As Integer
         If Me.lvwFiles.Items.Count > 0 Then
-            Me.mbolSelectAll_MainListView = True
+            Me.mbolAllSelected = True
         End If
 
         For intIncr = 0 To Me.lvwFiles.Items.Count - 1
@@ -719,7 +719,7 @@ Public NotInheritable Class frmOpenPower
                 End If
             Else
                 ' The flag stays True only when every item is selected and none is "..".
-                Me.mbolSelectAll_MainListView = False
+                Me.mbolAllSelected = False
             End If
         Next
 
@@ -763,9 +763,9 @@ Public NotInheritable Class frmOpenPower
             Me.lvwFiles.BeginUpdate()
             Select Case e.KeyCode
                 Case Keys.A ' (select all)
-                    mbolSelectAll_MainListView = Not mbolSelectAll_MainListView
+                    mbolAllSelected = Not mbolAllSelected
                     For intIncr = 1 To Me.lvwFiles.Items.Count - 1
-                        Me.lvwFiles.Items(intIncr).Selected = mbolSelectAll_MainListView
+                        Me.lvwFiles.Items(intIncr).Selected = mbolAllSelected
                     Next
                     Me.lvwFiles.Items(0).Selected = False
 
