@@ -20,7 +20,7 @@ Public Class frmSynchronize
     ''' </summary>
     Dim Compare As SortedList(Of String, FileInfo)
     ''' <summary>
-    ''' Both entries of each array are rebuilt in Step_1 on every scan, so results from an earlier
+    ''' Both entries of each array are rebuilt in ScanFolders on every scan, so results from an earlier
     ''' run do not carry over.
     ''' </summary>
     Dim Missing(1) As SortedList(Of String, FileInfo) 'Key: Relative Dateipfad=existiert nur in diesem Verzeichnis
@@ -49,7 +49,7 @@ Public Class frmSynchronize
         lstResult.Columns.Item(1).Text = DialogHelper.GetText(Me.Name, StringTable.GetString(33313))
 
         '--- Antextung vervollständigen
-        ' Step_3 tells the directions apart by these texts, so a caption without the placeholder
+        ' CopyFiles tells the directions apart by these texts, so a caption without the placeholder
         ' gets it appended.
         If InStr(actionCopy.Text, StringTable.GetString(7133)) = 0 Then actionCopy.Text = actionCopy.Text & " " & StringTable.GetString(7133)
         mnuCopyL2R.Text = Replace(actionCopy.Text, StringTable.GetString(7133), StringTable.GetString(33338))
@@ -95,14 +95,14 @@ Public Class frmSynchronize
     End Sub
 
     Public Sub mnuSetAction_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuCopyL2R.Click, mnuCopyR2L.Click, mnuNoAction.Click
-        ' The action is identified by the menu item text. Step_3 reads the same text back from
+        ' The action is identified by the menu item text. CopyFiles reads the same text back from
         ' sub-item 1, so the three menu texts must all differ.
         Dim sAction As String = CType(eventSender, ToolStripMenuItem).Text
         For i As Integer = 0 To lstResult.SelectedItems.Count - 1
             With lstResult.SelectedItems(i)
                 ' A copy direction is accepted only when the source column does not hold the "not
                 ' present" marker, so a file is never copied from the side where it is missing.
-                ' The marker must be built exactly as in Step_2, from StringTable.GetString(2172),
+                ' The marker must be built exactly as in FillResultList, from StringTable.GetString(2172),
                 ' stateNA.Text and StringTable.GetString(8360), or this check stops matching.
                 If sAction = mnuNoAction.Text Or (sAction = mnuCopyL2R.Text And .SubItems(0).Text <> StringTable.GetString(2172) & stateNA.Text & StringTable.GetString(8360)) Or (sAction = mnuCopyR2L.Text And .SubItems(2).Text <> StringTable.GetString(2172) & stateNA.Text & StringTable.GetString(8360)) Then .SubItems(1).Text = sAction
             End With
@@ -110,7 +110,7 @@ Public Class frmSynchronize
 
     End Sub
 
-    Private Sub Step_1()
+    Private Sub ScanFolders()
         '--- Liste(n) mit den Dateien befüllen
         Dim i As Integer
         Dim miFiles(1) As FileInfo
@@ -224,7 +224,7 @@ Public Class frmSynchronize
 
     End Sub
 
-    Private Sub Step_2()
+    Private Sub FillResultList()
         '--- Erzeugen der richtigen Anzeigekonstrukte
 
         Dim miFile As FileInfo
@@ -258,7 +258,7 @@ Public Class frmSynchronize
             lvI = lstResult.Items.Add(siKey, siKey & StringTable.GetString(6189) & Format(miFile.LastWriteTime, StringTable.GetString(33135)) & StringTable.GetString(33174) & miFile.Length & StringTable.GetString(33181), "")
 
             ' The Tag is the path relative to the folder, the scan key: C:\A\sub\x.txt under
-            ' C:\A\ gives sub\x.txt. Step_3 rebuilds both paths from it.
+            ' C:\A\ gives sub\x.txt. CopyFiles rebuilds both paths from it.
             lvI.Tag = siKey
 
             ' This adds Columns.Count sub-items, so with 3 columns the item has 4 sub-items,
@@ -529,7 +529,7 @@ Public Class frmSynchronize
     '------------------------------------------------------------------
     '--- Die eigentlich Synchronisieren
     '------------------------------------------------------------------
-    Private Sub Step_3()
+    Private Sub CopyFiles()
         stbMain.Items.Item("Process1").Text = DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(33196))
 
         Dim i As Integer
@@ -613,7 +613,7 @@ Public Class frmSynchronize
 
         fraFolderSelect.Visible = True
         ' Calling the handler again enables Next only if both folders still exist.
-        txtPath_1_TextChanged(txtPath_1, New System.EventArgs())
+        txtPath_TextChanged(txtPath_1, New System.EventArgs())
     End Sub
 
     Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
@@ -638,8 +638,8 @@ Public Class frmSynchronize
             fraFolderSelect.Visible = False
             cmdNext.Enabled = False
 
-            Step_1()
-            Step_2()
+            ScanFolders()
+            FillResultList()
 
             lblPleaseWait.Visible = False
             fraResults.Visible = True
@@ -668,10 +668,10 @@ Public Class frmSynchronize
             End With
 
             cmdNext.Enabled = False
-            ' The wait label is painted before Step_3 runs on the UI thread.
+            ' The wait label is painted before CopyFiles runs on the UI thread.
             Me.Refresh()
 
-            Step_3()
+            CopyFiles()
 
             lblPleaseWait.Text = DialogHelper.GetText(Me.Name, StringTable.GetString(33273))
             Me.Cursor = System.Windows.Forms.Cursors.Default
@@ -685,7 +685,7 @@ Public Class frmSynchronize
         If AppState.MainForm.dlgFolder.ShowDialog() = System.Windows.Forms.DialogResult.OK Then DirCollection(Index).Text = AppState.MainForm.dlgFolder.SelectedPath
     End Sub
 
-    Private Sub txtPath_1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtPath_0.TextChanged, txtPath_1.TextChanged
+    Private Sub txtPath_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtPath_0.TextChanged, txtPath_1.TextChanged
         cmdNext.Enabled = True
 
         '--- Prüfen, ob alle Angegebene Verzeichnisse existieren
