@@ -18,7 +18,7 @@ Public Class frmSynchronize
     ''' <summary>
     ''' This holds the files that are identical on both sides; no list row is built from it.
     ''' </summary>
-    Dim Compare As SortedList(Of String, FileInfo)
+    Dim Identical As SortedList(Of String, FileInfo)
     ''' <summary>
     ''' Both entries of each array are rebuilt in ScanFolders on every scan, so results from an earlier
     ''' run do not carry over.
@@ -127,7 +127,7 @@ Public Class frmSynchronize
         FolderScanner.GetDirInfo(Dir(1), DirCollection(1).Text, CheckStateConverter.ToBoolean(chkIncludeSubFolders.CheckState, False), StringTable.GetString(33052), stbMain.Items.Item("Process2"), OpCanceled)
         If OpCanceled Then Exit Sub
 
-        Compare = New SortedList(Of String, FileInfo)
+        Identical = New SortedList(Of String, FileInfo)
 
         '--- Die Listen der betroffenen Dateien erzeugen (je Verzeichnis)
         For i = 0 To 1
@@ -158,7 +158,7 @@ Public Class frmSynchronize
                 ' match; any difference in either puts it into one of the difference lists.
                 If miFiles(0).Length = miFiles(1).Length And miFiles(0).LastWriteTime = miFiles(1).LastWriteTime Then
                     '--- Größe und letzte Änderungszeit sind identisch
-                    Compare.Add(siKey, miFiles(0))
+                    Identical.Add(siKey, miFiles(0))
                 Else
                     ' The write time decides the direction first. Size is compared only when the
                     ' times are identical, so a newer but smaller file still counts as newer.
