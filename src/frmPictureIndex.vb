@@ -10,8 +10,8 @@ Public Class frmPictureIndex
     ''' <summary>
     ''' Cell width in mm, kept current by PictureChanged and read by cmdOK_Click.
     ''' </summary>
-    Private m_intHorizontalPics As Integer = 0
-    Private m_intVerticalPics As Integer = 0
+    Private m_intCellWidth As Integer = 0
+    Private m_intCellHeight As Integer = 0
     Private m_objPDFDoc As clsPDF
 
     Public Sub New()
@@ -247,8 +247,8 @@ Public Class frmPictureIndex
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
         ' Both cell sizes must be at least 10 mm. Otherwise the user sees the computed sizes and
         ' nothing is built.
-        If m_intHorizontalPics < 10 Or m_intVerticalPics < 10 Then
-            MsgBox(DialogHelper.GetText("Messages", "589", m_intHorizontalPics.ToString, m_intVerticalPics.ToString), MsgBoxStyle.Exclamation, DialogHelper.GetText("Messages", "592"))
+        If m_intCellWidth < 10 Or m_intCellHeight < 10 Then
+            MsgBox(DialogHelper.GetText("Messages", "589", m_intCellWidth.ToString, m_intCellHeight.ToString), MsgBoxStyle.Exclamation, DialogHelper.GetText("Messages", "592"))
         Else
             ' Selection Window for the targetfile
             Dim strTempFile As String = PathTracker.fstrGetProfileString(Me.Name, "LastPdfFile", AppState.SearchPattern)
@@ -277,8 +277,8 @@ Public Class frmPictureIndex
 
             Dim imgTemp As Drawing.Image
             Dim strtmpFiles() As String
-            Dim intMaxWidthNext_mm As Integer
-            Dim intMaxHeightNext_mm As Integer
+            Dim intCellWidthPx As Integer
+            Dim intCellHeightPx As Integer
             Dim sngPicWidth As Integer
             Dim sngPicHeight As Integer
             Dim sngMaxPicWidthNext_mm As Double
@@ -286,8 +286,8 @@ Public Class frmPictureIndex
 
             ' These hold pixels, not mm: the cell size at 300 dpi. Example: 80 mm * 300 / 25.4 =
             ' 944.9, stored as 945.
-            intMaxWidthNext_mm = m_intHorizontalPics * RES_PDF_HIGH / 25.4
-            intMaxHeightNext_mm = m_intVerticalPics * RES_PDF_HIGH / 25.4
+            intCellWidthPx = m_intCellWidth * RES_PDF_HIGH / 25.4
+            intCellHeightPx = m_intCellHeight * RES_PDF_HIGH / 25.4
             ' Orientation stays portrait because checkOrientation has already swapped width and
             ' height to match the chosen option.
             m_objPDFDoc.Orientation = clsPDF.pdfOrientations.pdfPortrait
@@ -330,7 +330,7 @@ Public Class frmPictureIndex
                     Using objFS As New System.IO.FileStream(strtmpFiles(i), IO.FileMode.Open, IO.FileAccess.Read), imgSource As Drawing.Image = System.Drawing.Image.FromStream(objFS)
                         ' Scales to fit the cell's pixel box while the stream is open. The actual
                         ' size comes back in sngPicWidth and sngPicHeight, in pixels.
-                        imgTemp = ImageScaler.resizePicAndMemStream(imgSource, intMaxWidthNext_mm, intMaxHeightNext_mm, sngPicWidth, sngPicHeight, True)
+                        imgTemp = ImageScaler.resizePicAndMemStream(imgSource, intCellWidthPx, intCellHeightPx, sngPicWidth, sngPicHeight, True)
                     End Using
 
                     Dim ms As New MemoryStream()
@@ -338,8 +338,8 @@ Public Class frmPictureIndex
                     imgTemp.Dispose()
 
                     ' Print the Image
-                    sngMaxPicWidthNext_mm = dblMarginPageX + ((intMaxWidthNext_mm - sngPicWidth) / (2 * RES_PDF_HIGH)) * 25.4
-                    sngMaxHeightNext_mm = dblMarginPageY + ((intMaxHeightNext_mm - sngPicHeight) / (2 * RES_PDF_HIGH)) * 25.4
+                    sngMaxPicWidthNext_mm = dblMarginPageX + ((intCellWidthPx - sngPicWidth) / (2 * RES_PDF_HIGH)) * 25.4
+                    sngMaxHeightNext_mm = dblMarginPageY + ((intCellHeightPx - sngPicHeight) / (2 * RES_PDF_HIGH)) * 25.4
                     m_objPDFDoc.printImage(ms, sngMaxPicWidthNext_mm, sngMaxHeightNext_mm, 0, 0, "")
                     ms.Dispose()
 
@@ -353,14 +353,14 @@ Public Class frmPictureIndex
                     If intPageCntPics <= nudPicsHorizontal.Value Then ' still the same row
                         ' Steps by one cell width plus the gap, both in mm, matching the layout in
                         ' PictureChanged.
-                        dblMarginPageX += m_intHorizontalPics + nudMinDistanceX.Value
+                        dblMarginPageX += m_intCellWidth + nudMinDistanceX.Value
                     Else
                         intPageCntPics = 1
                         dblMarginPageX = nudMarginLeft.Value
                         intPageCntRows = intPageCntRows + 1
 
                         If intPageCntRows <= nudPicsVertical.Value Then ' Switch the row
-                            dblMarginPageY += m_intVerticalPics + nudMinDistanceY.Value
+                            dblMarginPageY += m_intCellHeight + nudMinDistanceY.Value
                         Else
                             ' Footer for each thumbnail page: title, page word and page count. It
                             ' is centered using the GDI width of the 8 pt font, converted to mm, and
@@ -472,9 +472,9 @@ Public Class frmPictureIndex
             ' apart gives (210 - 40 - 10) / 2 = 80. Paper 297 high, 4 down gives (297 - 40 - 30) /
             ' 4 = 56.75, which rounds to 57. The counts are at least 1, so there is no division by
             ' zero, but large margins can make the result negative.
-            m_intHorizontalPics = CType((nudPaperWidth.Value - nudMarginLeft.Value - nudMarginRight.Value - (nudPicsHorizontal.Value - 1) * nudMinDistanceX.Value) / nudPicsHorizontal.Value, Integer)
-            m_intVerticalPics = CType((nudPaperHeight.Value - nudMarginTop.Value - nudMarginBottom.Value - (nudPicsVertical.Value - 1) * nudMinDistanceY.Value) / nudPicsVertical.Value, Integer)
-            lblPicMaxSize.Text = m_intHorizontalPics.ToString & " x " & m_intVerticalPics.ToString & " mm"
+            m_intCellWidth = CType((nudPaperWidth.Value - nudMarginLeft.Value - nudMarginRight.Value - (nudPicsHorizontal.Value - 1) * nudMinDistanceX.Value) / nudPicsHorizontal.Value, Integer)
+            m_intCellHeight = CType((nudPaperHeight.Value - nudMarginTop.Value - nudMarginBottom.Value - (nudPicsVertical.Value - 1) * nudMinDistanceY.Value) / nudPicsVertical.Value, Integer)
+            lblPicMaxSize.Text = m_intCellWidth.ToString & " x " & m_intCellHeight.ToString & " mm"
         Catch ex As Exception
             ' Nothing
         End Try
