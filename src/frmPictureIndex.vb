@@ -85,7 +85,7 @@ Public Class frmPictureIndex
     End Sub
     Private Sub btnProfileDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProfileDel.Click
         If MsgBox(DialogHelper.GetText("Messages", "587"), MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, DialogHelper.GetText("Messages", "588")) = MsgBoxResult.Yes Then
-            ' The delete button is disabled on the static entry (1033), so a saved profile is
+            ' The delete button is disabled on the static entry, so a saved profile is
             ' selected here. Reselecting index 0 restores the defaults.
             Dim objItm As clsListWithItemData = cmbProfile.SelectedItem
             PathTracker.ClearProfileSection(objItm.ItemTag, m_strProfDir)
@@ -125,7 +125,7 @@ Public Class frmPictureIndex
         PathTracker.SaveValue(strProfSection, KEY_RENMODE, CType(cmbPaperFormat.SelectedItem, clsListWithItemData).ItemData.ToString, m_strProfDir)
         PathTracker.SaveValue(strProfSection, KEY_RENMODE2, nudPaperWidth.Value.ToString, m_strProfDir)
         PathTracker.SaveValue(strProfSection, KEY_RENMODE3, nudPaperHeight.Value.ToString, m_strProfDir)
-        ' Read back at 1070, where a value of 1 means landscape.
+        ' Read back in cmbProfile_SelectedIndexChanged, where a value of 1 means landscape.
         PathTracker.SaveValue(strProfSection, KEY_RENMODE4, IIf(optLandscape.Checked, VALUE_TRUE, VALUE_FALSE).ToString, m_strProfDir)
         PathTracker.SaveValue(strProfSection, KEY_RENMODE_P, nudMarginTop.Value.ToString, m_strProfDir)
         PathTracker.SaveValue(strProfSection, KEY_RENMODE_S, nudMarginBottom.Value.ToString, m_strProfDir)
@@ -269,7 +269,7 @@ Public Class frmPictureIndex
                 MsgBox(DialogHelper.GetText("Messages", "595", PDF_FILE_EXT), MsgBoxStyle.Exclamation, DialogHelper.GetText("Messages", "592"))
                 Return
             End If
-            ' The form stays disabled while building, since DoEvents at 1173 would otherwise let
+            ' The form stays disabled while building, since DoEvents in the loop below would otherwise let
             ' further clicks through.
             Me.Cursor = Cursors.WaitCursor
             Me.Enabled = False
