@@ -561,7 +561,7 @@ Public NotInheritable Class frmOpenPower
             "Filter" & (intIncr + 1), strLoopFilter, AppState.SearchPattern)
 
         ' **************************************************************
-        ' SAUVEGARDE DES SELECTIONS OPTIONS (M2066)
+        ' SAUVEGARDE DES SELECTIONS OPTIONS
         ' **************************************************************
         PathTracker.SaveValue("OpenPower", "AllFiles", _
             CStr(CInt(chkAllFiles.CheckState)), AppState.SearchPattern)
@@ -611,7 +611,7 @@ Public NotInheritable Class frmOpenPower
         ToolTipHelper.SetToolTips(Me.ToolTip1, New Control() {Me.cmdHelp})
 
         ' Load Settings
-        ' SELECTION DES OPTION (M2066)
+        ' SELECTION DES OPTION
         intResult = PathTracker.ReadIntKey("OpenPower", "AllFiles", AppState.SearchPattern)
         ' -1 means no stored value, so the designer default stays.
         If intResult <> -1 Then Me.chkAllFiles.CheckState = CType(intResult, CheckState)
