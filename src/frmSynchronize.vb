@@ -116,7 +116,7 @@ Public Class frmSynchronize
         Dim miFiles(1) As FileInfo
         Dim siKey As String
 
-        Dim tmpFilename2 As String
+        Dim strCountText As String
 
         stbMain.Items.Item("Process1").Text = DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(33033), lblDir_1.Text)
 
@@ -140,14 +140,14 @@ Public Class frmSynchronize
 
         stbMain.Items.Item("Process1").Text = DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(33059))
 
-        tmpFilename2 = DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(33078))
+        strCountText = DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(33078))
 
         '--- Dir(0) auswerten (von hinten nach vorne)
 
         For i = Dir(0).Count - 1 To 0 Step -1
             ' The count shown is the current index plus what is left in Dir(1). With 5 entries
             ' left in Dir(0) and 3 in Dir(1), it shows 4 + 3 = 7.
-            stbMain.Items.Item("Process2").Text = Replace(tmpFilename2, StringTable.GetString(7133), CStr(i + Dir(1).Count))
+            stbMain.Items.Item("Process2").Text = Replace(strCountText, StringTable.GetString(7133), CStr(i + Dir(1).Count))
             System.Windows.Forms.Application.DoEvents()
 
             siKey = Dir(0).Keys(i)
@@ -203,7 +203,7 @@ Public Class frmSynchronize
 
         '--- Dir(1) auswerten (von hinten nach vorne)
         For i = Dir(1).Count - 1 To 0 Step -1
-            stbMain.Items.Item("Process2").Text = Replace(tmpFilename2, StringTable.GetString(7133), i.ToString)
+            stbMain.Items.Item("Process2").Text = Replace(strCountText, StringTable.GetString(7133), i.ToString)
             System.Windows.Forms.Application.DoEvents()
 
             siKey = Dir(1).Keys(i)
@@ -534,7 +534,7 @@ Public Class frmSynchronize
 
         Dim i As Integer
 
-        Dim tmpFile As String
+        Dim strCountText As String
 
         Dim tmpOut() As String
         Dim tmpOut2() As String
@@ -564,14 +564,14 @@ Public Class frmSynchronize
             End With
         Next i
 
-        tmpFile = DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(33078))
+        strCountText = DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(33078))
         Dim tmpErrors As New List(Of String)
         If tmpCount > 0 Then
 
             For i = 0 To tmpCount - 1
 
                 ' The status shows how many copies remain; with 3 files it reads 3, 2, 1.
-                stbMain.Items.Item("Process2").Text = Replace(tmpFile, StringTable.GetString(7133), CStr(tmpCount - i))
+                stbMain.Items.Item("Process2").Text = Replace(strCountText, StringTable.GetString(7133), CStr(tmpCount - i))
                 System.Windows.Forms.Application.DoEvents()
 
                 Try
