@@ -29,7 +29,7 @@ Public NotInheritable Class frmPreview
 				End Using
 			End If
 
-			Dim intZoom As Double
+			Dim dblZoom As Double
 			Dim strZoom As String
 
 			strZoom = cmbZoom.SelectedItem.ToString
@@ -38,17 +38,17 @@ Public NotInheritable Class frmPreview
 				' Fits the axis that overflows most; an 800x400 image in a 400x400 panel gives
 				' zoom 0.5, so 400x200.
 				If (imgPreviewFull.Width / panMain.Width) > (imgPreviewFull.Height / panMain.Height) Then
-					intZoom = panMain.Width / imgPreviewFull.Width
+					dblZoom = panMain.Width / imgPreviewFull.Width
 				Else
-					intZoom = panMain.Height / imgPreviewFull.Height
+					dblZoom = panMain.Height / imgPreviewFull.Height
 				End If
 			Else
 				' "150%" becomes 1.5.
-				intZoom = CSng(Replace(cmbZoom.SelectedItem.ToString, "%", "")) / 100
+				dblZoom = CSng(Replace(cmbZoom.SelectedItem.ToString, "%", "")) / 100
 			End If
 
-			imgPreview.Width = imgPreviewFull.Width * intZoom
-			imgPreview.Height = imgPreviewFull.Height * intZoom
+			imgPreview.Width = imgPreviewFull.Width * dblZoom
+			imgPreview.Height = imgPreviewFull.Height * dblZoom
 
 			imgPreview.Image = imgPreviewFull.Image
 
