@@ -93,7 +93,7 @@ Public NotInheritable Class frmSelNamePart
         End If
     End Sub
 
-    Private Sub txtSeparator_GotFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtSeparator.Enter
+    Private Sub txtSeparator_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtSeparator.Enter
         txtSeparator.SelectionStart = 0
         txtSeparator.SelectionLength = txtSeparator.Text.Length
     End Sub
