@@ -10,7 +10,7 @@ Public Class frmNewNamesFromFile
     Private colNewFiles As ListView = New ListView
 
     ''' <summary>Shows the dialog to select the file, and returns the path to file.</summary>
-    Private Function selLocationOfDatabase() As String
+    Private Function SelectNamesFile() As String
         With AppState.MainForm.dlgOpen
             .Filter = DialogHelper.GetText("frmNewNamesFromFile", "Delimiter Separated Values Files") & "|*.csv;*.tsv;*.txt"
             .Multiselect = False
@@ -34,7 +34,7 @@ Public Class frmNewNamesFromFile
     End Sub
 
     ' - Populate the dropdown controls with the columns of the file
-    Private Sub addDBitemsToCBO() 'show columns for previews
+    Private Sub FillColumnCombos() 'show columns for previews
         Dim intI As Integer
         Dim itmTemp As ListViewItem
         Dim intCol As Integer
@@ -176,7 +176,7 @@ Public Class frmNewNamesFromFile
         ' The file is read again on every separator change, so the column lists always match the
         ' chosen separator.
         StructureFile.GetDelimitedFileContents(txtFile.Text, True, colNewFiles, strSeparator)
-        Call addDBitemsToCBO()
+        Call FillColumnCombos()
     End Sub
 
     Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
@@ -196,7 +196,7 @@ Public Class frmNewNamesFromFile
     End Sub
 
     Private Sub cmdSelFile_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdSelFile.Click
-        Dim strLocation As String = selLocationOfDatabase()
+        Dim strLocation As String = SelectNamesFile()
         If strLocation = "" Then Exit Sub
         txtFile.Text = strLocation
         selSeparator()
