@@ -210,7 +210,7 @@ Public Class frmSelAction
         End If
     End Sub
 
-    Private Sub frmSelActions_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
+    Private Sub frmSelAction_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
         ' Activated fires every time the form regains focus. This flag limits setup to the first
         ' activation, and Tag must already be set by then.
         If bFirstTime Then
@@ -241,12 +241,12 @@ Public Class frmSelAction
         End If
     End Sub
 
-    Private Sub frmSelActions_KeyUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
+    Private Sub frmSelAction_KeyUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
         ' KeyPreview is on, so F1 reaches the form even while a child control has focus.
         If eventArgs.KeyData = System.Windows.Forms.Keys.F1 Then ControlHelper.ShowHelp(Me, sHelpFile)
     End Sub
 
-    Private Sub frmSelActions_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSelAction_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         ToolTipHelper.SetToolTips(ToolTip1, cmdCancel, cmdOK)
         ToolTipHelper.PositionForm(Me, -1, -1)
 
