@@ -3,7 +3,7 @@ Imports App
 Public NotInheritable Class frmMove
 	Inherits System.Windows.Forms.Form
 
-    Private OnFullPath As String
+    Private mstrHelpFile As String
     Private OnInit As Boolean
     Private MoveFrom As Integer
     Private MoveTo As Integer
@@ -12,7 +12,7 @@ Public NotInheritable Class frmMove
 #Region "Windows Form Designer generated code "
 	Public Sub New()
 		MyBase.New()
-        OnFullPath = AppState.NameSuffix & StringTable.GetString(22576)
+        mstrHelpFile = AppState.NameSuffix & StringTable.GetString(22576)
         ' Keeps OnMovement from building a preview until the first Activated has run.
         OnInit = True
         'This call is required by the Windows Form Designer.
@@ -50,7 +50,7 @@ Public NotInheritable Class frmMove
         ' Inclusive end: From=3 with a length of 2 gives To=4.
         txtTo.Text = CStr(CType(txtFrom.Text, Short) + txtFileName.SelectionLength - 1)
         'Ensure that the control maintains focus on the control displaying information
-        Dim DummyAxis As Boolean = txtFileName.Focus()
+        txtFileName.Focus()
         'define the limits for char moving
         HScrollMove.Minimum = (1 - CInt(txtFrom.Text))
         ' A scroll bar can only reach Maximum - LargeChange + 1, so the largest offset is Len -
@@ -126,7 +126,7 @@ Public NotInheritable Class frmMove
         Me.Close()
     End Sub
     Private Sub cmdHelp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdHelp.Click
-        ControlHelper.ShowHelp(Me, OnFullPath)
+        ControlHelper.ShowHelp(Me, mstrHelpFile)
     End Sub
     Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
         cmdApply_Click(Nothing, Nothing)
@@ -161,7 +161,7 @@ Public NotInheritable Class frmMove
                 Case 1, 2
                     Text = DialogHelper.GetText(StringTable.GetString(2100), StringTable.GetString(2119)) & StringTable.GetString(2146) & Text
                     'Give the default command button to the most bassic button on the form
-                    Dim DummyAsix As Boolean = cmdOK.Focus()
+                    cmdOK.Focus()
                     If FormatOptions.Columns = 1 Then
                         ' With this setting the dialog applies and closes as soon as it is shown.
                         cmdOK_Click(cmdOK, New System.EventArgs())
@@ -173,7 +173,7 @@ Public NotInheritable Class frmMove
 
         ' KeyPreview is set on the form, so F1 is caught here even while a child control has
         ' focus.
-        If eventArgs.KeyData = System.Windows.Forms.Keys.F1 Then ControlHelper.ShowHelp(Me, OnFullPath)
+        If eventArgs.KeyData = System.Windows.Forms.Keys.F1 Then ControlHelper.ShowHelp(Me, mstrHelpFile)
 
     End Sub
     Private Sub frmMove_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
@@ -209,7 +209,7 @@ Public NotInheritable Class frmMove
         ' The preview is display only; any click or key there rebuilds it and sends focus back to
         ' the name box.
         OnMovement()
-        Dim DummyAxis As Boolean = txtFileName.Focus()
+        txtFileName.Focus()
     End Sub
     Private Sub VScrollFile_ValueChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles VScrollFile.ValueChanged
 
@@ -219,7 +219,7 @@ Public NotInheritable Class frmMove
         'the param is the exact index of the file without the header
         txtFileName.Text = FileRenamer.SplitPath(AppState.MainForm.lstFiles.Items.Item(VScrollFile.Value - 1).SubItems(3).Text)
 
-        Dim DummyAxis As Boolean = txtFileName.Focus()
+        txtFileName.Focus()
 
         ' Assigning new text resets the selection, so the previous range is put back before being
         ' clamped to the new name (the designer's From "0" counts as 1).

@@ -16,13 +16,13 @@ Public NotInheritable Class frmOptions
     Dim fontNewDialogSize As Integer = AppState.SortOrder
     Dim fontNewDialogStyle As Integer = AppState.FileCount
     Dim myPicColor() As PictureBox
-    Dim updPrgLng As String
-    Dim loaded As Boolean
+    Dim mstrStartLanguage As String
+    Dim loading As Boolean
 	
-	Private Sub chkExperts_ClickStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkExperts.CheckStateChanged
-        ' Load sets loaded to True while it fills the check boxes, so this warning appears only
+	Private Sub chkExperts_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkExperts.CheckStateChanged
+        ' Load sets loading to True while it fills the check boxes, so this warning appears only
         ' when the user ticks the box, not when the saved state is loaded.
-        If chkExperts.CheckState = CheckState.Checked And Not loaded Then
+        If chkExperts.CheckState = CheckState.Checked And Not loading Then
             MsgBox(DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(22072)), MsgBoxStyle.Exclamation, DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(6318)))
         End If
     End Sub
@@ -57,8 +57,8 @@ Public NotInheritable Class frmOptions
     End Sub
 
     Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
-        PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(27494), Strings.Left(updPrgLng, 100).Trim, AppState.SearchPattern)
-        If updPrgLng <> "" Then DialogHelper.LanguageFile = Mid(updPrgLng, 100).Trim
+        PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(27494), Strings.Left(mstrStartLanguage, 100).Trim, AppState.SearchPattern)
+        If mstrStartLanguage <> "" Then DialogHelper.LanguageFile = Mid(mstrStartLanguage, 100).Trim
 
         Me.Close()
     End Sub
@@ -76,7 +76,7 @@ Public NotInheritable Class frmOptions
         AppState.IncludeSubfolders = CheckStateConverter.ToBoolean(chkSaveSettings.CheckState, False)
 
         ' Autocomplete
-        AppState.CounterStart = CInt(IIf(chkAutoComplete.CheckState = CheckState.Checked, 100, -1))
+        AppState.CounterStart = If(chkAutoComplete.CheckState = CheckState.Checked, 100, -1)
         PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(21960), AppState.CounterStart.ToString, AppState.SearchPattern)
 
         ' Experts
@@ -147,7 +147,6 @@ Public NotInheritable Class frmOptions
     End Sub
 
     Private Sub cmdSelColor_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles cmdSelColor_0.Click, cmdSelColor_1.Click
-        Dim retVal As System.Windows.Forms.DialogResult
         Dim j As Integer
 
         j = -1
@@ -157,7 +156,7 @@ Public NotInheritable Class frmOptions
 
         If j <> -1 Then
             dlgColor.Color = myPicColor(j).BackColor
-            retVal = dlgColor.ShowDialog()
+            dlgColor.ShowDialog()
             myPicColor(j).BackColor = dlgColor.Color
         End If
 
@@ -187,16 +186,16 @@ Public NotInheritable Class frmOptions
     End Sub
 
     Private Sub frmOptions_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        loaded = True
+        loading = True
 
         ' Load all myPicColor's
         myPicColor = clsControlArrays.getControlArray(Me, "picColor_")
 
         ' Ermitteln aller Sprachen (Language)
         Dim lstIndex As Integer
-        Dim acklngid, strFile As String
+        Dim strSavedLanguage, strFile As String
 
-        acklngid = PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(27494), AppState.SearchPattern)
+        strSavedLanguage = PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(27494), AppState.SearchPattern)
 
         Me.cmbLngSel.Items.Clear()
         Dim strtmp As String
@@ -211,7 +210,7 @@ Public NotInheritable Class frmOptions
             Me.cmbLngSel.Items.Add(New clsListWithItemData(PathTracker.fstrGetProfileString(StringTable.GetString(3309), StringTable.GetString(27580), strFile) & Space(100) & strFile, lstIndex))
             ' This holds the full text of the item whose name matches the saved language. The list
             ' is sorted afterwards, so the item is found again by text, not by position.
-            If PathTracker.fstrGetProfileString(StringTable.GetString(3309), StringTable.GetString(27580), strFile) = acklngid Then updPrgLng = Me.cmbLngSel.Items(Me.cmbLngSel.Items.Count - 1).ToString
+            If PathTracker.fstrGetProfileString(StringTable.GetString(3309), StringTable.GetString(27580), strFile) = strSavedLanguage Then mstrStartLanguage = Me.cmbLngSel.Items(Me.cmbLngSel.Items.Count - 1).ToString
         Next
 
         ' Sortieren
@@ -220,12 +219,12 @@ Public NotInheritable Class frmOptions
         ' setzen der aktuellen ComboPos
         Dim i As Integer
         For i = 0 To (Me.cmbLngSel.Items.Count - 1)
-            If Me.cmbLngSel.Items(i).ToString = updPrgLng Then
+            If Me.cmbLngSel.Items(i).ToString = mstrStartLanguage Then
                 Me.cmbLngSel.SelectedIndex = i
             End If
         Next
-        ' From here on, updPrgLng holds the language chosen at load time, which Cancel restores.
-        updPrgLng = Me.cmbLngSel.Text
+        ' From here on, mstrStartLanguage holds the language chosen at load time, which Cancel restores.
+        mstrStartLanguage = Me.cmbLngSel.Text
 
         ' Special Configuration
         chkExperts.CheckState = CType(CheckStateConverter.ToCheckState(AppState.PreviewEnabled), CheckState)
@@ -252,7 +251,7 @@ Public NotInheritable Class frmOptions
         cmdSelColor_Click(Nothing, New EventArgs)
         cmdSelColor_Click(Nothing, New EventArgs)
 
-        loaded = False
+        loading = False
 
     End Sub
 
