@@ -34,7 +34,7 @@ Public NotInheritable Class clsAppManager
             AppState.FolderPath = AppState.FileExtension
             ' In both branches the INI path is built only after FolderPath is set, because the
             ' later registration reads depend on it.
-            AppState.SearchPattern = AppState.FolderPath & "BraviNia.ini"
+            AppState.SettingsFile = AppState.FolderPath & "BraviNia.ini"
 
         Else
             '--> settings.ini is in AppData Local subdirectory in user's profile
@@ -49,10 +49,10 @@ Public NotInheritable Class clsAppManager
             ' The copies below fill the new per-user folder from files still in the application
             ' folder. Each one runs only when the target is missing and the source exists, so
             ' existing user files are never overwritten.
-            AppState.SearchPattern = AppState.FolderPath & "BraviNia.ini"
+            AppState.SettingsFile = AppState.FolderPath & "BraviNia.ini"
 
             'create backward compatible configuration files if necessary
-            If (File.Exists(AppState.SearchPattern) = False) And (File.Exists((AppState.FileExtension & "BraviNia.ini")) = True) Then File.Copy((AppState.FileExtension & "BraviNia.ini"), AppState.SearchPattern)
+            If (File.Exists(AppState.SettingsFile) = False) And (File.Exists((AppState.FileExtension & "BraviNia.ini")) = True) Then File.Copy((AppState.FileExtension & "BraviNia.ini"), AppState.SettingsFile)
             If (File.Exists((AppState.FolderPath & "DESIGNER.rfile")) = False) And (File.Exists((AppState.FileExtension & "DESIGNER.rfile")) = True) Then File.Copy((AppState.FileExtension & "DESIGNER.rfile"), (AppState.FolderPath & "DESIGNER.rfile"))
             If (File.Exists((AppState.FolderPath & "MRU.lst")) = False) And (File.Exists((AppState.FileExtension & "MRU.lst")) = True) Then File.Copy((AppState.FileExtension & "MRU.lst"), (AppState.FolderPath & "MRU.lst"))
 
@@ -83,7 +83,7 @@ Public NotInheritable Class clsAppManager
         ' -----------------------------------------------------------------------------------------
 
         'initializing registration info
-        AppState.InsertText = PathTracker.fstrGetProfileString("Registration", "Serial", AppState.SearchPattern)
+        AppState.InsertText = PathTracker.fstrGetProfileString("Registration", "Serial", AppState.SettingsFile)
 
         ' A blank or whitespace-only serial falls back to an all-digit placeholder. Any other
         ' serial is lower-cased before the letter scan below.
@@ -141,7 +141,7 @@ Public NotInheritable Class clsAppManager
         Do
             k = k + 1
             tmpKeyName = StringTable.GetString(2094) + k.ToString
-            tmpUserFormat = PathTracker.fstrGetProfileString(StringTable.GetString(2075), tmpKeyName, AppState.SearchPattern)
+            tmpUserFormat = PathTracker.fstrGetProfileString(StringTable.GetString(2075), tmpKeyName, AppState.SettingsFile)
             If (tmpUserFormat <> "") Then
                 CollectionBuilder.AddItem(AppState.OperationLists(4), tmpUserFormat, tmpUserFormat)
             End If

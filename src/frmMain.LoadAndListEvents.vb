@@ -40,16 +40,16 @@ Partial Public NotInheritable Class frmMain
         Dim strSection As String = StringTable.GetString(3309)
         Dim strKey As String = StringTable.GetString(21292)
 
-        AppState.CaseFormat = PathTracker.fstrGetProfileString(strSection, strKey, AppState.SearchPattern)
+        AppState.CaseFormat = PathTracker.fstrGetProfileString(strSection, strKey, AppState.SettingsFile)
         If AppState.CaseFormat = "" Then AppState.CaseFormat = StringTable.GetString(182)
         strSection = StringTable.GetString(3309)
         strKey = StringTable.GetString(21309)
-        AppState.SortOrder = PathTracker.ReadIntKey(strSection, strKey, AppState.SearchPattern)
+        AppState.SortOrder = PathTracker.ReadIntKey(strSection, strKey, AppState.SettingsFile)
         ' Here -1 means nothing is stored, and the default replaces it.
         If AppState.SortOrder = -1 Then AppState.SortOrder = 9
         strSection = StringTable.GetString(3309)
         strKey = StringTable.GetString(21326)
-        AppState.FileCount = PathTracker.ReadIntKey(strSection, strKey, AppState.SearchPattern)
+        AppState.FileCount = PathTracker.ReadIntKey(strSection, strKey, AppState.SettingsFile)
         If AppState.FileCount = -1 Then AppState.FileCount = 0
 
         'Clear all files from lists:
@@ -58,7 +58,7 @@ Partial Public NotInheritable Class frmMain
         'Get Last Window State
         strSection = StringTable.GetString(3309)
         strKey = StringTable.GetString(21345)
-        FormState = PathTracker.ReadIntKey(strSection, strKey, AppState.SearchPattern) 'Normal or maximized?
+        FormState = PathTracker.ReadIntKey(strSection, strKey, AppState.SettingsFile) 'Normal or maximized?
         ' Only Normal (0) and Maximized (2) are applied. A stored Minimized or any other value
         ' keeps the default window state.
         If FormState = 0 Or FormState = 2 Then
@@ -72,20 +72,20 @@ Partial Public NotInheritable Class frmMain
             'Set the size of the form to whatever it was last time
             strSection = StringTable.GetString(3309)
             strKey = StringTable.GetString(21356)
-            intSize = PathTracker.ReadIntKey(strSection, strKey, AppState.SearchPattern)
+            intSize = PathTracker.ReadIntKey(strSection, strKey, AppState.SettingsFile)
             ' A stored width is used only if it exceeds the minimum width and fits the primary
             ' working area. Otherwise the designer size stays.
             If intSize > Me.MinimumSize.Width And intSize <= Screen.PrimaryScreen.WorkingArea.Width Then Me.Width = intSize
 
             strSection = StringTable.GetString(3309)
             strKey = StringTable.GetString(21359)
-            intSize = PathTracker.ReadIntKey(strSection, strKey, AppState.SearchPattern)
+            intSize = PathTracker.ReadIntKey(strSection, strKey, AppState.SettingsFile)
             If intSize > Me.MinimumSize.Height And intSize <= Screen.PrimaryScreen.WorkingArea.Height Then Me.Height = intSize
 
             'And set location to whatever it was last time
             strSection = StringTable.GetString(3309)
             strKey = StringTable.GetString(21350)
-            intSize = PathTracker.ReadIntKey(strSection, strKey, AppState.SearchPattern)
+            intSize = PathTracker.ReadIntKey(strSection, strKey, AppState.SettingsFile)
             ' The position is restored only if at least 20 pixels of the window stay on the
             ' primary working area. This check reads Me.Width and Me.Height, so the size must be
             ' restored first. For example, with a width of 800 and a working area 1920 wide, a
@@ -95,7 +95,7 @@ Partial Public NotInheritable Class frmMain
 
             strSection = StringTable.GetString(3309)
             strKey = StringTable.GetString(21353)
-            intSize = PathTracker.ReadIntKey(strSection, strKey, AppState.SearchPattern)
+            intSize = PathTracker.ReadIntKey(strSection, strKey, AppState.SettingsFile)
             Me.Top = IIf(intSize >= 20 - Me.Height And intSize <> -1 And intSize < Screen.PrimaryScreen.WorkingArea.Height - 20, intSize, 0)
 
         End If
@@ -108,7 +108,7 @@ Partial Public NotInheritable Class frmMain
             strSection = StringTable.GetString(3309)
             strKey = StringTable.GetString(21362) & Ctr.ToString
 
-            i = PathTracker.ReadIntKey(strSection, strKey, AppState.SearchPattern)
+            i = PathTracker.ReadIntKey(strSection, strKey, AppState.SettingsFile)
 
             If i >= 0 And i <= Me.Width Then
                 Me.lstFiles.Columns(Ctr - 1).Width = i
@@ -172,13 +172,13 @@ Partial Public NotInheritable Class frmMain
         ChangedNameCount = 0
         _listIndex = 2
 
-        mnuShowTLSMain.Checked = CheckStateConverter.ToBoolean(PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(17712), AppState.SearchPattern), True)
+        mnuShowTLSMain.Checked = CheckStateConverter.ToBoolean(PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(17712), AppState.SettingsFile), True)
         tlsMain.Visible = mnuShowTLSMain.Checked
 
-        mnuShowTLSScript.Checked = CheckStateConverter.ToBoolean(PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21569), AppState.SearchPattern), True)
+        mnuShowTLSScript.Checked = CheckStateConverter.ToBoolean(PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21569), AppState.SettingsFile), True)
         tlsScript.Visible = mnuShowTLSScript.Checked
 
-        FormState = PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21594), AppState.SearchPattern)
+        FormState = PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21594), AppState.SettingsFile)
         ' Large icons are used when the value is unset (-1) or 32.
         mnuShowLargeIcons.Checked = FormState = -1 Or FormState = 32
 
@@ -187,15 +187,15 @@ Partial Public NotInheritable Class frmMain
 
         FormatOptions.UpdateMRUlists()
 
-        Me.tlsMain_OpenFile.Tag = PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(17727), AppState.SearchPattern)
+        Me.tlsMain_OpenFile.Tag = PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(17727), AppState.SettingsFile)
         If Me.tlsMain_OpenFile.Tag.ToString = "" Then Me.tlsMain_OpenFile.Tag = StringTable.GetString(17820)
-        Me.tlsMain_DelList.Tag = PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(17915), AppState.SearchPattern)
+        Me.tlsMain_DelList.Tag = PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(17915), AppState.SettingsFile)
         If Me.tlsMain_DelList.Tag.ToString = "" Then Me.tlsMain_DelList.Tag = StringTable.GetString(13500)
-        Me.tlsMain_TakeChanges.Tag = PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(18222), AppState.SearchPattern)
+        Me.tlsMain_TakeChanges.Tag = PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(18222), AppState.SettingsFile)
         If Me.tlsMain_TakeChanges.Tag.ToString = "" Then Me.tlsMain_TakeChanges.Tag = StringTable.GetString(14088)
 
         Dim sView As String
-        sView = PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(21369), AppState.SearchPattern)
+        sView = PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(21369), AppState.SettingsFile)
 
         ' An empty value selects the details view. An unrecognised value leaves the view
         ' unchanged.
@@ -211,11 +211,11 @@ Partial Public NotInheritable Class frmMain
         UpdatePreviewImages()
 
         'Check to show grid lines
-        mnuGridLines.Checked = CheckStateConverter.ToBoolean(PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21445), AppState.SearchPattern), False)
+        mnuGridLines.Checked = CheckStateConverter.ToBoolean(PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21445), AppState.SettingsFile), False)
         lstFiles.GridLines = mnuGridLines.Checked
 
-        AppState.IncludeSubfolders = CheckStateConverter.ToBoolean(CShort(PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21932), AppState.SearchPattern)), False)
-        AppState.KeepExtension = CheckStateConverter.ToBoolean(CShort(PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21945), AppState.SearchPattern)), False)
+        AppState.IncludeSubfolders = CheckStateConverter.ToBoolean(CShort(PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21932), AppState.SettingsFile)), False)
+        AppState.KeepExtension = CheckStateConverter.ToBoolean(CShort(PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21945), AppState.SettingsFile)), False)
 
         ' Opening in Append mode and closing at once creates the file if it is missing and leaves
         ' existing content untouched.
@@ -223,43 +223,43 @@ Partial Public NotInheritable Class frmMain
         FileOpen(i, AppState.FolderPath & StringTable.GetString(8001), OpenMode.Append)
         FileClose(i)
 
-        AppState.CounterStart = PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21960), AppState.SearchPattern)
+        AppState.CounterStart = PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21960), AppState.SettingsFile)
 
         ' Settings are read from index 1 onward. Element 0 is not set from stored values.
         For i = 1 To UBound(AppState.PanelVisibility)
 
-            AppState.PanelVisibility(i) = CheckStateConverter.ToBoolean(CShort(PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21985) & i.ToString, AppState.SearchPattern)), False)
+            AppState.PanelVisibility(i) = CheckStateConverter.ToBoolean(CShort(PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21985) & i.ToString, AppState.SettingsFile)), False)
 
         Next
 
-        AppState.PreviewEnabled = (PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(21735), AppState.SearchPattern) = StringTable.GetString(220))
+        AppState.PreviewEnabled = (PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(21735), AppState.SettingsFile) = StringTable.GetString(220))
         setExpertMode()
 
         AppState.CounterStep = PathTracker.ReadIntKey(StringTable.GetString(21682) _
                                                     , StringTable.GetString(21697) _
-                                                    , AppState.SearchPattern)
+                                                    , AppState.SettingsFile)
         If AppState.CounterStep = -1 Then AppState.CounterStep = 8438015
         AppState.CounterDigits = PathTracker.ReadIntKey(StringTable.GetString(21682) _
                                                       , StringTable.GetString(21716) _
-                                                      , AppState.SearchPattern)
+                                                      , AppState.SettingsFile)
         If AppState.CounterDigits = -1 Then AppState.CounterDigits = 0
 
         AppState.ConfirmBeforeRename = CheckStateConverter.ToBoolean(CShort(PathTracker.ReadIntKey(StringTable.GetString(12017) _
                                                               , StringTable.GetString(21788) _
-                                                              , AppState.SearchPattern)), False)
+                                                              , AppState.SettingsFile)), False)
         AppState.UndoEnabled = CheckStateConverter.ToBoolean(CShort(PathTracker.ReadIntKey(StringTable.GetString(12017) _
                                                             , StringTable.GetString(21761) _
-                                                            , AppState.SearchPattern)), True)
+                                                            , AppState.SettingsFile)), True)
 
         AppState.AutoStart = CheckStateConverter.ToBoolean(PathTracker.ReadIntKey(StringTable.GetString(7429) _
                                                        , StringTable.GetString(21817) _
-                                                       , AppState.SearchPattern), False)
+                                                       , AppState.SettingsFile), False)
 
         additionalSettings()
         Call FormatOptions.SetExtraMenuChecks()
 
         ' The sort is restored only now, because additionalSettings creates the sorting entries.
-        i = PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21635), AppState.SearchPattern)
+        i = PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21635), AppState.SettingsFile)
         ' A stored index with no matching sorting menu item raises an error that is ignored here,
         ' so startup continues with the current order. A stored 0 or -1 resets the sort.
         Try
@@ -300,12 +300,12 @@ Partial Public NotInheritable Class frmMain
             Case Else
 
                 Call PathTracker.DeleteKey(StringTable.GetString(12017), StringTable.GetString(22002) _
-                                                , AppState.SearchPattern)
+                                                , AppState.SettingsFile)
                 Call PathTracker.DeleteKey(StringTable.GetString(12017), StringTable.GetString(22011) _
-                                                , AppState.SearchPattern)
+                                                , AppState.SettingsFile)
 
                 Call PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(22020) _
-                                                , StringTable.GetString(21350), AppState.SearchPattern)
+                                                , StringTable.GetString(21350), AppState.SettingsFile)
 
                 Call ControlHelper.SetVisible(False, Me.mnuRegistration, mnuLineRegistration)
                 Call ControlHelper.SetVisible(True, Me.mnuShowSplash)
@@ -338,10 +338,10 @@ Partial Public NotInheritable Class frmMain
         If SessionState.ProcessedCount = -1 Then
             'enterprise show our notices:
             Dim sExpiryDate As String = PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(22011) _
-                                                             , AppState.SearchPattern)
+                                                             , AppState.SettingsFile)
 
             Dim sInstall As String = PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(22002) _
-                                                      , AppState.SearchPattern)
+                                                      , AppState.SettingsFile)
             Dim LastCheckDate As Long
             Dim BuildNumber As Int32
 
@@ -363,7 +363,7 @@ Partial Public NotInheritable Class frmMain
                 ' install version is below the current one.
                 Call PathTracker.SaveValue(StringTable.GetString(12017) _
                                              , StringTable.GetString(22011), 270879 - CLng(Now.ToOADate) _
-                                             , AppState.SearchPattern)
+                                             , AppState.SettingsFile)
 
                 Call PathTracker.SaveValue(StringTable.GetString(12017) _
                                              , StringTable.GetString(22002) _
@@ -371,7 +371,7 @@ Partial Public NotInheritable Class frmMain
                                              & AppHost.AssemblyInfo.Info.Version.Revision.ToString _
                                              & StringTable.GetString(22025) & AppHost.AssemblyInfo.Info.Version.Minor.ToString _
                                              & AppHost.AssemblyInfo.Info.Version.Build.ToString _
-                                             , AppState.SearchPattern)
+                                             , AppState.SettingsFile)
 
                 ' CLng rounds the OLE Automation date instead of truncating it. The day number
                 ' therefore moves at midday, and every difference taken here counts whole days.
@@ -390,7 +390,7 @@ Partial Public NotInheritable Class frmMain
                 ' If today is before the stored start day, the start is rewritten as 20 days ago.
                 ' A restart on the same day then sees 20 elapsed days, leaving 10 of the 30.
                 If (CLng(Now.ToOADate) - LastCheckDate) < 0 Then Call PathTracker.SaveValue(StringTable.GetString(12017) _
-                                            , StringTable.GetString(22011), 270879 - CLng(Now.ToOADate) + 20, AppState.SearchPattern)
+                                            , StringTable.GetString(22011), 270879 - CLng(Now.ToOADate) + 20, AppState.SettingsFile)
                 Me.Show()
 
                 logfrmInfo = New frmInfo()
@@ -403,7 +403,7 @@ Partial Public NotInheritable Class frmMain
                 If LastCheckDate > 0 Then
 
                     Call PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(22011) _
-                                                , StringTable.GetString(22030), AppState.SearchPattern)
+                                                , StringTable.GetString(22030), AppState.SettingsFile)
 
                 End If
 
@@ -431,7 +431,7 @@ Partial Public NotInheritable Class frmMain
             Me.Show()
 
             'Check to see if we need to show splash
-            FormState = PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21556), AppState.SearchPattern)
+            FormState = PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21556), AppState.SettingsFile)
             ' Any stored value other than 0, including an unset -1, shows the splash.
             If FormState <> 0 Then
                 Me.mnuShowSplash.Checked = True
@@ -444,7 +444,7 @@ Partial Public NotInheritable Class frmMain
 
         'Load my assistant
 
-        Me.mnuShowAssistant.Checked = (PathTracker.fstrGetProfileString(StringTable.GetString(885), StringTable.GetString(21664), AppState.SearchPattern) = StringTable.GetString(21679))
+        Me.mnuShowAssistant.Checked = (PathTracker.fstrGetProfileString(StringTable.GetString(885), StringTable.GetString(21664), AppState.SettingsFile) = StringTable.GetString(21679))
         Call ToggleAssistant(Me.mnuShowAssistant, New System.EventArgs)
 
         ' The flag is cleared before the last resizeForm so that later Resize events are handled

@@ -53,12 +53,12 @@ Public NotInheritable Class frmOpenStandard
 
         Dim intStored As Integer
         intStored = PathTracker.ReadIntKey(sRegTexts, "b16ChkAllFiles",
-                                    AppState.SearchPattern)
+                                    AppState.SettingsFile)
         ' -1 means nothing stored; a stored value is used as a CheckState and runs
         ' chkAllFiles_CheckStateChanged when it differs.
         If intStored <> -1 Then chkAllFiles.CheckState = intStored
         intStored = PathTracker.ReadIntKey(sRegTexts, "b16ChkSubDlgState",
-                                    AppState.SearchPattern)
+                                    AppState.SettingsFile)
         If intStored <> -1 Then chkSubFolders.CheckState = intStored
 
     End Sub

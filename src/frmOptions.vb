@@ -39,7 +39,7 @@ Public NotInheritable Class frmOptions
         ' A new language is saved and applied as soon as it is chosen. This also runs from Load
         ' when the current language is preselected. Cancel writes the language from load time
         ' back.
-        PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(27494), Strings.Left(Me.cmbLngSel.Text, 100).Trim, AppState.SearchPattern)
+        PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(27494), Strings.Left(Me.cmbLngSel.Text, 100).Trim, AppState.SettingsFile)
         DialogHelper.LanguageFile = Mid(Me.cmbLngSel.Text, 100).Trim
 
         ' Translate form
@@ -57,7 +57,7 @@ Public NotInheritable Class frmOptions
     End Sub
 
     Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
-        PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(27494), Strings.Left(mstrStartLanguage, 100).Trim, AppState.SearchPattern)
+        PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(27494), Strings.Left(mstrStartLanguage, 100).Trim, AppState.SettingsFile)
         If mstrStartLanguage <> "" Then DialogHelper.LanguageFile = Mid(mstrStartLanguage, 100).Trim
 
         Me.Close()
@@ -71,13 +71,13 @@ Public NotInheritable Class frmOptions
         Dim x As Integer
 
         ' Einstellungen sichern
-        PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(21932), CStr(chkSaveSettings.CheckState), AppState.SearchPattern)
+        PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(21932), CStr(chkSaveSettings.CheckState), AppState.SettingsFile)
 
         AppState.IncludeSubfolders = CheckStateConverter.ToBoolean(chkSaveSettings.CheckState, False)
 
         ' Autocomplete
         AppState.CounterStart = If(chkAutoComplete.CheckState = CheckState.Checked, 100, -1)
-        PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(21960), AppState.CounterStart.ToString, AppState.SearchPattern)
+        PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(21960), AppState.CounterStart.ToString, AppState.SettingsFile)
 
         ' Experts
         AppState.PreviewEnabled = CheckStateConverter.ToBoolean(chkExperts.CheckState, False)
@@ -89,7 +89,7 @@ Public NotInheritable Class frmOptions
         AppState.CounterDigits = System.Drawing.ColorTranslator.ToOle(picColor_1.BackColor)
 
         ' Protocol Renames
-        PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(21945), CStr(chkProtocolRen.CheckState), AppState.SearchPattern)
+        PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(21945), CStr(chkProtocolRen.CheckState), AppState.SettingsFile)
 
         AppState.KeepExtension = CheckStateConverter.ToBoolean(chkProtocolRen.CheckState, False)
 
@@ -97,7 +97,7 @@ Public NotInheritable Class frmOptions
         For x = 1 To UBound(AppState.PanelVisibility)
             ' Entries beyond the list length keep their previous value but are still saved.
             If x <= Me.lstSecQuest.Items.Count Then AppState.PanelVisibility(x) = Me.lstSecQuest.GetItemChecked(x - 1)
-            PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(21985) & x.ToString, CheckStateConverter.ToCheckState(AppState.PanelVisibility(x)).ToString, AppState.SearchPattern)
+            PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(21985) & x.ToString, CheckStateConverter.ToCheckState(AppState.PanelVisibility(x)).ToString, AppState.SettingsFile)
         Next
 
         If optStandard.Checked Then
@@ -195,7 +195,7 @@ Public NotInheritable Class frmOptions
         Dim lstIndex As Integer
         Dim strSavedLanguage, strFile As String
 
-        strSavedLanguage = PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(27494), AppState.SearchPattern)
+        strSavedLanguage = PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(27494), AppState.SettingsFile)
 
         Me.cmbLngSel.Items.Clear()
         Dim strtmp As String

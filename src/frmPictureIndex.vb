@@ -251,7 +251,7 @@ Public Class frmPictureIndex
             MsgBox(DialogHelper.GetText("Messages", "589", m_intCellWidth.ToString, m_intCellHeight.ToString), MsgBoxStyle.Exclamation, DialogHelper.GetText("Messages", "592"))
         Else
             ' Selection Window for the targetfile
-            Dim strTempFile As String = PathTracker.fstrGetProfileString(Me.Name, "LastPdfFile", AppState.SearchPattern)
+            Dim strTempFile As String = PathTracker.fstrGetProfileString(Me.Name, "LastPdfFile", AppState.SettingsFile)
             If strTempFile = "" Then strTempFile = "PictureIndex.pdf"
 
             With AppState.MainForm.dlgSave
@@ -418,7 +418,7 @@ Public Class frmPictureIndex
             m_objPDFDoc.endDoc()
             m_objPDFDoc.Dispose()
 
-            PathTracker.SaveValue(Me.Name, "LastPdfFile", strTempFile, AppState.SearchPattern)
+            PathTracker.SaveValue(Me.Name, "LastPdfFile", strTempFile, AppState.SettingsFile)
             Me.Cursor = Cursors.Default
 
             ' The PDF is built in the temp file and then moved. An existing target is deleted

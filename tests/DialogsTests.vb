@@ -10,7 +10,7 @@ Public Class DialogsTests
     ''' </summary>
     <Fact>
     Public Sub OptionsComeBackAfterRestart()
-        Dim ini = App.AppState.SearchPattern
+        Dim ini = App.AppState.SettingsFile
         Dim iniBefore = File.ReadAllText(ini)
         Dim flag, standard As Boolean, shown As String = ""
         Try
@@ -164,7 +164,7 @@ Public Class DialogsTests
         Assert.Equal(2, texts.Count)
         Assert.Equal(texts(0), texts(1))
         Assert.Equal(-1, App.SessionState.CheckRegistration())
-        Assert.Equal("", App.PathTracker.fstrGetProfileString("Registration", "Licence", App.AppState.SearchPattern))
+        Assert.Equal("", App.PathTracker.fstrGetProfileString("Registration", "Licence", App.AppState.SettingsFile))
 
         Dim opened As Boolean
         Ui.OnDialog(Of frmAutoUpdate)(Sub(d)
@@ -193,7 +193,7 @@ Public Class DialogsTests
             App.AppState.CounterStart = 0 : App.AppState.CounterStep = 0 : App.DialogHelper.LanguageFile = ""
             App.AppState.UndoEnabled = True : App.AppState.AutoStart = False : App.AppState.ConfirmBeforeRename = False
             Array.Clear(App.AppState.PanelVisibility, 0, App.AppState.PanelVisibility.Length)
-            If ini IsNot Nothing Then File.WriteAllText(App.AppState.SearchPattern, ini)
+            If ini IsNot Nothing Then File.WriteAllText(App.AppState.SettingsFile, ini)
             Ui.Run(Sub() App.AppState.MainForm = New frmMain)
             Ui.StartProgram()
         Finally

@@ -23,7 +23,7 @@ Public Class HelperTests
     <Fact>
     Public Sub ChosenLanguageLoadedAtStartAndFilled()
         Dim sec = App.StringTable.GetString(12017), key = App.StringTable.GetString(27494)
-        Dim oldName = App.PathTracker.fstrGetProfileString(sec, key, App.AppState.SearchPattern)
+        Dim oldName = App.PathTracker.fstrGetProfileString(sec, key, App.AppState.SettingsFile)
         Dim oldFile = App.DialogHelper.LanguageFile, oldAppFolder = App.AppState.FileExtension, oldSuffix = App.AppState.NameSuffix
         ' The application folder holds the language files: a temporary one with two of them.
         Dim appFolder = Ui.NewFolder() & Path.DirectorySeparatorChar
@@ -33,13 +33,13 @@ Public Class HelperTests
         Next
         Try
             App.AppState.FileExtension = appFolder
-            App.PathTracker.SaveValue(sec, key, "CdTest", App.AppState.SearchPattern)
+            App.PathTracker.SaveValue(sec, key, "CdTest", App.AppState.SettingsFile)
             App.AppStartup.Initialize()
             Assert.Equal(Path.Combine(appFolder, "CdTest.lng"), App.DialogHelper.LanguageFile)
             Assert.Equal("3 of 12 files copied to 3" & vbCrLf & "Done", App.DialogHelper.GetText("Messages", "Copied", 3, 12))
             Assert.Equal("", App.DialogHelper.GetText("Messages", "Missing", 1))
         Finally
-            App.PathTracker.SaveValue(sec, key, oldName, App.AppState.SearchPattern)
+            App.PathTracker.SaveValue(sec, key, oldName, App.AppState.SettingsFile)
             App.DialogHelper.LanguageFile = oldFile
             App.AppState.FileExtension = oldAppFolder
             App.AppState.NameSuffix = oldSuffix

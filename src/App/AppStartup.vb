@@ -11,7 +11,7 @@ Namespace Global.App
         ''' application folder, and sets the help-file prefix.
         ''' </summary>
         Friend Sub Initialize()
-            Dim languageName As String = PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(27494), AppState.SearchPattern)
+            Dim languageName As String = PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(27494), AppState.SettingsFile)
 
             DialogHelper.LanguageFile = Path.Combine(AppState.FileExtension, DefaultLanguageFile)
             If languageName <> "" Then
@@ -23,7 +23,7 @@ Namespace Global.App
                 Next
             Else
                 ' Stored, so that frmOptions finds and shows the language in use.
-                PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(27494), PathTracker.fstrGetProfileString(StringTable.GetString(3309), StringTable.GetString(27580), DialogHelper.LanguageFile), AppState.SearchPattern)
+                PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(27494), PathTracker.fstrGetProfileString(StringTable.GetString(3309), StringTable.GetString(27580), DialogHelper.LanguageFile), AppState.SettingsFile)
             End If
 
             ' Help references are built as NameSuffix & file, so help files are looked for in the

@@ -70,7 +70,7 @@ Namespace Global.App
 
         Friend FolderPath As String
 
-        Friend SearchPattern As String
+        Friend SettingsFile As String
 
         Friend ReplacementText As String
 

@@ -297,7 +297,7 @@ Namespace Global.App
                 FormatOptions.AddScriptStep(key, colValues)
             Else
                 For Each kvValue As KeyValuePair(Of String, String) In colValues
-                    PathTracker.SaveValue(key, kvValue.Key, kvValue.Value, AppState.SearchPattern)
+                    PathTracker.SaveValue(key, kvValue.Key, kvValue.Value, AppState.SettingsFile)
                 Next
             End If
         End Sub
@@ -308,7 +308,7 @@ Namespace Global.App
         ''' Missing values leave a control as it is.
         ''' </summary>
         Public Sub LoadDialogState(ByVal form As Form, ByVal key As String, ByVal mode As Integer)
-            Dim strFile As String = If(mode = 2, FormatOptions.Description, AppState.SearchPattern)
+            Dim strFile As String = If(mode = 2, FormatOptions.Description, AppState.SettingsFile)
             Dim strValue As String
             For Each objItem As Object In clsControlArrays.gatherAllControls(form)
                 Dim ctlItem As Control = TryCast(objItem, Control)
