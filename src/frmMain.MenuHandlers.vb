@@ -975,18 +975,18 @@ Partial Public NotInheritable Class frmMain
                                            ByVal h As System.EventArgs) Handles tlsScript_RunSelected.Click
 
         ' ItemTag holds the script file path.
-        FormatOptions.Description = DirectCast(tlsScript_cmbSelected.SelectedItem, clsListWithItemData).ItemTag
+        FormatOptions.ReplayFile = DirectCast(tlsScript_cmbSelected.SelectedItem, clsListWithItemData).ItemTag
 
-        If File.Exists(FormatOptions.Description) Then
+        If File.Exists(FormatOptions.ReplayFile) Then
 
-            FormatOptions.Columns = 1
+            FormatOptions.ReplayMode = 1
 
             FormatOptions.startRunScripts()
         Else
             ' A missing file resets the box to the placeholder, and that selection change also
             ' disables the run button through the handler above.
             tlsScript_cmbSelected.SelectedIndex = 0
-            FormatOptions.Description = ""
+            FormatOptions.ReplayFile = ""
         End If
 
     End Sub

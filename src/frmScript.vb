@@ -5,7 +5,7 @@ Public Class frmScript
 	
 	Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
 		' Columns 0 marks a cancel; Start sets 1 for run all or 2 for step by step.
-		FormatOptions.Columns = 0
+		FormatOptions.ReplayMode = 0
 		Me.Close()
 	End Sub
 	
@@ -26,17 +26,17 @@ Public Class frmScript
             End If
         Else
             Call ControlHelper.SaveDialogState(Me, Me.Name, 1)
-            If optRunAll.Checked = True Then FormatOptions.Columns = 1
-            If optRunSingleSteps.Checked = True Then FormatOptions.Columns = 2
+            If optRunAll.Checked = True Then FormatOptions.ReplayMode = 1
+            If optRunSingleSteps.Checked = True Then FormatOptions.ReplayMode = 2
             ' ItemTag holds the script's full path, not its displayed title.
-            FormatOptions.Description = CType(lstScript.SelectedItem, clsListWithItemData).ItemTag
+            FormatOptions.ReplayFile = CType(lstScript.SelectedItem, clsListWithItemData).ItemTag
             Me.Close()
         End If
     End Sub
 
     Private Sub frmScript_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Load
         ' startRunScripts runs after every close, so only Start may leave a replay mode set.
-        FormatOptions.Columns = 0
+        FormatOptions.ReplayMode = 0
         DialogHelper.TranslateForm(Me, "")
         Call ToolTipHelper.SetToolTips(ToolTip1, New System.Windows.Forms.Control() {cmdCancel, cmdStart})
         Call ToolTipHelper.PositionForm(Me, -1, -1)

@@ -304,11 +304,11 @@ Namespace Global.App
 
         ''' <summary>
         ''' Mode 1: reads the values back from section key of the main INI. Mode 2: from section
-        ''' key (the step, CStr(FormatOptions.Priority)) of the script FormatOptions.Description.
+        ''' key (the step, CStr(FormatOptions.ReplayStep)) of the script FormatOptions.ReplayFile.
         ''' Missing values leave a control as it is.
         ''' </summary>
         Public Sub LoadDialogState(ByVal form As Form, ByVal key As String, ByVal mode As Integer)
-            Dim strFile As String = If(mode = 2, FormatOptions.Description, AppState.SettingsFile)
+            Dim strFile As String = If(mode = 2, FormatOptions.ReplayFile, AppState.SettingsFile)
             Dim strValue As String
             For Each objItem As Object In clsControlArrays.gatherAllControls(form)
                 Dim ctlItem As Control = TryCast(objItem, Control)

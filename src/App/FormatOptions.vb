@@ -6,13 +6,13 @@ Namespace Global.App
     Friend Module FormatOptions
 #Region "Variables (Global)"
         Public Title As String
-        Public Description As String
-        Public Priority As Integer
+        Public ReplayFile As String
+        Public ReplayStep As Integer
         ''' <summary>
         ''' Short holds -32768 to 32767; wider values do not fit.
         ''' </summary>
-        Public Width As Short
-        Public Columns As Short = 0
+        Public Recording As Short
+        Public ReplayMode As Short = 0
 
 #End Region
 
@@ -43,7 +43,7 @@ Namespace Global.App
 
         Public Sub startRecordingScript()
             RecordedSteps.Clear()
-            Width = 1
+            Recording = 1
             SetExtraMenuChecks()
         End Sub
 
@@ -68,29 +68,29 @@ Namespace Global.App
                 Next
             End If
             RecordedSteps.Clear()
-            Width = 0
+            Recording = 0
             SetExtraMenuChecks()
             UpdateMRUlists()
         End Sub
 
         ''' <summary>
-        ''' Replays the script Description when Columns is 1 (every dialog presses OK itself) or
+        ''' Replays the script ReplayFile when ReplayMode is 1 (every dialog presses OK itself) or
         ''' 2 (step by step): each step opens its dialog through the frmMain handler, and the
-        ''' dialog loads section CStr(Priority) in mode 2. At the end Columns = 0, Description = "".
+        ''' dialog loads section CStr(ReplayStep) in mode 2. At the end ReplayMode = 0, ReplayFile = "".
         ''' </summary>
         Public Sub startRunScripts()
-            If Columns = 0 Then Exit Sub
+            If ReplayMode = 0 Then Exit Sub
             SetExtraMenuChecks()
-            Priority = 1
+            ReplayStep = 1
             Do
-                Dim strDialog As String = PathTracker.fstrGetProfileString(CStr(Priority), SCRIPT_DIALOG_KEY, Description)
+                Dim strDialog As String = PathTracker.fstrGetProfileString(CStr(ReplayStep), SCRIPT_DIALOG_KEY, ReplayFile)
                 If strDialog = "" Then Exit Do
                 RunScriptStep(strDialog)
-                Priority += 1
+                ReplayStep += 1
             Loop
-            Columns = 0
-            Description = ""
-            Priority = 0
+            ReplayMode = 0
+            ReplayFile = ""
+            ReplayStep = 0
             SetExtraMenuChecks()
         End Sub
 
@@ -139,12 +139,12 @@ Namespace Global.App
         End Sub
 
         ''' <summary>
-        ''' Sets frmMain's record and run controls from Width (recording) and Columns (replay):
+        ''' Sets frmMain's record and run controls from Recording (recording) and ReplayMode (replay):
         ''' start recording and run only while neither goes on, stop recording while recording.
         ''' </summary>
         Public Sub SetExtraMenuChecks()
-            Dim blnRecording As Boolean = (Width <> 0)
-            Dim blnIdle As Boolean = (Width = 0 And Columns = 0)
+            Dim blnRecording As Boolean = (Recording <> 0)
+            Dim blnIdle As Boolean = (Recording = 0 And ReplayMode = 0)
             With AppState.MainForm
                 .mnuStartRecordScript.Checked = blnRecording
                 .mnuStartRecordScript.Enabled = blnIdle
