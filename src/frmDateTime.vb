@@ -63,13 +63,13 @@ Public NotInheritable Class frmDateTime
         Dim intLoopCounter As Integer
 
         ' The dialog state is saved under the same condition under which Load reads it back.
-        If (AppState.IncludeSubfolders Or AppState.CounterStart <> -1) And FormatOptions.ReplayMode = 0 Then
+        If (AppState.IncludeSubfolders Or AppState.CounterStart <> -1) And Scripts.ReplayMode = 0 Then
 
             Call ControlHelper.SaveDialogState(Me, Me.Name, 1)
         End If
 
 
-        If FormatOptions.Recording = 1 Then
+        If Scripts.Recording = 1 Then
 
             Call ControlHelper.SaveDialogState(Me, Me.Name, 2)
 
@@ -174,12 +174,12 @@ Public NotInheritable Class frmDateTime
         ' The caption prefix and the automatic OK belong to the first activation only.
         If Not m_blnFirstActivation Then Exit Sub
         m_blnFirstActivation = False
-        Select Case FormatOptions.ReplayMode
+        Select Case Scripts.ReplayMode
             Case 1, 2
                 Me.Text = DialogHelper.GetText(StringTable.GetString(2100), StringTable.GetString(2119)) & " " & Me.Text
                 cmdOK.Focus()
 
-                If FormatOptions.ReplayMode = 1 Then
+                If Scripts.ReplayMode = 1 Then
                     ' With Columns = 1, activating the form runs OK at once, which applies the
                     ' stamp and closes the dialog without user input.
                     cmdOK_Click(cmdOK, New System.EventArgs())
@@ -210,7 +210,7 @@ Public NotInheritable Class frmDateTime
 
         ' The dialog state is loaded from the form name's section with mode 1 for Columns = 0,
         ' and from the script step Priority with mode 2 for Columns 1 or 2.
-        Select Case FormatOptions.ReplayMode
+        Select Case Scripts.ReplayMode
             Case 0
                 If (AppState.IncludeSubfolders Or AppState.CounterStart <> -1) Then
 
@@ -218,7 +218,7 @@ Public NotInheritable Class frmDateTime
                 End If
             Case Is = 1, 2
 
-                Call ControlHelper.LoadDialogState(Me, CStr(FormatOptions.ReplayStep), 2)
+                Call ControlHelper.LoadDialogState(Me, CStr(Scripts.ReplayStep), 2)
         End Select
 
 

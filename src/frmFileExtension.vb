@@ -10,11 +10,11 @@ Public NotInheritable Class frmFileExtension
         ' Saves the control values under the form name in mode 1, which Load reads back when
         ' Columns is 0.
         If AppState.IncludeSubfolders Or AppState.CounterStart <> -1 Then
-            If FormatOptions.ReplayMode = 0 Then
+            If Scripts.ReplayMode = 0 Then
                 ControlHelper.SaveDialogState(Me, Me.Name, 1)
             End If
         End If
-        If FormatOptions.Recording = 1 Then
+        If Scripts.Recording = 1 Then
             ControlHelper.SaveDialogState(Me, Me.Name, 2)
         End If
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
@@ -55,11 +55,11 @@ Public NotInheritable Class frmFileExtension
         ' The caption prefix and the automatic OK belong to the first activation only.
         If Not blnFirstActivation Then Exit Sub
         blnFirstActivation = False
-        Select Case FormatOptions.ReplayMode
+        Select Case Scripts.ReplayMode
             Case 1, 2
                 Me.Text = DialogHelper.GetText(StringTable.GetString(2100), StringTable.GetString(2119)) & " " & Me.Text
                 cmdOK.Focus()
-                If FormatOptions.ReplayMode = 1 Then
+                If Scripts.ReplayMode = 1 Then
                     ' When Columns is 1 the dialog applies and closes itself on activation,
                     ' without waiting for the user.
                     Me.cmdOK_Click(cmdOK, New System.EventArgs())
@@ -76,13 +76,13 @@ Public NotInheritable Class frmFileExtension
         DialogHelper.TranslateForm(Me, "")
         ToolTipHelper.SetToolTips(ToolTip1, cmdApply, cmdCancel, cmdHelp, cmdOK)
         ToolTipHelper.PositionForm(Me, -1, -1)
-        Select Case FormatOptions.ReplayMode
+        Select Case Scripts.ReplayMode
             Case 0
                 If AppState.IncludeSubfolders Or AppState.CounterStart <> -1 Then
                     ControlHelper.LoadDialogState(Me, Me.Name, 1)
                 End If
             Case 1, 2
-                ControlHelper.LoadDialogState(Me, CStr(FormatOptions.ReplayStep), 2)
+                ControlHelper.LoadDialogState(Me, CStr(Scripts.ReplayStep), 2)
         End Select
 
     End Sub

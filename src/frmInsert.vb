@@ -93,12 +93,12 @@ Public Class frmInsert
         ' the form.
         blnValidationFailed = False
 
-        If (AppState.IncludeSubfolders Or AppState.CounterStart <> -1) And FormatOptions.ReplayMode = 0 Then
+        If (AppState.IncludeSubfolders Or AppState.CounterStart <> -1) And Scripts.ReplayMode = 0 Then
             Call ControlHelper.SaveDialogState(Me, Me.Name, 1)
         End If
 
         ' record this step while a script is recorded
-        If FormatOptions.Recording = 1 Then
+        If Scripts.Recording = 1 Then
             Call ControlHelper.SaveDialogState(Me, Me.Name, 2)
         End If
 
@@ -224,16 +224,16 @@ Public Class frmInsert
         ' refocusing the form does not repeat it.
         If blnInitialised Then
 
-            Select Case FormatOptions.ReplayMode
+            Select Case Scripts.ReplayMode
 
                 Case 0
                     If AppState.IncludeSubfolders Or AppState.CounterStart <> -1 Then Call ControlHelper.LoadDialogState(Me, Me.Name, 1)
 
                 Case 1, 2
-                    Call ControlHelper.LoadDialogState(Me, CStr(FormatOptions.ReplayStep), 2)
+                    Call ControlHelper.LoadDialogState(Me, CStr(Scripts.ReplayStep), 2)
                     Me.Text = DialogHelper.GetText("Captions", "ShowChangeCommand") & g_strDashChar & Me.Text
                     Call cmdOK.Focus()
-                    If FormatOptions.ReplayMode = 1 Then
+                    If Scripts.ReplayMode = 1 Then
                         ' When Columns is 1, the step is applied and the form closed straight away
                         ' without user input.
                         Call cmdOK_Click(cmdOK, New System.EventArgs())

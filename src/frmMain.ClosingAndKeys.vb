@@ -113,7 +113,7 @@ Partial Public NotInheritable Class frmMain
             ' When this question is not asked, 0 matches neither vbCancel (2) nor vbYes (6).
             ' Closing then goes on without stopping the recording.
             lngCounter = 0
-            If FormatOptions.Recording = 1 Or FormatOptions.Recording = 2 Then
+            If Scripts.Recording = 1 Or Scripts.Recording = 2 Then
                 strSection = StringTable.GetString(1524)
                 strKey = StringTable.GetString(21478)
                 strMessage = DialogHelper.GetText(strSection, strKey)

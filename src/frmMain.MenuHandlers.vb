@@ -631,7 +631,7 @@ Partial Public NotInheritable Class frmMain
     Private Sub StartScriptRecording(ByVal e As Object, _
                                            ByVal h As System.EventArgs) Handles mnuStartRecordScript.Click, tlsScript_StartRecord.Click
 
-        FormatOptions.startRecordingScript()
+        Scripts.startRecordingScript()
 
     End Sub
 
@@ -644,14 +644,14 @@ Partial Public NotInheritable Class frmMain
         objFormScript.Dispose()
 
         ' Scripts start regardless of how the dialog was closed.
-        FormatOptions.startRunScripts()
+        Scripts.startRunScripts()
 
     End Sub
 
     Private Sub StopScriptRecording(ByVal e As Object, _
                                           ByVal h As System.EventArgs) Handles mnuStopRecordScript.Click, tlsScript_StopRecord.Click
 
-        FormatOptions.stopRecordingScript()
+        Scripts.stopRecordingScript()
 
     End Sub
 
@@ -975,18 +975,18 @@ Partial Public NotInheritable Class frmMain
                                            ByVal h As System.EventArgs) Handles tlsScript_RunSelected.Click
 
         ' ItemTag holds the script file path.
-        FormatOptions.ReplayFile = DirectCast(tlsScript_cmbSelected.SelectedItem, clsListWithItemData).ItemTag
+        Scripts.ReplayFile = DirectCast(tlsScript_cmbSelected.SelectedItem, clsListWithItemData).ItemTag
 
-        If File.Exists(FormatOptions.ReplayFile) Then
+        If File.Exists(Scripts.ReplayFile) Then
 
-            FormatOptions.ReplayMode = 1
+            Scripts.ReplayMode = 1
 
-            FormatOptions.startRunScripts()
+            Scripts.startRunScripts()
         Else
             ' A missing file resets the box to the placeholder, and that selection change also
             ' disables the run button through the handler above.
             tlsScript_cmbSelected.SelectedIndex = 0
-            FormatOptions.ReplayFile = ""
+            Scripts.ReplayFile = ""
         End If
 
     End Sub

@@ -111,7 +111,7 @@ Partial Public NotInheritable Class frmMain
             End If
 
             App.ControlHelper.SetEnabled(True, Me.tlsMain_lstApplyTo, Me.mnuDelList, Me.mnuEdit, Me.mnuFindDuplications, Me.mnuSpecial, Me.mnuScript, Me.mnuRename, Me.tlsScript_cmbSelected, Me.tlsScript_StartRun)
-            If App.FormatOptions.Recording = 0 Then Me.tlsScript_StartRecord.Enabled = True
+            If App.Scripts.Recording = 0 Then Me.tlsScript_StartRecord.Enabled = True
             If Me.tlsScript_cmbSelected.SelectedIndex > 0 Then Me.tlsScript_RunSelected.Enabled = True
 
             ' Undo steps are counted from the first item's history columns 10 to 19 only, giving 0

@@ -92,10 +92,10 @@ Public NotInheritable Class frmMove
         End If
     End Sub
     Private Sub cmdApply_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdApply.Click
-        If (AppState.IncludeSubfolders Or AppState.CounterStart <> -1) And FormatOptions.ReplayMode = 0 Then
+        If (AppState.IncludeSubfolders Or AppState.CounterStart <> -1) And Scripts.ReplayMode = 0 Then
             ControlHelper.SaveDialogState(Me, Me.Name, 1)
         End If
-        If FormatOptions.Recording = 1 Then
+        If Scripts.Recording = 1 Then
             ControlHelper.SaveDialogState(Me, Me.Name, 2)
         End If
 
@@ -138,7 +138,7 @@ Public NotInheritable Class frmMove
 
         If OnInit Then
 
-            Select Case FormatOptions.ReplayMode
+            Select Case Scripts.ReplayMode
                 Case 0
                     'selection in Preview
                     If AppState.IncludeSubfolders Or AppState.CounterStart <> -1 Then
@@ -146,7 +146,7 @@ Public NotInheritable Class frmMove
                     End If
                 Case 1, 2
                     'single file skip/ add char(s)
-                    ControlHelper.LoadDialogState(Me, CStr(FormatOptions.ReplayStep), 2)
+                    ControlHelper.LoadDialogState(Me, CStr(Scripts.ReplayStep), 2)
             End Select
 
             'this ends initialazation
@@ -157,12 +157,12 @@ Public NotInheritable Class frmMove
             ' Called directly because setting Value to the value it already has does not raise
             ' ValueChanged, and the shown name must still refresh.
             VScrollFile_ValueChanged(VScrollFile, Nothing)
-            Select Case FormatOptions.ReplayMode
+            Select Case Scripts.ReplayMode
                 Case 1, 2
                     Text = DialogHelper.GetText(StringTable.GetString(2100), StringTable.GetString(2119)) & StringTable.GetString(2146) & Text
                     'Give the default command button to the most bassic button on the form
                     cmdOK.Focus()
-                    If FormatOptions.ReplayMode = 1 Then
+                    If Scripts.ReplayMode = 1 Then
                         ' With this setting the dialog applies and closes as soon as it is shown.
                         cmdOK_Click(cmdOK, New System.EventArgs())
                     End If

@@ -357,12 +357,12 @@ Public NotInheritable Class frmNameStructure
     Private Sub frmNameStructure_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Activated
         If Not blnFirstActivation Then Exit Sub
         blnFirstActivation = False
-        Select Case App.FormatOptions.ReplayMode
+        Select Case App.Scripts.ReplayMode
             Case 1, 2
-                App.ControlHelper.LoadDialogState(Me, CStr(App.FormatOptions.ReplayStep), 2)
+                App.ControlHelper.LoadDialogState(Me, CStr(App.Scripts.ReplayStep), 2)
                 Me.Text = App.DialogHelper.GetText(App.StringTable.GetString(2100), App.StringTable.GetString(2119)) & App.StringTable.GetString(2146) & Me.Text
                 cmdOK.Focus()
-                If App.FormatOptions.ReplayMode = 1 Then cmdOK_Click(cmdOK, New EventArgs)
+                If App.Scripts.ReplayMode = 1 Then cmdOK_Click(cmdOK, New EventArgs)
         End Select
     End Sub
 
@@ -500,7 +500,7 @@ Public NotInheritable Class frmNameStructure
             ' or the replayed one)
             App.FileRenamer.CleanStructure(txtStructure.Text)
 
-            If App.FormatOptions.Recording = 1 Then
+            If App.Scripts.Recording = 1 Then
                 ' Save structures
                 App.ControlHelper.SaveStructureValues(txtStructure.Text)
             End If

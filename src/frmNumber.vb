@@ -61,11 +61,11 @@ Public NotInheritable Class frmNumber
 
     Private Sub cmdApply_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdApply.Click
         Dim strIChar As String = ""
-        If (AppState.IncludeSubfolders Or AppState.CounterStart <> -1) And FormatOptions.ReplayMode = 0 Then
+        If (AppState.IncludeSubfolders Or AppState.CounterStart <> -1) And Scripts.ReplayMode = 0 Then
             ControlHelper.SaveDialogState(Me, Me.Name, 1)
         End If
 
-        If FormatOptions.Recording = 1 Then
+        If Scripts.Recording = 1 Then
             ControlHelper.SaveDialogState(Me, Me.Name, 2)
         End If
 
@@ -138,15 +138,15 @@ Public NotInheritable Class frmNumber
             ' With Columns 0, history is read under the same condition that writes it in cmdApply.
             ' With 1 or 2, settings are read from the history slot keyed by Priority. With 1, the
             ' dialog also applies them and closes at once, with no user input.
-            Select Case FormatOptions.ReplayMode
+            Select Case Scripts.ReplayMode
                 Case 0
                     If AppState.IncludeSubfolders Or AppState.CounterStart <> -1 Then ControlHelper.LoadDialogState(Me, Me.Name, 1)
                 Case 1, 2
-                    ControlHelper.LoadDialogState(Me, CStr(FormatOptions.ReplayStep), 2)
+                    ControlHelper.LoadDialogState(Me, CStr(Scripts.ReplayStep), 2)
                     Me.Text = DialogHelper.GetText(StringTable.GetString(2100), StringTable.GetString(2119)) & " - " & Me.Text
                     cmdOK.Focus()
 
-                    If FormatOptions.ReplayMode = 1 Then
+                    If Scripts.ReplayMode = 1 Then
                         cmdOK_Click(cmdOK, New EventArgs)
                     End If
 

@@ -16,8 +16,8 @@ Partial Public NotInheritable Class frmPrefixSuffix
         ' This mirrors the Load condition for Columns 0, so the preview turned on there in
         ' mode 1 is turned off again before applying.
         If (App.AppState.IncludeSubfolders Or App.AppState.CounterStart <> -1) And _
-            App.FormatOptions.ReplayMode = 0 Then App.ControlHelper.SaveDialogState(Me, Me.Name, 1)
-        If App.FormatOptions.Recording = 1 Then App.ControlHelper.SaveDialogState(Me, Me.Name, 2)
+            App.Scripts.ReplayMode = 0 Then App.ControlHelper.SaveDialogState(Me, Me.Name, 1)
+        If App.Scripts.Recording = 1 Then App.ControlHelper.SaveDialogState(Me, Me.Name, 2)
         ' Prefix comes first and suffix second, each followed by "|"; a prefix of "A" and a
         ' suffix of "B" gives "A|B|".
         strNames = txtPrefix.Text & "|" & txtSuffix.Text & "|"
@@ -44,13 +44,13 @@ Partial Public NotInheritable Class frmPrefixSuffix
         ' The caption prefix and the automatic OK belong to the first activation only.
         If Not _FirstActivation Then Exit Sub
         _FirstActivation = False
-        Select Case App.FormatOptions.ReplayMode
+        Select Case App.Scripts.ReplayMode
             Case 1, 2
                 Me.Text = App.DialogHelper.GetText(App.StringTable.GetString(2100), App.StringTable.GetString(2119)) & App.StringTable.GetString(2146) & Text
                 cmdOK.Focus()
                 ' When Columns is 1, activating the form applies and closes it at once, with
                 ' no input from the user.
-                If App.FormatOptions.ReplayMode = 1 Then Call cmdOK_Click(Nothing, Nothing)
+                If App.Scripts.ReplayMode = 1 Then Call cmdOK_Click(Nothing, Nothing)
         End Select
     End Sub
 
@@ -72,11 +72,11 @@ Partial Public NotInheritable Class frmPrefixSuffix
         App.ToolTipHelper.SetToolTips(ToolTip1, New System.Windows.Forms.Control() {cmdApply, cmdCancel, cmdHelp, cmdOK})
         Call App.ToolTipHelper.PositionForm(Me, -1, -1)
         'set checkbox for Preview Window to ON
-        Select Case App.FormatOptions.ReplayMode
+        Select Case App.Scripts.ReplayMode
             Case 0
                 If App.AppState.IncludeSubfolders Or App.AppState.CounterStart <> -1 Then App.ControlHelper.LoadDialogState(Me, Me.Name, 1)
             Case 1, 2
-                App.ControlHelper.LoadDialogState(Me, CStr(App.FormatOptions.ReplayStep), 2)
+                App.ControlHelper.LoadDialogState(Me, CStr(App.Scripts.ReplayStep), 2)
         End Select
     End Sub
 

@@ -163,7 +163,7 @@ Public NotInheritable Class frmRenumber
         Dim digits As Integer
         Dim fw As String
 
-        If FormatOptions.Recording = 1 Then
+        If Scripts.Recording = 1 Then
             ControlHelper.SaveDialogState(Me, Me.Name, 2)
         End If
         lstTemp.Visible = True
@@ -263,12 +263,12 @@ Public NotInheritable Class frmRenumber
         ElseIf firstActivation Then
             ' The caption prefix and the automatic OK belong to the first activation only.
             firstActivation = False
-            Select Case FormatOptions.ReplayMode
+            Select Case Scripts.ReplayMode
                 Case 1, 2
                     Me.Text = DialogHelper.GetText(StringTable.GetString(30482), StringTable.GetString(30501)) & StringTable.GetString(2146) & Me.Text
                     cmdOK.Focus()
                     ' With Columns 1, the dialog confirms itself without user input.
-                    If FormatOptions.ReplayMode = 1 Then cmdOK_Click(cmdOK, New EventArgs)
+                    If Scripts.ReplayMode = 1 Then cmdOK_Click(cmdOK, New EventArgs)
             End Select
         End If
     End Sub
@@ -389,9 +389,9 @@ Public NotInheritable Class frmRenumber
         ' numbering fields.
         cmbAvailableNumbering.SelectedIndex = 0
 
-        Select Case FormatOptions.ReplayMode
+        Select Case Scripts.ReplayMode
             Case 1, 2
-                ControlHelper.LoadDialogState(Me, CStr(FormatOptions.ReplayStep), 2)
+                ControlHelper.LoadDialogState(Me, CStr(Scripts.ReplayStep), 2)
         End Select
     End Sub
 #End Region

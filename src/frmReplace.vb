@@ -113,10 +113,10 @@ Public Class frmReplace
         Else
             bEntryMissing = False
 
-            If (AppState.IncludeSubfolders Or AppState.CounterStart <> -1) And FormatOptions.ReplayMode = 0 Then
+            If (AppState.IncludeSubfolders Or AppState.CounterStart <> -1) And Scripts.ReplayMode = 0 Then
                 ControlHelper.SaveDialogState(Me, Me.Name, 1)
             End If
-            If FormatOptions.Recording = 1 Then
+            If Scripts.Recording = 1 Then
                 ControlHelper.SaveDialogState(Me, Me.Name, 2)
             End If
 
@@ -225,13 +225,13 @@ Public Class frmReplace
         Dim decHelp As Decimal
         If bLoading Then
             bLoading = False
-            Select Case FormatOptions.ReplayMode
+            Select Case Scripts.ReplayMode
                 Case 0
                     If AppState.IncludeSubfolders Or AppState.CounterStart <> -1 Then
                         ControlHelper.LoadDialogState(Me, Me.Name, 1)
                     End If
                 Case 1, 2
-                    ControlHelper.LoadDialogState(Me, CStr(FormatOptions.ReplayStep), 2)
+                    ControlHelper.LoadDialogState(Me, CStr(Scripts.ReplayStep), 2)
             End Select
             If nudFrom.Value > nudTo.Value Then
                 'Do not start with ‘From > To’ condition
@@ -241,11 +241,11 @@ Public Class frmReplace
             End If
             ' This runs on the first activation only, so the caption prefix is added once. When
             ' Columns is 1, the dialog applies and closes itself without user input.
-            Select Case FormatOptions.ReplayMode
+            Select Case Scripts.ReplayMode
                 Case 1, 2
                     Me.Text = DialogHelper.GetText(StringTable.GetString(2100), StringTable.GetString(2119)) & StringTable.GetString(2146) & Me.Text
                     cmdOK.Focus()
-                    If FormatOptions.ReplayMode = 1 Then cmdOK_Click(cmdOK, New System.EventArgs)
+                    If Scripts.ReplayMode = 1 Then cmdOK_Click(cmdOK, New System.EventArgs)
             End Select
         End If
     End Sub

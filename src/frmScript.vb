@@ -5,7 +5,7 @@ Public Class frmScript
 	
 	Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
 		' Columns 0 marks a cancel; Start sets 1 for run all or 2 for step by step.
-		FormatOptions.ReplayMode = 0
+		Scripts.ReplayMode = 0
 		Me.Close()
 	End Sub
 	
@@ -22,21 +22,21 @@ Public Class frmScript
                 ' Called directly so Start is disabled once the last script is deleted and nothing
                 ' is left to select.
                 lstScript_SelectedIndexChanged(lstScript, New System.EventArgs())
-                Call FormatOptions.UpdateMRUlists()
+                Call Scripts.UpdateMRUlists()
             End If
         Else
             Call ControlHelper.SaveDialogState(Me, Me.Name, 1)
-            If optRunAll.Checked = True Then FormatOptions.ReplayMode = 1
-            If optRunSingleSteps.Checked = True Then FormatOptions.ReplayMode = 2
+            If optRunAll.Checked = True Then Scripts.ReplayMode = 1
+            If optRunSingleSteps.Checked = True Then Scripts.ReplayMode = 2
             ' ItemTag holds the script's full path, not its displayed title.
-            FormatOptions.ReplayFile = CType(lstScript.SelectedItem, clsListWithItemData).ItemTag
+            Scripts.ReplayFile = CType(lstScript.SelectedItem, clsListWithItemData).ItemTag
             Me.Close()
         End If
     End Sub
 
     Private Sub frmScript_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Load
         ' startRunScripts runs after every close, so only Start may leave a replay mode set.
-        FormatOptions.ReplayMode = 0
+        Scripts.ReplayMode = 0
         DialogHelper.TranslateForm(Me, "")
         Call ToolTipHelper.SetToolTips(ToolTip1, New System.Windows.Forms.Control() {cmdCancel, cmdStart})
         Call ToolTipHelper.PositionForm(Me, -1, -1)

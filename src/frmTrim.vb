@@ -11,11 +11,11 @@ Public Class frmTrim
 
         Dim strOptions As String = cmdGetPos.Tag.ToString
 
-        If (AppState.IncludeSubfolders Or AppState.CounterStart <> -1) And FormatOptions.ReplayMode = 0 Then
+        If (AppState.IncludeSubfolders Or AppState.CounterStart <> -1) And Scripts.ReplayMode = 0 Then
             ControlHelper.SaveDialogState(Me, Me.Name, 1)
         End If
 
-        If FormatOptions.Recording = 1 Then
+        If Scripts.Recording = 1 Then
             ControlHelper.SaveDialogState(Me, Me.Name, 2)
         End If
 
@@ -80,13 +80,13 @@ Public Class frmTrim
         ByVal e As EventArgs) Handles Me.Activated
         ' Everything here runs only on the first activation, so the caption prefix is added once.
         If bInit Then
-            Select Case FormatOptions.ReplayMode
+            Select Case Scripts.ReplayMode
                 Case 0
                     If AppState.IncludeSubfolders Or AppState.CounterStart <> -1 Then
                         ControlHelper.LoadDialogState(Me, Me.Name, 1)
                     End If
                 Case 1, 2
-                    ControlHelper.LoadDialogState(Me, CStr(FormatOptions.ReplayStep), 2)
+                    ControlHelper.LoadDialogState(Me, CStr(Scripts.ReplayStep), 2)
             End Select
 
             If nudFrom.Value > nudTo.Value Then
@@ -96,12 +96,12 @@ Public Class frmTrim
             End If
             bInit = False
 
-            Select Case FormatOptions.ReplayMode
+            Select Case Scripts.ReplayMode
                 Case 1, 2
                     Me.Text = DialogHelper.GetText(StringTable.GetString(2100), StringTable.GetString(2119)) & " | " & Me.Text
                     cmdOK.Focus()
                     ' With Columns = 1 the dialog applies the trim and closes without user input.
-                    If FormatOptions.ReplayMode = 1 Then
+                    If Scripts.ReplayMode = 1 Then
                         cmdOK_Click(cmdOK, New System.EventArgs)
                     End If
 

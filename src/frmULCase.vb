@@ -17,11 +17,11 @@ Public NotInheritable Class frmULCase
         Dim strConvert As String = ""
         Dim intApplyTo As Integer
 
-        If (AppState.IncludeSubfolders Or AppState.CounterStart <> -1) And FormatOptions.ReplayMode = 0 Then
+        If (AppState.IncludeSubfolders Or AppState.CounterStart <> -1) And Scripts.ReplayMode = 0 Then
             Call ControlHelper.SaveDialogState(Me, Me.Name, 1)
         End If
 
-        If FormatOptions.Recording = 1 Then
+        If Scripts.Recording = 1 Then
             Call ControlHelper.SaveDialogState(Me, Me.Name, 2)
         End If
 
@@ -84,17 +84,17 @@ Public NotInheritable Class frmULCase
         ' Activated fires every time the form regains focus. The flag limits this setup to the
         ' first activation.
         If mblnIsFormLoad = True Then
-            Select Case FormatOptions.ReplayMode
+            Select Case Scripts.ReplayMode
                 Case 0
                     If AppState.IncludeSubfolders Or AppState.CounterStart <> -1 Then
                         Call ControlHelper.LoadDialogState(Me, Me.Name, 1)
                     End If
                 Case 1, 2
-                    Call ControlHelper.LoadDialogState(Me, CStr(FormatOptions.ReplayStep), 2)
+                    Call ControlHelper.LoadDialogState(Me, CStr(Scripts.ReplayStep), 2)
                     ' The localized prefix is added in front of the existing title.
                     Me.Text = DialogHelper.GetText(StringTable.GetString(2100), StringTable.GetString(2119)) & StringTable.GetString(2146) & Me.Text
                     Call cmdOK.Focus()
-                    If FormatOptions.ReplayMode = 1 Then
+                    If Scripts.ReplayMode = 1 Then
                         ' With Columns = 1 the dialog applies the command and closes on its first
                         ' activation without user input.
                         Me.cmdOK_Click(cmdOK, New System.EventArgs())

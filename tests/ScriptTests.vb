@@ -28,7 +28,7 @@ Public Class ScriptTests
             Dim recorded As String() = Ui.Column(3)
             Assert.Equal({"p_doc_s.txt", "p_doc_s.doc"}, recorded)
             StopRecording(title)
-            Assert.Equal(0, CInt(App.FormatOptions.Recording))
+            Assert.Equal(0, CInt(App.Scripts.Recording))
 
             ' Set B: the same names in another folder.
             Dim setB As String = Ui.NewFolder(Names)
@@ -45,7 +45,7 @@ Public Class ScriptTests
                 Ui.ClearAnswers()
                 Assert.Equal(If(stepByStep, {"Doc", "P_", "True"}, New String() {}), shown)
                 Assert.Equal(recorded, Ui.Column(3))
-                Assert.Equal(0, CInt(App.FormatOptions.ReplayMode))
+                Assert.Equal(0, CInt(App.Scripts.ReplayMode))
             Next
 
             ' The toolbar's script list runs the selected script (all steps).

@@ -294,7 +294,7 @@ Namespace Global.App
         Public Sub SaveDialogState(ByVal form As Form, ByVal key As String, ByVal mode As Integer)
             Dim colValues As List(Of KeyValuePair(Of String, String)) = CollectValues(form, mode = 1 And AppState.CounterStart = 100)
             If mode = 2 Then
-                FormatOptions.AddScriptStep(key, colValues)
+                Scripts.AddScriptStep(key, colValues)
             Else
                 For Each kvValue As KeyValuePair(Of String, String) In colValues
                     PathTracker.SaveValue(key, kvValue.Key, kvValue.Value, AppState.SettingsFile)
@@ -304,11 +304,11 @@ Namespace Global.App
 
         ''' <summary>
         ''' Mode 1: reads the values back from section key of the main INI. Mode 2: from section
-        ''' key (the step, CStr(FormatOptions.ReplayStep)) of the script FormatOptions.ReplayFile.
+        ''' key (the step, CStr(Scripts.ReplayStep)) of the script Scripts.ReplayFile.
         ''' Missing values leave a control as it is.
         ''' </summary>
         Public Sub LoadDialogState(ByVal form As Form, ByVal key As String, ByVal mode As Integer)
-            Dim strFile As String = If(mode = 2, FormatOptions.ReplayFile, AppState.SettingsFile)
+            Dim strFile As String = If(mode = 2, Scripts.ReplayFile, AppState.SettingsFile)
             Dim strValue As String
             For Each objItem As Object In clsControlArrays.gatherAllControls(form)
                 Dim ctlItem As Control = TryCast(objItem, Control)
@@ -328,8 +328,8 @@ Namespace Global.App
         ''' </summary>
         Public Sub SaveStructureValues(ByVal nameStructure As String)
             Dim colValues As New List(Of KeyValuePair(Of String, String))
-            colValues.Add(New KeyValuePair(Of String, String)(FormatOptions.SCRIPT_STRUCTURE_KEY, TEXT_WRAP & nameStructure & TEXT_WRAP))
-            FormatOptions.AddScriptStep(NameOf(frmNameStructure), colValues)
+            colValues.Add(New KeyValuePair(Of String, String)(Scripts.SCRIPT_STRUCTURE_KEY, TEXT_WRAP & nameStructure & TEXT_WRAP))
+            Scripts.AddScriptStep(NameOf(frmNameStructure), colValues)
         End Sub
 
         Private Function IsStateControl(ByVal ctlItem As Control) As Boolean

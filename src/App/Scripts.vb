@@ -3,7 +3,7 @@ Imports Microsoft.VisualBasic
 Imports System.IO
 
 Namespace Global.App
-    Friend Module FormatOptions
+    Friend Module Scripts
 #Region "Variables (Global)"
         Public Title As String
         Public ReplayFile As String
