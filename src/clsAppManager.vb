@@ -31,41 +31,41 @@ Public NotInheritable Class clsAppManager
             '    --> application better be installed on a USB drive  
             'use working directory (which holds settings.ini) as configuration repository (portable app)
 
-            AppState.FolderPath = AppState.FileExtension
-            ' In both branches the INI path is built only after FolderPath is set, because the
+            AppState.SettingsFolder = AppState.FileExtension
+            ' In both branches the INI path is built only after SettingsFolder is set, because the
             ' later registration reads depend on it.
-            AppState.SettingsFile = AppState.FolderPath & "BraviNia.ini"
+            AppState.SettingsFile = AppState.SettingsFolder & "BraviNia.ini"
 
         Else
             '--> settings.ini is in AppData Local subdirectory in user's profile
             '    --> application better be installed locally or on a network share
             'set configration repository to AppData Local subdirectory in user's profile 
 
-            AppState.FolderPath = Path.Combine(System.Environment.GetFolderPath(System.Environment.SpecialFolder.LocalApplicationData), My.Application.Info.ProductName) & Path.DirectorySeparatorChar
-            If Directory.Exists(AppState.FolderPath) = False Then
+            AppState.SettingsFolder = Path.Combine(System.Environment.GetFolderPath(System.Environment.SpecialFolder.LocalApplicationData), My.Application.Info.ProductName) & Path.DirectorySeparatorChar
+            If Directory.Exists(AppState.SettingsFolder) = False Then
                 ' create configuration repository
-                Directory.CreateDirectory(AppState.FolderPath)
+                Directory.CreateDirectory(AppState.SettingsFolder)
             End If
             ' The copies below fill the new per-user folder from files still in the application
             ' folder. Each one runs only when the target is missing and the source exists, so
             ' existing user files are never overwritten.
-            AppState.SettingsFile = AppState.FolderPath & "BraviNia.ini"
+            AppState.SettingsFile = AppState.SettingsFolder & "BraviNia.ini"
 
             'create backward compatible configuration files if necessary
             If (File.Exists(AppState.SettingsFile) = False) And (File.Exists((AppState.FileExtension & "BraviNia.ini")) = True) Then File.Copy((AppState.FileExtension & "BraviNia.ini"), AppState.SettingsFile)
-            If (File.Exists((AppState.FolderPath & "DESIGNER.rfile")) = False) And (File.Exists((AppState.FileExtension & "DESIGNER.rfile")) = True) Then File.Copy((AppState.FileExtension & "DESIGNER.rfile"), (AppState.FolderPath & "DESIGNER.rfile"))
-            If (File.Exists((AppState.FolderPath & "MRU.lst")) = False) And (File.Exists((AppState.FileExtension & "MRU.lst")) = True) Then File.Copy((AppState.FileExtension & "MRU.lst"), (AppState.FolderPath & "MRU.lst"))
+            If (File.Exists((AppState.SettingsFolder & "DESIGNER.rfile")) = False) And (File.Exists((AppState.FileExtension & "DESIGNER.rfile")) = True) Then File.Copy((AppState.FileExtension & "DESIGNER.rfile"), (AppState.SettingsFolder & "DESIGNER.rfile"))
+            If (File.Exists((AppState.SettingsFolder & "MRU.lst")) = False) And (File.Exists((AppState.FileExtension & "MRU.lst")) = True) Then File.Copy((AppState.FileExtension & "MRU.lst"), (AppState.SettingsFolder & "MRU.lst"))
 
             If File.Exists((AppState.FileExtension & "LastDesigner.txt")) Then
                 ' previous experimental code version may have saved this txt file in the application directory (overriding earlier save location)
-                FileCopier.fTextFile((AppState.FileExtension & "LastDesigner.txt"), (AppState.FolderPath & "LastDesigner.txt"))
+                FileCopier.fTextFile((AppState.FileExtension & "LastDesigner.txt"), (AppState.SettingsFolder & "LastDesigner.txt"))
             End If
             ' This file is copied with overwrite on, so on every start the application folder's
             ' copy replaces the per-user one.
             If File.Exists((AppState.FileExtension & "frmAddInExtractorTemplate.txt")) = True Then
                 ' don't care, if file isn't there
                 ' if user wants it (currently not recommended) he may then place the file into Local AppData subdirectory
-                File.Copy((AppState.FileExtension & "frmAddInExtractorTemplate.txt"), (AppState.FolderPath & "frmAddInExtractorTemplate.txt"), True)
+                File.Copy((AppState.FileExtension & "frmAddInExtractorTemplate.txt"), (AppState.SettingsFolder & "frmAddInExtractorTemplate.txt"), True)
             End If
 
             ' upgrade my.settings if coming from an older version

@@ -101,13 +101,13 @@ Partial Class frmAutoUpdate
 
 		strDownloadUrl = ToolTip1.GetToolTip(CType(eventSender, Button))
 
-		StatusReporter.downloadFile(strDownloadUrl, FolderPath & "setup.exe", pgbMain)
+		StatusReporter.downloadFile(strDownloadUrl, SettingsFolder & "setup.exe", pgbMain)
 
-		' A failed download leaves no file (FolderPath ends in a separator).
-		If System.IO.File.Exists(FolderPath & "setup.exe") AndAlso New System.IO.FileInfo(FolderPath & "setup.exe").Length > 100 Then
+		' A failed download leaves no file (SettingsFolder ends in a separator).
+		If System.IO.File.Exists(SettingsFolder & "setup.exe") AndAlso New System.IO.FileInfo(SettingsFolder & "setup.exe").Length > 100 Then
 			Dim msg As String = DialogHelper.GetText("2004", "2005")
 			MsgBox(msg, MsgBoxStyle.Information, DialogHelper.GetText("2004", "2006"))
-			Process.Start(FolderPath & "setup.exe")
+			Process.Start(SettingsFolder & "setup.exe")
 			End
 		End If
 

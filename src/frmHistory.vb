@@ -14,12 +14,12 @@ Public Class frmHistory
         intFile = FreeFile()
 
         ' Input mode does not create the file; before the first logged rename the list is empty.
-        If Not File.Exists(AppState.FolderPath & "History.txt") Then
+        If Not File.Exists(AppState.SettingsFolder & "History.txt") Then
             lstFiles.Items.Clear()
             cmdDeleteHistory.Enabled = False
             Exit Sub
         End If
-        FileOpen(intFile, AppState.FolderPath & "History.txt", OpenMode.Input)
+        FileOpen(intFile, AppState.SettingsFolder & "History.txt", OpenMode.Input)
 
         'Loop through all files in history file
         objCurrent = lstFiles
@@ -72,7 +72,7 @@ Public Class frmHistory
         intFile = FreeFile()
         ' The list is written to a second file first and swapped in for History.txt afterwards;
         ' after Clear History the list is empty, so the result is an empty file.
-        FileOpen(intFile, AppState.FolderPath & "History_New.txt", OpenMode.Output)
+        FileOpen(intFile, AppState.SettingsFolder & "History_New.txt", OpenMode.Output)
         'Loop through all files in history file
         objCurrent = lstFiles.Items
         For intIndex = 0 To objCurrent.Count - 1
@@ -90,8 +90,8 @@ Public Class frmHistory
         FileClose(intFiles)
 
         Try
-            File.Delete(AppState.FolderPath & "History.txt")
-            File.Move(AppState.FolderPath & "History_New.txt", AppState.FolderPath & "History.txt")
+            File.Delete(AppState.SettingsFolder & "History.txt")
+            File.Move(AppState.SettingsFolder & "History_New.txt", AppState.SettingsFolder & "History.txt")
         Catch ex As Exception
             MsgBox(ex.Message, vbExclamation)
         End Try

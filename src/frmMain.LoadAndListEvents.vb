@@ -220,7 +220,7 @@ Partial Public NotInheritable Class frmMain
         ' Opening in Append mode and closing at once creates the file if it is missing and leaves
         ' existing content untouched.
         i = FreeFile()
-        FileOpen(i, AppState.FolderPath & StringTable.GetString(8001), OpenMode.Append)
+        FileOpen(i, AppState.SettingsFolder & StringTable.GetString(8001), OpenMode.Append)
         FileClose(i)
 
         AppState.CounterStart = PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21960), AppState.SettingsFile)

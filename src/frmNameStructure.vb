@@ -63,7 +63,7 @@ Public NotInheritable Class frmNameStructure
         VScrollFile.Value = 1
 
         ' Load structures
-        App.StructureFile.ImportListView(App.AppState.FolderPath & MyConsts.NAME_STRUCTURES & ".xml", False, lstStructures, "")
+        App.StructureFile.ImportListView(App.AppState.SettingsFolder & MyConsts.NAME_STRUCTURES & ".xml", False, lstStructures, "")
 
         ' This order is important so the focus will be at the first structure
         lstStructures_Click(lstStructures, New EventArgs)
@@ -492,7 +492,7 @@ Public NotInheritable Class frmNameStructure
     ''' </summary>
     Private Sub cmdApply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdApply.Click
         ' Save data to xml file
-        App.StructureFile.ExportListView(App.AppState.FolderPath & MyConsts.NAME_STRUCTURES & ".xml", lstStructures, MyConsts.XML_ROOT_NAME_STRUCTURES, MyConsts.XML_VALUE_SEPARATOR)
+        App.StructureFile.ExportListView(App.AppState.SettingsFolder & MyConsts.NAME_STRUCTURES & ".xml", lstStructures, MyConsts.XML_ROOT_NAME_STRUCTURES, MyConsts.XML_VALUE_SEPARATOR)
 
         ' Check structure
         If CheckName() Then

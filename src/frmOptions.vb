@@ -130,7 +130,7 @@ Public NotInheritable Class frmOptions
     Private Sub cmdOpenPathSettings_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOpenPathSettings.Click
         ' The desktop's file manager opens the folder (xdg-open on Linux); without one nothing opens.
         Try
-            Process.Start(New ProcessStartInfo(AppState.FolderPath) With {.UseShellExecute = True})
+            Process.Start(New ProcessStartInfo(AppState.SettingsFolder) With {.UseShellExecute = True})
         Catch ex As Exception
         End Try
     End Sub

@@ -5,7 +5,7 @@ Imports App
 Public Class frmPictureIndex
     Private m_strHelpFile As String = AppState.NameSuffix & HELP_FILE
     Private m_bInitializing As Boolean = True
-    Private m_strProfDir As String = AppState.FolderPath & PROFILE_DIR & PICS_PROF_SUBDIR
+    Private m_strProfDir As String = AppState.SettingsFolder & PROFILE_DIR & PICS_PROF_SUBDIR
     Private m_strProfiles() As String
     ''' <summary>
     ''' Cell width in mm, kept current by PictureChanged and read by cmdOK_Click.
@@ -33,7 +33,7 @@ Public Class frmPictureIndex
     End Sub
     Private Sub init_objPDFDoc()
         m_objPDFDoc = New clsPDF
-        m_objPDFDoc.PDFFileName = AppState.FolderPath & PDF_TEMP_DIR & PDF_TEMP_FILE
+        m_objPDFDoc.PDFFileName = AppState.SettingsFolder & PDF_TEMP_DIR & PDF_TEMP_FILE
         m_objPDFDoc.PDFTitle = RemamerMode & ": " & DialogHelper.GetText(Me.Name, "564")
         m_objPDFDoc.PDFAuthor = Environment.MachineName & " / " & Environment.UserName & " - " & SessionState.OutputFolder
         m_objPDFDoc.PDFCreator = "BraviNia PDF"
@@ -294,7 +294,7 @@ Public Class frmPictureIndex
             m_objPDFDoc.PageWidth = nudPaperWidth.Value * m_objPDFDoc.PDFConvFactor
             m_objPDFDoc.PageHeight = nudPaperHeight.Value * m_objPDFDoc.PDFConvFactor
 
-            Directory.CreateDirectory(AppState.FolderPath & PDF_TEMP_DIR)
+            Directory.CreateDirectory(AppState.SettingsFolder & PDF_TEMP_DIR)
             m_objPDFDoc.beginDoc()
 
             m_objPDFDoc.setPDFFont(clsPDF.pdfFontNames.FONT_ARIAL, 8, clsPDF.pdfFontStyles.FONT_NORMAL)
@@ -427,7 +427,7 @@ Public Class frmPictureIndex
                 If File.Exists(strTempFile) Then
                     File.Delete(strTempFile)
                 End If
-                File.Move(AppState.FolderPath & PDF_TEMP_DIR & PDF_TEMP_FILE, strTempFile)
+                File.Move(AppState.SettingsFolder & PDF_TEMP_DIR & PDF_TEMP_FILE, strTempFile)
                 Try
                     Process.Start(strTempFile) ' Open PDF in PDF-Viewer
                 Catch exViewer As Exception
@@ -436,7 +436,7 @@ Public Class frmPictureIndex
                 Me.Enabled = True ' a disabled form ignores Close under Mono
                 Me.Close()
             Catch ex As Exception
-                MsgBox(DialogHelper.GetText("Messages", "599", AppState.FolderPath & PDF_TEMP_DIR & PDF_TEMP_FILE, strTempFile), MsgBoxStyle.Exclamation, DialogHelper.GetText("Messages", "592"))
+                MsgBox(DialogHelper.GetText("Messages", "599", AppState.SettingsFolder & PDF_TEMP_DIR & PDF_TEMP_FILE, strTempFile), MsgBoxStyle.Exclamation, DialogHelper.GetText("Messages", "592"))
                 ' The document object was disposed above, so a new one is needed before another
                 ' attempt. The form is re-enabled only on this path, because success closes it.
                 init_objPDFDoc()

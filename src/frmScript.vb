@@ -47,8 +47,8 @@ Public Class frmScript
 
 
         lstScript.Items.Clear()
-        If (Directory.Exists(AppState.FolderPath & "Scripts")) Then
-            filelist1 = Directory.GetFiles(AppState.FolderPath & "Scripts")
+        If (Directory.Exists(AppState.SettingsFolder & "Scripts")) Then
+            filelist1 = Directory.GetFiles(AppState.SettingsFolder & "Scripts")
             i = 0
 
             Do While i < filelist1.Length

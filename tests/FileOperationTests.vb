@@ -75,7 +75,7 @@ Public Class FileOperationTests
 
     <Fact>
     Public Sub LoggedRenamesShowInHistoryNewestFirstAndTheTrialRefusesTheirUndo()
-        Dim log = AppState.FolderPath & "History.txt"
+        Dim log = AppState.SettingsFolder & "History.txt"
         File.Delete(log)
         Dim dir = Ui.NewFolder("a.txt", "b.txt")
         Ui.LoadIntoList(dir)

@@ -28,7 +28,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub StartCreatesMainWindowAndReadsSettingsSavedAtClose()
         Assert.True(Ui.Run(Function() Main.Visible))
-        Assert.StartsWith(Ui.DataHome, AppState.FolderPath)
+        Assert.StartsWith(Ui.DataHome, AppState.SettingsFolder)
         Dim first = Main
         ' Grid lines and the large-icon view are on when the window closes.
         Ui.Run(Sub()

@@ -69,7 +69,7 @@ Public Class PictureIndexTests
 
     <Fact>
     Public Sub ProfilesAreAddedEditedAndDeletedInTheStore()
-        Dim store = App.AppState.FolderPath & App.PROFILE_DIR & App.PICS_PROF_SUBDIR
+        Dim store = App.AppState.SettingsFolder & App.PROFILE_DIR & App.PICS_PROF_SUBDIR
         If File.Exists(store) Then File.Delete(store)
         ' Add: Letter, landscape, 3 across.
         RunDialog(Sub(d)

@@ -79,7 +79,7 @@ Public Class ScriptTests
                 StopRecording(title)
             Next
             Ui.LoadIntoList(Ui.NewFolder("a.txt"))
-            Dim scripts As String = Path.Combine(Ui.Run(Function() App.AppState.FolderPath), "Scripts")
+            Dim scripts As String = Path.Combine(Ui.Run(Function() App.AppState.SettingsFolder), "Scripts")
 
             File.Delete(Directory.GetFiles(scripts).Single(Function(f) App.PathTracker.GetScriptTitle("frmScript", "lstScript_1", f) = titles(0)))
             Ui.Run(Sub()

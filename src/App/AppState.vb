@@ -68,7 +68,7 @@ Namespace Global.App
 
         Friend FileExtension As String
 
-        Friend FolderPath As String
+        Friend SettingsFolder As String
 
         Friend SettingsFile As String
 

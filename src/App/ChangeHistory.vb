@@ -50,11 +50,11 @@ Namespace Global.App
                             ' One line per rename: raw timestamp, folder, original name, new name,
                             ' written as frmHistory writes and reads the file.
                             Dim intFile As Integer = FreeFile()
-                            FileOpen(intFile, AppState.FolderPath & "History.txt", OpenMode.Append)
+                            FileOpen(intFile, AppState.SettingsFolder & "History.txt", OpenMode.Append)
                             PrintLine(intFile, Now.ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & vbTab & folder & vbTab & oldName & vbTab & newName)
                             FileClose(intFile)
                         Catch ex As Exception
-                            failed.Add(New String() {AppState.FolderPath & "History.txt", ex.Message})
+                            failed.Add(New String() {AppState.SettingsFolder & "History.txt", ex.Message})
                         End Try
                     End If
                 End With

@@ -7,10 +7,10 @@ Namespace Global.App
 #Region "frmPictureIndex"
         ''' <summary>The help topic, after the help-file prefix.</summary>
         Friend Const HELP_FILE As String = ".chm::/html/dlgpictureindex.htm"
-        ''' <summary>The profile store, an INI file: FolderPath &amp; PROFILE_DIR &amp; PICS_PROF_SUBDIR.</summary>
+        ''' <summary>The profile store, an INI file: SettingsFolder &amp; PROFILE_DIR &amp; PICS_PROF_SUBDIR.</summary>
         Friend ReadOnly PROFILE_DIR As String = "Profiles" & IO.Path.DirectorySeparatorChar
         Friend Const PICS_PROF_SUBDIR As String = "PictureIndex.ini"
-        ''' <summary>The PDF is built in FolderPath &amp; PDF_TEMP_DIR &amp; PDF_TEMP_FILE, then moved.</summary>
+        ''' <summary>The PDF is built in SettingsFolder &amp; PDF_TEMP_DIR &amp; PDF_TEMP_FILE, then moved.</summary>
         Friend ReadOnly PDF_TEMP_DIR As String = "Temp" & IO.Path.DirectorySeparatorChar
         Friend Const PDF_TEMP_FILE As String = "PictureIndex.pdf"
         Friend Const PDF_FILE_EXT As String = ".pdf"

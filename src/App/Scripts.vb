@@ -18,7 +18,7 @@ Namespace Global.App
 
 #Region "Scripts"
         ''' <summary>
-        ''' A script file (FolderPath\Scripts\&lt;title&gt;.xml, written through PathTracker) holds
+        ''' A script file (SettingsFolder\Scripts\&lt;title&gt;.xml, written through PathTracker) holds
         ''' its title in [frmScript] lstScript_1 and one section per step, "1", "2", ...: the key
         ''' SCRIPT_DIALOG_KEY names the dialog, the other keys are its control values as
         ''' ControlHelper.SaveDialogState writes them (a frmNameStructure step holds only
@@ -33,7 +33,7 @@ Namespace Global.App
         Private RecordedSteps As New List(Of KeyValuePair(Of String, List(Of KeyValuePair(Of String, String))))
 
         Private Function ScriptFolder() As String
-            Return Path.Combine(AppState.FolderPath, "Scripts")
+            Return Path.Combine(AppState.SettingsFolder, "Scripts")
         End Function
 
         ''' <summary>Appends one step (dialog name and control values) while a script is recorded.</summary>
@@ -114,7 +114,7 @@ Namespace Global.App
 
         ''' <summary>
         ''' Fills frmMain's script combo with a blank placeholder at index 0, then the scripts of
-        ''' FolderPath\Scripts by title, the most recently written first.
+        ''' SettingsFolder\Scripts by title, the most recently written first.
         ''' </summary>
         Public Sub UpdateMRUlists()
             Dim colFiles As New List(Of FileInfo)
