@@ -2,7 +2,7 @@ Imports App
 Public NotInheritable Class frmAssistant
 #Region "New code"
 
-    Private _HelpFileName As String = AppState.NameSuffix & "strAssistantHelpAnchor"
+    Private _HelpFileName As String = AppState.HelpPrefix & "strAssistantHelpAnchor"
 
     Public FormMode As String
 

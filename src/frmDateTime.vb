@@ -20,7 +20,7 @@ Public NotInheritable Class frmDateTime
             Forms.Add(New System.WeakReference(Me))
         End SyncLock
 
-        m_strHelpName = AppState.NameSuffix & StringTable.GetString(2285)
+        m_strHelpName = AppState.HelpPrefix & StringTable.GetString(2285)
         InitializeComponent()
 	End Sub
 #End Region

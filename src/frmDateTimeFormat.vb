@@ -4,7 +4,7 @@ Imports System.Globalization
 Public NotInheritable Class frmDateTimeFormat
 
     Public myParentForm As Form
-    Private sHelpFile As String = App.AppState.NameSuffix & App.StringTable.GetString(2930)
+    Private sHelpFile As String = App.AppState.HelpPrefix & App.StringTable.GetString(2930)
 
     Private Sub LoadTypes()
         'Take over the types of the parent form

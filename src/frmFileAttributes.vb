@@ -1,6 +1,6 @@
 Public Class frmFileAttributes
 #Region "Variable declarations"
-    Private hlpHelpFile As String = App.AppState.NameSuffix & App.StringTable.GetString(5055)
+    Private hlpHelpFile As String = App.AppState.HelpPrefix & App.StringTable.GetString(5055)
     Private blnInit As Boolean = True
     Private chkDate() As CheckBox
     Private chkOffset() As CheckBox

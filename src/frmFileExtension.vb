@@ -2,7 +2,7 @@ Imports App
 
 Public NotInheritable Class frmFileExtension
 
-    Dim strHelpFile As String = AppState.NameSuffix & ""
+    Dim strHelpFile As String = AppState.HelpPrefix & ""
     Dim blnFirstActivation As Boolean = True
 
     Private Sub cmdApply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdApply.Click

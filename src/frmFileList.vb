@@ -403,7 +403,7 @@ Public Class frmFileList
                 Case Main.strSECTION_FILELIST
 
                     'Setting help file
-                    strHelpTopic = AppState.NameSuffix & Main.strHELP_EXPORTFILEINFOS
+                    strHelpTopic = AppState.HelpPrefix & Main.strHELP_EXPORTFILEINFOS
 
                     'Initializing UI
                     ControlHelper.enableControlsInFrame(True, fraFileList)
@@ -411,7 +411,7 @@ Public Class frmFileList
                 Case Main.strSECTION_MP3INFO
 
                     'Setting help file
-                    strHelpTopic = AppState.NameSuffix & Main.strHELP_MP3INFOS
+                    strHelpTopic = AppState.HelpPrefix & Main.strHELP_MP3INFOS
 
                     'Initializing UI
                     ControlHelper.enableControlsInFrame(True, fraFileInfos)
@@ -428,7 +428,7 @@ Public Class frmFileList
                 Case Main.strSECTION_EXIFINFO
 
                     'Setting help file
-                    strHelpTopic = AppState.NameSuffix & Main.strHELP_EXIFINFOS
+                    strHelpTopic = AppState.HelpPrefix & Main.strHELP_EXIFINFOS
 
                     'Initializing UI
                     ControlHelper.enableControlsInFrame(True, fraFileInfos)

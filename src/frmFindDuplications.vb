@@ -5,7 +5,7 @@ Imports App
 #End Region
 
 Public Class frmFindDuplications
-    Private sHelpFile As String = AppState.NameSuffix & Messages.HELP_FILE
+    Private sHelpFile As String = AppState.HelpPrefix & Messages.HELP_FILE
     ''' <summary>
     ''' Holds one string per group of identical files: the paths joined with
     ''' frmFindDuplications_vbTab_0 and split again when the tree is built.

@@ -236,7 +236,7 @@ Partial Public NotInheritable Class frmID3Data
             Case 2
                 ControlHelper.SetVisible(True, Me.cmdApply, Me.optPrompt_1, Me.optPrompt_2)
                 ' Modes 2 and 0 use the same help name, and mode 1 uses a different one.
-                _helpFileName = AppState.NameSuffix & StringTable.GetString(10910)
+                _helpFileName = AppState.HelpPrefix & StringTable.GetString(10910)
 
                 Me.Text = Replace(AppState.MainForm.mnuID3Data2.Text, StringTable.GetString(11008), "") & StringTable.GetString(6189) & AppState.MainForm.tlsMain_lstApplyTo.Text & StringTable.GetString(6216)
 
@@ -257,10 +257,10 @@ Partial Public NotInheritable Class frmID3Data
 
                 If intMode = 0 Then
                     Me.cmdSettings.Visible = True
-                    _helpFileName = AppState.NameSuffix & StringTable.GetString(10910)
+                    _helpFileName = AppState.HelpPrefix & StringTable.GetString(10910)
                 ElseIf intMode = 1 Then
                     Me.cmdRefresh.Visible = True
-                    _helpFileName = AppState.NameSuffix & StringTable.GetString(10963)
+                    _helpFileName = AppState.HelpPrefix & StringTable.GetString(10963)
                 End If
 
                 Call ControlHelper.SetFormWidth(50, Me.txtTrack_1, Me.txtTrack_2, Me.txtYear_1, Me.txtYear_2)

@@ -63,7 +63,7 @@ Public NotInheritable Class frmInfo
     Private Sub cmdBuyFV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBuyFV.Click
         Dim psi As Process
 
-        psi = Process.Start("" & AppState.NameSuffix & "")
+        psi = Process.Start("" & AppState.HelpPrefix & "")
     End Sub
 
     Private Sub lblTWSoftware_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblTWSoftware.LinkClicked

@@ -13,7 +13,7 @@ Public Class frmInsert
 
     Public Sub New()
 
-        strF1URL = AppState.NameSuffix & "\" & gstrFR_HELP_FILE & "#InsertInsert"
+        strF1URL = AppState.HelpPrefix & "\" & gstrFR_HELP_FILE & "#InsertInsert"
 
         ' This must be True before the first Activated event so the one-time setup there runs.
         blnInitialised = True

@@ -216,7 +216,7 @@ Partial Public NotInheritable Class frmMain
     Private Sub ShowHelp(ByVal e As Object, _
                                ByVal h As System.EventArgs) Handles mnuHelpContent.Click
 
-        hlpProvider1.HelpNamespace = AppState.FileExtension & StringTable.GetString(21065) & AppState.NameSuffix & StringTable.GetString(21076)
+        hlpProvider1.HelpNamespace = AppState.FileExtension & StringTable.GetString(21065) & AppState.HelpPrefix & StringTable.GetString(21076)
         Help.ShowHelp(Me, hlpProvider1.HelpNamespace)
 
     End Sub
@@ -363,7 +363,7 @@ Partial Public NotInheritable Class frmMain
     Private Sub OpenWebsite(ByVal e As Object, _
                                       ByVal h As System.EventArgs) Handles mnuRegistration.Click
 
-        ControlHelper.ShowHelp(Me, AppState.NameSuffix & StringTable.GetString(22171))
+        ControlHelper.ShowHelp(Me, AppState.HelpPrefix & StringTable.GetString(22171))
 
         Dim strReply As String = PathTracker.fstrGetProfileString(StringTable.GetString(3309), StringTable.GetString(3318), AppState.SettingsFile)
         ' Only the first four characters of NamePrefix go into the address, or fewer if it is

@@ -12,7 +12,7 @@ Public NotInheritable Class frmMove
 #Region "Windows Form Designer generated code "
 	Public Sub New()
 		MyBase.New()
-        mstrHelpFile = AppState.NameSuffix & StringTable.GetString(22576)
+        mstrHelpFile = AppState.HelpPrefix & StringTable.GetString(22576)
         ' Keeps OnMovement from building a preview until the first Activated has run.
         OnInit = True
         'This call is required by the Windows Form Designer.

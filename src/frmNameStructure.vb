@@ -1,7 +1,7 @@
 Public NotInheritable Class frmNameStructure
 
 #Region "Properties"
-    Private strHelpText As String = App.AppState.NameSuffix & "#" & MyConsts.HELP_ID_NAME_STRUCTURE
+    Private strHelpText As String = App.AppState.HelpPrefix & "#" & MyConsts.HELP_ID_NAME_STRUCTURE
     ''' <summary>
     ''' While this is True, ValueChanged only updates the file name. It skips the preview while
     ''' LoadItems is still changing the scroll bar and the structure text.

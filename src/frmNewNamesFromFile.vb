@@ -3,7 +3,7 @@ Imports App
 
 
 Public Class frmNewNamesFromFile
-    Private strFormHelpfile As String = AppState.NameSuffix & ""
+    Private strFormHelpfile As String = AppState.HelpPrefix & ""
     Private strSeparator As String
     Private cboNewFileNames() As ComboBox
     Private lblNewFNopt() As Label

@@ -25,7 +25,7 @@ Public NotInheritable Class frmNumber
             instances.Add(New WeakReference(Me))
         End SyncLock
 
-        mstrHelpFile = AppState.NameSuffix & ".chm::/html/dlgnumber.htm"
+        mstrHelpFile = AppState.HelpPrefix & ".chm::/html/dlgnumber.htm"
 
         ' The Activated handler fires on every activation; this flag limits its setup to the first
         ' one.

@@ -10,7 +10,7 @@ Public NotInheritable Class frmOpenPower
     '------------------------------------------------------------------------------------------
     '	VARIABLES PRIVEES
     '------------------------------------------------------------------------------------------
-    Private mstrHelpFileName As String = AppState.NameSuffix & StringTable.GetString(21076)
+    Private mstrHelpFileName As String = AppState.HelpPrefix & StringTable.GetString(21076)
     ''' <summary>
     ''' Path currently listed in lvwFiles, with its trailing backslash, or "" when the drive list is
     ''' shown. FillCmbPathSel and the combo handler compare against it to skip reloading the same

@@ -7,7 +7,7 @@ Imports App
 Public NotInheritable Class frmOptions
 	
 	
-    Dim strHelpFile As String = AppState.NameSuffix & StringTable.GetString(27620)
+    Dim strHelpFile As String = AppState.HelpPrefix & StringTable.GetString(27620)
     ''' <summary>
     ''' The font values are copied when the form is created and are written back to AppState only by
     ''' OK, so Cancel discards font changes.

@@ -3,7 +3,7 @@ Imports System.Text.RegularExpressions
 Imports App
 
 Public Class frmPictureIndex
-    Private m_strHelpFile As String = AppState.NameSuffix & HELP_FILE
+    Private m_strHelpFile As String = AppState.HelpPrefix & HELP_FILE
     Private m_bInitializing As Boolean = True
     Private m_strProfDir As String = AppState.SettingsFolder & PROFILE_DIR & PICS_PROF_SUBDIR
     Private m_strProfiles() As String
@@ -50,7 +50,7 @@ Public Class frmPictureIndex
         ' The static entry sits at index 0, so profile i is at index i + 1.
         cmbProfile.Items.Add(New clsListWithItemData(DialogHelper.GetText(Me.Name, "581"), ITEM_TAG_STATIC))
         For i = 0 To m_strProfiles.Count - 1
-            strTmp = PathTracker.fstrGetProfileString(m_strProfiles(i), KEY_XMLNAME & AppState.NameSuffix, m_strProfDir)
+            strTmp = PathTracker.fstrGetProfileString(m_strProfiles(i), KEY_XMLNAME & AppState.HelpPrefix, m_strProfDir)
             ' Falls back from the language-specific name to the plain name.
             If strTmp = "" Then strTmp = PathTracker.fstrGetProfileString(m_strProfiles(i), KEY_NAME, m_strProfDir)
             cmbProfile.Items.Add(New clsListWithItemData(strTmp, m_strProfiles(i)))
@@ -118,7 +118,7 @@ Public Class frmPictureIndex
         ' stripped.
         strProfSection = Regex.Replace(txtProfileName.Tag.ToString, WRONG_XML_NAMECHAR, "")
         PathTracker.SaveValue(strProfSection, KEY_NAME, txtProfileName.Text, m_strProfDir)
-        PathTracker.SaveValue(strProfSection, KEY_XMLNAME & AppState.NameSuffix, txtProfileName.Text, m_strProfDir)
+        PathTracker.SaveValue(strProfSection, KEY_XMLNAME & AppState.HelpPrefix, txtProfileName.Text, m_strProfDir)
         ' Profile keys reuse rename-mode names. KEY_RENMODE is the paper code; KEY_RENMODE2 and 3
         ' are width and height; KEY_RENMODE4 is the landscape flag. KEY_RENMODE_P and _S are the
         ' top and bottom margins; KEY_RENMODE2_P and _S are the left and right margins.

@@ -1,6 +1,6 @@
 Partial Public NotInheritable Class frmPrefixSuffix
 #Region "Reference Page - Class level Fields"
-    Private _MyHelpKey As String = App.AppState.NameSuffix & "BraviNia.chm" & "::/htm/frm_PrefixSuffix.htm"
+    Private _MyHelpKey As String = App.AppState.HelpPrefix & "BraviNia.chm" & "::/htm/frm_PrefixSuffix.htm"
     Private _FirstActivation As Boolean = True
 #End Region
 

@@ -2,7 +2,7 @@ Option Strict On
 Option Explicit On
 Imports App
 Public NotInheritable Class frmRenumber
-    Dim helpFile As String = AppState.NameSuffix & StringTable.GetString(30574)
+    Dim helpFile As String = AppState.HelpPrefix & StringTable.GetString(30574)
     Dim firstActivation As Boolean = True
 #Region " Windows Form Designer generated code "
     Public Sub New()

@@ -34,7 +34,7 @@ Public Class frmReplace
 
         MyBase.New()
 
-        sHelpFile = AppState.NameSuffix & StringTable.GetString(31436)
+        sHelpFile = AppState.HelpPrefix & StringTable.GetString(31436)
         bLoading = True
         InitializeComponent()
     End Sub

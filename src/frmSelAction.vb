@@ -223,7 +223,7 @@ Public Class frmSelAction
             Select Case Me.Tag.ToString
                 Case StringTable.GetString(21267)
                     fraCopy.Visible = True
-                    sHelpFile = AppState.NameSuffix & StringTable.GetString(32119)
+                    sHelpFile = AppState.HelpPrefix & StringTable.GetString(32119)
                 Case StringTable.GetString(22047), StringTable.GetString(22146)
                     chkUpdateList.Visible = True
                     ' fraCopy stays hidden for copy and move, so the form shrinks and the buttons
@@ -235,7 +235,7 @@ Public Class frmSelAction
                         chkUpdateList.Enabled = False
                         chkUpdateList.CheckState = System.Windows.Forms.CheckState.Checked
                     End If
-                    sHelpFile = AppState.NameSuffix & StringTable.GetString(32164)
+                    sHelpFile = AppState.HelpPrefix & StringTable.GetString(32164)
             End Select
             bFirstTime = False
         End If

@@ -4,7 +4,7 @@ Imports App
 Public Class frmSynchronize
     Inherits System.Windows.Forms.Form
 
-    Private helpIndex As String = AppState.NameSuffix & StringTable.GetString(33348)
+    Private helpIndex As String = AppState.HelpPrefix & StringTable.GetString(33348)
 
     ''' <summary>
     ''' This is set only by cmdCancel_Click and never cleared in this class. The scan and list loops

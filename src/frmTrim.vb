@@ -3,7 +3,7 @@ Imports App
 Public Class frmTrim
     ' Класс формы для функции "Обрезка".
 #Region "Методы"
-    Private HelpFile As String = AppState.NameSuffix & "HelpFiles.ini"
+    Private HelpFile As String = AppState.HelpPrefix & "HelpFiles.ini"
     Private bInit As Boolean = True
     Private Sub cmdApply_Click(
         ByVal Sender As Object,

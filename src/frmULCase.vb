@@ -4,7 +4,7 @@ Public NotInheritable Class frmULCase
 
 #Region "Variable Declarations"
     Dim mstrHelpFilename As String = _
-    AppState.NameSuffix _
+    AppState.HelpPrefix _
     & StringTable.GetString(34000)
     Dim mblnIsFormLoad As Boolean = True
     Private rdoOption() As System.Windows.Forms.RadioButton

@@ -24,7 +24,7 @@ Public Class HelperTests
     Public Sub ChosenLanguageLoadedAtStartAndFilled()
         Dim sec = App.StringTable.GetString(12017), key = App.StringTable.GetString(27494)
         Dim oldName = App.PathTracker.fstrGetProfileString(sec, key, App.AppState.SettingsFile)
-        Dim oldFile = App.DialogHelper.LanguageFile, oldAppFolder = App.AppState.FileExtension, oldSuffix = App.AppState.NameSuffix
+        Dim oldFile = App.DialogHelper.LanguageFile, oldAppFolder = App.AppState.FileExtension, oldSuffix = App.AppState.HelpPrefix
         ' The application folder holds the language files: a temporary one with two of them.
         Dim appFolder = Ui.NewFolder() & Path.DirectorySeparatorChar
         For Each name In {"A", "CdTest"}
@@ -42,7 +42,7 @@ Public Class HelperTests
             App.PathTracker.SaveValue(sec, key, oldName, App.AppState.SettingsFile)
             App.DialogHelper.LanguageFile = oldFile
             App.AppState.FileExtension = oldAppFolder
-            App.AppState.NameSuffix = oldSuffix
+            App.AppState.HelpPrefix = oldSuffix
         End Try
     End Sub
 

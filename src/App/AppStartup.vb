@@ -26,9 +26,9 @@ Namespace Global.App
                 PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(27494), PathTracker.fstrGetProfileString(StringTable.GetString(3309), StringTable.GetString(27580), DialogHelper.LanguageFile), AppState.SettingsFile)
             End If
 
-            ' Help references are built as NameSuffix & file, so help files are looked for in the
+            ' Help references are built as HelpPrefix & file, so help files are looked for in the
             ' application folder.
-            AppState.NameSuffix = AppState.FileExtension
+            AppState.HelpPrefix = AppState.FileExtension
         End Sub
     End Module
 End Namespace

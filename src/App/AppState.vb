@@ -64,7 +64,7 @@ Namespace Global.App
 
         Friend NamePrefix As String
 
-        Friend NameSuffix As String
+        Friend HelpPrefix As String
 
         Friend FileExtension As String
 
