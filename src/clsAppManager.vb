@@ -22,16 +22,16 @@ Public NotInheritable Class clsAppManager
 
         'determine path to configuration repository
 
-        AppState.FileExtension = ControlHelper.appendBackslash(My.Application.Info.DirectoryPath)
+        AppState.ApplicationFolder = ControlHelper.appendBackslash(My.Application.Info.DirectoryPath)
 
         ' A settings.ini beside the executable selects portable mode, and all configuration then
         ' stays in the application folder.
-        If File.Exists((AppState.FileExtension & "settings.ini")) = True Then
+        If File.Exists((AppState.ApplicationFolder & "settings.ini")) = True Then
             '--> settings.ini exists in application directory
             '    --> application better be installed on a USB drive  
             'use working directory (which holds settings.ini) as configuration repository (portable app)
 
-            AppState.SettingsFolder = AppState.FileExtension
+            AppState.SettingsFolder = AppState.ApplicationFolder
             ' In both branches the INI path is built only after SettingsFolder is set, because the
             ' later registration reads depend on it.
             AppState.SettingsFile = AppState.SettingsFolder & "BraviNia.ini"
@@ -52,20 +52,20 @@ Public NotInheritable Class clsAppManager
             AppState.SettingsFile = AppState.SettingsFolder & "BraviNia.ini"
 
             'create backward compatible configuration files if necessary
-            If (File.Exists(AppState.SettingsFile) = False) And (File.Exists((AppState.FileExtension & "BraviNia.ini")) = True) Then File.Copy((AppState.FileExtension & "BraviNia.ini"), AppState.SettingsFile)
-            If (File.Exists((AppState.SettingsFolder & "DESIGNER.rfile")) = False) And (File.Exists((AppState.FileExtension & "DESIGNER.rfile")) = True) Then File.Copy((AppState.FileExtension & "DESIGNER.rfile"), (AppState.SettingsFolder & "DESIGNER.rfile"))
-            If (File.Exists((AppState.SettingsFolder & "MRU.lst")) = False) And (File.Exists((AppState.FileExtension & "MRU.lst")) = True) Then File.Copy((AppState.FileExtension & "MRU.lst"), (AppState.SettingsFolder & "MRU.lst"))
+            If (File.Exists(AppState.SettingsFile) = False) And (File.Exists((AppState.ApplicationFolder & "BraviNia.ini")) = True) Then File.Copy((AppState.ApplicationFolder & "BraviNia.ini"), AppState.SettingsFile)
+            If (File.Exists((AppState.SettingsFolder & "DESIGNER.rfile")) = False) And (File.Exists((AppState.ApplicationFolder & "DESIGNER.rfile")) = True) Then File.Copy((AppState.ApplicationFolder & "DESIGNER.rfile"), (AppState.SettingsFolder & "DESIGNER.rfile"))
+            If (File.Exists((AppState.SettingsFolder & "MRU.lst")) = False) And (File.Exists((AppState.ApplicationFolder & "MRU.lst")) = True) Then File.Copy((AppState.ApplicationFolder & "MRU.lst"), (AppState.SettingsFolder & "MRU.lst"))
 
-            If File.Exists((AppState.FileExtension & "LastDesigner.txt")) Then
+            If File.Exists((AppState.ApplicationFolder & "LastDesigner.txt")) Then
                 ' previous experimental code version may have saved this txt file in the application directory (overriding earlier save location)
-                FileCopier.fTextFile((AppState.FileExtension & "LastDesigner.txt"), (AppState.SettingsFolder & "LastDesigner.txt"))
+                FileCopier.fTextFile((AppState.ApplicationFolder & "LastDesigner.txt"), (AppState.SettingsFolder & "LastDesigner.txt"))
             End If
             ' This file is copied with overwrite on, so on every start the application folder's
             ' copy replaces the per-user one.
-            If File.Exists((AppState.FileExtension & "frmAddInExtractorTemplate.txt")) = True Then
+            If File.Exists((AppState.ApplicationFolder & "frmAddInExtractorTemplate.txt")) = True Then
                 ' don't care, if file isn't there
                 ' if user wants it (currently not recommended) he may then place the file into Local AppData subdirectory
-                File.Copy((AppState.FileExtension & "frmAddInExtractorTemplate.txt"), (AppState.SettingsFolder & "frmAddInExtractorTemplate.txt"), True)
+                File.Copy((AppState.ApplicationFolder & "frmAddInExtractorTemplate.txt"), (AppState.SettingsFolder & "frmAddInExtractorTemplate.txt"), True)
             End If
 
             ' upgrade my.settings if coming from an older version
@@ -162,7 +162,7 @@ Public NotInheritable Class clsAppManager
                                          "ATTENTION! ILLEGAL COPY OF BraviNia!", MsgBoxStyle.OkOnly Or MsgBoxStyle.Critical, "STOP!")
                 ' The file is deleted before End, because End stops the process at once and no
                 ' cleanup code runs after it.
-                If File.Exists(AppState.FileExtension & "LastDesigner.txt") = True Then File.Delete(AppState.FileExtension & "LastDesigner.txt")
+                If File.Exists(AppState.ApplicationFolder & "LastDesigner.txt") = True Then File.Delete(AppState.ApplicationFolder & "LastDesigner.txt")
                 End
             Case Else
                 Exit Sub

@@ -106,7 +106,7 @@ Partial Public Class frmMain
         Me.tlsMain_lstApplyTo.ToolTipText = DialogHelper.GetText(StringTable.GetString(21029), "Apply.To.ToolTip")
         ControlHelper.FillComboBox((Me.tlsMain_lstApplyTo), Replace(mnuDelList1.Text + " or " + mnuDelList2.Text + " or " + mnuDelList3.Text, StringTable.GetString(11008), "", 1, -1, CompareMethod.Binary), 1)
 
-        Me.hlpProvider1.HelpNamespace = (AppState.FileExtension + StringTable.GetString(21065) + AppState.HelpPrefix + StringTable.GetString(21076))
+        Me.hlpProvider1.HelpNamespace = (AppState.ApplicationFolder + StringTable.GetString(21065) + AppState.HelpPrefix + StringTable.GetString(21076))
         Me.stbMain.Items(StringTable.GetString(6457)).Text = AppState.ColumnTitles(1)
         ' The three values are passed in this order, as refreshPreview does: items in the list,
         ' folders and changed names.

@@ -216,7 +216,7 @@ Partial Public NotInheritable Class frmMain
     Private Sub ShowHelp(ByVal e As Object, _
                                ByVal h As System.EventArgs) Handles mnuHelpContent.Click
 
-        hlpProvider1.HelpNamespace = AppState.FileExtension & StringTable.GetString(21065) & AppState.HelpPrefix & StringTable.GetString(21076)
+        hlpProvider1.HelpNamespace = AppState.ApplicationFolder & StringTable.GetString(21065) & AppState.HelpPrefix & StringTable.GetString(21076)
         Help.ShowHelp(Me, hlpProvider1.HelpNamespace)
 
     End Sub

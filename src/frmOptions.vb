@@ -200,7 +200,7 @@ Public NotInheritable Class frmOptions
         Me.cmbLngSel.Items.Clear()
         Dim strtmp As String
         Dim files As String()
-        files = Directory.GetFiles(AppState.FileExtension, "*.lng")
+        files = Directory.GetFiles(AppState.ApplicationFolder, "*.lng")
         For Each strFile In files
             lstIndex = PathTracker.ReadIntKey(StringTable.GetString(3309), StringTable.GetString(27565), strFile)
             If lstIndex < 0 Then lstIndex = 0

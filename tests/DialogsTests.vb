@@ -40,7 +40,7 @@ Public Class DialogsTests
             Assert.Equal("1", App.PathTracker.fstrGetProfileString(App.StringTable.GetString(12017), App.StringTable.GetString(21985) & "2", ini))
 
             Restart(Nothing)
-            Assert.Equal(Path.Combine(App.AppState.FileExtension, "English.lng"), App.DialogHelper.LanguageFile)
+            Assert.Equal(Path.Combine(App.AppState.ApplicationFolder, "English.lng"), App.DialogHelper.LanguageFile)
             Assert.Equal({100, ColorTranslator.ToOle(Color.Red)}, {App.AppState.CounterStart, App.AppState.CounterStep})
             Assert.Equal({True, False, True, True}, {App.AppState.PanelVisibility(2), App.AppState.UndoEnabled, App.AppState.AutoStart, App.AppState.ConfirmBeforeRename})
             Assert.Equal(App.StringTable.GetString(17890), Ui.Run(Function() App.AppState.MainForm.tlsMain_OpenFile.Tag.ToString))

@@ -24,7 +24,7 @@ Public Class HelperTests
     Public Sub ChosenLanguageLoadedAtStartAndFilled()
         Dim sec = App.StringTable.GetString(12017), key = App.StringTable.GetString(27494)
         Dim oldName = App.PathTracker.fstrGetProfileString(sec, key, App.AppState.SettingsFile)
-        Dim oldFile = App.DialogHelper.LanguageFile, oldAppFolder = App.AppState.FileExtension, oldSuffix = App.AppState.HelpPrefix
+        Dim oldFile = App.DialogHelper.LanguageFile, oldAppFolder = App.AppState.ApplicationFolder, oldSuffix = App.AppState.HelpPrefix
         ' The application folder holds the language files: a temporary one with two of them.
         Dim appFolder = Ui.NewFolder() & Path.DirectorySeparatorChar
         For Each name In {"A", "CdTest"}
@@ -32,7 +32,7 @@ Public Class HelperTests
                                                                       "[Messages]", "Copied=%1 of %2 files copied to %1\nDone"})
         Next
         Try
-            App.AppState.FileExtension = appFolder
+            App.AppState.ApplicationFolder = appFolder
             App.PathTracker.SaveValue(sec, key, "CdTest", App.AppState.SettingsFile)
             App.AppStartup.Initialize()
             Assert.Equal(Path.Combine(appFolder, "CdTest.lng"), App.DialogHelper.LanguageFile)
@@ -41,7 +41,7 @@ Public Class HelperTests
         Finally
             App.PathTracker.SaveValue(sec, key, oldName, App.AppState.SettingsFile)
             App.DialogHelper.LanguageFile = oldFile
-            App.AppState.FileExtension = oldAppFolder
+            App.AppState.ApplicationFolder = oldAppFolder
             App.AppState.HelpPrefix = oldSuffix
         End Try
     End Sub

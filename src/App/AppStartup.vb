@@ -13,9 +13,9 @@ Namespace Global.App
         Friend Sub Initialize()
             Dim languageName As String = PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(27494), AppState.SettingsFile)
 
-            DialogHelper.LanguageFile = Path.Combine(AppState.FileExtension, DefaultLanguageFile)
+            DialogHelper.LanguageFile = Path.Combine(AppState.ApplicationFolder, DefaultLanguageFile)
             If languageName <> "" Then
-                For Each strFile As String In Directory.GetFiles(AppState.FileExtension, "*.lng")
+                For Each strFile As String In Directory.GetFiles(AppState.ApplicationFolder, "*.lng")
                     If PathTracker.fstrGetProfileString(StringTable.GetString(3309), StringTable.GetString(27580), strFile) = languageName Then
                         DialogHelper.LanguageFile = strFile
                         Exit For
@@ -28,7 +28,7 @@ Namespace Global.App
 
             ' Help references are built as HelpPrefix & file, so help files are looked for in the
             ' application folder.
-            AppState.HelpPrefix = AppState.FileExtension
+            AppState.HelpPrefix = AppState.ApplicationFolder
         End Sub
     End Module
 End Namespace

@@ -66,7 +66,7 @@ Namespace Global.App
 
         Friend HelpPrefix As String
 
-        Friend FileExtension As String
+        Friend ApplicationFolder As String
 
         Friend SettingsFolder As String
 
