@@ -63,7 +63,7 @@ Public NotInheritable Class frmDateTime
         Dim intLoopCounter As Integer
 
         ' The dialog state is saved under the same condition under which Load reads it back.
-        If (AppState.IncludeSubfolders Or AppState.CounterStart <> -1) And Scripts.ReplayMode = 0 Then
+        If (AppState.SaveDialogSettings Or AppState.AutoCompleteSetting <> -1) And Scripts.ReplayMode = 0 Then
 
             Call ControlHelper.SaveDialogState(Me, Me.Name, 1)
         End If
@@ -212,7 +212,7 @@ Public NotInheritable Class frmDateTime
         ' and from the script step Priority with mode 2 for Columns 1 or 2.
         Select Case Scripts.ReplayMode
             Case 0
-                If (AppState.IncludeSubfolders Or AppState.CounterStart <> -1) Then
+                If (AppState.SaveDialogSettings Or AppState.AutoCompleteSetting <> -1) Then
 
                     Call ControlHelper.LoadDialogState(Me, Me.Name, 1)
                 End If

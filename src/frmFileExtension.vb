@@ -9,7 +9,7 @@ Public NotInheritable Class frmFileExtension
         Dim strTemp As String
         ' Saves the control values under the form name in mode 1, which Load reads back when
         ' Columns is 0.
-        If AppState.IncludeSubfolders Or AppState.CounterStart <> -1 Then
+        If AppState.SaveDialogSettings Or AppState.AutoCompleteSetting <> -1 Then
             If Scripts.ReplayMode = 0 Then
                 ControlHelper.SaveDialogState(Me, Me.Name, 1)
             End If
@@ -78,7 +78,7 @@ Public NotInheritable Class frmFileExtension
         ToolTipHelper.PositionForm(Me, -1, -1)
         Select Case Scripts.ReplayMode
             Case 0
-                If AppState.IncludeSubfolders Or AppState.CounterStart <> -1 Then
+                If AppState.SaveDialogSettings Or AppState.AutoCompleteSetting <> -1 Then
                     ControlHelper.LoadDialogState(Me, Me.Name, 1)
                 End If
             Case 1, 2

@@ -93,7 +93,7 @@ Public Class frmInsert
         ' the form.
         blnValidationFailed = False
 
-        If (AppState.IncludeSubfolders Or AppState.CounterStart <> -1) And Scripts.ReplayMode = 0 Then
+        If (AppState.SaveDialogSettings Or AppState.AutoCompleteSetting <> -1) And Scripts.ReplayMode = 0 Then
             Call ControlHelper.SaveDialogState(Me, Me.Name, 1)
         End If
 
@@ -227,7 +227,7 @@ Public Class frmInsert
             Select Case Scripts.ReplayMode
 
                 Case 0
-                    If AppState.IncludeSubfolders Or AppState.CounterStart <> -1 Then Call ControlHelper.LoadDialogState(Me, Me.Name, 1)
+                    If AppState.SaveDialogSettings Or AppState.AutoCompleteSetting <> -1 Then Call ControlHelper.LoadDialogState(Me, Me.Name, 1)
 
                 Case 1, 2
                     Call ControlHelper.LoadDialogState(Me, CStr(Scripts.ReplayStep), 2)

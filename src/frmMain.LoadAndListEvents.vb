@@ -214,7 +214,7 @@ Partial Public NotInheritable Class frmMain
         mnuGridLines.Checked = CheckStateConverter.ToBoolean(PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21445), AppState.SettingsFile), False)
         lstFiles.GridLines = mnuGridLines.Checked
 
-        AppState.IncludeSubfolders = CheckStateConverter.ToBoolean(CShort(PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21932), AppState.SettingsFile)), False)
+        AppState.SaveDialogSettings = CheckStateConverter.ToBoolean(CShort(PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21932), AppState.SettingsFile)), False)
         AppState.KeepExtension = CheckStateConverter.ToBoolean(CShort(PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21945), AppState.SettingsFile)), False)
 
         ' Opening in Append mode and closing at once creates the file if it is missing and leaves
@@ -223,7 +223,7 @@ Partial Public NotInheritable Class frmMain
         FileOpen(i, AppState.SettingsFolder & StringTable.GetString(8001), OpenMode.Append)
         FileClose(i)
 
-        AppState.CounterStart = PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21960), AppState.SettingsFile)
+        AppState.AutoCompleteSetting = PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21960), AppState.SettingsFile)
 
         ' Settings are read from index 1 onward. Element 0 is not set from stored values.
         For i = 1 To UBound(AppState.PanelVisibility)

@@ -92,7 +92,7 @@ Public NotInheritable Class frmMove
         End If
     End Sub
     Private Sub cmdApply_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdApply.Click
-        If (AppState.IncludeSubfolders Or AppState.CounterStart <> -1) And Scripts.ReplayMode = 0 Then
+        If (AppState.SaveDialogSettings Or AppState.AutoCompleteSetting <> -1) And Scripts.ReplayMode = 0 Then
             ControlHelper.SaveDialogState(Me, Me.Name, 1)
         End If
         If Scripts.Recording = 1 Then
@@ -141,7 +141,7 @@ Public NotInheritable Class frmMove
             Select Case Scripts.ReplayMode
                 Case 0
                     'selection in Preview
-                    If AppState.IncludeSubfolders Or AppState.CounterStart <> -1 Then
+                    If AppState.SaveDialogSettings Or AppState.AutoCompleteSetting <> -1 Then
                         ControlHelper.LoadDialogState(Me, Me.Name, 1)
                     End If
                 Case 1, 2

@@ -61,7 +61,7 @@ Public NotInheritable Class frmNumber
 
     Private Sub cmdApply_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdApply.Click
         Dim strIChar As String = ""
-        If (AppState.IncludeSubfolders Or AppState.CounterStart <> -1) And Scripts.ReplayMode = 0 Then
+        If (AppState.SaveDialogSettings Or AppState.AutoCompleteSetting <> -1) And Scripts.ReplayMode = 0 Then
             ControlHelper.SaveDialogState(Me, Me.Name, 1)
         End If
 
@@ -140,7 +140,7 @@ Public NotInheritable Class frmNumber
             ' dialog also applies them and closes at once, with no user input.
             Select Case Scripts.ReplayMode
                 Case 0
-                    If AppState.IncludeSubfolders Or AppState.CounterStart <> -1 Then ControlHelper.LoadDialogState(Me, Me.Name, 1)
+                    If AppState.SaveDialogSettings Or AppState.AutoCompleteSetting <> -1 Then ControlHelper.LoadDialogState(Me, Me.Name, 1)
                 Case 1, 2
                     ControlHelper.LoadDialogState(Me, CStr(Scripts.ReplayStep), 2)
                     Me.Text = DialogHelper.GetText(StringTable.GetString(2100), StringTable.GetString(2119)) & " - " & Me.Text

@@ -73,11 +73,11 @@ Public NotInheritable Class frmOptions
         ' Einstellungen sichern
         PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(21932), CStr(chkSaveSettings.CheckState), AppState.SettingsFile)
 
-        AppState.IncludeSubfolders = CheckStateConverter.ToBoolean(chkSaveSettings.CheckState, False)
+        AppState.SaveDialogSettings = CheckStateConverter.ToBoolean(chkSaveSettings.CheckState, False)
 
         ' Autocomplete
-        AppState.CounterStart = If(chkAutoComplete.CheckState = CheckState.Checked, 100, -1)
-        PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(21960), AppState.CounterStart.ToString, AppState.SettingsFile)
+        AppState.AutoCompleteSetting = If(chkAutoComplete.CheckState = CheckState.Checked, 100, -1)
+        PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(21960), AppState.AutoCompleteSetting.ToString, AppState.SettingsFile)
 
         ' Experts
         AppState.PreviewEnabled = CheckStateConverter.ToBoolean(chkExperts.CheckState, False)
@@ -228,8 +228,8 @@ Public NotInheritable Class frmOptions
 
         ' Special Configuration
         chkExperts.CheckState = CType(CheckStateConverter.ToCheckState(AppState.PreviewEnabled), CheckState)
-        chkSaveSettings.CheckState = CType(CheckStateConverter.ToCheckState(AppState.IncludeSubfolders), CheckState)
-        chkAutoComplete.Checked = Not (AppState.CounterStart = -1)
+        chkSaveSettings.CheckState = CType(CheckStateConverter.ToCheckState(AppState.SaveDialogSettings), CheckState)
+        chkAutoComplete.Checked = Not (AppState.AutoCompleteSetting = -1)
         chkProtocolRen.CheckState = CType(CheckStateConverter.ToCheckState(AppState.KeepExtension), CheckState)
 
         strtmp = AppState.MainForm.tlsMain_OpenFile.Tag.ToString.ToLower

@@ -15,7 +15,7 @@ Partial Public NotInheritable Class frmPrefixSuffix
         Dim strNames As String
         ' This mirrors the Load condition for Columns 0, so the preview turned on there in
         ' mode 1 is turned off again before applying.
-        If (App.AppState.IncludeSubfolders Or App.AppState.CounterStart <> -1) And _
+        If (App.AppState.SaveDialogSettings Or App.AppState.AutoCompleteSetting <> -1) And _
             App.Scripts.ReplayMode = 0 Then App.ControlHelper.SaveDialogState(Me, Me.Name, 1)
         If App.Scripts.Recording = 1 Then App.ControlHelper.SaveDialogState(Me, Me.Name, 2)
         ' Prefix comes first and suffix second, each followed by "|"; a prefix of "A" and a
@@ -74,7 +74,7 @@ Partial Public NotInheritable Class frmPrefixSuffix
         'set checkbox for Preview Window to ON
         Select Case App.Scripts.ReplayMode
             Case 0
-                If App.AppState.IncludeSubfolders Or App.AppState.CounterStart <> -1 Then App.ControlHelper.LoadDialogState(Me, Me.Name, 1)
+                If App.AppState.SaveDialogSettings Or App.AppState.AutoCompleteSetting <> -1 Then App.ControlHelper.LoadDialogState(Me, Me.Name, 1)
             Case 1, 2
                 App.ControlHelper.LoadDialogState(Me, CStr(App.Scripts.ReplayStep), 2)
         End Select

@@ -113,7 +113,7 @@ Public Class frmReplace
         Else
             bEntryMissing = False
 
-            If (AppState.IncludeSubfolders Or AppState.CounterStart <> -1) And Scripts.ReplayMode = 0 Then
+            If (AppState.SaveDialogSettings Or AppState.AutoCompleteSetting <> -1) And Scripts.ReplayMode = 0 Then
                 ControlHelper.SaveDialogState(Me, Me.Name, 1)
             End If
             If Scripts.Recording = 1 Then
@@ -227,7 +227,7 @@ Public Class frmReplace
             bLoading = False
             Select Case Scripts.ReplayMode
                 Case 0
-                    If AppState.IncludeSubfolders Or AppState.CounterStart <> -1 Then
+                    If AppState.SaveDialogSettings Or AppState.AutoCompleteSetting <> -1 Then
                         ControlHelper.LoadDialogState(Me, Me.Name, 1)
                     End If
                 Case 1, 2

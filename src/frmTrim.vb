@@ -11,7 +11,7 @@ Public Class frmTrim
 
         Dim strOptions As String = cmdGetPos.Tag.ToString
 
-        If (AppState.IncludeSubfolders Or AppState.CounterStart <> -1) And Scripts.ReplayMode = 0 Then
+        If (AppState.SaveDialogSettings Or AppState.AutoCompleteSetting <> -1) And Scripts.ReplayMode = 0 Then
             ControlHelper.SaveDialogState(Me, Me.Name, 1)
         End If
 
@@ -82,7 +82,7 @@ Public Class frmTrim
         If bInit Then
             Select Case Scripts.ReplayMode
                 Case 0
-                    If AppState.IncludeSubfolders Or AppState.CounterStart <> -1 Then
+                    If AppState.SaveDialogSettings Or AppState.AutoCompleteSetting <> -1 Then
                         ControlHelper.LoadDialogState(Me, Me.Name, 1)
                     End If
                 Case 1, 2

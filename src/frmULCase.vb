@@ -17,7 +17,7 @@ Public NotInheritable Class frmULCase
         Dim strConvert As String = ""
         Dim intApplyTo As Integer
 
-        If (AppState.IncludeSubfolders Or AppState.CounterStart <> -1) And Scripts.ReplayMode = 0 Then
+        If (AppState.SaveDialogSettings Or AppState.AutoCompleteSetting <> -1) And Scripts.ReplayMode = 0 Then
             Call ControlHelper.SaveDialogState(Me, Me.Name, 1)
         End If
 
@@ -86,7 +86,7 @@ Public NotInheritable Class frmULCase
         If mblnIsFormLoad = True Then
             Select Case Scripts.ReplayMode
                 Case 0
-                    If AppState.IncludeSubfolders Or AppState.CounterStart <> -1 Then
+                    If AppState.SaveDialogSettings Or AppState.AutoCompleteSetting <> -1 Then
                         Call ControlHelper.LoadDialogState(Me, Me.Name, 1)
                     End If
                 Case 1, 2

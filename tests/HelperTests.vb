@@ -67,10 +67,10 @@ Public Class HelperTests
     Public Sub DialogStateSavedAndRestoredInMode1()
         Ui.LoadIntoList(Ui.NewFolder("a.txt"))
         Dim m = App.AppState.MainForm
-        Dim oldSave = App.AppState.IncludeSubfolders
+        Dim oldSave = App.AppState.SaveDialogSettings
         Dim seen As (Prefix As Boolean, Suffix As Boolean, Format As String, Replace As Boolean, Name As String) = Nothing
         Try
-            App.AppState.IncludeSubfolders = True
+            App.AppState.SaveDialogSettings = True
             Ui.OnDialog(Of frmDateTime)(Sub(d)
                                             d.optPrefix.Checked = True
                                             d.txtFormat.Text = "yyyy"
@@ -85,7 +85,7 @@ Public Class HelperTests
                                         End Sub)
             Ui.Run(Sub() m.mnuRename09_Click(m.mnuRename09, EventArgs.Empty))
         Finally
-            App.AppState.IncludeSubfolders = oldSave
+            App.AppState.SaveDialogSettings = oldSave
             Ui.ClearAnswers()
         End Try
         Assert.Equal((True, False, "yyyy", True, " n "), seen)

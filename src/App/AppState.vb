@@ -86,11 +86,11 @@ Namespace Global.App
 
         Friend PaddingWidth As Integer
 
-        Friend IncludeSubfolders As Boolean
+        Friend SaveDialogSettings As Boolean
 
         Friend KeepExtension As Boolean
 
-        Friend CounterStart, CounterStep, CounterDigits As Integer
+        Friend AutoCompleteSetting, CounterStep, CounterDigits As Integer
 
         Friend CaseFormat As String
 

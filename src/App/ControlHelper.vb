@@ -288,11 +288,11 @@ Namespace Global.App
         ''' <summary>
         ''' Mode 1: writes the dialog's control values to the main INI, section = key, INI key =
         ''' control name (with the auto-complete lists of CustomSource TextBoxes when
-        ''' AppState.CounterStart = 100). Mode 2: appends the values as one step to the script
+        ''' AppState.AutoCompleteSetting = 100). Mode 2: appends the values as one step to the script
         ''' being recorded; key then names the dialog of the step (callers pass Me.Name).
         ''' </summary>
         Public Sub SaveDialogState(ByVal form As Form, ByVal key As String, ByVal mode As Integer)
-            Dim colValues As List(Of KeyValuePair(Of String, String)) = CollectValues(form, mode = 1 And AppState.CounterStart = 100)
+            Dim colValues As List(Of KeyValuePair(Of String, String)) = CollectValues(form, mode = 1 And AppState.AutoCompleteSetting = 100)
             If mode = 2 Then
                 Scripts.AddScriptStep(key, colValues)
             Else
@@ -316,7 +316,7 @@ Namespace Global.App
                 If Not IsStateControl(ctlItem) Then Continue For
                 strValue = PathTracker.fstrGetProfileString(key, ctlItem.Name, strFile)
                 If strValue <> "" Then ApplyValue(ctlItem, strValue)
-                If mode = 1 And AppState.CounterStart = 100 And TypeOf ctlItem Is TextBox Then
+                If mode = 1 And AppState.AutoCompleteSetting = 100 And TypeOf ctlItem Is TextBox Then
                     LoadAutoComplete(DirectCast(ctlItem, TextBox), key, strFile)
                 End If
             Next
