@@ -256,26 +256,26 @@ Partial Public NotInheritable Class frmMain
             strValue = AppState.CounterDigits.ToString
             Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
 
-            'save preview setting
+            'save expert mode setting
             strSection = StringTable.GetString(12017)
             strKey = StringTable.GetString(21735)
-            strValue = IIf(AppState.PreviewEnabled, StringTable.GetString(220), StringTable.GetString(21756)).ToString
+            strValue = IIf(AppState.ExpertMode, StringTable.GetString(220), StringTable.GetString(21756)).ToString
             Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
 
-            'save undo and confirmation settings
+            'save EXIF dates and target check settings
             strSection = StringTable.GetString(12017)
             strKey = StringTable.GetString(21761)
-            strValue = CheckStateConverter.ToCheckState(AppState.UndoEnabled).ToString
+            strValue = CheckStateConverter.ToCheckState(AppState.LoadExifDates).ToString
             Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
             strSection = StringTable.GetString(12017)
             strKey = StringTable.GetString(21788)
-            strValue = CheckStateConverter.ToCheckState(AppState.ConfirmBeforeRename).ToString
+            strValue = CheckStateConverter.ToCheckState(AppState.CheckTargetExists).ToString
             Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
 
-            'save autostart setting
+            'save ShowHiddenFiles setting
             strSection = StringTable.GetString(7429)
             strKey = StringTable.GetString(21817)
-            strValue = CheckStateConverter.ToCheckState(AppState.AutoStart).ToString
+            strValue = CheckStateConverter.ToCheckState(AppState.ShowHiddenFiles).ToString
             Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
 
             'save current status

@@ -215,7 +215,7 @@ Partial Public NotInheritable Class frmMain
         lstFiles.GridLines = mnuGridLines.Checked
 
         AppState.SaveDialogSettings = CheckStateConverter.ToBoolean(CShort(PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21932), AppState.SettingsFile)), False)
-        AppState.KeepExtension = CheckStateConverter.ToBoolean(CShort(PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21945), AppState.SettingsFile)), False)
+        AppState.LogRenames = CheckStateConverter.ToBoolean(CShort(PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21945), AppState.SettingsFile)), False)
 
         ' Opening in Append mode and closing at once creates the file if it is missing and leaves
         ' existing content untouched.
@@ -232,7 +232,7 @@ Partial Public NotInheritable Class frmMain
 
         Next
 
-        AppState.PreviewEnabled = (PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(21735), AppState.SettingsFile) = StringTable.GetString(220))
+        AppState.ExpertMode = (PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(21735), AppState.SettingsFile) = StringTable.GetString(220))
         setExpertMode()
 
         AppState.CounterStep = PathTracker.ReadIntKey(StringTable.GetString(21682) _
@@ -244,14 +244,14 @@ Partial Public NotInheritable Class frmMain
                                                       , AppState.SettingsFile)
         If AppState.CounterDigits = -1 Then AppState.CounterDigits = 0
 
-        AppState.ConfirmBeforeRename = CheckStateConverter.ToBoolean(CShort(PathTracker.ReadIntKey(StringTable.GetString(12017) _
+        AppState.CheckTargetExists = CheckStateConverter.ToBoolean(CShort(PathTracker.ReadIntKey(StringTable.GetString(12017) _
                                                               , StringTable.GetString(21788) _
                                                               , AppState.SettingsFile)), False)
-        AppState.UndoEnabled = CheckStateConverter.ToBoolean(CShort(PathTracker.ReadIntKey(StringTable.GetString(12017) _
+        AppState.LoadExifDates = CheckStateConverter.ToBoolean(CShort(PathTracker.ReadIntKey(StringTable.GetString(12017) _
                                                             , StringTable.GetString(21761) _
                                                             , AppState.SettingsFile)), True)
 
-        AppState.AutoStart = CheckStateConverter.ToBoolean(PathTracker.ReadIntKey(StringTable.GetString(7429) _
+        AppState.ShowHiddenFiles = CheckStateConverter.ToBoolean(PathTracker.ReadIntKey(StringTable.GetString(7429) _
                                                        , StringTable.GetString(21817) _
                                                        , AppState.SettingsFile), False)
 

@@ -165,12 +165,12 @@ Partial Public NotInheritable Class frmMain
     ''' </summary>
     Public Sub mnuExperts_Click(eventSender As Object, eventArgs As System.EventArgs) Handles mnuExperts.Click
 
-        If Not AppState.PreviewEnabled Then
+        If Not AppState.ExpertMode Then
             If MsgBox(DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(22072)) & _
                        StringTable.GetString(11855) & _
                        DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(22107)), MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, _
                        DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(6318))) = MsgBoxResult.Yes Then
-                AppState.PreviewEnabled = True
+                AppState.ExpertMode = True
                 setExpertMode()
             End If
         End If

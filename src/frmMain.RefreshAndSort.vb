@@ -106,7 +106,7 @@ Partial Public NotInheritable Class frmMain
             UpdatePreviewImages()
 
             ' RunWorkerAsync throws if the worker is still busy, so it is started only when idle.
-            If Me.bgwEXIFDates.IsBusy = False And App.AppState.UndoEnabled = True Then
+            If Me.bgwEXIFDates.IsBusy = False And App.AppState.LoadExifDates = True Then
                 Me.bgwEXIFDates.RunWorkerAsync()
             End If
 
@@ -178,7 +178,7 @@ Partial Public NotInheritable Class frmMain
 
     Public Sub setExpertMode()
 
-        App.ControlHelper.SetEnabled(App.AppState.PreviewEnabled, Me.mnuDeleteFiles1, Me.mnuDeleteFiles2, Me.mnuFileAttributes)
+        App.ControlHelper.SetEnabled(App.AppState.ExpertMode, Me.mnuDeleteFiles1, Me.mnuDeleteFiles2, Me.mnuFileAttributes)
 
     End Sub
 

@@ -190,10 +190,10 @@ Public NotInheritable Class frmOpenPower
             Next
 
             ' And binds tighter than Or, so this reads: no filter matched, or (the file is hidden
-            ' and AutoStart is off). A true result blanks the entry.
+            ' and ShowHiddenFiles is off). A true result blanks the entry.
             bolRejected = (intIncr2 = Me.lstFilters.Items.Count) Or
                 ((fiLoop.Attributes And IO.FileAttributes.Hidden) <> 0) And
-                Not AppState.AutoStart
+                Not AppState.ShowHiddenFiles
             If bolRejected Then
                 arrFiles(intIncr) = ""
             End If

@@ -80,7 +80,7 @@ Public NotInheritable Class frmOptions
         PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(21960), AppState.AutoCompleteSetting.ToString, AppState.SettingsFile)
 
         ' Experts
-        AppState.PreviewEnabled = CheckStateConverter.ToBoolean(chkExperts.CheckState, False)
+        AppState.ExpertMode = CheckStateConverter.ToBoolean(chkExperts.CheckState, False)
 
         AppState.MainForm.setExpertMode()
 
@@ -91,7 +91,7 @@ Public NotInheritable Class frmOptions
         ' Protocol Renames
         PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(21945), CStr(chkProtocolRen.CheckState), AppState.SettingsFile)
 
-        AppState.KeepExtension = CheckStateConverter.ToBoolean(chkProtocolRen.CheckState, False)
+        AppState.LogRenames = CheckStateConverter.ToBoolean(chkProtocolRen.CheckState, False)
 
         ' Sichern der Sicherheitsfragen
         For x = 1 To UBound(AppState.PanelVisibility)
@@ -108,9 +108,9 @@ Public NotInheritable Class frmOptions
             AppState.MainForm.tlsMain_OpenFile.ToolTipText = Replace(AppState.MainForm.mnuOpenFile.Text & StringTable.GetString(21021) & AppState.MainForm.tlsMain_OpenFile_Power.Text & StringTable.GetString(21026), "&", "")
         End If
 
-        AppState.UndoEnabled = CheckStateConverter.ToBoolean(chkLoadEXIF.CheckState, False)
-        AppState.AutoStart = CheckStateConverter.ToBoolean(chkShowHidden.CheckState, False)
-        AppState.ConfirmBeforeRename = CheckStateConverter.ToBoolean(chkCheckExistence.CheckState, False)
+        AppState.LoadExifDates = CheckStateConverter.ToBoolean(chkLoadEXIF.CheckState, False)
+        AppState.ShowHiddenFiles = CheckStateConverter.ToBoolean(chkShowHidden.CheckState, False)
+        AppState.CheckTargetExists = CheckStateConverter.ToBoolean(chkCheckExistence.CheckState, False)
 
         AppState.CaseFormat = fontNewDialog
         AppState.SortOrder = fontNewDialogSize
@@ -227,10 +227,10 @@ Public NotInheritable Class frmOptions
         mstrStartLanguage = Me.cmbLngSel.Text
 
         ' Special Configuration
-        chkExperts.CheckState = CType(CheckStateConverter.ToCheckState(AppState.PreviewEnabled), CheckState)
+        chkExperts.CheckState = CType(CheckStateConverter.ToCheckState(AppState.ExpertMode), CheckState)
         chkSaveSettings.CheckState = CType(CheckStateConverter.ToCheckState(AppState.SaveDialogSettings), CheckState)
         chkAutoComplete.Checked = Not (AppState.AutoCompleteSetting = -1)
-        chkProtocolRen.CheckState = CType(CheckStateConverter.ToCheckState(AppState.KeepExtension), CheckState)
+        chkProtocolRen.CheckState = CType(CheckStateConverter.ToCheckState(AppState.LogRenames), CheckState)
 
         strtmp = AppState.MainForm.tlsMain_OpenFile.Tag.ToString.ToLower
         ' Any Tag other than this value selects the power option.
@@ -240,9 +240,9 @@ Public NotInheritable Class frmOptions
             optPower.Checked = True
         End If
 
-        chkCheckExistence.CheckState = CType(CheckStateConverter.ToCheckState(AppState.ConfirmBeforeRename), CheckState)
-        chkLoadEXIF.CheckState = CType(CheckStateConverter.ToCheckState(AppState.UndoEnabled), CheckState)
-        chkShowHidden.CheckState = CType(CheckStateConverter.ToCheckState(AppState.AutoStart), CheckState)
+        chkCheckExistence.CheckState = CType(CheckStateConverter.ToCheckState(AppState.CheckTargetExists), CheckState)
+        chkLoadEXIF.CheckState = CType(CheckStateConverter.ToCheckState(AppState.LoadExifDates), CheckState)
+        chkShowHidden.CheckState = CType(CheckStateConverter.ToCheckState(AppState.ShowHiddenFiles), CheckState)
 
         picColor_0.BackColor = System.Drawing.ColorTranslator.FromOle(AppState.CounterStep)
         picColor_1.BackColor = System.Drawing.ColorTranslator.FromOle(AppState.CounterDigits)

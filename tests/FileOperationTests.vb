@@ -53,9 +53,9 @@ Public Class FileOperationTests
 
         ' With "check existence" on, a rename onto an existing file is refused and listed.
         Dim listed As String() = Nothing
-        Dim check = AppState.ConfirmBeforeRename
+        Dim check = AppState.CheckTargetExists
         Try
-            AppState.ConfirmBeforeRename = True
+            AppState.CheckTargetExists = True
             Ui.OnDialog(Of frmNotRenamed)(Sub(d)
                                               listed = d.lstNotRenamed.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray()
                                               d.cmdCancel.PerformClick()
@@ -63,7 +63,7 @@ Public Class FileOperationTests
             SetNewNames("c.txt", "b2.txt")
             Click(AppState.MainForm.mnuTakeChanges1)
         Finally
-            AppState.ConfirmBeforeRename = check
+            AppState.CheckTargetExists = check
             Ui.ClearAnswers()
         End Try
         Assert.Equal({Path.Combine(dir, "a.txt")}, listed)
@@ -79,9 +79,9 @@ Public Class FileOperationTests
         File.Delete(log)
         Dim dir = Ui.NewFolder("a.txt", "b.txt")
         Ui.LoadIntoList(dir)
-        Dim keep = AppState.KeepExtension
+        Dim keep = AppState.LogRenames
         Try
-            AppState.KeepExtension = True
+            AppState.LogRenames = True
             SetNewNames("a1.txt")
             Click(AppState.MainForm.mnuTakeChanges1)
             ' The timestamp has seconds: the second rename is logged a second later.
@@ -89,7 +89,7 @@ Public Class FileOperationTests
             SetNewNames("a1.txt", "b1.txt")
             Click(AppState.MainForm.mnuTakeChanges1)
         Finally
-            AppState.KeepExtension = keep
+            AppState.LogRenames = keep
         End Try
         Assert.Equal(4, File.ReadAllLines(log)(0).Split(ControlChars.Tab).Length)
 

@@ -88,13 +88,13 @@ Public Class MainWindowTests
         Assert.Equal("a.txt,b.txt", Names())
         Ui.LoadIntoList(dir, True)
         Assert.Equal("a.txt,b.txt,c.txt", Names())
-        ' Loading again adds no row twice; hidden files come when AutoStart (show hidden) is on.
-        Dim before = AppState.AutoStart
+        ' Loading again adds no row twice; hidden files come when ShowHiddenFiles (show hidden) is on.
+        Dim before = AppState.ShowHiddenFiles
         Try
-            AppState.AutoStart = True
+            AppState.ShowHiddenFiles = True
             Ui.Run(Sub() FileList.LoadFiles(dir, True))
         Finally
-            AppState.AutoStart = before
+            AppState.ShowHiddenFiles = before
         End Try
         Assert.Equal(".hidden,a.txt,b.txt,c.txt", String.Join(",", Ui.Column(2).OrderBy(Function(s) s, StringComparer.Ordinal)))
         Dim row = Ui.Run(Function() Main.lstFiles.Items(Path.Combine(dir, "a.txt")))

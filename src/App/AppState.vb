@@ -88,7 +88,7 @@ Namespace Global.App
 
         Friend SaveDialogSettings As Boolean
 
-        Friend KeepExtension As Boolean
+        Friend LogRenames As Boolean
 
         Friend AutoCompleteSetting, CounterStep, CounterDigits As Integer
 
@@ -98,7 +98,7 @@ Namespace Global.App
 
         Friend FileCount As Integer
 
-        Friend PreviewEnabled, AutoStart, ConfirmBeforeRename, UndoEnabled As Boolean
+        Friend ExpertMode, ShowHiddenFiles, CheckTargetExists, LoadExifDates As Boolean
 
         ''' <summary>
         ''' Five slots, indices 0 to 4, each Nothing until a Collection is assigned.

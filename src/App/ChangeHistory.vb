@@ -31,7 +31,7 @@ Namespace Global.App
                     Dim target As String = folder & newName
                     Try
                         ' A change of case only names the same file on a case-insensitive disk.
-                        If AppState.ConfirmBeforeRename AndAlso Not String.Equals(source, target, StringComparison.OrdinalIgnoreCase) AndAlso (File.Exists(target) OrElse Directory.Exists(target)) Then
+                        If AppState.CheckTargetExists AndAlso Not String.Equals(source, target, StringComparison.OrdinalIgnoreCase) AndAlso (File.Exists(target) OrElse Directory.Exists(target)) Then
                             failed.Add(New String() {source, DialogHelper.GetText("Messages", "Error: Target file already exists.")})
                             Continue For
                         End If
@@ -45,7 +45,7 @@ Namespace Global.App
                     .Name = target
                     renamed.Add(target)
 
-                    If AppState.KeepExtension Then
+                    If AppState.LogRenames Then
                         Try
                             ' One line per rename: raw timestamp, folder, original name, new name,
                             ' written as frmHistory writes and reads the file.

@@ -15,7 +15,7 @@ Namespace Global.App
 		''' <summary>
 		''' Adds a file, or the files of a folder, as rows of the main list. flag = True also takes
 		''' the files of every subfolder. Rows already in the list are skipped, hidden files are
-		''' taken only when AutoStart (show hidden files) is on, and loading stops when
+		''' taken only when ShowHiddenFiles (show hidden files) is on, and loading stops when
 		''' SelectedIndex becomes 1 (the cancel button); the caller resets it and refreshes.
 		''' </summary>
 		Public Sub LoadFiles(ByVal path As String, ByVal flag As Boolean)
@@ -131,7 +131,7 @@ Namespace Global.App
 				Array.Sort(strFolders)
 				For i = 0 To strFiles.Length - 1
 					Dim objFile As New IO.FileInfo(strFiles(i))
-					If AppState.AutoStart Or (objFile.Attributes And IO.FileAttributes.Hidden) = 0 Then AddRow(objFile, listed, objRows)
+					If AppState.ShowHiddenFiles Or (objFile.Attributes And IO.FileAttributes.Hidden) = 0 Then AddRow(objFile, listed, objRows)
 					' Messages are pumped now and then, so the cancel button can be clicked.
 					If i Mod 100 = 99 Then Application.DoEvents()
 					If AppState.SelectedIndex = 1 Then Exit For
@@ -142,7 +142,7 @@ Namespace Global.App
 			For Each strFolder In strFolders
 				Application.DoEvents()
 				If AppState.SelectedIndex = 1 Then Exit For
-				If AppState.AutoStart Or (New IO.DirectoryInfo(strFolder).Attributes And IO.FileAttributes.Hidden) = 0 Then AddPath(strFolder, True, listed)
+				If AppState.ShowHiddenFiles Or (New IO.DirectoryInfo(strFolder).Attributes And IO.FileAttributes.Hidden) = 0 Then AddPath(strFolder, True, listed)
 			Next
 		End Sub
 
