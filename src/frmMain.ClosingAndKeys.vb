@@ -28,17 +28,17 @@ Partial Public NotInheritable Class frmMain
         ' While busy, the form closes with nothing saved and no questions asked.
         If _isLoading = False Then
 
-            'save rename options
+            'save dialog font settings
             strSection = StringTable.GetString(3309)
             strKey = StringTable.GetString(21292)
-            Call PathTracker.SaveValue(strSection, strKey, AppState.CaseFormat, AppState.SettingsFile)
+            Call PathTracker.SaveValue(strSection, strKey, AppState.DialogFontName, AppState.SettingsFile)
             strSection = StringTable.GetString(3309)
             strKey = StringTable.GetString(21309)
-            strValue = AppState.SortOrder.ToString
+            strValue = AppState.DialogFontSize.ToString
             Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
             strSection = StringTable.GetString(3309)
             strKey = StringTable.GetString(21326)
-            strValue = AppState.FileCount.ToString
+            strValue = AppState.DialogFontStyle.ToString
             Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
 
             'Save state of mainwindow
@@ -246,14 +246,14 @@ Partial Public NotInheritable Class frmMain
                 Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
             End If
 
-            'save counter settings
+            'save dialog colour settings
             strSection = StringTable.GetString(21682)
             strKey = StringTable.GetString(21697)
-            strValue = AppState.CounterStep.ToString
+            strValue = AppState.DialogBackColor.ToString
             Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
             strSection = StringTable.GetString(21682)
             strKey = StringTable.GetString(21716)
-            strValue = AppState.CounterDigits.ToString
+            strValue = AppState.DialogForeColor.ToString
             Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
 
             'save expert mode setting

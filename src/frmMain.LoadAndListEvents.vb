@@ -40,17 +40,17 @@ Partial Public NotInheritable Class frmMain
         Dim strSection As String = StringTable.GetString(3309)
         Dim strKey As String = StringTable.GetString(21292)
 
-        AppState.CaseFormat = PathTracker.fstrGetProfileString(strSection, strKey, AppState.SettingsFile)
-        If AppState.CaseFormat = "" Then AppState.CaseFormat = StringTable.GetString(182)
+        AppState.DialogFontName = PathTracker.fstrGetProfileString(strSection, strKey, AppState.SettingsFile)
+        If AppState.DialogFontName = "" Then AppState.DialogFontName = StringTable.GetString(182)
         strSection = StringTable.GetString(3309)
         strKey = StringTable.GetString(21309)
-        AppState.SortOrder = PathTracker.ReadIntKey(strSection, strKey, AppState.SettingsFile)
+        AppState.DialogFontSize = PathTracker.ReadIntKey(strSection, strKey, AppState.SettingsFile)
         ' Here -1 means nothing is stored, and the default replaces it.
-        If AppState.SortOrder = -1 Then AppState.SortOrder = 9
+        If AppState.DialogFontSize = -1 Then AppState.DialogFontSize = 9
         strSection = StringTable.GetString(3309)
         strKey = StringTable.GetString(21326)
-        AppState.FileCount = PathTracker.ReadIntKey(strSection, strKey, AppState.SettingsFile)
-        If AppState.FileCount = -1 Then AppState.FileCount = 0
+        AppState.DialogFontStyle = PathTracker.ReadIntKey(strSection, strKey, AppState.SettingsFile)
+        If AppState.DialogFontStyle = -1 Then AppState.DialogFontStyle = 0
 
         'Clear all files from lists:
         ToolTipHelper.ClearAll(Me)
@@ -235,14 +235,14 @@ Partial Public NotInheritable Class frmMain
         AppState.ExpertMode = (PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(21735), AppState.SettingsFile) = StringTable.GetString(220))
         setExpertMode()
 
-        AppState.CounterStep = PathTracker.ReadIntKey(StringTable.GetString(21682) _
+        AppState.DialogBackColor = PathTracker.ReadIntKey(StringTable.GetString(21682) _
                                                     , StringTable.GetString(21697) _
                                                     , AppState.SettingsFile)
-        If AppState.CounterStep = -1 Then AppState.CounterStep = 8438015
-        AppState.CounterDigits = PathTracker.ReadIntKey(StringTable.GetString(21682) _
+        If AppState.DialogBackColor = -1 Then AppState.DialogBackColor = 8438015
+        AppState.DialogForeColor = PathTracker.ReadIntKey(StringTable.GetString(21682) _
                                                       , StringTable.GetString(21716) _
                                                       , AppState.SettingsFile)
-        If AppState.CounterDigits = -1 Then AppState.CounterDigits = 0
+        If AppState.DialogForeColor = -1 Then AppState.DialogForeColor = 0
 
         AppState.CheckTargetExists = CheckStateConverter.ToBoolean(CShort(PathTracker.ReadIntKey(StringTable.GetString(12017) _
                                                               , StringTable.GetString(21788) _

@@ -12,9 +12,9 @@ Public NotInheritable Class frmOptions
     ''' The font values are copied when the form is created and are written back to AppState only by
     ''' OK, so Cancel discards font changes.
     ''' </summary>
-    Dim fontNewDialog As String = AppState.CaseFormat
-    Dim fontNewDialogSize As Integer = AppState.SortOrder
-    Dim fontNewDialogStyle As Integer = AppState.FileCount
+    Dim fontNewDialog As String = AppState.DialogFontName
+    Dim fontNewDialogSize As Integer = AppState.DialogFontSize
+    Dim fontNewDialogStyle As Integer = AppState.DialogFontStyle
     Dim myPicColor() As PictureBox
     Dim mstrStartLanguage As String
     Dim loading As Boolean
@@ -85,8 +85,8 @@ Public NotInheritable Class frmOptions
         AppState.MainForm.setExpertMode()
 
         ' Colours are kept as OLE colour integers, and Load converts them back with FromOle.
-        AppState.CounterStep = System.Drawing.ColorTranslator.ToOle(picColor_0.BackColor)
-        AppState.CounterDigits = System.Drawing.ColorTranslator.ToOle(picColor_1.BackColor)
+        AppState.DialogBackColor = System.Drawing.ColorTranslator.ToOle(picColor_0.BackColor)
+        AppState.DialogForeColor = System.Drawing.ColorTranslator.ToOle(picColor_1.BackColor)
 
         ' Protocol Renames
         PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(21945), CStr(chkProtocolRen.CheckState), AppState.SettingsFile)
@@ -112,9 +112,9 @@ Public NotInheritable Class frmOptions
         AppState.ShowHiddenFiles = CheckStateConverter.ToBoolean(chkShowHidden.CheckState, False)
         AppState.CheckTargetExists = CheckStateConverter.ToBoolean(chkCheckExistence.CheckState, False)
 
-        AppState.CaseFormat = fontNewDialog
-        AppState.SortOrder = fontNewDialogSize
-        AppState.FileCount = fontNewDialogStyle
+        AppState.DialogFontName = fontNewDialog
+        AppState.DialogFontSize = fontNewDialogSize
+        AppState.DialogFontStyle = fontNewDialogStyle
 
         ' Translate form
         DialogHelper.TranslateForm(AppState.MainForm, "")
@@ -244,8 +244,8 @@ Public NotInheritable Class frmOptions
         chkLoadEXIF.CheckState = CType(CheckStateConverter.ToCheckState(AppState.LoadExifDates), CheckState)
         chkShowHidden.CheckState = CType(CheckStateConverter.ToCheckState(AppState.ShowHiddenFiles), CheckState)
 
-        picColor_0.BackColor = System.Drawing.ColorTranslator.FromOle(AppState.CounterStep)
-        picColor_1.BackColor = System.Drawing.ColorTranslator.FromOle(AppState.CounterDigits)
+        picColor_0.BackColor = System.Drawing.ColorTranslator.FromOle(AppState.DialogBackColor)
+        picColor_1.BackColor = System.Drawing.ColorTranslator.FromOle(AppState.DialogForeColor)
 
         ' initialise
         cmdSelColor_Click(Nothing, New EventArgs)

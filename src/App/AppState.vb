@@ -90,13 +90,13 @@ Namespace Global.App
 
         Friend LogRenames As Boolean
 
-        Friend AutoCompleteSetting, CounterStep, CounterDigits As Integer
+        Friend AutoCompleteSetting, DialogBackColor, DialogForeColor As Integer
 
-        Friend CaseFormat As String
+        Friend DialogFontName As String
 
-        Friend SortOrder As Integer
+        Friend DialogFontSize As Integer
 
-        Friend FileCount As Integer
+        Friend DialogFontStyle As Integer
 
         Friend ExpertMode, ShowHiddenFiles, CheckTargetExists, LoadExifDates As Boolean
 
