@@ -566,13 +566,13 @@ Partial Public NotInheritable Class frmMain
             'Check what was dropped to the listbox
             DroppedFiles = eventArgs.Data.GetData(DataFormats.FileDrop)
 
-            ' A SelectedIndex of 1 stops the remaining paths from loading. It is reset to 0 so the
+            ' A CancelFlag of 1 stops the remaining paths from loading. It is reset to 0 so the
             ' next drop is not stopped.
             For Ctr = 0 To DroppedFiles.Count - 1
 
                 Call FileList.LoadFiles(DroppedFiles(Ctr), False)
-                If AppState.SelectedIndex = 1 Then
-                    AppState.SelectedIndex = 0
+                If AppState.CancelFlag = 1 Then
+                    AppState.CancelFlag = 0
                     Exit For
                 End If
 

@@ -870,7 +870,7 @@ Partial Public NotInheritable Class frmMain
     Private Sub CancelRunningAction(ByVal e As Object, _
                                            ByVal h As System.EventArgs) Handles tlsLeft_CancelAction.Click
 
-        AppState.SelectedIndex = 1
+        AppState.CancelFlag = 1
 
     End Sub
 

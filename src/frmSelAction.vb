@@ -11,7 +11,7 @@ Public Class frmSelAction
     End Sub
 
     Private Sub cmdCancelAction_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancelAction.Click
-        AppState.SelectedIndex = 1
+        AppState.CancelFlag = 1
     End Sub
 
     Private Sub cmdHelp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdHelp.Click
@@ -81,8 +81,8 @@ Public Class frmSelAction
                     Me.Height = 320
 
                     'Display message if cancelled
-                    If AppState.SelectedIndex = 1 Then
-                        AppState.SelectedIndex = 0
+                    If AppState.CancelFlag = 1 Then
+                        AppState.CancelFlag = 0
                         MsgBox(DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(32082)), MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(6318)))
                         Exit Sub
                     End If
@@ -186,7 +186,7 @@ Public Class frmSelAction
                     End If
 
                     'Display message if cancelled
-                    If AppState.SelectedIndex = 1 Then MsgBox(DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(32082)), MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(6318)))
+                    If AppState.CancelFlag = 1 Then MsgBox(DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(32082)), MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(6318)))
 
             End Select
 
@@ -197,7 +197,7 @@ Public Class frmSelAction
         AppState.MainForm.refreshPreview()
         ControlHelper.SaveDialogState(Me, Me.Tag.ToString, 1)
         ' Clears the cancel flag so the next opening of the dialog starts clean.
-        AppState.SelectedIndex = 0
+        AppState.CancelFlag = 0
         Me.Close()
     End Sub
     Private Sub cmdSelPath_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdSelPath.Click

@@ -173,7 +173,7 @@ Public Class MainWindowTests
                    drop({many, other})
                End Sub)
         Assert.Equal(100, Ui.Column(2).Length)
-        Assert.Equal(0, AppState.SelectedIndex)
+        Assert.Equal(0, AppState.CancelFlag)
     End Sub
 
     <Fact>

@@ -54,7 +54,7 @@ Namespace Global.App
         ''' Upper bound 10 gives eleven slots, indices 0 to 10.
         ''' </summary>
         Friend ColumnTitles(10) As String
-        Friend SelectedIndex As Integer = 0
+        Friend CancelFlag As Integer = 0
 
         ''' <summary>
         ''' Four entries, matching the indices 0 to 3 of PanelTitles.

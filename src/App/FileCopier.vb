@@ -23,7 +23,7 @@ Namespace Global.App
         ''' Copies or moves src(i) to dst(i) for each pair, showing the pair in the two labels and
         ''' the count on the bar. Pairs with a Nothing entry are skipped, and so is an existing
         ''' target unless overwrite is set. The loop stops when the cancel flag
-        ''' (AppState.SelectedIndex = 1) is raised. Failures are listed in one message at the end.
+        ''' (AppState.CancelFlag = 1) is raised. Failures are listed in one message at the end.
         ''' </summary>
         Public Sub Copy_Multiple_Files(ByVal src() As String, ByVal dst() As String, ByVal mode As Copy_IOType, ByVal overwrite As Boolean, ByVal bar As ProgressBar, ByVal lblSrc As Label, ByVal lblDst As Label)
             Dim errors As New List(Of String)
@@ -32,7 +32,7 @@ Namespace Global.App
             bar.Value = 0
             For i As Integer = 0 To src.Length - 1
                 Application.DoEvents()
-                If AppState.SelectedIndex = 1 Then Exit For
+                If AppState.CancelFlag = 1 Then Exit For
                 bar.Value = i + 1
                 If src(i) Is Nothing OrElse dst(i) Is Nothing Then Continue For
                 lblSrc.Text = src(i)

@@ -16,7 +16,7 @@ Namespace Global.App
 		''' Adds a file, or the files of a folder, as rows of the main list. flag = True also takes
 		''' the files of every subfolder. Rows already in the list are skipped, hidden files are
 		''' taken only when ShowHiddenFiles (show hidden files) is on, and loading stops when
-		''' SelectedIndex becomes 1 (the cancel button); the caller resets it and refreshes.
+		''' CancelFlag becomes 1 (the cancel button); the caller resets it and refreshes.
 		''' </summary>
 		Public Sub LoadFiles(ByVal path As String, ByVal flag As Boolean)
 			AddPath(path, flag, ListedPaths())
@@ -90,9 +90,9 @@ Namespace Global.App
 			AppState.MainForm.tlsLeft_CancelAction.Enabled = True
 			For Each strPath In paths
 				AddPath(strPath, flag, objListed)
-				If AppState.SelectedIndex = 1 Then Exit For
+				If AppState.CancelFlag = 1 Then Exit For
 			Next
-			AppState.SelectedIndex = 0
+			AppState.CancelFlag = 0
 			AppState.MainForm.tlsLeft_CancelAction.Enabled = False
 			AppState.MainForm.refreshPreview()
 			AppState.MainForm.Cursor = Cursors.Default
@@ -134,14 +134,14 @@ Namespace Global.App
 					If AppState.ShowHiddenFiles Or (objFile.Attributes And IO.FileAttributes.Hidden) = 0 Then AddRow(objFile, listed, objRows)
 					' Messages are pumped now and then, so the cancel button can be clicked.
 					If i Mod 100 = 99 Then Application.DoEvents()
-					If AppState.SelectedIndex = 1 Then Exit For
+					If AppState.CancelFlag = 1 Then Exit For
 				Next
 			End If
 			AppState.MainForm.lstFiles.Items.AddRange(objRows.ToArray)
 
 			For Each strFolder In strFolders
 				Application.DoEvents()
-				If AppState.SelectedIndex = 1 Then Exit For
+				If AppState.CancelFlag = 1 Then Exit For
 				If AppState.ShowHiddenFiles Or (New IO.DirectoryInfo(strFolder).Attributes And IO.FileAttributes.Hidden) = 0 Then AddPath(strFolder, True, listed)
 			Next
 		End Sub
