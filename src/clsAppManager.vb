@@ -112,10 +112,10 @@ Public NotInheritable Class clsAppManager
         ' The characters each numbering style of frmNumber accepts (CheckStateConverter.fNumberFormat
         ' reads them too): 0 decimal digits, 1 Roman numerals, 2 upper-case letters, 3 lower-case
         ' letters. A "-" marks the styles that allow a negative start value; style 1 does not.
-        AppState.PanelTitles(0) = "0123456789-"
-        AppState.PanelTitles(1) = "IVXLCDM"
-        AppState.PanelTitles(2) = "ABCDEFGHIJKLMNOPQRSTUVWXYZ-"
-        AppState.PanelTitles(3) = AppState.PanelTitles(2).ToLower
+        AppState.NumberStyleChars(0) = "0123456789-"
+        AppState.NumberStyleChars(1) = "IVXLCDM"
+        AppState.NumberStyleChars(2) = "ABCDEFGHIJKLMNOPQRSTUVWXYZ-"
+        AppState.NumberStyleChars(3) = AppState.NumberStyleChars(2).ToLower
 
         ' The preset date/time patterns (for Date.ToString) by the type index of frmDateTime and
         ' frmInsert: 0 date, 1 time (24 hours), 2 time (12 hours), 3 date and time. None holds a

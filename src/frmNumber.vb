@@ -273,7 +273,7 @@ Public NotInheritable Class frmNumber
 
     Private Sub txtInitFormat_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtInitFormat.KeyPress
         Dim KeyAscii As Integer = Asc(eventArgs.KeyChar)
-        ' Style 3 is matched in lower case and style 2 in upper case, so the lookup in PanelTitles
+        ' Style 3 is matched in lower case and style 2 in upper case, so the lookup in NumberStyleChars
         ' sees the key in the case that style uses.
         If cmbNumberWith.SelectedIndex = 3 Then
             KeyAscii = Asc(LCase(Chr(KeyAscii)))
@@ -285,7 +285,7 @@ Public NotInheritable Class frmNumber
             Case 45 '-
                 ' "-" is accepted only if the style's allowed characters include it. It then adds
                 ' or removes one leading minus.
-                If InStr(AppState.PanelTitles(cmbNumberWith.SelectedIndex), Chr(KeyAscii)) <> 0 Then
+                If InStr(AppState.NumberStyleChars(cmbNumberWith.SelectedIndex), Chr(KeyAscii)) <> 0 Then
                     Try
                         txtInitFormat.Text = IIf(txtInitFormat.SelectionLength = Len(txtInitFormat.Text), ChrW(45), IIf(Microsoft.VisualBasic.Left(txtInitFormat.Text, 1) = ChrW(45), (Mid(txtInitFormat.Text, 2)), ChrW(45) & txtInitFormat.Text)).ToString
                         txtInitFormat.SelectionStart = Len(txtInitFormat.Text)
@@ -296,7 +296,7 @@ Public NotInheritable Class frmNumber
                 KeyAscii = 0
             Case Else
                 '-Zeichen, die im angegebenen Format erlaubt sind / alle anderen Characters werden ausgefiltert.
-                If InStr(AppState.PanelTitles(cmbNumberWith.SelectedIndex), Chr(KeyAscii)) = 0 Then KeyAscii = 0
+                If InStr(AppState.NumberStyleChars(cmbNumberWith.SelectedIndex), Chr(KeyAscii)) = 0 Then KeyAscii = 0
         End Select
         eventArgs.KeyChar = Chr(KeyAscii)
         If KeyAscii = 0 Then

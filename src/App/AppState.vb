@@ -57,10 +57,10 @@ Namespace Global.App
         Friend CancelFlag As Integer = 0
 
         ''' <summary>
-        ''' Four entries, matching the indices 0 to 3 of PanelTitles.
+        ''' Four entries, indices 0 to 3.
         ''' </summary>
         Friend PanelVisibility() As Boolean = New Boolean() {False, False, False, False}
-        Friend PanelTitles(3) As String
+        Friend NumberStyleChars(3) As String
 
         Friend NamePrefix As String
 

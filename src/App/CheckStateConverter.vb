@@ -48,12 +48,12 @@ Namespace Global.App
 
         ''' <summary>
         ''' The number that text stands for in the style, as decimal text. Characters that
-        ''' PanelTitles(style) does not allow are skipped, so partial input such as "X" or "-I"
+        ''' NumberStyleChars(style) does not allow are skipped, so partial input such as "X" or "-I"
         ''' gives a number too; "" gives "0".
         ''' </summary>
         Friend Function fNumberFormat(ByVal text As String, ByVal style As AppState.SortMode) As String
             Dim allowed As String = ""
-            If style >= 0 And style <= UBound(AppState.PanelTitles) Then allowed = AppState.PanelTitles(style)
+            If style >= 0 And style <= UBound(AppState.NumberStyleChars) Then allowed = AppState.NumberStyleChars(style)
             text = If(text, "").Trim
             Dim negative As Boolean = text.StartsWith("-")
             Dim n As Long = 0
