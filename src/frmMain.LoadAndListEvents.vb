@@ -226,9 +226,9 @@ Partial Public NotInheritable Class frmMain
         AppState.AutoCompleteSetting = PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21960), AppState.SettingsFile)
 
         ' Settings are read from index 1 onward. Element 0 is not set from stored values.
-        For i = 1 To UBound(AppState.PanelVisibility)
+        For i = 1 To UBound(AppState.ConfirmationPrompts)
 
-            AppState.PanelVisibility(i) = CheckStateConverter.ToBoolean(CShort(PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21985) & i.ToString, AppState.SettingsFile)), False)
+            AppState.ConfirmationPrompts(i) = CheckStateConverter.ToBoolean(CShort(PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21985) & i.ToString, AppState.SettingsFile)), False)
 
         Next
 

@@ -379,7 +379,7 @@ Partial Public NotInheritable Class frmMain
 
         ' When panel 3 is hidden, the confirmation is skipped and treated as Yes. The style is Yes/No
         ' with a question icon and No as the default button.
-        If AppState.PanelVisibility(3) Then intTemp = MsgBox(DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(22216)), MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, _
+        If AppState.ConfirmationPrompts(3) Then intTemp = MsgBox(DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(22216)), MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, _
                                                      DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(22249))) _
                 Else _
                 intTemp = vbYes
@@ -689,7 +689,7 @@ Partial Public NotInheritable Class frmMain
         Dim intTemp As Integer
 
         ' When panel 1 is hidden, the undo runs without asking.
-        If AppState.PanelVisibility(1) Then intTemp = _
+        If AppState.ConfirmationPrompts(1) Then intTemp = _
                 MsgBox(DialogHelper.GetText(StringTable.GetString(1524), StringTable.GetString(22288)), vbYesNo Or vbQuestion) _
                 Else _
                 intTemp = vbYes

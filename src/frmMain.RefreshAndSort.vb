@@ -385,7 +385,7 @@ Partial Public NotInheritable Class frmMain
             Case GetString(14088) 'rename files in the list
                 ' When panel 2 is visible the user must confirm first. Answering No leaves the
                 ' names and the list unchanged.
-                If App.AppState.PanelVisibility(2) Then
+                If App.AppState.ConfirmationPrompts(2) Then
                     If MsgBox(App.DialogHelper.GetText(GetString(1524), GetString(21238)), MsgBoxStyle.Question + MsgBoxStyle.YesNo, App.DialogHelper.GetText(GetString(1524), GetString(21128))) = MsgBoxResult.Yes Then
                         ' The list is refreshed after applying, so colours, counts and menus match
                         ' the new names.

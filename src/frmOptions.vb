@@ -46,11 +46,11 @@ Public NotInheritable Class frmOptions
         DialogHelper.TranslateForm(Me, "")
 
         Dim j As Integer
-        ' PanelVisibility counts from 1 while the list counts from 0. Entries beyond the list
+        ' ConfirmationPrompts counts from 1 while the list counts from 0. Entries beyond the list
         ' length are skipped. Checks are set again after the form is retranslated.
-        For j = 1 To UBound(AppState.PanelVisibility)
+        For j = 1 To UBound(AppState.ConfirmationPrompts)
             If j <= Me.lstSecQuest.Items.Count Then
-                Me.lstSecQuest.SetItemChecked(j - 1, AppState.PanelVisibility(j))
+                Me.lstSecQuest.SetItemChecked(j - 1, AppState.ConfirmationPrompts(j))
             End If
         Next
 
@@ -94,10 +94,10 @@ Public NotInheritable Class frmOptions
         AppState.LogRenames = CheckStateConverter.ToBoolean(chkProtocolRen.CheckState, False)
 
         ' Sichern der Sicherheitsfragen
-        For x = 1 To UBound(AppState.PanelVisibility)
+        For x = 1 To UBound(AppState.ConfirmationPrompts)
             ' Entries beyond the list length keep their previous value but are still saved.
-            If x <= Me.lstSecQuest.Items.Count Then AppState.PanelVisibility(x) = Me.lstSecQuest.GetItemChecked(x - 1)
-            PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(21985) & x.ToString, CheckStateConverter.ToCheckState(AppState.PanelVisibility(x)).ToString, AppState.SettingsFile)
+            If x <= Me.lstSecQuest.Items.Count Then AppState.ConfirmationPrompts(x) = Me.lstSecQuest.GetItemChecked(x - 1)
+            PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(21985) & x.ToString, CheckStateConverter.ToCheckState(AppState.ConfirmationPrompts(x)).ToString, AppState.SettingsFile)
         Next
 
         If optStandard.Checked Then

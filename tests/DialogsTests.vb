@@ -42,7 +42,7 @@ Public Class DialogsTests
             Restart(Nothing)
             Assert.Equal(Path.Combine(App.AppState.ApplicationFolder, "English.lng"), App.DialogHelper.LanguageFile)
             Assert.Equal({100, ColorTranslator.ToOle(Color.Red)}, {App.AppState.AutoCompleteSetting, App.AppState.DialogBackColor})
-            Assert.Equal({True, False, True, True}, {App.AppState.PanelVisibility(2), App.AppState.LoadExifDates, App.AppState.ShowHiddenFiles, App.AppState.CheckTargetExists})
+            Assert.Equal({True, False, True, True}, {App.AppState.ConfirmationPrompts(2), App.AppState.LoadExifDates, App.AppState.ShowHiddenFiles, App.AppState.CheckTargetExists})
             Assert.Equal(App.StringTable.GetString(17890), Ui.Run(Function() App.AppState.MainForm.tlsMain_OpenFile.Tag.ToString))
             Ui.OnDialog(Of frmOptions)(Sub(d)
                                            shown = String.Join(",", d.Name, d.optPower.Checked, d.chkShowHidden.Checked, d.chkLoadEXIF.Checked, d.lstSecQuest.GetItemChecked(1), d.picColor_0.BackColor.ToArgb = Color.Red.ToArgb)
@@ -192,7 +192,7 @@ Public Class DialogsTests
             ' A new process starts with none of the settings in memory.
             App.AppState.AutoCompleteSetting = 0 : App.AppState.DialogBackColor = 0 : App.DialogHelper.LanguageFile = ""
             App.AppState.LoadExifDates = True : App.AppState.ShowHiddenFiles = False : App.AppState.CheckTargetExists = False
-            Array.Clear(App.AppState.PanelVisibility, 0, App.AppState.PanelVisibility.Length)
+            Array.Clear(App.AppState.ConfirmationPrompts, 0, App.AppState.ConfirmationPrompts.Length)
             If ini IsNot Nothing Then File.WriteAllText(App.AppState.SettingsFile, ini)
             Ui.Run(Sub() App.AppState.MainForm = New frmMain)
             Ui.StartProgram()

@@ -59,7 +59,7 @@ Namespace Global.App
         ''' <summary>
         ''' Four entries, indices 0 to 3.
         ''' </summary>
-        Friend PanelVisibility() As Boolean = New Boolean() {False, False, False, False}
+        Friend ConfirmationPrompts() As Boolean = New Boolean() {False, False, False, False}
         Friend NumberStyleChars(3) As String
 
         Friend NamePrefix As String
