@@ -126,13 +126,13 @@ Public NotInheritable Class clsAppManager
                                       "yyyy-MM-dd HH-mm-ss|yyyyMMdd_HHmmss|yyyyMMdd-HHmmss|yyyy-MM-dd_HH.mm|dd.MM.yyyy HH.mm.ss|yyMMdd HHmm"}
         For i = 0 To 3
             For Each tmpChar In Split(strFormats(i), "|")
-                Call CollectionBuilder.fInsertCollectionItemBasedOnTwoStrings(AppState.OperationLists(i), tmpChar)
+                Call CollectionBuilder.fInsertCollectionItemBasedOnTwoStrings(AppState.DateTimeFormats(i), tmpChar)
             Next
         Next
 
         ' This collection is recreated on each call, so user formats from an earlier run do not
         ' pile up.
-        AppState.OperationLists(4) = New Collection
+        AppState.DateTimeFormats(4) = New Collection
 
         Dim k As Integer = 0
         ' Reads the user formats that frmDateTime writes, [key 2075] key 2094 & 1, & 2 and so on,
@@ -143,7 +143,7 @@ Public NotInheritable Class clsAppManager
             tmpKeyName = StringTable.GetString(2094) + k.ToString
             tmpUserFormat = PathTracker.fstrGetProfileString(StringTable.GetString(2075), tmpKeyName, AppState.SettingsFile)
             If (tmpUserFormat <> "") Then
-                CollectionBuilder.AddItem(AppState.OperationLists(4), tmpUserFormat, tmpUserFormat)
+                CollectionBuilder.AddItem(AppState.DateTimeFormats(4), tmpUserFormat, tmpUserFormat)
             End If
         Loop While tmpUserFormat <> ""
     End Sub

@@ -78,8 +78,8 @@ Public NotInheritable Class frmDateTime
         ' The loop leaves intLoopCounter at Count + 1, so the call after it adds one more entry
         ' with an empty value. With 3 operations, entries 1 to 3 get the list items and entry 4
         ' gets "". With 0 operations, only entry 1 is written.
-        For intLoopCounter = 1 To AppState.OperationLists(4).Count
-            PathTracker.SaveValue(StringTable.GetString(2075), StringTable.GetString(2094) & intLoopCounter.ToString(), AppState.OperationLists(4).Item(intLoopCounter).ToString, AppState.SettingsFile)
+        For intLoopCounter = 1 To AppState.DateTimeFormats(4).Count
+            PathTracker.SaveValue(StringTable.GetString(2075), StringTable.GetString(2094) & intLoopCounter.ToString(), AppState.DateTimeFormats(4).Item(intLoopCounter).ToString, AppState.SettingsFile)
         Next intLoopCounter
 
         'call setting functions

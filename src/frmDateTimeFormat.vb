@@ -22,9 +22,9 @@ Public NotInheritable Class frmDateTimeFormat
         'Save overview indexes
         iTmpLstIndex = 0
 
-        ' The type combo's index also indexes OperationLists, so the combo must list the types in
+        ' The type combo's index also indexes DateTimeFormats, so the combo must list the types in
         ' the same order as those lists.
-        objTmpColl = App.AppState.OperationLists(cmbType.SelectedIndex)
+        objTmpColl = App.AppState.DateTimeFormats(cmbType.SelectedIndex)
 
         'Add items depend on listbox format style
         lstFormat.Items.Clear()
@@ -89,9 +89,9 @@ Public NotInheritable Class frmDateTimeFormat
         iAnswer = MsgBox(App.DialogHelper.GetText(App.StringTable.GetString(1524), App.StringTable.GetString(2853)), MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, App.DialogHelper.GetText(App.StringTable.GetString(1524), App.StringTable.GetString(2884)))
 
         If iAnswer <> MsgBoxResult.Yes Then Exit Sub
-        ' OperationLists holds VB Collections, which are 1-based, so list index + 1 addresses the
+        ' DateTimeFormats holds VB Collections, which are 1-based, so list index + 1 addresses the
         ' matching entry. The same offset is used wherever the list index reads the collection.
-        App.AppState.OperationLists(4).Remove(lstFormat.SelectedIndex + 1)
+        App.AppState.DateTimeFormats(4).Remove(lstFormat.SelectedIndex + 1)
         ' Rebuilds the list so list positions line up with the collection again after the removal.
         cmbType_SelectedIndexChanged(cmbType, New System.EventArgs())
 
@@ -100,7 +100,7 @@ Public NotInheritable Class frmDateTimeFormat
     Private Sub cmdFormatEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFormatEdit.Click
         'Edit selected format
         cmdFormatOK.Tag = App.StringTable.GetString(2921)
-        txtFormat.Text = App.AppState.OperationLists(4).Item(lstFormat.SelectedIndex + 1).ToString()
+        txtFormat.Text = App.AppState.DateTimeFormats(4).Item(lstFormat.SelectedIndex + 1).ToString()
         fraOverview.Visible = False
         fraEdit.Visible = True
         fraEdit.BringToFront()
@@ -112,16 +112,16 @@ Public NotInheritable Class frmDateTimeFormat
         Select Case cmdFormatOK.Tag.ToString
             Case (App.StringTable.GetString(2846))
                 'Add new format
-                App.CollectionBuilder.AddItem(App.AppState.OperationLists(4), txtFormat.Text, txtFormat.Text)
+                App.CollectionBuilder.AddItem(App.AppState.DateTimeFormats(4), txtFormat.Text, txtFormat.Text)
                 cmbType_SelectedIndexChanged(cmbType, New System.EventArgs())
                 ' Selects the last list entry, zero-based. With 5 formats, the index is 4.
-                lstFormat.SelectedIndex = CInt(App.AppState.OperationLists(4).Count - 1)
+                lstFormat.SelectedIndex = CInt(App.AppState.DateTimeFormats(4).Count - 1)
             Case (App.StringTable.GetString(2921))
                 'Save edited format
-                App.AppState.OperationLists(4).Remove(lstFormat.SelectedIndex + 1)
-                App.CollectionBuilder.AddItem(App.AppState.OperationLists(4), txtFormat.Text, txtFormat.Text)
+                App.AppState.DateTimeFormats(4).Remove(lstFormat.SelectedIndex + 1)
+                App.CollectionBuilder.AddItem(App.AppState.DateTimeFormats(4), txtFormat.Text, txtFormat.Text)
                 cmbType_SelectedIndexChanged(cmbType, New System.EventArgs())
-                lstFormat.SelectedIndex = CInt(App.AppState.OperationLists(4).Count - 1)
+                lstFormat.SelectedIndex = CInt(App.AppState.DateTimeFormats(4).Count - 1)
         End Select
         cmdFormatCancel_Click(cmdFormatCancel, New System.EventArgs())
     End Sub
@@ -134,7 +134,7 @@ Public NotInheritable Class frmDateTimeFormat
         'Ok; with no format chosen (an empty list) the parent keeps its own
         If lstFormat.SelectedIndex > -1 Then
             CType(myParentForm.Controls.Item(App.StringTable.GetString(1928)), ComboBox).SelectedIndex = cmbType.SelectedIndex
-            CType(myParentForm.Controls.Item(App.StringTable.GetString(1615)), TextBox).Text = App.AppState.OperationLists(cmbType.SelectedIndex).Item(lstFormat.SelectedIndex + 1).ToString()
+            CType(myParentForm.Controls.Item(App.StringTable.GetString(1615)), TextBox).Text = App.AppState.DateTimeFormats(cmbType.SelectedIndex).Item(lstFormat.SelectedIndex + 1).ToString()
         End If
         Me.Close()
 
@@ -164,7 +164,7 @@ Public NotInheritable Class frmDateTimeFormat
     
     Private Sub lstFormat_SelectedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstFormat.SelectedIndexChanged
         'Show items text
-        If lstFormat.SelectedIndex > -1 Then txtFormat.Text = App.AppState.OperationLists(cmbType.SelectedIndex).Item(lstFormat.SelectedIndex + 1).ToString()
+        If lstFormat.SelectedIndex > -1 Then txtFormat.Text = App.AppState.DateTimeFormats(cmbType.SelectedIndex).Item(lstFormat.SelectedIndex + 1).ToString()
 
         'Enable buttons
         App.ControlHelper.SetEnabled(lstFormat.Text <> "", cmdOK, cmdFormatEdit, cmdFormatDel)

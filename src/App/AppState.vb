@@ -103,7 +103,7 @@ Namespace Global.App
         ''' <summary>
         ''' Five slots, indices 0 to 4, each Nothing until a Collection is assigned.
         ''' </summary>
-        Friend OperationLists(4) As Collection
+        Friend DateTimeFormats(4) As Collection
         ''' <summary>
         ''' The doubled quote is one double-quote character in the constant.
         ''' </summary>
