@@ -27,7 +27,7 @@ Partial Public NotInheritable Class frmMain
             Me.FolderCount = 0
         End If
         Me.ChangedNameCount = 0
-        App.AppState.PaddingWidth = 0
+        App.AppState.UndoStepCount = 0
 
         App.ControlHelper.SetEnabled(False, Me.tlsScript_cmbSelected, Me.tlsScript_RunSelected, _
                        Me.tlsScript_StartRecord, Me.tlsScript_StartRun, Me.tlsMain_lstApplyTo, _
@@ -119,10 +119,10 @@ Partial Public NotInheritable Class frmMain
             For stepIndex = 2 To 11
                 'count how many steps can be undone
                 If Not Me.lstFiles.Items(0).SubItems(8 + stepIndex).Text = "" Then
-                    App.AppState.PaddingWidth = App.AppState.PaddingWidth + 1
+                    App.AppState.UndoStepCount = App.AppState.UndoStepCount + 1
                 End If
             Next
-            If App.AppState.PaddingWidth > 0 Then Me.mnuUndo.Enabled = True
+            If App.AppState.UndoStepCount > 0 Then Me.mnuUndo.Enabled = True
             Me.tlsMain_Undo.Enabled = Me.mnuUndo.Enabled
 
             For i = 0 To Me.tlsMain.Items.Count - 1

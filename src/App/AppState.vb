@@ -84,7 +84,7 @@ Namespace Global.App
 
         Friend NumberFormat As String
 
-        Friend PaddingWidth As Integer
+        Friend UndoStepCount As Integer
 
         Friend SaveDialogSettings As Boolean
 
