@@ -9,19 +9,19 @@ Friend NotInheritable Class Messages
     ''' <summary>The size in front of each path: always 12 characters.</summary>
     Friend Const frmFindDuplications_SizeFormat As String = "000000000000"
     ''' <summary>Joins the paths of one group.</summary>
-    Friend Const frmFindDuplications_vbTab_0 As String = vbTab
+    Friend Const frmFindDuplications_PathSeparator As String = vbTab
     ''' <summary>Language key (in the form's section) of a group's caption.</summary>
-    Friend Const frmFindDuplications_vbLf_1 As String = "GroupCaption"
-    ''' <summary>Key prefix of the group nodes; _P_5 is the first group's key.</summary>
-    Friend Const frmFindDuplications_P_2 As String = "P"
-    Friend Const frmFindDuplications_P_5 As String = frmFindDuplications_P_2 & "1"
+    Friend Const frmFindDuplications_GroupCaptionKey As String = "GroupCaption"
+    ''' <summary>Key prefix of the group nodes; _FirstGroupKey is the first group's key.</summary>
+    Friend Const frmFindDuplications_GroupKeyPrefix As String = "P"
+    Friend Const frmFindDuplications_FirstGroupKey As String = frmFindDuplications_GroupKeyPrefix & "1"
     ''' <summary>Placeholders of the group caption: group number and file count.</summary>
-    Friend Const frmFindDuplications_REP_REP_3 As String = "%GROUP%"
-    Friend Const frmFindDuplications_REP_4 As String = "%COUNT%"
+    Friend Const frmFindDuplications_GroupNumberField As String = "%GROUP%"
+    Friend Const frmFindDuplications_FileCountField As String = "%COUNT%"
     ''' <summary>Language section, text key and title key of the "no duplicates" message.</summary>
-    Friend Const frmFindDuplications_vbNullString2 As String = "Messages"
-    Friend Const frmFindDuplications_P_6 As String = "NoDuplicates"
-    Friend Const frmFindDuplications_P_7 As String = "NoDuplicatesTitle"
+    Friend Const frmFindDuplications_MessagesSection As String = "Messages"
+    Friend Const frmFindDuplications_NoDuplicatesKey As String = "NoDuplicates"
+    Friend Const frmFindDuplications_NoDuplicatesTitleKey As String = "NoDuplicatesTitle"
 
     Private Sub New()
     End Sub

@@ -8,7 +8,7 @@ Public Class frmFindDuplications
     Private sHelpFile As String = AppState.HelpPrefix & Messages.HELP_FILE
     ''' <summary>
     ''' Holds one string per group of identical files: the paths joined with
-    ''' frmFindDuplications_vbTab_0 and split again when the tree is built.
+    ''' frmFindDuplications_PathSeparator and split again when the tree is built.
     ''' </summary>
     Private ident As Collection
     Private IsLoading As Boolean = True
@@ -79,7 +79,7 @@ Public Class frmFindDuplications
                 ' perform binary comparison only if raw comparison gives the same size
                 If CompareHash(Mid(temp, 13), Mid(lstFiles.Items.Item(j).ToString, 13)) Then
                     ' add the name of the identical file to ident(i)(x), where x is not known in advance so a string is used.
-                    strGroup = strGroup & Messages.frmFindDuplications_vbTab_0 & Mid(lstFiles.Items.Item(j).ToString, 13)
+                    strGroup = strGroup & Messages.frmFindDuplications_PathSeparator & Mid(lstFiles.Items.Item(j).ToString, 13)
                     ' remove file from original list.
                     lstFiles.Items.RemoveAt(j)
                 End If
@@ -95,21 +95,21 @@ Public Class frmFindDuplications
             End If
         Loop
         ' if code arrives here, all identical files have been moved to collection
-        Dim prefix As String = DialogHelper.GetText(Me.Name, Messages.frmFindDuplications_vbLf_1)
+        Dim prefix As String = DialogHelper.GetText(Me.Name, Messages.frmFindDuplications_GroupCaptionKey)
         'sets the name of each node
         tvwIdentical.Nodes.Clear()
         For i = 1 To ident.Count
-            Dim group() As String = Split(ident(i).ToString, Messages.frmFindDuplications_vbTab_0)
+            Dim group() As String = Split(ident(i).ToString, Messages.frmFindDuplications_PathSeparator)
             ' Placeholders get the group number and the file count. A group of 3 paths has UBound
             ' 2, so the count shown is 3.
-            With tvwIdentical.Nodes.Add(Messages.frmFindDuplications_P_2 & i.ToString, Replace(Replace(prefix, Messages.frmFindDuplications_REP_REP_3, i.ToString), Messages.frmFindDuplications_REP_4, UBound(group) + 1))
+            With tvwIdentical.Nodes.Add(Messages.frmFindDuplications_GroupKeyPrefix & i.ToString, Replace(Replace(prefix, Messages.frmFindDuplications_GroupNumberField, i.ToString), Messages.frmFindDuplications_FileCountField, UBound(group) + 1))
                 For j = 0 To UBound(group)
                     ' The key and text are the full path. cmdOK_Click reads the text and removes
                     ' it from the main list by that key, so they must match the Name used in
                     ' fill_lstFiles.
-                    tvwIdentical.Nodes.Find(Messages.frmFindDuplications_P_2 & i.ToString, True)(0).Nodes.Add(group(j), group(j))
+                    tvwIdentical.Nodes.Find(Messages.frmFindDuplications_GroupKeyPrefix & i.ToString, True)(0).Nodes.Add(group(j), group(j))
                 Next j
-                tvwIdentical.Nodes.Item(Messages.frmFindDuplications_P_2 & i.ToString).Expand()
+                tvwIdentical.Nodes.Item(Messages.frmFindDuplications_GroupKeyPrefix & i.ToString).Expand()
             End With
         Next i
 
@@ -120,14 +120,14 @@ Public Class frmFindDuplications
             Me.Width = 645
             fraMain.Visible = True
             ' Nodes.Item returns Nothing when no top-level node has this key.
-            tvwIdentical.Nodes.Item(Messages.frmFindDuplications_P_5).EnsureVisible()
+            tvwIdentical.Nodes.Item(Messages.frmFindDuplications_FirstGroupKey).EnsureVisible()
             tvwIdentical.Visible = True
         Else
             Dim sMsg As String
 
-            sMsg = DialogHelper.GetText(Messages.frmFindDuplications_vbNullString2, Messages.frmFindDuplications_P_6)
+            sMsg = DialogHelper.GetText(Messages.frmFindDuplications_MessagesSection, Messages.frmFindDuplications_NoDuplicatesKey)
 
-            MsgBox(sMsg, MsgBoxStyle.Information, DialogHelper.GetText(Messages.frmFindDuplications_vbNullString2, Messages.frmFindDuplications_P_7))
+            MsgBox(sMsg, MsgBoxStyle.Information, DialogHelper.GetText(Messages.frmFindDuplications_MessagesSection, Messages.frmFindDuplications_NoDuplicatesTitleKey))
             Me.Close()
         End If
     End Sub
