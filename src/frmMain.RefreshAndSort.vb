@@ -308,7 +308,7 @@ Partial Public NotInheritable Class frmMain
                 itm.BeginUpdate()
 
                 For j = 0 To itm.Items.Count - 1
-                    itm.Items.Item(j).SubItems(8).Text = App.FileRenamer.cla(itm.Items.Item(j).SubItems(Me.SortColumn).Text)
+                    itm.Items.Item(j).SubItems(8).Text = App.FileRenamer.NaturalSortKey(itm.Items.Item(j).SubItems(Me.SortColumn).Text)
                 Next
 
                 itm.EndUpdate()

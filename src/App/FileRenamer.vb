@@ -83,7 +83,7 @@ Namespace Global.App
         ''' Sort key of the name columns 1-3: lower case, with every run of digits padded to 20 places,
         ''' so "file9" sorts before "file10".
         ''' </summary>
-        Public Function cla(ByVal text As String) As String
+        Public Function NaturalSortKey(ByVal text As String) As String
             Return System.Text.RegularExpressions.Regex.Replace(text.ToLowerInvariant(), "\d+", Function(m) m.Value.PadLeft(20, "0"c))
         End Function
 
