@@ -330,7 +330,7 @@ Public Class frmPictureIndex
                     Using objFS As New System.IO.FileStream(strtmpFiles(i), IO.FileMode.Open, IO.FileAccess.Read), imgSource As Drawing.Image = System.Drawing.Image.FromStream(objFS)
                         ' Scales to fit the cell's pixel box while the stream is open. The actual
                         ' size comes back in sngPicWidth and sngPicHeight, in pixels.
-                        imgTemp = ImageScaler.resizePicAndMemStream(imgSource, intCellWidthPx, intCellHeightPx, sngPicWidth, sngPicHeight, True)
+                        imgTemp = ImageScaler.ScaleToFit(imgSource, intCellWidthPx, intCellHeightPx, sngPicWidth, sngPicHeight, True)
                     End Using
 
                     Dim ms As New MemoryStream()

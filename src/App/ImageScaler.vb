@@ -11,7 +11,7 @@ Namespace Global.App
         ''' aspect ratio kept (both callers pass keepAspectRatio True); a smaller image keeps
         ''' its size. The size of the copy comes back in width and height. img is left to the caller.
         ''' </summary>
-        Friend Function resizePicAndMemStream(ByVal img As Image, ByVal maxWidth As Integer, ByVal maxHeight As Integer, ByRef width As Integer, ByRef height As Integer, ByVal keepAspectRatio As Boolean) As Image
+        Friend Function ScaleToFit(ByVal img As Image, ByVal maxWidth As Integer, ByVal maxHeight As Integer, ByRef width As Integer, ByRef height As Integer, ByVal keepAspectRatio As Boolean) As Image
             Dim dblScale As Double = Math.Min(1, Math.Min(maxWidth / img.Width, maxHeight / img.Height))
             width = Math.Max(1, CInt(img.Width * dblScale))
             height = Math.Max(1, CInt(img.Height * dblScale))
@@ -25,7 +25,7 @@ Namespace Global.App
         End Function
 
         ''' <summary>
-        ''' A size x size picture of the image file, scaled by resizePicAndMemStream and centred on
+        ''' A size x size picture of the image file, scaled by ScaleToFit and centred on
         ''' a transparent square. A file that is not an image throws, and the caller then shows the
         ''' placeholder.
         ''' </summary>
@@ -36,7 +36,7 @@ Namespace Global.App
             ' The stream is read without locking the file against renames.
             Using objStream As New IO.FileStream(path, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite Or IO.FileShare.Delete), _
                   imgSource As Image = Image.FromStream(objStream), _
-                  imgScaled As Image = resizePicAndMemStream(imgSource, size, size, intWidth, intHeight, True), _
+                  imgScaled As Image = ScaleToFit(imgSource, size, size, intWidth, intHeight, True), _
                   g As Graphics = Graphics.FromImage(bmpThumb)
                 g.DrawImage(imgScaled, (size - intWidth) \ 2, (size - intHeight) \ 2, intWidth, intHeight)
             End Using
