@@ -134,7 +134,7 @@ Public Class frmFileList
 	Private Sub cmdDown_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdDown.Click
 		' cmdDown is disabled on the last row, so Index + 1 stays in range. Calling the click
 		' handler again refreshes the button states for the new position.
-		ListViewHelper.moveItemundeordered(lstElements, lstElements.SelectedItems.Item(0), lstElements.SelectedItems.Item(0).Index + 1)
+		ListViewHelper.MoveItem(lstElements, lstElements.SelectedItems.Item(0), lstElements.SelectedItems.Item(0).Index + 1)
 		lstElements_Click(lstElements, New System.EventArgs())
 	End Sub
 	
@@ -352,7 +352,7 @@ Public Class frmFileList
 
 
     Private Sub cmdUp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdUp.Click
-		ListViewHelper.moveItemundeordered(lstElements, lstElements.SelectedItems.Item(0), lstElements.SelectedItems.Item(0).Index - 1)
+		ListViewHelper.MoveItem(lstElements, lstElements.SelectedItems.Item(0), lstElements.SelectedItems.Item(0).Index - 1)
 		lstElements_Click(lstElements, New System.EventArgs())
 	End Sub
 	
@@ -451,7 +451,7 @@ Public Class frmFileList
                 For vIndex = 0 To UBound(vArrSettings)
                     ' A saved name that no longer matches an item is ignored; each found item
                     ' moves to its saved position.
-                    Try : ListViewHelper.moveItemundeordered(lstElements, lstElements.Items.Item(vArrSettings(vIndex)), vIndex)
+                    Try : ListViewHelper.MoveItem(lstElements, lstElements.Items.Item(vArrSettings(vIndex)), vIndex)
                     Catch ex As System.Exception : End Try
                 Next vIndex
                 vData = PathTracker.fstrGetProfileString(Me.Tag.ToString, Main.MP3INFO_KEY_OPTINFO, AppState.SettingsFile)

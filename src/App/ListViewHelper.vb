@@ -5,7 +5,7 @@ Namespace Global.App
         ''' Moves item to position newIndex of an unsorted list (clamped to the end), keeping its
         ''' selection and check state.
         ''' </summary>
-        Public Sub moveItemundeordered(ByVal lv As ListView, ByVal item As ListViewItem, ByVal newIndex As Integer)
+        Public Sub MoveItem(ByVal lv As ListView, ByVal item As ListViewItem, ByVal newIndex As Integer)
             Dim blnSelected As Boolean = item.Selected
             Dim blnChecked As Boolean = item.Checked
 
