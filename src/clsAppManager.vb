@@ -58,7 +58,7 @@ Public NotInheritable Class clsAppManager
 
             If File.Exists((AppState.ApplicationFolder & "LastDesigner.txt")) Then
                 ' previous experimental code version may have saved this txt file in the application directory (overriding earlier save location)
-                FileCopier.fTextFile((AppState.ApplicationFolder & "LastDesigner.txt"), (AppState.SettingsFolder & "LastDesigner.txt"))
+                FileCopier.CopyReplacing((AppState.ApplicationFolder & "LastDesigner.txt"), (AppState.SettingsFolder & "LastDesigner.txt"))
             End If
             ' This file is copied with overwrite on, so on every start the application folder's
             ' copy replaces the per-user one.

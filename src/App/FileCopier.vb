@@ -134,7 +134,7 @@ Namespace Global.App
         ''' <summary>
         ''' Copies a text file, replacing the target.
         ''' </summary>
-        Public Sub fTextFile(ByVal source As String, ByVal target As String)
+        Public Sub CopyReplacing(ByVal source As String, ByVal target As String)
             File.Copy(source, target, True)
         End Sub
 
