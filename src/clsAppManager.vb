@@ -126,7 +126,7 @@ Public NotInheritable Class clsAppManager
                                       "yyyy-MM-dd HH-mm-ss|yyyyMMdd_HHmmss|yyyyMMdd-HHmmss|yyyy-MM-dd_HH.mm|dd.MM.yyyy HH.mm.ss|yyMMdd HHmm"}
         For i = 0 To 3
             For Each tmpChar In Split(strFormats(i), "|")
-                Call CollectionBuilder.fInsertCollectionItemBasedOnTwoStrings(AppState.DateTimeFormats(i), tmpChar)
+                Call CollectionBuilder.AddCreatingCollection(AppState.DateTimeFormats(i), tmpChar)
             Next
         Next
 

@@ -13,7 +13,7 @@ Namespace Global.App
         End Sub
 
         ''' <summary>Adds text to coll, creating the collection first when there is none.</summary>
-        Friend Sub fInsertCollectionItemBasedOnTwoStrings(ByRef coll As Collection, ByVal text As String)
+        Friend Sub AddCreatingCollection(ByRef coll As Collection, ByVal text As String)
             If coll Is Nothing Then coll = New Collection
             coll.Add(text)
         End Sub
