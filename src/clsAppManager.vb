@@ -109,7 +109,7 @@ Public NotInheritable Class clsAppManager
 
         AppState.DateFormat = "Registration Second Level"
 
-        ' The characters each numbering style of frmNumber accepts (CheckStateConverter.fNumberFormat
+        ' The characters each numbering style of frmNumber accepts (CheckStateConverter.ParseInStyle
         ' reads them too): 0 decimal digits, 1 Roman numerals, 2 upper-case letters, 3 lower-case
         ' letters. A "-" marks the styles that allow a negative start value; style 1 does not.
         AppState.NumberStyleChars(0) = "0123456789-"

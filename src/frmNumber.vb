@@ -56,7 +56,7 @@ Public NotInheritable Class frmNumber
         If (txtInit.Text = "") Or (txtInit.Text = ChrW(45)) Then
             txtInit.Text = "0"
         End If
-        txtInitFormat.Text = CheckStateConverter.fNumberFormat(CInt(txtInit.Text), CType(cmbNumberWith.SelectedIndex, AppState.SortMode))
+        txtInitFormat.Text = CheckStateConverter.FormatInStyle(CInt(txtInit.Text), CType(cmbNumberWith.SelectedIndex, AppState.SortMode))
     End Sub
 
     Private Sub cmdApply_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdApply.Click
@@ -258,7 +258,7 @@ Public NotInheritable Class frmNumber
         ' is saved first and restored afterwards.
         Dim iInitIndex As Integer = txtInit.SelectionStart
         If IsNumeric(txtInit.Text) Then
-            Dim strHelp As String = CheckStateConverter.fNumberFormat(CInt(txtInit.Text), CType(cmbNumberWith.SelectedIndex, AppState.SortMode))
+            Dim strHelp As String = CheckStateConverter.FormatInStyle(CInt(txtInit.Text), CType(cmbNumberWith.SelectedIndex, AppState.SortMode))
             ' Assigning only when the text differs stops the two TextChanged handlers from setting
             ' each other without end.
             If strHelp <> txtInitFormat.Text Then
@@ -311,7 +311,7 @@ Public NotInheritable Class frmNumber
 
     Private Sub txtInitFormat_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtInitFormat.TextChanged
         Dim iInitFormatIndex As Integer = txtInitFormat.SelectionStart
-        Dim strHelp As String = CheckStateConverter.fNumberFormat(txtInitFormat.Text, CType(cmbNumberWith.SelectedIndex, AppState.SortMode))
+        Dim strHelp As String = CheckStateConverter.ParseInStyle(txtInitFormat.Text, CType(cmbNumberWith.SelectedIndex, AppState.SortMode))
         If strHelp <> txtInit.Text Then
             txtInit.Text = strHelp
         End If

@@ -46,17 +46,17 @@ Public Class HelperTests
         End Try
     End Sub
 
-    ''' <summary>Issue 4: fNumberFormat number to text and back, in each numbering style.</summary>
+    ''' <summary>Issue 4: FormatInStyle and ParseInStyle number to text and back, in each numbering style.</summary>
     <Fact>
     Public Sub NumberFormatBothWaysForEachStyle()
         Dim cases = {(0, -7, "-7"), (1, 1994, "MCMXCIV"), (2, 26, "Z"), (3, 703, "aaa")}
         For Each c In cases
             Dim style = CType(c.Item1, App.AppState.SortMode)
-            Assert.Equal(c.Item3, App.CheckStateConverter.fNumberFormat(c.Item2, style))
-            Assert.Equal(c.Item2.ToString(), App.CheckStateConverter.fNumberFormat(c.Item3, style))
+            Assert.Equal(c.Item3, App.CheckStateConverter.FormatInStyle(c.Item2, style))
+            Assert.Equal(c.Item2.ToString(), App.CheckStateConverter.ParseInStyle(c.Item3, style))
         Next
         ' Characters the style does not allow are skipped.
-        Assert.Equal("1", App.CheckStateConverter.fNumberFormat("A1", CType(2, App.AppState.SortMode)))
+        Assert.Equal("1", App.CheckStateConverter.ParseInStyle("A1", CType(2, App.AppState.SortMode)))
     End Sub
 
     ''' <summary>

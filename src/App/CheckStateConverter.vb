@@ -17,7 +17,7 @@ Namespace Global.App
         ''' B, ... Z, AA, ... and 3 the same in lower case. Zero is "" in styles 1 to 3, and a
         ''' negative number gets a leading "-".
         ''' </summary>
-        Friend Function fNumberFormat(ByVal value As Integer, ByVal style As AppState.SortMode) As String
+        Friend Function FormatInStyle(ByVal value As Integer, ByVal style As AppState.SortMode) As String
             Dim n As Long = Math.Abs(CLng(value))
             Dim text As New System.Text.StringBuilder
             Select Case CInt(style)
@@ -51,7 +51,7 @@ Namespace Global.App
         ''' NumberStyleChars(style) does not allow are skipped, so partial input such as "X" or "-I"
         ''' gives a number too; "" gives "0".
         ''' </summary>
-        Friend Function fNumberFormat(ByVal text As String, ByVal style As AppState.SortMode) As String
+        Friend Function ParseInStyle(ByVal text As String, ByVal style As AppState.SortMode) As String
             Dim allowed As String = ""
             If style >= 0 And style <= UBound(AppState.NumberStyleChars) Then allowed = AppState.NumberStyleChars(style)
             text = If(text, "").Trim

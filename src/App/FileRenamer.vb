@@ -298,7 +298,7 @@ Namespace Global.App
 
         ''' <summary>
         ''' frmNumber. Numbers the rows in list order or, when randomOrder is checked, in random order,
-        ''' from start by stepSize in style (CheckStateConverter.fNumberFormat), padded to
+        ''' from start by stepSize in style (CheckStateConverter.FormatInStyle), padded to
         ''' digitsIndex digits (0 = as wide as the widest number). restartAt (-1 never) starts a new
         ''' count per folder (0) or per day (1), month (2) or year (3) of date source. The number goes
         ''' in at pos, counted from the align side (pos 0 gives prefix or suffix), joined with sep
@@ -333,7 +333,7 @@ Namespace Global.App
                 End Select
                 If Not counters.TryGetValue(group, n) Then n = start
                 counters(group) = n + stepSize
-                numbers(item) = CheckStateConverter.fNumberFormat(n, CType(style, AppState.SortMode))
+                numbers(item) = CheckStateConverter.FormatInStyle(n, CType(style, AppState.SortMode))
                 If digitsIndex = 0 AndAlso IsNumeric(numbers(item)) Then width = Math.Max(width, numbers(item).TrimStart("-"c).Length)
             Next
             ChangeNames(Function(item, index, name)
