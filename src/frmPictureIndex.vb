@@ -34,7 +34,7 @@ Public Class frmPictureIndex
     Private Sub init_objPDFDoc()
         m_objPDFDoc = New clsPDF
         m_objPDFDoc.PDFFileName = AppState.SettingsFolder & PDF_TEMP_DIR & PDF_TEMP_FILE
-        m_objPDFDoc.PDFTitle = RemamerMode & ": " & DialogHelper.GetText(Me.Name, "564")
+        m_objPDFDoc.PDFTitle = PDF_TITLE_PREFIX & ": " & DialogHelper.GetText(Me.Name, "564")
         m_objPDFDoc.PDFAuthor = Environment.MachineName & " / " & Environment.UserName & " - " & SessionState.OutputFolder
         m_objPDFDoc.PDFCreator = "BraviNia PDF"
         m_objPDFDoc.PDFSubject = m_objPDFDoc.PDFTitle

@@ -19,7 +19,7 @@ Namespace Global.App
         ''' <summary>The Tag of the built-in profile entry; no profile section can have it.</summary>
         Friend Const ITEM_TAG_STATIC As String = "<static>"
         ''' <summary>The start of the PDF's title.</summary>
-        Friend ReadOnly RemamerMode As String = Application.ProductName
+        Friend ReadOnly PDF_TITLE_PREFIX As String = Application.ProductName
         ''' <summary>Keys of a profile. KEY_XMLNAME is followed by the language suffix.</summary>
         Friend Const KEY_XMLNAME As String = "XmlName"
         Friend Const KEY_NAME As String = "Name"
