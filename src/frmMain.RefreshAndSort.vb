@@ -45,10 +45,10 @@ Partial Public NotInheritable Class frmMain
         Next
 
         'get the current file names
-        App.FileList.RecentFiles.Clear()
+        App.FileList.CurrentFilePaths.Clear()
         For i = 0 To Me.lstFiles.Items.Count - 1
             'get the current file names to get the original file names for the script
-            App.FileList.RecentFiles.Add(Me.lstFiles.Items(i).Name)
+            App.FileList.CurrentFilePaths.Add(Me.lstFiles.Items(i).Name)
 
             If Me.lstFiles.View = View.LargeIcon Then
                 ' Item text is column 0. It shows the new name only in large-icon view and stays

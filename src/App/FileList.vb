@@ -8,7 +8,7 @@ Namespace Global.App
 		''' <summary>
 		''' Created at initialization, so callers get an empty list, never Nothing.
 		''' </summary>
-		Public RecentFiles As List(Of String) = New List(Of String)()
+		Public CurrentFilePaths As List(Of String) = New List(Of String)()
 
 #End Region
 
