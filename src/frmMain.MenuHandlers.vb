@@ -321,7 +321,7 @@ Partial Public NotInheritable Class frmMain
         ' Tag must be set before this runs. A value matching neither case does nothing.
         Select Case tlsMain_OpenFile.Tag.ToString
             Case StringTable.GetString(17820)
-                FileList.loadFiles()
+                FileList.LoadFromOpenDialog()
 
             Case StringTable.GetString(17890)
                 Dim frmOpenPower As frmOpenPower = New frmOpenPower

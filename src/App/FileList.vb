@@ -26,7 +26,7 @@ Namespace Global.App
 		''' Standard open: frmOpenStandard picks a file (or several), or with "All" a folder whose
 		''' files are loaded, with its subfolders when that box is ticked.
 		''' </summary>
-		Public Sub loadFiles()
+		Public Sub LoadFromOpenDialog()
 			Dim objDialog As New frmOpenStandard
 			Dim strPaths As New List(Of String)
 
