@@ -185,7 +185,7 @@ Partial Public NotInheritable Class frmMain
         UpdateToolbarIcons(Nothing, Nothing)
         resizeForm()
 
-        Scripts.UpdateMRUlists()
+        Scripts.FillScriptCombo()
 
         Me.tlsMain_OpenFile.Tag = PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(17727), AppState.SettingsFile)
         If Me.tlsMain_OpenFile.Tag.ToString = "" Then Me.tlsMain_OpenFile.Tag = StringTable.GetString(17820)
@@ -256,7 +256,7 @@ Partial Public NotInheritable Class frmMain
                                                        , AppState.SettingsFile), False)
 
         additionalSettings()
-        Call Scripts.SetExtraMenuChecks()
+        Call Scripts.UpdateScriptControls()
 
         ' The sort is restored only now, because additionalSettings creates the sorting entries.
         i = PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21635), AppState.SettingsFile)

@@ -22,7 +22,7 @@ Public Class frmScript
                 ' Called directly so Start is disabled once the last script is deleted and nothing
                 ' is left to select.
                 lstScript_SelectedIndexChanged(lstScript, New System.EventArgs())
-                Call Scripts.UpdateMRUlists()
+                Call Scripts.FillScriptCombo()
             End If
         Else
             Call ControlHelper.SaveDialogState(Me, Me.Name, 1)

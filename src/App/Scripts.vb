@@ -44,7 +44,7 @@ Namespace Global.App
         Public Sub startRecordingScript()
             RecordedSteps.Clear()
             Recording = 1
-            SetExtraMenuChecks()
+            UpdateScriptControls()
         End Sub
 
         ''' <summary>
@@ -69,8 +69,8 @@ Namespace Global.App
             End If
             RecordedSteps.Clear()
             Recording = 0
-            SetExtraMenuChecks()
-            UpdateMRUlists()
+            UpdateScriptControls()
+            FillScriptCombo()
         End Sub
 
         ''' <summary>
@@ -80,7 +80,7 @@ Namespace Global.App
         ''' </summary>
         Public Sub startRunScripts()
             If ReplayMode = 0 Then Exit Sub
-            SetExtraMenuChecks()
+            UpdateScriptControls()
             ReplayStep = 1
             Do
                 Dim strDialog As String = PathTracker.fstrGetProfileString(CStr(ReplayStep), SCRIPT_DIALOG_KEY, ReplayFile)
@@ -91,7 +91,7 @@ Namespace Global.App
             ReplayMode = 0
             ReplayFile = ""
             ReplayStep = 0
-            SetExtraMenuChecks()
+            UpdateScriptControls()
         End Sub
 
         ''' <summary>Opens the dialog of one step through its frmMain menu handler.</summary>
@@ -116,7 +116,7 @@ Namespace Global.App
         ''' Fills frmMain's script combo with a blank placeholder at index 0, then the scripts of
         ''' SettingsFolder\Scripts by title, the most recently written first.
         ''' </summary>
-        Public Sub UpdateMRUlists()
+        Public Sub FillScriptCombo()
             Dim colFiles As New List(Of FileInfo)
             If Directory.Exists(ScriptFolder()) Then
                 For Each strFile As String In Directory.GetFiles(ScriptFolder())
@@ -142,7 +142,7 @@ Namespace Global.App
         ''' Sets frmMain's record and run controls from Recording (recording) and ReplayMode (replay):
         ''' start recording and run only while neither goes on, stop recording while recording.
         ''' </summary>
-        Public Sub SetExtraMenuChecks()
+        Public Sub UpdateScriptControls()
             Dim blnRecording As Boolean = (Recording <> 0)
             Dim blnIdle As Boolean = (Recording = 0 And ReplayMode = 0)
             With AppState.MainForm
