@@ -38,9 +38,9 @@ Public Class frmFileList
 
         'Make header
         If bFormatted Then
-            vOutput = Main.strHtml_Start & My.Application.Info.ProductName & Main.strHtml_Start_2 & Format(Now, Main.strFILEDATEFORMAT) & Main.strHtml_End
+            vOutput = FileListConstants.strHtml_Start & My.Application.Info.ProductName & FileListConstants.strHtml_Start_2 & Format(Now, FileListConstants.strFILEDATEFORMAT) & FileListConstants.strHtml_End
         Else
-            vOutput = My.Application.Info.ProductName & Main.strNEWLINE_HEADER & Format(Now, Main.strFILEDATEFORMAT) & Main.strNEWLINE
+            vOutput = My.Application.Info.ProductName & FileListConstants.strNEWLINE_HEADER & Format(Now, FileListConstants.strFILEDATEFORMAT) & FileListConstants.strNEWLINE
         End If
 
         'Sort array if path written once
@@ -60,37 +60,37 @@ Public Class frmFileList
                 'Write out file information according to what user wanted
                 If optOutputFileName.Checked Then
                     ' Names and paths are escaped for RTF in formatted output (see RtfText).
-                    vOutput = vOutput & Main.strHtml_Tab & RtfText(.Item(iFile).SubItems(2).Text, bFormatted)
+                    vOutput = vOutput & FileListConstants.strHtml_Tab & RtfText(.Item(iFile).SubItems(2).Text, bFormatted)
                 ElseIf optOutputFullPath.Checked Then
-                    vOutput = vOutput & Main.strHtml_Tab & RtfText(.Item(iFile).Text, bFormatted)
+                    vOutput = vOutput & FileListConstants.strHtml_Tab & RtfText(.Item(iFile).Text, bFormatted)
                 ElseIf optOutputPathOnce.Checked Then
                     ' vCurrDir starts empty, so the first file always gets a header unless its
                     ' directory text is empty.
                     If Not vCurrDir = .Item(iFile).SubItems(1).Text Then
-                        vOutput = vOutput & Main.strHtml_Path & RtfText(ControlHelper.OptimizePath(.Item(iFile).SubItems(1).Text), bFormatted)
+                        vOutput = vOutput & FileListConstants.strHtml_Path & RtfText(ControlHelper.OptimizePath(.Item(iFile).SubItems(1).Text), bFormatted)
                         vCurrDir = .Item(iFile).SubItems(1).Text
                     End If
-                    vOutput = vOutput & Main.strHtml_Path_2 & RtfText(.Item(iFile).SubItems(2).Text, bFormatted)
+                    vOutput = vOutput & FileListConstants.strHtml_Path_2 & RtfText(.Item(iFile).SubItems(2).Text, bFormatted)
                 End If
 
                 'Check if file details are wanted
                 If chkOutputCDate.CheckState = System.Windows.Forms.CheckState.Checked Or chkOutputMDate.CheckState = System.Windows.Forms.CheckState.Checked Or chkOutputSize.CheckState = System.Windows.Forms.CheckState.Checked Then
                     'Add file details to export
-                    vOutput = vOutput & Main.strHtml_Sub
+                    vOutput = vOutput & FileListConstants.strHtml_Sub
                     If chkOutputSize.CheckState = System.Windows.Forms.CheckState.Checked Then
                         ' colApply SubItems 3, 4 and 5 were copied from main list columns 7, 4 and
                         ' 5, so the titles are read from those same columns.
-                        vOutput &= AppState.MainForm.lstFiles.Columns.Item(7).Text & Main.strHtml_Sub_2 & .Item(iFile).SubItems(3).Text & Main.strHtml_Sub_Size
+                        vOutput &= AppState.MainForm.lstFiles.Columns.Item(7).Text & FileListConstants.strHtml_Sub_2 & .Item(iFile).SubItems(3).Text & FileListConstants.strHtml_Sub_Size
                     End If
                     If chkOutputCDate.CheckState = System.Windows.Forms.CheckState.Checked Then
-                        vOutput &= AppState.MainForm.lstFiles.Columns.Item(4).Text & Main.strHtml_Sub_2 & .Item(iFile).SubItems(4).Text & Main.strHtml_Sub_3
+                        vOutput &= AppState.MainForm.lstFiles.Columns.Item(4).Text & FileListConstants.strHtml_Sub_2 & .Item(iFile).SubItems(4).Text & FileListConstants.strHtml_Sub_3
                     End If
                     If chkOutputMDate.CheckState = System.Windows.Forms.CheckState.Checked Then
-                        vOutput &= AppState.MainForm.lstFiles.Columns.Item(5).Text & Main.strHtml_Sub_2 & .Item(iFile).SubItems(5).Text & Main.strHtml_Sub_3
+                        vOutput &= AppState.MainForm.lstFiles.Columns.Item(5).Text & FileListConstants.strHtml_Sub_2 & .Item(iFile).SubItems(5).Text & FileListConstants.strHtml_Sub_3
                     End If
                     ' Drops the last two characters left by the final detail suffix before closing
                     ' the group.
-                    vOutput = Microsoft.VisualBasic.Left(vOutput, vOutput.Length - 2) & Main.strHtml_Sub_4
+                    vOutput = Microsoft.VisualBasic.Left(vOutput, vOutput.Length - 2) & FileListConstants.strHtml_Sub_4
                 End If
 
             Next iFile
@@ -98,18 +98,18 @@ Public Class frmFileList
 
         'Close export
         If optFormatFormattedText.Checked Then
-            vOutput = vOutput & Main.strHtml_Close
+            vOutput = vOutput & FileListConstants.strHtml_Close
             My.Computer.Clipboard.SetText(vOutput, System.Windows.Forms.TextDataFormat.Rtf)
         Else
             ' Only the tab marker becomes a newline in plain text; the other markers are left as
             ' they are.
-            vOutput = vOutput.Replace(Main.strHtml_Tab, Main.strNEWLINE)
+            vOutput = vOutput.Replace(FileListConstants.strHtml_Tab, FileListConstants.strNEWLINE)
             My.Computer.Clipboard.SetText(vOutput)
         End If
 
         ' The dialog closes before the confirmation, so the message shows over the main window.
         Me.Close()
-        MsgBox(DialogHelper.GetText(Main.strLANGSECTION_MSGBOX, Main.MsgBoxCopy2Clipboard_Text, AppState.MainForm.tlsMain_lstApplyTo.Text), MsgBoxStyle.Information, DialogHelper.GetText(Main.strLANGSECTION_MSGBOX, Main.MsgBoxCopy2Clipboard_Title))
+        MsgBox(DialogHelper.GetText(FileListConstants.strLANGSECTION_MSGBOX, FileListConstants.MsgBoxCopy2Clipboard_Text, AppState.MainForm.tlsMain_lstApplyTo.Text), MsgBoxStyle.Information, DialogHelper.GetText(FileListConstants.strLANGSECTION_MSGBOX, FileListConstants.MsgBoxCopy2Clipboard_Title))
 
     End Sub
     ''' <summary>
@@ -155,21 +155,21 @@ Public Class frmFileList
         oCollection = lstElements.Items
         ' Order and check states must be saved here, before ExportFileInfos removes unchecked
         ' items from lstElements.
-        If Me.Tag.ToString = Main.strSECTION_MP3INFO Or Me.Tag.ToString = Main.strSECTION_EXIFINFO Then    'If user set MP3/Exif columns
+        If Me.Tag.ToString = FileListConstants.strSECTION_MP3INFO Or Me.Tag.ToString = FileListConstants.strSECTION_EXIFINFO Then    'If user set MP3/Exif columns
             vOptions = ""
             vAudioInfos = ""
             With oCollection
                 For i = 0 To .Count - 1
                     ' Element names are joined in list order. vAudioInfos gets one character per
                     ' item, and Activated reads it back one character at a time.
-                    vOptions = vOptions & .Item(i).Name & Main.strKEY_SEPARATOR
+                    vOptions = vOptions & .Item(i).Name & FileListConstants.strKEY_SEPARATOR
                     vAudioInfos = vAudioInfos & CheckStateConverter.ToCheckState(.Item(i).Checked)
                 Next i
                 ' Trimming one character assumes strKEY_SEPARATOR is a single character, the same
                 ' separator Split uses when reading it back.
                 If vOptions.Length > 0 Then vOptions = Microsoft.VisualBasic.Left(vOptions, vOptions.Length - 1)
-                PathTracker.SaveValue(Me.Tag.ToString, Main.MP3INFO_KEY_OPTORDER, vOptions, AppState.SettingsFile)
-                PathTracker.SaveValue(Me.Tag.ToString, Main.MP3INFO_KEY_OPTINFO, vAudioInfos, AppState.SettingsFile)
+                PathTracker.SaveValue(Me.Tag.ToString, FileListConstants.MP3INFO_KEY_OPTORDER, vOptions, AppState.SettingsFile)
+                PathTracker.SaveValue(Me.Tag.ToString, FileListConstants.MP3INFO_KEY_OPTINFO, vAudioInfos, AppState.SettingsFile)
             End With
         End If
         oCollection = Nothing
@@ -183,11 +183,11 @@ Public Class frmFileList
         Select Case Me.Tag.ToString
 
             'Treat list of files details
-            Case Main.strSECTION_FILELIST
+            Case FileListConstants.strSECTION_FILELIST
                 CopyFileInfosToClipboard()
 
             'Otherwise user selected File properties or EXIF section
-            Case Main.strSECTION_MP3INFO, Main.strSECTION_EXIFINFO
+            Case FileListConstants.strSECTION_MP3INFO, FileListConstants.strSECTION_EXIFINFO
                 ExportFileInfos()
 
         End Select
@@ -217,7 +217,7 @@ Public Class frmFileList
         Next iFile
 
         If oCollection.Count = 0 Then
-            MsgBox(DialogHelper.GetText(Main.strLANGSECTION_MSGBOX, Main.MsgBoxExportNoElement_Text, Main.MsgBoxExport2File_Param), MsgBoxStyle.Exclamation, DialogHelper.GetText(Main.strLANGSECTION_MSGBOX, Main.strMsgBoxExport2FileNoFilename_Title))
+            MsgBox(DialogHelper.GetText(FileListConstants.strLANGSECTION_MSGBOX, FileListConstants.MsgBoxExportNoElement_Text, FileListConstants.MsgBoxExport2File_Param), MsgBoxStyle.Exclamation, DialogHelper.GetText(FileListConstants.strLANGSECTION_MSGBOX, FileListConstants.strMsgBoxExport2FileNoFilename_Title))
             ' Reruns initialization so the list is reloaded from the language file and saved
             ' settings, restoring the removed items.
             bIsInit = True
@@ -231,12 +231,12 @@ Public Class frmFileList
             Next iFile
 
             'Get export file name
-            vFilePath = PathTracker.fstrGetProfileString(Me.Tag.ToString, Main.EXPORTTABLE_KEY_FILENAME, AppState.SettingsFile)
-            If vFilePath = "" Then vFilePath = Main.strEXPORT_FILENAME_TABLES & Main.strEXPORT_EXTENSION_TABLE
+            vFilePath = PathTracker.fstrGetProfileString(Me.Tag.ToString, FileListConstants.EXPORTTABLE_KEY_FILENAME, AppState.SettingsFile)
+            If vFilePath = "" Then vFilePath = FileListConstants.strEXPORT_FILENAME_TABLES & FileListConstants.strEXPORT_EXTENSION_TABLE
 
             'Asking file name
             With AppState.MainForm.dlgSave
-                .Filter = Main.strDIALOGEXPORTFILTER
+                .Filter = FileListConstants.strDIALOGEXPORTFILTER
                 .FileName = vFilePath
                 If .ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                     vFilePath = .FileName
@@ -245,7 +245,7 @@ Public Class frmFileList
                 End If
             End With
             If vFilePath = "" Then 'Cancelling if user pressed Cancel
-                MsgBox(DialogHelper.GetText(Main.strLANGSECTION_MSGBOX, Main.strMsgBoxExport2FileNoFilename_Text, Main.MsgBoxExport2File_Param), MsgBoxStyle.Exclamation, DialogHelper.GetText(Main.strLANGSECTION_MSGBOX, Main.strMsgBoxExport2FileNoFilename_Title))
+                MsgBox(DialogHelper.GetText(FileListConstants.strLANGSECTION_MSGBOX, FileListConstants.strMsgBoxExport2FileNoFilename_Text, FileListConstants.MsgBoxExport2File_Param), MsgBoxStyle.Exclamation, DialogHelper.GetText(FileListConstants.strLANGSECTION_MSGBOX, FileListConstants.strMsgBoxExport2FileNoFilename_Title))
                 bIsInit = True
                 frmFileList_Activated(Me, New System.EventArgs())
             Else
@@ -259,24 +259,24 @@ Public Class frmFileList
                 For iFile = 0 To colApply.Count - 1
 
                     'Updating status bar
-                    AppState.MainForm.stbMain.Items(Main.MAINFORM_STATUSBAR_S4).Text = ControlHelper.FormatText(AppState.ColumnTitles(6), (iFile + 1).ToString, CStr(colApply.Count))
+                    AppState.MainForm.stbMain.Items(FileListConstants.MAINFORM_STATUSBAR_S4).Text = ControlHelper.FormatText(AppState.ColumnTitles(6), (iFile + 1).ToString, CStr(colApply.Count))
                     AppState.MainForm.Refresh()
                     ' Lets the main window repaint between files during a long export.
                     System.Windows.Forms.Application.DoEvents()
 
                     'Grabing MP3 details information
-                    If Me.Tag.ToString = Main.strSECTION_MP3INFO Then
+                    If Me.Tag.ToString = FileListConstants.strSECTION_MP3INFO Then
                         m = New clsMP3Infos()
                         m.FilePath = colApply.Item(iFile).Text
                         res = m.getFileInfos()
                         For j = 0 To oCollection.Count - 1
                             vValue = ""
                             Select Case oCollection.Item(j).Name
-                                Case Main.strSORTKEY_FILEDIRECTORY
+                                Case FileListConstants.strSORTKEY_FILEDIRECTORY
                                     vValue = colApply.Item(iFile).SubItems(1).Text
-                                Case Main.strSORTKEY_FILEFILENAME
+                                Case FileListConstants.strSORTKEY_FILEFILENAME
                                     vValue = colApply.Item(iFile).SubItems(2).Text
-                                Case Main.strSORTKEY_FILEFULLPATH
+                                Case FileListConstants.strSORTKEY_FILEFULLPATH
                                     vValue = colApply.Item(iFile).Text
                                 Case Else
                                     Try
@@ -295,7 +295,7 @@ Public Class frmFileList
                         m = Nothing
 
                     'Otherwise treating EXIF details grabbing
-                    ElseIf Me.Tag.ToString = Main.strSECTION_EXIFINFO Then
+                    ElseIf Me.Tag.ToString = FileListConstants.strSECTION_EXIFINFO Then
 
                         'Loading EXIF information
                         oExif = New clsEXIF(colApply.Item(iFile).Text)
@@ -307,11 +307,11 @@ Public Class frmFileList
                             For j = 0 To oCollection.Count - 1
                                 vValue = ""
                                 Select Case oCollection.Item(j).Name
-                                    Case Main.strSORTKEY_FILEDIRECTORY
+                                    Case FileListConstants.strSORTKEY_FILEDIRECTORY
                                         vValue = colApply.Item(iFile).SubItems(1).Text
-                                    Case Main.strSORTKEY_FILEFILENAME
+                                    Case FileListConstants.strSORTKEY_FILEFILENAME
                                         vValue = colApply.Item(iFile).SubItems(2).Text
-                                    Case Main.strSORTKEY_FILEFULLPATH
+                                    Case FileListConstants.strSORTKEY_FILEFULLPATH
                                         vValue = colApply.Item(iFile).Text
                                     Case Else
                                         Try
@@ -339,7 +339,7 @@ Public Class frmFileList
                 oCollection = Nothing
 
                 'Saving settings
-                PathTracker.SaveValue(Me.Tag.ToString, Main.EXPORTTABLE_KEY_FILENAME, vFilePath, AppState.SettingsFile)
+                PathTracker.SaveValue(Me.Tag.ToString, FileListConstants.EXPORTTABLE_KEY_FILENAME, vFilePath, AppState.SettingsFile)
 
                 'Updating UI
                 AppState.MainForm.refreshPreview()
@@ -393,50 +393,50 @@ Public Class frmFileList
                     ' An entry has the form key, separator, caption; the key becomes the item Name
                     ' used for ordering and lookup. An entry without the separator makes Left get
                     ' a negative length.
-                    oItem = oCollection.Add(Microsoft.VisualBasic.Left(vData, InStr(vData, Main.strKEY_SEPARATOR) - 1), Microsoft.VisualBasic.Mid(vData, InStr(vData, Main.strKEY_SEPARATOR) + 1), "")
+                    oItem = oCollection.Add(Microsoft.VisualBasic.Left(vData, InStr(vData, FileListConstants.strKEY_SEPARATOR) - 1), Microsoft.VisualBasic.Mid(vData, InStr(vData, FileListConstants.strKEY_SEPARATOR) + 1), "")
                 End If
                 vIndex = vIndex + 1
             Loop While Not vData = ""
 
             'Set user preferences
             Select Case Me.Tag.ToString
-                Case Main.strSECTION_FILELIST
+                Case FileListConstants.strSECTION_FILELIST
 
                     'Setting help file
-                    strHelpTopic = AppState.HelpPrefix & Main.strHELP_EXPORTFILEINFOS
+                    strHelpTopic = AppState.HelpPrefix & FileListConstants.strHELP_EXPORTFILEINFOS
 
                     'Initializing UI
                     ControlHelper.enableControlsInFrame(True, fraFileList)
 
-                Case Main.strSECTION_MP3INFO
+                Case FileListConstants.strSECTION_MP3INFO
 
                     'Setting help file
-                    strHelpTopic = AppState.HelpPrefix & Main.strHELP_MP3INFOS
+                    strHelpTopic = AppState.HelpPrefix & FileListConstants.strHELP_MP3INFOS
 
                     'Initializing UI
                     ControlHelper.enableControlsInFrame(True, fraFileInfos)
                     ' Unlike the loop above, gaps are skipped here; up to 200 keys are tried.
                     For vIndex = 1 To 200
-                        vFldKey = Main.MP3INFO_KEY & vIndex.ToString
+                        vFldKey = FileListConstants.MP3INFO_KEY & vIndex.ToString
                         vData = DialogHelper.GetText(My.Resources.KEYNAME_FIELD, vFldKey)
                         If vData <> "" Then
-                            oItem = oCollection.Add(Microsoft.VisualBasic.Left(vData, InStr(vData, Main.strKEY_SEPARATOR) - 1), Microsoft.VisualBasic.Mid(vData, InStr(vData, Main.strKEY_SEPARATOR) + 1), "")
+                            oItem = oCollection.Add(Microsoft.VisualBasic.Left(vData, InStr(vData, FileListConstants.strKEY_SEPARATOR) - 1), Microsoft.VisualBasic.Mid(vData, InStr(vData, FileListConstants.strKEY_SEPARATOR) + 1), "")
                         End If
                     Next vIndex
 
                     'Setting Exif help file
-                Case Main.strSECTION_EXIFINFO
+                Case FileListConstants.strSECTION_EXIFINFO
 
                     'Setting help file
-                    strHelpTopic = AppState.HelpPrefix & Main.strHELP_EXIFINFOS
+                    strHelpTopic = AppState.HelpPrefix & FileListConstants.strHELP_EXIFINFOS
 
                     'Initializing UI
                     ControlHelper.enableControlsInFrame(True, fraFileInfos)
                     For vIndex = 1 To 200
-                        vFldKey = Main.EXIFINFO_KEY & vIndex.ToString
+                        vFldKey = FileListConstants.EXIFINFO_KEY & vIndex.ToString
                         vData = DialogHelper.GetText(My.Resources.KEYNAME_FIELD, vFldKey)
                         If vData <> "" Then
-                            oItem = oCollection.Add(Microsoft.VisualBasic.Left(vData, InStr(vData, Main.strKEY_SEPARATOR) - 1), Microsoft.VisualBasic.Mid(vData, InStr(vData, Main.strKEY_SEPARATOR) + 1), "")
+                            oItem = oCollection.Add(Microsoft.VisualBasic.Left(vData, InStr(vData, FileListConstants.strKEY_SEPARATOR) - 1), Microsoft.VisualBasic.Mid(vData, InStr(vData, FileListConstants.strKEY_SEPARATOR) + 1), "")
                         End If
                     Next vIndex
             End Select
@@ -445,16 +445,16 @@ Public Class frmFileList
             ControlHelper.LoadDialogState(Me, Me.Tag.ToString, 1)
 
             'Retrieving MP3/Exif columns order if needed
-            If Me.Tag.ToString = Main.strSECTION_MP3INFO Or Me.Tag.ToString = Main.strSECTION_EXIFINFO Then
-                vData = PathTracker.fstrGetProfileString(Me.Tag.ToString, Main.MP3INFO_KEY_OPTORDER, AppState.SettingsFile)
-                vArrSettings = Microsoft.VisualBasic.Split(vData, Main.strKEY_SEPARATOR)
+            If Me.Tag.ToString = FileListConstants.strSECTION_MP3INFO Or Me.Tag.ToString = FileListConstants.strSECTION_EXIFINFO Then
+                vData = PathTracker.fstrGetProfileString(Me.Tag.ToString, FileListConstants.MP3INFO_KEY_OPTORDER, AppState.SettingsFile)
+                vArrSettings = Microsoft.VisualBasic.Split(vData, FileListConstants.strKEY_SEPARATOR)
                 For vIndex = 0 To UBound(vArrSettings)
                     ' A saved name that no longer matches an item is ignored; each found item
                     ' moves to its saved position.
                     Try : ListViewHelper.MoveItem(lstElements, lstElements.Items.Item(vArrSettings(vIndex)), vIndex)
                     Catch ex As System.Exception : End Try
                 Next vIndex
-                vData = PathTracker.fstrGetProfileString(Me.Tag.ToString, Main.MP3INFO_KEY_OPTINFO, AppState.SettingsFile)
+                vData = PathTracker.fstrGetProfileString(Me.Tag.ToString, FileListConstants.MP3INFO_KEY_OPTINFO, AppState.SettingsFile)
                 For vIndex = 1 To vData.Length
                     ' Characters beyond the number of items are ignored, and items beyond the
                     ' saved string keep their default check state.
@@ -505,7 +505,7 @@ Public Class frmFileList
     Private Sub frmFileList_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         ' Makes the first Activated event run the full setup.
         bIsInit = True
-        ControlHelper.FillComboBox(cmbSeparator, Main.strSEPARATOR_LISTARRAY, 1)
+        ControlHelper.FillComboBox(cmbSeparator, FileListConstants.strSEPARATOR_LISTARRAY, 1)
     End Sub
 
     Private Sub lstElements_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lstElements.Click

@@ -4,7 +4,7 @@ Namespace Global.App
     ''' frmFileList's constants: its three section Tags, the pieces of the RTF clipboard text, and
     ''' the language and INI keys of its lists and messages.
     ''' </summary>
-    Friend Module Main
+    Friend Module FileListConstants
         ''' <summary>The Tags frmMain gives frmFileList for the file, MP3 and EXIF lists.</summary>
         Friend ReadOnly strSECTION_FILELIST As String = StringTable.GetString(5878)
         Friend ReadOnly strSECTION_MP3INFO As String = StringTable.GetString(5744)
