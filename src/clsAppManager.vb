@@ -83,7 +83,7 @@ Public NotInheritable Class clsAppManager
         ' -----------------------------------------------------------------------------------------
 
         'initializing registration info
-        AppState.InsertText = PathTracker.fstrGetProfileString("Registration", "Serial", AppState.SettingsFile)
+        AppState.InsertText = IniFile.fstrGetProfileString("Registration", "Serial", AppState.SettingsFile)
 
         ' A blank or whitespace-only serial falls back to an all-digit placeholder. Any other
         ' serial is lower-cased before the letter scan below.
@@ -141,7 +141,7 @@ Public NotInheritable Class clsAppManager
         Do
             k = k + 1
             tmpKeyName = StringTable.GetString(2094) + k.ToString
-            tmpUserFormat = PathTracker.fstrGetProfileString(StringTable.GetString(2075), tmpKeyName, AppState.SettingsFile)
+            tmpUserFormat = IniFile.fstrGetProfileString(StringTable.GetString(2075), tmpKeyName, AppState.SettingsFile)
             If (tmpUserFormat <> "") Then
                 CollectionBuilder.AddItem(AppState.DateTimeFormats(4), tmpUserFormat, tmpUserFormat)
             End If

@@ -132,8 +132,8 @@ Public NotInheritable Class frmAssistant
     End Sub
 
     Private Sub frmAssistant_FormClosing(ByVal eventsender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        PathTracker.SaveValue(StringTable.GetString(885), StringTable.GetString(904), Me.Left.ToString(), AppState.SettingsFile)
-        PathTracker.SaveValue(StringTable.GetString(885), StringTable.GetString(913), Me.Top.ToString(), AppState.SettingsFile)
+        IniFile.SaveValue(StringTable.GetString(885), StringTable.GetString(904), Me.Left.ToString(), AppState.SettingsFile)
+        IniFile.SaveValue(StringTable.GetString(885), StringTable.GetString(913), Me.Top.ToString(), AppState.SettingsFile)
     End Sub
 
     ''' <summary>
@@ -147,12 +147,12 @@ Public NotInheritable Class frmAssistant
 
     Private Sub frmAssistant_Load(ByVal eventsender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         ' set the assistent's position
-        Dim intLeft As Integer = CInt(PathTracker.ReadIntKey(StringTable.GetString(885), StringTable.GetString(904), AppState.SettingsFile))
+        Dim intLeft As Integer = CInt(IniFile.ReadIntKey(StringTable.GetString(885), StringTable.GetString(904), AppState.SettingsFile))
         ' The saved position is kept only if at least 30 pixels of the window stay on the primary
         ' screen; otherwise it falls back to 0. For example, with a width of 400 on a
         ' 1920-pixel-wide screen, left values from -370 to 1889 are kept.
         Me.Left = CInt(IIf(intLeft >= 30 - Me.Width And intLeft < Screen.PrimaryScreen.Bounds.Width - 30, intLeft, 0))
-        Dim intTop As Integer = CInt(PathTracker.ReadIntKey(StringTable.GetString(885), StringTable.GetString(913), AppState.SettingsFile))
+        Dim intTop As Integer = CInt(IniFile.ReadIntKey(StringTable.GetString(885), StringTable.GetString(913), AppState.SettingsFile))
         Me.Top = CInt(IIf(intTop >= 30 - Me.Height And intTop < Screen.PrimaryScreen.Bounds.Height - 30, intTop, 0))
 
         ' translate the screen and the tooltips

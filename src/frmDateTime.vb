@@ -79,11 +79,11 @@ Public NotInheritable Class frmDateTime
         ' with an empty value. With 3 operations, entries 1 to 3 get the list items and entry 4
         ' gets "". With 0 operations, only entry 1 is written.
         For intLoopCounter = 1 To AppState.DateTimeFormats(4).Count
-            PathTracker.SaveValue(StringTable.GetString(2075), StringTable.GetString(2094) & intLoopCounter.ToString(), AppState.DateTimeFormats(4).Item(intLoopCounter).ToString, AppState.SettingsFile)
+            IniFile.SaveValue(StringTable.GetString(2075), StringTable.GetString(2094) & intLoopCounter.ToString(), AppState.DateTimeFormats(4).Item(intLoopCounter).ToString, AppState.SettingsFile)
         Next intLoopCounter
 
         'call setting functions
-        PathTracker.SaveValue(StringTable.GetString(2075), StringTable.GetString(2094) & intLoopCounter.ToString(), "", AppState.SettingsFile)
+        IniFile.SaveValue(StringTable.GetString(2075), StringTable.GetString(2094) & intLoopCounter.ToString(), "", AppState.SettingsFile)
 
         ' intStampPosition is 1 for prefix and 2 for suffix. It stays 0 if neither option is checked.
         If optPrefix.Checked Then

@@ -168,8 +168,8 @@ Public Class frmFileList
                 ' Trimming one character assumes strKEY_SEPARATOR is a single character, the same
                 ' separator Split uses when reading it back.
                 If vOptions.Length > 0 Then vOptions = Microsoft.VisualBasic.Left(vOptions, vOptions.Length - 1)
-                PathTracker.SaveValue(Me.Tag.ToString, FileListConstants.MP3INFO_KEY_OPTORDER, vOptions, AppState.SettingsFile)
-                PathTracker.SaveValue(Me.Tag.ToString, FileListConstants.MP3INFO_KEY_OPTINFO, vAudioInfos, AppState.SettingsFile)
+                IniFile.SaveValue(Me.Tag.ToString, FileListConstants.MP3INFO_KEY_OPTORDER, vOptions, AppState.SettingsFile)
+                IniFile.SaveValue(Me.Tag.ToString, FileListConstants.MP3INFO_KEY_OPTINFO, vAudioInfos, AppState.SettingsFile)
             End With
         End If
         oCollection = Nothing
@@ -231,7 +231,7 @@ Public Class frmFileList
             Next iFile
 
             'Get export file name
-            vFilePath = PathTracker.fstrGetProfileString(Me.Tag.ToString, FileListConstants.EXPORTTABLE_KEY_FILENAME, AppState.SettingsFile)
+            vFilePath = IniFile.fstrGetProfileString(Me.Tag.ToString, FileListConstants.EXPORTTABLE_KEY_FILENAME, AppState.SettingsFile)
             If vFilePath = "" Then vFilePath = FileListConstants.strEXPORT_FILENAME_TABLES & FileListConstants.strEXPORT_EXTENSION_TABLE
 
             'Asking file name
@@ -339,7 +339,7 @@ Public Class frmFileList
                 oCollection = Nothing
 
                 'Saving settings
-                PathTracker.SaveValue(Me.Tag.ToString, FileListConstants.EXPORTTABLE_KEY_FILENAME, vFilePath, AppState.SettingsFile)
+                IniFile.SaveValue(Me.Tag.ToString, FileListConstants.EXPORTTABLE_KEY_FILENAME, vFilePath, AppState.SettingsFile)
 
                 'Updating UI
                 AppState.MainForm.refreshPreview()
@@ -446,7 +446,7 @@ Public Class frmFileList
 
             'Retrieving MP3/Exif columns order if needed
             If Me.Tag.ToString = FileListConstants.strSECTION_MP3INFO Or Me.Tag.ToString = FileListConstants.strSECTION_EXIFINFO Then
-                vData = PathTracker.fstrGetProfileString(Me.Tag.ToString, FileListConstants.MP3INFO_KEY_OPTORDER, AppState.SettingsFile)
+                vData = IniFile.fstrGetProfileString(Me.Tag.ToString, FileListConstants.MP3INFO_KEY_OPTORDER, AppState.SettingsFile)
                 vArrSettings = Microsoft.VisualBasic.Split(vData, FileListConstants.strKEY_SEPARATOR)
                 For vIndex = 0 To UBound(vArrSettings)
                     ' A saved name that no longer matches an item is ignored; each found item
@@ -454,7 +454,7 @@ Public Class frmFileList
                     Try : ListViewHelper.MoveItem(lstElements, lstElements.Items.Item(vArrSettings(vIndex)), vIndex)
                     Catch ex As System.Exception : End Try
                 Next vIndex
-                vData = PathTracker.fstrGetProfileString(Me.Tag.ToString, FileListConstants.MP3INFO_KEY_OPTINFO, AppState.SettingsFile)
+                vData = IniFile.fstrGetProfileString(Me.Tag.ToString, FileListConstants.MP3INFO_KEY_OPTINFO, AppState.SettingsFile)
                 For vIndex = 1 To vData.Length
                     ' Characters beyond the number of items are ignored, and items beyond the
                     ' saved string keep their default check state.

@@ -49,7 +49,7 @@ Public NotInheritable Class frmInfo
 
                     MsgBox(DialogHelper.GetText("", ""), vbInformation)
                     ' The stored code lets cmdLicSV refill the box later in FREE_LICENCE mode.
-                    PathTracker.SaveValue("Registration", "Licence", strLicense, AppState.SettingsFile)
+                    IniFile.SaveValue("Registration", "Licence", strLicense, AppState.SettingsFile)
 
                     cmdCancel_Click(Nothing, Nothing)
                     ' Re-running Activated refreshes the title, labels and panels for the new
@@ -90,7 +90,7 @@ Public NotInheritable Class frmInfo
         Me.panInfo.Visible = False
         Me.panLicense.Visible = True
         If SessionState.Mode = SessionState.SessionMode.FREE_LICENCE Then
-            Me.txtLicenseString.Text = "" & PathTracker.fstrGetProfileString("Registration", "Licence", AppState.SettingsFile) & ""
+            Me.txtLicenseString.Text = "" & IniFile.fstrGetProfileString("Registration", "Licence", AppState.SettingsFile) & ""
         ElseIf (SessionState.Mode = SessionState.SessionMode.EVALUATION_LICENCE) And (SessionState.ProcessedCount = 25) Then
             MsgBox(DialogHelper.GetText("", ""), vbInformation, DialogHelper.GetText("", ""))
             Me.txtLicenseString.Text = "PASTE LICENCE INTO HERE"

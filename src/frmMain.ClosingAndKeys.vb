@@ -31,15 +31,15 @@ Partial Public NotInheritable Class frmMain
             'save dialog font settings
             strSection = StringTable.GetString(3309)
             strKey = StringTable.GetString(21292)
-            Call PathTracker.SaveValue(strSection, strKey, AppState.DialogFontName, AppState.SettingsFile)
+            Call IniFile.SaveValue(strSection, strKey, AppState.DialogFontName, AppState.SettingsFile)
             strSection = StringTable.GetString(3309)
             strKey = StringTable.GetString(21309)
             strValue = AppState.DialogFontSize.ToString
-            Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
+            Call IniFile.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
             strSection = StringTable.GetString(3309)
             strKey = StringTable.GetString(21326)
             strValue = AppState.DialogFontStyle.ToString
-            Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
+            Call IniFile.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
 
             'Save state of mainwindow
             strSection = StringTable.GetString(3309)
@@ -47,7 +47,7 @@ Partial Public NotInheritable Class frmMain
             ' CStr on the enum writes its number (0 normal, 1 minimized, 2 maximized), not its
             ' name.
             strValue = CStr(Me.WindowState)
-            Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
+            Call IniFile.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
             ' Position and size are stored only in the normal state, because when minimized or
             ' maximized these properties do not describe the restored window. The last normal
             ' bounds already in the file stay as they are.
@@ -55,19 +55,19 @@ Partial Public NotInheritable Class frmMain
                 strSection = StringTable.GetString(3309)
                 strKey = StringTable.GetString(21350)
                 strValue = CStr(Me.Left)
-                Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
+                Call IniFile.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
                 strSection = StringTable.GetString(3309)
                 strKey = StringTable.GetString(21353)
                 strValue = CStr(Me.Top)
-                Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
+                Call IniFile.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
                 strSection = StringTable.GetString(3309)
                 strKey = StringTable.GetString(21356)
                 strValue = CStr(Me.Width)
-                Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
+                Call IniFile.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
                 strSection = StringTable.GetString(3309)
                 strKey = StringTable.GetString(21359)
                 strValue = CStr(Me.Height)
-                Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
+                Call IniFile.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
             End If
 
             'save width of columns
@@ -79,7 +79,7 @@ Partial Public NotInheritable Class frmMain
                 ' throws.
                 lngColumnWidth = lstFiles.Columns.Item(lngCounter - 1).Width
                 strValue = lngColumnWidth.ToString
-                Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
+                Call IniFile.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
             Next
 
             'shown file-details
@@ -87,28 +87,28 @@ Partial Public NotInheritable Class frmMain
                 strSection = StringTable.GetString(12017)
                 strKey = StringTable.GetString(21369)
                 strValue = StringTable.GetString(21394)
-                Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
+                Call IniFile.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
 
                 'shown file-details with icons
             ElseIf mnuViewDetailsIcons.Checked = True Then
                 strSection = StringTable.GetString(12017)
                 strKey = StringTable.GetString(21369)
                 strValue = StringTable.GetString(21409)
-                Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
+                Call IniFile.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
 
                 'shown icons
             ElseIf mnuViewIcons.Checked = True Then
                 strSection = StringTable.GetString(12017)
                 strKey = StringTable.GetString(21369)
                 strValue = StringTable.GetString(21434)
-                Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
+                Call IniFile.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
             End If
 
             'save view of gridlines
             strSection = StringTable.GetString(12017)
             strKey = StringTable.GetString(21445)
             strValue = CheckStateConverter.ToCheckState(mnuGridLines.Checked).ToString
-            Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
+            Call IniFile.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
 
             ' When this question is not asked, 0 matches neither vbCancel (2) nor vbYes (6).
             ' Closing then goes on without stopping the recording.
@@ -131,7 +131,7 @@ Partial Public NotInheritable Class frmMain
                 ' Leaving here skips every setting below; the window and column values above
                 ' were already passed to SaveValue, so they are flushed now.
                 e.Cancel = True
-                Call PathTracker.Flush(AppState.SettingsFile)
+                Call IniFile.Flush(AppState.SettingsFile)
             End If
             If e.Cancel = True Then
                 Exit Sub
@@ -158,7 +158,7 @@ Partial Public NotInheritable Class frmMain
             'Cancel exit?
             If lngCounter = vbCancel Then
                 e.Cancel = True
-                Call PathTracker.Flush(AppState.SettingsFile)
+                Call IniFile.Flush(AppState.SettingsFile)
             End If
             If e.Cancel = True Then
                 Exit Sub
@@ -174,26 +174,26 @@ Partial Public NotInheritable Class frmMain
             strSection = StringTable.GetString(12017)
             strKey = StringTable.GetString(21556)
             strValue = CStr(CheckStateConverter.ToCheckState(mnuShowSplash.Checked))
-            Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
+            Call IniFile.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
 
             'View of Main Toolbar
             strSection = StringTable.GetString(12017)
             strKey = StringTable.GetString(17712)
             strValue = CStr(CheckStateConverter.ToCheckState(mnuShowTLSMain.Checked))
-            Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
+            Call IniFile.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
 
             'view of Script Recording Toolbar
             strSection = StringTable.GetString(12017)
             strKey = StringTable.GetString(21569)
             strValue = CheckStateConverter.ToCheckState(mnuShowTLSScript.Checked).ToString
-            Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
+            Call IniFile.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
 
             'Ansichtsgroesse der Liste sichern
             strSection = StringTable.GetString(12017)
             strKey = StringTable.GetString(21594)
             ' IIf always evaluates both GetString calls, whichever one it returns.
             strValue = IIf(mnuShowLargeIcons.Checked, StringTable.GetString(21625), StringTable.GetString(21630)).ToString
-            Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
+            Call IniFile.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
 
             'Button "File Selection"
             strSection = StringTable.GetString(12017)
@@ -201,19 +201,19 @@ Partial Public NotInheritable Class frmMain
             ' Tag must be set on each of these three buttons, because ToString on Nothing
             ' throws and the save stops here.
             strValue = tlsMain_OpenFile.Tag.ToString
-            Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
+            Call IniFile.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
 
             'Button "Delete Form List"
             strSection = StringTable.GetString(12017)
             strKey = StringTable.GetString(17915)
             strValue = tlsMain_DelList.Tag.ToString
-            Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
+            Call IniFile.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
 
             'Button "Take Changes"
             strSection = StringTable.GetString(12017)
             strKey = StringTable.GetString(18222)
             strValue = tlsMain_TakeChanges.Tag.ToString
-            Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
+            Call IniFile.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
 
             'current setting for column-listing
             For lngCounter = 0 To mnuViewSorting.DropDownItems.Count - 1
@@ -221,7 +221,7 @@ Partial Public NotInheritable Class frmMain
                     strSection = StringTable.GetString(12017)
                     strKey = StringTable.GetString(21635)
                     strValue = lngCounter.ToString
-                    Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
+                    Call IniFile.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
                 End If
             Next
 
@@ -230,56 +230,56 @@ Partial Public NotInheritable Class frmMain
                 strSection = StringTable.GetString(885)
                 strKey = StringTable.GetString(21664)
                 strValue = StringTable.GetString(220)
-                Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
+                Call IniFile.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
                 strSection = StringTable.GetString(885)
                 strKey = StringTable.GetString(904)
                 strValue = AppState.AssistantForm.Left.ToString
-                Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
+                Call IniFile.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
                 strSection = StringTable.GetString(885)
                 strKey = StringTable.GetString(913)
                 strValue = AppState.AssistantForm.Top.ToString
-                Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
+                Call IniFile.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
             Else
                 strSection = StringTable.GetString(885)
                 strKey = StringTable.GetString(21664)
                 strValue = StringTable.GetString(21679)
-                Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
+                Call IniFile.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
             End If
 
             'save dialog colour settings
             strSection = StringTable.GetString(21682)
             strKey = StringTable.GetString(21697)
             strValue = AppState.DialogBackColor.ToString
-            Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
+            Call IniFile.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
             strSection = StringTable.GetString(21682)
             strKey = StringTable.GetString(21716)
             strValue = AppState.DialogForeColor.ToString
-            Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
+            Call IniFile.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
 
             'save expert mode setting
             strSection = StringTable.GetString(12017)
             strKey = StringTable.GetString(21735)
             strValue = IIf(AppState.ExpertMode, StringTable.GetString(220), StringTable.GetString(21756)).ToString
-            Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
+            Call IniFile.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
 
             'save EXIF dates and target check settings
             strSection = StringTable.GetString(12017)
             strKey = StringTable.GetString(21761)
             strValue = CheckStateConverter.ToCheckState(AppState.LoadExifDates).ToString
-            Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
+            Call IniFile.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
             strSection = StringTable.GetString(12017)
             strKey = StringTable.GetString(21788)
             strValue = CheckStateConverter.ToCheckState(AppState.CheckTargetExists).ToString
-            Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
+            Call IniFile.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
 
             'save ShowHiddenFiles setting
             strSection = StringTable.GetString(7429)
             strKey = StringTable.GetString(21817)
             strValue = CheckStateConverter.ToCheckState(AppState.ShowHiddenFiles).ToString
-            Call PathTracker.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
+            Call IniFile.SaveValue(strSection, strKey, strValue, AppState.SettingsFile)
 
             'save current status
-            Call PathTracker.Flush(AppState.SettingsFile)
+            Call IniFile.Flush(AppState.SettingsFile)
 
         End If
 

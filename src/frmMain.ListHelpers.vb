@@ -77,7 +77,7 @@ Partial Public Class frmMain
                     .Text = strTMP
                     .Checked = False
                     ' The size whose index matches the stored default is applied at once.
-                    If i = PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(20957), AppState.SettingsFile) Then SetIconSize(Me.mnuViewIconSizeMain.DropDownItems.Item(k - 1), New EventArgs)
+                    If i = IniFile.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(20957), AppState.SettingsFile) Then SetIconSize(Me.mnuViewIconSizeMain.DropDownItems.Item(k - 1), New EventArgs)
                 End With
 
                 k += 1

@@ -40,16 +40,16 @@ Partial Public NotInheritable Class frmMain
         Dim strSection As String = StringTable.GetString(3309)
         Dim strKey As String = StringTable.GetString(21292)
 
-        AppState.DialogFontName = PathTracker.fstrGetProfileString(strSection, strKey, AppState.SettingsFile)
+        AppState.DialogFontName = IniFile.fstrGetProfileString(strSection, strKey, AppState.SettingsFile)
         If AppState.DialogFontName = "" Then AppState.DialogFontName = StringTable.GetString(182)
         strSection = StringTable.GetString(3309)
         strKey = StringTable.GetString(21309)
-        AppState.DialogFontSize = PathTracker.ReadIntKey(strSection, strKey, AppState.SettingsFile)
+        AppState.DialogFontSize = IniFile.ReadIntKey(strSection, strKey, AppState.SettingsFile)
         ' Here -1 means nothing is stored, and the default replaces it.
         If AppState.DialogFontSize = -1 Then AppState.DialogFontSize = 9
         strSection = StringTable.GetString(3309)
         strKey = StringTable.GetString(21326)
-        AppState.DialogFontStyle = PathTracker.ReadIntKey(strSection, strKey, AppState.SettingsFile)
+        AppState.DialogFontStyle = IniFile.ReadIntKey(strSection, strKey, AppState.SettingsFile)
         If AppState.DialogFontStyle = -1 Then AppState.DialogFontStyle = 0
 
         'Clear all files from lists:
@@ -58,7 +58,7 @@ Partial Public NotInheritable Class frmMain
         'Get Last Window State
         strSection = StringTable.GetString(3309)
         strKey = StringTable.GetString(21345)
-        FormState = PathTracker.ReadIntKey(strSection, strKey, AppState.SettingsFile) 'Normal or maximized?
+        FormState = IniFile.ReadIntKey(strSection, strKey, AppState.SettingsFile) 'Normal or maximized?
         ' Only Normal (0) and Maximized (2) are applied. A stored Minimized or any other value
         ' keeps the default window state.
         If FormState = 0 Or FormState = 2 Then
@@ -72,20 +72,20 @@ Partial Public NotInheritable Class frmMain
             'Set the size of the form to whatever it was last time
             strSection = StringTable.GetString(3309)
             strKey = StringTable.GetString(21356)
-            intSize = PathTracker.ReadIntKey(strSection, strKey, AppState.SettingsFile)
+            intSize = IniFile.ReadIntKey(strSection, strKey, AppState.SettingsFile)
             ' A stored width is used only if it exceeds the minimum width and fits the primary
             ' working area. Otherwise the designer size stays.
             If intSize > Me.MinimumSize.Width And intSize <= Screen.PrimaryScreen.WorkingArea.Width Then Me.Width = intSize
 
             strSection = StringTable.GetString(3309)
             strKey = StringTable.GetString(21359)
-            intSize = PathTracker.ReadIntKey(strSection, strKey, AppState.SettingsFile)
+            intSize = IniFile.ReadIntKey(strSection, strKey, AppState.SettingsFile)
             If intSize > Me.MinimumSize.Height And intSize <= Screen.PrimaryScreen.WorkingArea.Height Then Me.Height = intSize
 
             'And set location to whatever it was last time
             strSection = StringTable.GetString(3309)
             strKey = StringTable.GetString(21350)
-            intSize = PathTracker.ReadIntKey(strSection, strKey, AppState.SettingsFile)
+            intSize = IniFile.ReadIntKey(strSection, strKey, AppState.SettingsFile)
             ' The position is restored only if at least 20 pixels of the window stay on the
             ' primary working area. This check reads Me.Width and Me.Height, so the size must be
             ' restored first. For example, with a width of 800 and a working area 1920 wide, a
@@ -95,7 +95,7 @@ Partial Public NotInheritable Class frmMain
 
             strSection = StringTable.GetString(3309)
             strKey = StringTable.GetString(21353)
-            intSize = PathTracker.ReadIntKey(strSection, strKey, AppState.SettingsFile)
+            intSize = IniFile.ReadIntKey(strSection, strKey, AppState.SettingsFile)
             Me.Top = IIf(intSize >= 20 - Me.Height And intSize <> -1 And intSize < Screen.PrimaryScreen.WorkingArea.Height - 20, intSize, 0)
 
         End If
@@ -108,7 +108,7 @@ Partial Public NotInheritable Class frmMain
             strSection = StringTable.GetString(3309)
             strKey = StringTable.GetString(21362) & Ctr.ToString
 
-            i = PathTracker.ReadIntKey(strSection, strKey, AppState.SettingsFile)
+            i = IniFile.ReadIntKey(strSection, strKey, AppState.SettingsFile)
 
             If i >= 0 And i <= Me.Width Then
                 Me.lstFiles.Columns(Ctr - 1).Width = i
@@ -172,13 +172,13 @@ Partial Public NotInheritable Class frmMain
         ChangedNameCount = 0
         _listIndex = 2
 
-        mnuShowTLSMain.Checked = CheckStateConverter.ToBoolean(PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(17712), AppState.SettingsFile), True)
+        mnuShowTLSMain.Checked = CheckStateConverter.ToBoolean(IniFile.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(17712), AppState.SettingsFile), True)
         tlsMain.Visible = mnuShowTLSMain.Checked
 
-        mnuShowTLSScript.Checked = CheckStateConverter.ToBoolean(PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21569), AppState.SettingsFile), True)
+        mnuShowTLSScript.Checked = CheckStateConverter.ToBoolean(IniFile.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21569), AppState.SettingsFile), True)
         tlsScript.Visible = mnuShowTLSScript.Checked
 
-        FormState = PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21594), AppState.SettingsFile)
+        FormState = IniFile.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21594), AppState.SettingsFile)
         ' Large icons are used when the value is unset (-1) or 32.
         mnuShowLargeIcons.Checked = FormState = -1 Or FormState = 32
 
@@ -187,15 +187,15 @@ Partial Public NotInheritable Class frmMain
 
         Scripts.FillScriptCombo()
 
-        Me.tlsMain_OpenFile.Tag = PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(17727), AppState.SettingsFile)
+        Me.tlsMain_OpenFile.Tag = IniFile.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(17727), AppState.SettingsFile)
         If Me.tlsMain_OpenFile.Tag.ToString = "" Then Me.tlsMain_OpenFile.Tag = StringTable.GetString(17820)
-        Me.tlsMain_DelList.Tag = PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(17915), AppState.SettingsFile)
+        Me.tlsMain_DelList.Tag = IniFile.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(17915), AppState.SettingsFile)
         If Me.tlsMain_DelList.Tag.ToString = "" Then Me.tlsMain_DelList.Tag = StringTable.GetString(13500)
-        Me.tlsMain_TakeChanges.Tag = PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(18222), AppState.SettingsFile)
+        Me.tlsMain_TakeChanges.Tag = IniFile.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(18222), AppState.SettingsFile)
         If Me.tlsMain_TakeChanges.Tag.ToString = "" Then Me.tlsMain_TakeChanges.Tag = StringTable.GetString(14088)
 
         Dim sView As String
-        sView = PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(21369), AppState.SettingsFile)
+        sView = IniFile.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(21369), AppState.SettingsFile)
 
         ' An empty value selects the details view. An unrecognised value leaves the view
         ' unchanged.
@@ -211,11 +211,11 @@ Partial Public NotInheritable Class frmMain
         UpdatePreviewImages()
 
         'Check to show grid lines
-        mnuGridLines.Checked = CheckStateConverter.ToBoolean(PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21445), AppState.SettingsFile), False)
+        mnuGridLines.Checked = CheckStateConverter.ToBoolean(IniFile.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21445), AppState.SettingsFile), False)
         lstFiles.GridLines = mnuGridLines.Checked
 
-        AppState.SaveDialogSettings = CheckStateConverter.ToBoolean(CShort(PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21932), AppState.SettingsFile)), False)
-        AppState.LogRenames = CheckStateConverter.ToBoolean(CShort(PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21945), AppState.SettingsFile)), False)
+        AppState.SaveDialogSettings = CheckStateConverter.ToBoolean(CShort(IniFile.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21932), AppState.SettingsFile)), False)
+        AppState.LogRenames = CheckStateConverter.ToBoolean(CShort(IniFile.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21945), AppState.SettingsFile)), False)
 
         ' Opening in Append mode and closing at once creates the file if it is missing and leaves
         ' existing content untouched.
@@ -223,35 +223,35 @@ Partial Public NotInheritable Class frmMain
         FileOpen(i, AppState.SettingsFolder & StringTable.GetString(8001), OpenMode.Append)
         FileClose(i)
 
-        AppState.AutoCompleteSetting = PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21960), AppState.SettingsFile)
+        AppState.AutoCompleteSetting = IniFile.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21960), AppState.SettingsFile)
 
         ' Settings are read from index 1 onward. Element 0 is not set from stored values.
         For i = 1 To UBound(AppState.ConfirmationPrompts)
 
-            AppState.ConfirmationPrompts(i) = CheckStateConverter.ToBoolean(CShort(PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21985) & i.ToString, AppState.SettingsFile)), False)
+            AppState.ConfirmationPrompts(i) = CheckStateConverter.ToBoolean(CShort(IniFile.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21985) & i.ToString, AppState.SettingsFile)), False)
 
         Next
 
-        AppState.ExpertMode = (PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(21735), AppState.SettingsFile) = StringTable.GetString(220))
+        AppState.ExpertMode = (IniFile.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(21735), AppState.SettingsFile) = StringTable.GetString(220))
         setExpertMode()
 
-        AppState.DialogBackColor = PathTracker.ReadIntKey(StringTable.GetString(21682) _
+        AppState.DialogBackColor = IniFile.ReadIntKey(StringTable.GetString(21682) _
                                                     , StringTable.GetString(21697) _
                                                     , AppState.SettingsFile)
         If AppState.DialogBackColor = -1 Then AppState.DialogBackColor = 8438015
-        AppState.DialogForeColor = PathTracker.ReadIntKey(StringTable.GetString(21682) _
+        AppState.DialogForeColor = IniFile.ReadIntKey(StringTable.GetString(21682) _
                                                       , StringTable.GetString(21716) _
                                                       , AppState.SettingsFile)
         If AppState.DialogForeColor = -1 Then AppState.DialogForeColor = 0
 
-        AppState.CheckTargetExists = CheckStateConverter.ToBoolean(CShort(PathTracker.ReadIntKey(StringTable.GetString(12017) _
+        AppState.CheckTargetExists = CheckStateConverter.ToBoolean(CShort(IniFile.ReadIntKey(StringTable.GetString(12017) _
                                                               , StringTable.GetString(21788) _
                                                               , AppState.SettingsFile)), False)
-        AppState.LoadExifDates = CheckStateConverter.ToBoolean(CShort(PathTracker.ReadIntKey(StringTable.GetString(12017) _
+        AppState.LoadExifDates = CheckStateConverter.ToBoolean(CShort(IniFile.ReadIntKey(StringTable.GetString(12017) _
                                                             , StringTable.GetString(21761) _
                                                             , AppState.SettingsFile)), True)
 
-        AppState.ShowHiddenFiles = CheckStateConverter.ToBoolean(PathTracker.ReadIntKey(StringTable.GetString(7429) _
+        AppState.ShowHiddenFiles = CheckStateConverter.ToBoolean(IniFile.ReadIntKey(StringTable.GetString(7429) _
                                                        , StringTable.GetString(21817) _
                                                        , AppState.SettingsFile), False)
 
@@ -259,7 +259,7 @@ Partial Public NotInheritable Class frmMain
         Call Scripts.UpdateScriptControls()
 
         ' The sort is restored only now, because additionalSettings creates the sorting entries.
-        i = PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21635), AppState.SettingsFile)
+        i = IniFile.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21635), AppState.SettingsFile)
         ' A stored index with no matching sorting menu item raises an error that is ignored here,
         ' so startup continues with the current order. A stored 0 or -1 resets the sort.
         Try
@@ -299,12 +299,12 @@ Partial Public NotInheritable Class frmMain
                 AppState.NamePrefix = AppState.NamePrefix & StringTable.GetString(12241)
             Case Else
 
-                Call PathTracker.DeleteKey(StringTable.GetString(12017), StringTable.GetString(22002) _
+                Call IniFile.DeleteKey(StringTable.GetString(12017), StringTable.GetString(22002) _
                                                 , AppState.SettingsFile)
-                Call PathTracker.DeleteKey(StringTable.GetString(12017), StringTable.GetString(22011) _
+                Call IniFile.DeleteKey(StringTable.GetString(12017), StringTable.GetString(22011) _
                                                 , AppState.SettingsFile)
 
-                Call PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(22020) _
+                Call IniFile.SaveValue(StringTable.GetString(12017), StringTable.GetString(22020) _
                                                 , StringTable.GetString(21350), AppState.SettingsFile)
 
                 Call ControlHelper.SetVisible(False, Me.mnuRegistration, mnuLineRegistration)
@@ -337,10 +337,10 @@ Partial Public NotInheritable Class frmMain
 
         If SessionState.ProcessedCount = -1 Then
             'enterprise show our notices:
-            Dim sExpiryDate As String = PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(22011) _
+            Dim sExpiryDate As String = IniFile.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(22011) _
                                                              , AppState.SettingsFile)
 
-            Dim sInstall As String = PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(22002) _
+            Dim sInstall As String = IniFile.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(22002) _
                                                       , AppState.SettingsFile)
             Dim LastCheckDate As Long
             Dim BuildNumber As Int32
@@ -361,11 +361,11 @@ Partial Public NotInheritable Class frmMain
 
                 ' The period is stamped from today when no expiry is stored, or when the stored
                 ' install version is below the current one.
-                Call PathTracker.SaveValue(StringTable.GetString(12017) _
+                Call IniFile.SaveValue(StringTable.GetString(12017) _
                                              , StringTable.GetString(22011), 270879 - CLng(Now.ToOADate) _
                                              , AppState.SettingsFile)
 
-                Call PathTracker.SaveValue(StringTable.GetString(12017) _
+                Call IniFile.SaveValue(StringTable.GetString(12017) _
                                              , StringTable.GetString(22002) _
                                              , AppHost.AssemblyInfo.Info.Version.Major - 1 & StringTable.GetString(21350) _
                                              & AppHost.AssemblyInfo.Info.Version.Revision.ToString _
@@ -389,7 +389,7 @@ Partial Public NotInheritable Class frmMain
 
                 ' If today is before the stored start day, the start is rewritten as 20 days ago.
                 ' A restart on the same day then sees 20 elapsed days, leaving 10 of the 30.
-                If (CLng(Now.ToOADate) - LastCheckDate) < 0 Then Call PathTracker.SaveValue(StringTable.GetString(12017) _
+                If (CLng(Now.ToOADate) - LastCheckDate) < 0 Then Call IniFile.SaveValue(StringTable.GetString(12017) _
                                             , StringTable.GetString(22011), 270879 - CLng(Now.ToOADate) + 20, AppState.SettingsFile)
                 Me.Show()
 
@@ -402,7 +402,7 @@ Partial Public NotInheritable Class frmMain
                 ' dialogs are shown.
                 If LastCheckDate > 0 Then
 
-                    Call PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(22011) _
+                    Call IniFile.SaveValue(StringTable.GetString(12017), StringTable.GetString(22011) _
                                                 , StringTable.GetString(22030), AppState.SettingsFile)
 
                 End If
@@ -431,7 +431,7 @@ Partial Public NotInheritable Class frmMain
             Me.Show()
 
             'Check to see if we need to show splash
-            FormState = PathTracker.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21556), AppState.SettingsFile)
+            FormState = IniFile.ReadIntKey(StringTable.GetString(12017), StringTable.GetString(21556), AppState.SettingsFile)
             ' Any stored value other than 0, including an unset -1, shows the splash.
             If FormState <> 0 Then
                 Me.mnuShowSplash.Checked = True
@@ -444,7 +444,7 @@ Partial Public NotInheritable Class frmMain
 
         'Load my assistant
 
-        Me.mnuShowAssistant.Checked = (PathTracker.fstrGetProfileString(StringTable.GetString(885), StringTable.GetString(21664), AppState.SettingsFile) = StringTable.GetString(21679))
+        Me.mnuShowAssistant.Checked = (IniFile.fstrGetProfileString(StringTable.GetString(885), StringTable.GetString(21664), AppState.SettingsFile) = StringTable.GetString(21679))
         Call ToggleAssistant(Me.mnuShowAssistant, New System.EventArgs)
 
         ' The flag is cleared before the last resizeForm so that later Resize events are handled

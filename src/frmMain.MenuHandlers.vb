@@ -365,7 +365,7 @@ Partial Public NotInheritable Class frmMain
 
         ControlHelper.ShowHelp(Me, AppState.HelpPrefix & StringTable.GetString(22171))
 
-        Dim strReply As String = PathTracker.fstrGetProfileString(StringTable.GetString(3309), StringTable.GetString(3318), AppState.SettingsFile)
+        Dim strReply As String = IniFile.fstrGetProfileString(StringTable.GetString(3309), StringTable.GetString(3318), AppState.SettingsFile)
         ' Only the first four characters of NamePrefix go into the address, or fewer if it is
         ' shorter.
         Dim objProcess As Process = System.Diagnostics.Process.Start(StringTable.GetString(3351) & Strings.Left(AppState.NamePrefix, 4) & StringTable.GetString(3469) & strReply)
@@ -806,7 +806,7 @@ Partial Public NotInheritable Class frmMain
         UpdatePreviewImages()
 
         LastIconSize = intTemp
-        PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(20957), CStr(intTemp), AppState.SettingsFile)
+        IniFile.SaveValue(StringTable.GetString(12017), StringTable.GetString(20957), CStr(intTemp), AppState.SettingsFile)
 
     End Sub
 

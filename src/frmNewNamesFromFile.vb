@@ -232,7 +232,7 @@ Public Class frmNewNamesFromFile
         'Load last values (not store)
         Try
             Dim strTemp$
-            strTemp = PathTracker.fstrGetProfileString(Me.Name, "txtFile", AppState.SettingsFile)
+            strTemp = IniFile.fstrGetProfileString(Me.Name, "txtFile", AppState.SettingsFile)
             If strTemp <> "" Then
                 txtFile.Text = Replace(strTemp, Chr(144), "")
                 ' A stale path is cleared, so the separator and column combos stay disabled.
@@ -242,22 +242,22 @@ Public Class frmNewNamesFromFile
                     txtFile.Text = ""
                 End If
             End If
-            strTemp = PathTracker.fstrGetProfileString(Me.Name, "txtStructure", AppState.SettingsFile)
+            strTemp = IniFile.fstrGetProfileString(Me.Name, "txtStructure", AppState.SettingsFile)
             If strTemp <> "" Then
                 txtStructure.Text = Replace(strTemp, Chr(144), "")
             End If
             'Get last positions of combo boxes
-            intTemp = PathTracker.ReadIntKey(Me.Name, "cmbOldFN", AppState.SettingsFile)
+            intTemp = IniFile.ReadIntKey(Me.Name, "cmbOldFN", AppState.SettingsFile)
             ' Saved indexes are restored only after selSeparator has loaded the columns and
             ' enabled the combos. An index beyond the item count throws and is swallowed by the
             ' Try.
             If intTemp <> -1 And cmbOldFN.Enabled = True Then cmbOldFN.SelectedIndex = intTemp
 
-            intTemp = PathTracker.ReadIntKey(Me.Name, "cmbNewFN", AppState.SettingsFile)
+            intTemp = IniFile.ReadIntKey(Me.Name, "cmbNewFN", AppState.SettingsFile)
             If intTemp <> -1 And cmbNewFN.Enabled = True Then cmbNewFN.SelectedIndex = intTemp
 
             For i = 1 To cboNewFileNames.GetUpperBound(0)
-                intTemp = PathTracker.ReadIntKey(Me.Name, "cmbNewFNopt_" & i, AppState.SettingsFile)
+                intTemp = IniFile.ReadIntKey(Me.Name, "cmbNewFNopt_" & i, AppState.SettingsFile)
                 If intTemp <> -1 And cboNewFileNames(i).Enabled = True Then cboNewFileNames(i).SelectedIndex = intTemp
             Next i
         Catch Excep As Exception
@@ -265,7 +265,7 @@ Public Class frmNewNamesFromFile
 
         ' This is outside the Try, so a failure restoring the combos still lets the checkbox be
         ' restored.
-        intTemp = PathTracker.ReadIntKey(Me.Name, "chkKeepFileExtension", AppState.SettingsFile)
+        intTemp = IniFile.ReadIntKey(Me.Name, "chkKeepFileExtension", AppState.SettingsFile)
         If intTemp <> -1 Then chkKeepFileExtension.CheckState = CType(intTemp, CheckState)
     End Sub
 

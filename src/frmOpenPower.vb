@@ -149,7 +149,7 @@ Public NotInheritable Class frmOpenPower
             intIncr = intIncr + 1
             strFilter = "Filters"
             strFilterSetting = "Filter" & intIncr.ToString
-            strFilterSetting = PathTracker.fstrGetProfileString(strFilter, strFilterSetting, AppState.SettingsFile)
+            strFilterSetting = IniFile.fstrGetProfileString(strFilter, strFilterSetting, AppState.SettingsFile)
 
             If strFilterSetting <> "" Then
                 Me.lstFilters.Items.Add(Mid(strFilterSetting, 2))
@@ -550,23 +550,23 @@ Public NotInheritable Class frmOpenPower
                 strLoopFilter = "0"
             End If
             strLoopFilter += Me.lstFilters.Items(intIncr).ToString
-            PathTracker.SaveValue("Filters", _
+            IniFile.SaveValue("Filters", _
                 "Filter" & (intIncr + 1), _
                 strLoopFilter, AppState.SettingsFile)
         Next
 
         ' On met un marquant pour qu'il arrete de lire.
         strLoopFilter = ""
-        PathTracker.SaveValue("Filters", _
+        IniFile.SaveValue("Filters", _
             "Filter" & (intIncr + 1), strLoopFilter, AppState.SettingsFile)
 
         ' **************************************************************
         ' SAUVEGARDE DES SELECTIONS OPTIONS
         ' **************************************************************
-        PathTracker.SaveValue("OpenPower", "AllFiles", _
+        IniFile.SaveValue("OpenPower", "AllFiles", _
             CStr(CInt(chkAllFiles.CheckState)), AppState.SettingsFile)
 
-        PathTracker.SaveValue("OpenPower", "SubFolders", _
+        IniFile.SaveValue("OpenPower", "SubFolders", _
             CStr(CInt(chkSubFolders.CheckState)), AppState.SettingsFile)
 
         '****************************************************************
@@ -575,7 +575,7 @@ Public NotInheritable Class frmOpenPower
         If AppState.MainForm.lstFichiers.Items.Count > 0 Then
 
             ' The folder is only remembered when at least one file was collected.
-            PathTracker.SaveValue("OpenPower", _
+            IniFile.SaveValue("OpenPower", _
                 "LastFolder", Me.mstrSelRepDefault, AppState.SettingsFile)
 
         End If
@@ -612,10 +612,10 @@ Public NotInheritable Class frmOpenPower
 
         ' Load Settings
         ' SELECTION DES OPTION
-        intResult = PathTracker.ReadIntKey("OpenPower", "AllFiles", AppState.SettingsFile)
+        intResult = IniFile.ReadIntKey("OpenPower", "AllFiles", AppState.SettingsFile)
         ' -1 means no stored value, so the designer default stays.
         If intResult <> -1 Then Me.chkAllFiles.CheckState = CType(intResult, CheckState)
-        intResult = PathTracker.ReadIntKey("OpenPower", "SubFolders", AppState.SettingsFile)
+        intResult = IniFile.ReadIntKey("OpenPower", "SubFolders", AppState.SettingsFile)
         If intResult <> -1 Then Me.chkSubFolders.CheckState = CType(intResult, CheckState)
 
         ' On installe les filtres
@@ -623,7 +623,7 @@ Public NotInheritable Class frmOpenPower
 
         ' Populate the PathSel Combo
         ' LECTURE DU REPERTOIRE D'ENTREE
-        strResult = PathTracker.fstrGetProfileString("OpenPower", "LastFolder", AppState.SettingsFile)
+        strResult = IniFile.fstrGetProfileString("OpenPower", "LastFolder", AppState.SettingsFile)
         FillCmbPathSel(strResult)
 
     End Sub

@@ -52,12 +52,12 @@ Public NotInheritable Class frmOpenStandard
         DlgLblLookInCaption = DialogHelper.GetText(sRegTexts, "DlgLblLookInCaption")
 
         Dim intStored As Integer
-        intStored = PathTracker.ReadIntKey(sRegTexts, "b16ChkAllFiles",
+        intStored = IniFile.ReadIntKey(sRegTexts, "b16ChkAllFiles",
                                     AppState.SettingsFile)
         ' -1 means nothing stored; a stored value is used as a CheckState and runs
         ' chkAllFiles_CheckStateChanged when it differs.
         If intStored <> -1 Then chkAllFiles.CheckState = intStored
-        intStored = PathTracker.ReadIntKey(sRegTexts, "b16ChkSubDlgState",
+        intStored = IniFile.ReadIntKey(sRegTexts, "b16ChkSubDlgState",
                                     AppState.SettingsFile)
         If intStored <> -1 Then chkSubFolders.CheckState = intStored
 

@@ -39,7 +39,7 @@ Public NotInheritable Class frmOptions
         ' A new language is saved and applied as soon as it is chosen. This also runs from Load
         ' when the current language is preselected. Cancel writes the language from load time
         ' back.
-        PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(27494), Strings.Left(Me.cmbLngSel.Text, 100).Trim, AppState.SettingsFile)
+        IniFile.SaveValue(StringTable.GetString(12017), StringTable.GetString(27494), Strings.Left(Me.cmbLngSel.Text, 100).Trim, AppState.SettingsFile)
         DialogHelper.LanguageFile = Mid(Me.cmbLngSel.Text, 100).Trim
 
         ' Translate form
@@ -57,7 +57,7 @@ Public NotInheritable Class frmOptions
     End Sub
 
     Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
-        PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(27494), Strings.Left(mstrStartLanguage, 100).Trim, AppState.SettingsFile)
+        IniFile.SaveValue(StringTable.GetString(12017), StringTable.GetString(27494), Strings.Left(mstrStartLanguage, 100).Trim, AppState.SettingsFile)
         If mstrStartLanguage <> "" Then DialogHelper.LanguageFile = Mid(mstrStartLanguage, 100).Trim
 
         Me.Close()
@@ -71,13 +71,13 @@ Public NotInheritable Class frmOptions
         Dim x As Integer
 
         ' Einstellungen sichern
-        PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(21932), CStr(chkSaveSettings.CheckState), AppState.SettingsFile)
+        IniFile.SaveValue(StringTable.GetString(12017), StringTable.GetString(21932), CStr(chkSaveSettings.CheckState), AppState.SettingsFile)
 
         AppState.SaveDialogSettings = CheckStateConverter.ToBoolean(chkSaveSettings.CheckState, False)
 
         ' Autocomplete
         AppState.AutoCompleteSetting = If(chkAutoComplete.CheckState = CheckState.Checked, 100, -1)
-        PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(21960), AppState.AutoCompleteSetting.ToString, AppState.SettingsFile)
+        IniFile.SaveValue(StringTable.GetString(12017), StringTable.GetString(21960), AppState.AutoCompleteSetting.ToString, AppState.SettingsFile)
 
         ' Experts
         AppState.ExpertMode = CheckStateConverter.ToBoolean(chkExperts.CheckState, False)
@@ -89,7 +89,7 @@ Public NotInheritable Class frmOptions
         AppState.DialogForeColor = System.Drawing.ColorTranslator.ToOle(picColor_1.BackColor)
 
         ' Protocol Renames
-        PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(21945), CStr(chkProtocolRen.CheckState), AppState.SettingsFile)
+        IniFile.SaveValue(StringTable.GetString(12017), StringTable.GetString(21945), CStr(chkProtocolRen.CheckState), AppState.SettingsFile)
 
         AppState.LogRenames = CheckStateConverter.ToBoolean(chkProtocolRen.CheckState, False)
 
@@ -97,7 +97,7 @@ Public NotInheritable Class frmOptions
         For x = 1 To UBound(AppState.ConfirmationPrompts)
             ' Entries beyond the list length keep their previous value but are still saved.
             If x <= Me.lstSecQuest.Items.Count Then AppState.ConfirmationPrompts(x) = Me.lstSecQuest.GetItemChecked(x - 1)
-            PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(21985) & x.ToString, CheckStateConverter.ToCheckState(AppState.ConfirmationPrompts(x)).ToString, AppState.SettingsFile)
+            IniFile.SaveValue(StringTable.GetString(12017), StringTable.GetString(21985) & x.ToString, CheckStateConverter.ToCheckState(AppState.ConfirmationPrompts(x)).ToString, AppState.SettingsFile)
         Next
 
         If optStandard.Checked Then
@@ -195,22 +195,22 @@ Public NotInheritable Class frmOptions
         Dim lstIndex As Integer
         Dim strSavedLanguage, strFile As String
 
-        strSavedLanguage = PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(27494), AppState.SettingsFile)
+        strSavedLanguage = IniFile.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(27494), AppState.SettingsFile)
 
         Me.cmbLngSel.Items.Clear()
         Dim strtmp As String
         Dim files As String()
         files = Directory.GetFiles(AppState.ApplicationFolder, "*.lng")
         For Each strFile In files
-            lstIndex = PathTracker.ReadIntKey(StringTable.GetString(3309), StringTable.GetString(27565), strFile)
+            lstIndex = IniFile.ReadIntKey(StringTable.GetString(3309), StringTable.GetString(27565), strFile)
             If lstIndex < 0 Then lstIndex = 0
             ' Each item's text is the language name, 100 spaces, then the file path. Left(…, 100)
             ' recovers the name and Mid(…, 100) recovers the path, which works only while the name
             ' is shorter than 100 characters.
-            Me.cmbLngSel.Items.Add(New clsListWithItemData(PathTracker.fstrGetProfileString(StringTable.GetString(3309), StringTable.GetString(27580), strFile) & Space(100) & strFile, lstIndex))
+            Me.cmbLngSel.Items.Add(New clsListWithItemData(IniFile.fstrGetProfileString(StringTable.GetString(3309), StringTable.GetString(27580), strFile) & Space(100) & strFile, lstIndex))
             ' This holds the full text of the item whose name matches the saved language. The list
             ' is sorted afterwards, so the item is found again by text, not by position.
-            If PathTracker.fstrGetProfileString(StringTable.GetString(3309), StringTable.GetString(27580), strFile) = strSavedLanguage Then mstrStartLanguage = Me.cmbLngSel.Items(Me.cmbLngSel.Items.Count - 1).ToString
+            If IniFile.fstrGetProfileString(StringTable.GetString(3309), StringTable.GetString(27580), strFile) = strSavedLanguage Then mstrStartLanguage = Me.cmbLngSel.Items(Me.cmbLngSel.Items.Count - 1).ToString
         Next
 
         ' Sortieren

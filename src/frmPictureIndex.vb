@@ -44,15 +44,15 @@ Public Class frmPictureIndex
         Dim i As Integer
         Dim strTmp As String
 
-        m_strProfiles = PathTracker.getProfileList(m_strProfDir)
+        m_strProfiles = IniFile.getProfileList(m_strProfDir)
 
         cmbProfile.Items.Clear()
         ' The static entry sits at index 0, so profile i is at index i + 1.
         cmbProfile.Items.Add(New clsListWithItemData(DialogHelper.GetText(Me.Name, "581"), ITEM_TAG_STATIC))
         For i = 0 To m_strProfiles.Count - 1
-            strTmp = PathTracker.fstrGetProfileString(m_strProfiles(i), KEY_XMLNAME & AppState.HelpPrefix, m_strProfDir)
+            strTmp = IniFile.fstrGetProfileString(m_strProfiles(i), KEY_XMLNAME & AppState.HelpPrefix, m_strProfDir)
             ' Falls back from the language-specific name to the plain name.
-            If strTmp = "" Then strTmp = PathTracker.fstrGetProfileString(m_strProfiles(i), KEY_NAME, m_strProfDir)
+            If strTmp = "" Then strTmp = IniFile.fstrGetProfileString(m_strProfiles(i), KEY_NAME, m_strProfDir)
             cmbProfile.Items.Add(New clsListWithItemData(strTmp, m_strProfiles(i)))
             ' For handling the default selection
             If strSel = m_strProfiles(i) Then cmbProfile.SelectedIndex = i + 1 ' Add one for the static entries
@@ -88,8 +88,8 @@ Public Class frmPictureIndex
             ' The delete button is disabled on the static entry, so a saved profile is
             ' selected here. Reselecting index 0 restores the defaults.
             Dim objItm As clsListWithItemData = cmbProfile.SelectedItem
-            PathTracker.ClearProfileSection(objItm.ItemTag, m_strProfDir)
-            PathTracker.Flush(m_strProfDir)
+            IniFile.ClearProfileSection(objItm.ItemTag, m_strProfDir)
+            IniFile.Flush(m_strProfDir)
             ' Moved off the entry first: removing the selected entry leaves no selection, and
             ' cmbProfile_SelectedIndexChanged would then read a missing item.
             cmbProfile.SelectedIndex = 0
@@ -117,25 +117,25 @@ Public Class frmPictureIndex
         ' name, so editing rewrites the same section. Characters matching WRONG_XML_NAMECHAR are
         ' stripped.
         strProfSection = Regex.Replace(txtProfileName.Tag.ToString, WRONG_XML_NAMECHAR, "")
-        PathTracker.SaveValue(strProfSection, KEY_NAME, txtProfileName.Text, m_strProfDir)
-        PathTracker.SaveValue(strProfSection, KEY_XMLNAME & AppState.HelpPrefix, txtProfileName.Text, m_strProfDir)
+        IniFile.SaveValue(strProfSection, KEY_NAME, txtProfileName.Text, m_strProfDir)
+        IniFile.SaveValue(strProfSection, KEY_XMLNAME & AppState.HelpPrefix, txtProfileName.Text, m_strProfDir)
         ' Profile keys reuse rename-mode names. KEY_RENMODE is the paper code; KEY_RENMODE2 and 3
         ' are width and height; KEY_RENMODE4 is the landscape flag. KEY_RENMODE_P and _S are the
         ' top and bottom margins; KEY_RENMODE2_P and _S are the left and right margins.
-        PathTracker.SaveValue(strProfSection, KEY_RENMODE, CType(cmbPaperFormat.SelectedItem, clsListWithItemData).ItemData.ToString, m_strProfDir)
-        PathTracker.SaveValue(strProfSection, KEY_RENMODE2, nudPaperWidth.Value.ToString, m_strProfDir)
-        PathTracker.SaveValue(strProfSection, KEY_RENMODE3, nudPaperHeight.Value.ToString, m_strProfDir)
+        IniFile.SaveValue(strProfSection, KEY_RENMODE, CType(cmbPaperFormat.SelectedItem, clsListWithItemData).ItemData.ToString, m_strProfDir)
+        IniFile.SaveValue(strProfSection, KEY_RENMODE2, nudPaperWidth.Value.ToString, m_strProfDir)
+        IniFile.SaveValue(strProfSection, KEY_RENMODE3, nudPaperHeight.Value.ToString, m_strProfDir)
         ' Read back in cmbProfile_SelectedIndexChanged, where a value of 1 means landscape.
-        PathTracker.SaveValue(strProfSection, KEY_RENMODE4, IIf(optLandscape.Checked, VALUE_TRUE, VALUE_FALSE).ToString, m_strProfDir)
-        PathTracker.SaveValue(strProfSection, KEY_RENMODE_P, nudMarginTop.Value.ToString, m_strProfDir)
-        PathTracker.SaveValue(strProfSection, KEY_RENMODE_S, nudMarginBottom.Value.ToString, m_strProfDir)
-        PathTracker.SaveValue(strProfSection, KEY_RENMODE2_P, nudMarginLeft.Value.ToString, m_strProfDir)
-        PathTracker.SaveValue(strProfSection, KEY_RENMODE2_S, nudMarginRight.Value.ToString, m_strProfDir)
-        PathTracker.SaveValue(strProfSection, KEY_PIC_NUMHORIZ, nudPicsHorizontal.Value.ToString, m_strProfDir)
-        PathTracker.SaveValue(strProfSection, KEY_PIC_NUMVERT, nudPicsVertical.Value.ToString, m_strProfDir)
-        PathTracker.SaveValue(strProfSection, KEY_PIC_MINDIST_X, nudMinDistanceX.Value.ToString, m_strProfDir)
-        PathTracker.SaveValue(strProfSection, KEY_PIC_MINDIST_Y, nudMinDistanceY.Value.ToString, m_strProfDir)
-        PathTracker.Flush(m_strProfDir)
+        IniFile.SaveValue(strProfSection, KEY_RENMODE4, IIf(optLandscape.Checked, VALUE_TRUE, VALUE_FALSE).ToString, m_strProfDir)
+        IniFile.SaveValue(strProfSection, KEY_RENMODE_P, nudMarginTop.Value.ToString, m_strProfDir)
+        IniFile.SaveValue(strProfSection, KEY_RENMODE_S, nudMarginBottom.Value.ToString, m_strProfDir)
+        IniFile.SaveValue(strProfSection, KEY_RENMODE2_P, nudMarginLeft.Value.ToString, m_strProfDir)
+        IniFile.SaveValue(strProfSection, KEY_RENMODE2_S, nudMarginRight.Value.ToString, m_strProfDir)
+        IniFile.SaveValue(strProfSection, KEY_PIC_NUMHORIZ, nudPicsHorizontal.Value.ToString, m_strProfDir)
+        IniFile.SaveValue(strProfSection, KEY_PIC_NUMVERT, nudPicsVertical.Value.ToString, m_strProfDir)
+        IniFile.SaveValue(strProfSection, KEY_PIC_MINDIST_X, nudMinDistanceX.Value.ToString, m_strProfDir)
+        IniFile.SaveValue(strProfSection, KEY_PIC_MINDIST_Y, nudMinDistanceY.Value.ToString, m_strProfDir)
+        IniFile.Flush(m_strProfDir)
 
         If panEdit.Tag.ToString = "NEW" Then
             cmbProfile.Items.Add(New clsListWithItemData(txtProfileName.Text, strProfSection))
@@ -176,7 +176,7 @@ Public Class frmPictureIndex
             nudMinDistanceY.Value = 10
         Else
             Dim intCount As Integer
-            intTmp = PathTracker.ReadIntKey(strSection, KEY_RENMODE, m_strProfDir)
+            intTmp = IniFile.ReadIntKey(strSection, KEY_RENMODE, m_strProfDir)
             For intCount = 0 To cmbPaperFormat.Items.Count - 1
                 If CType(cmbPaperFormat.Items(intCount), clsListWithItemData).ItemData = intTmp Then
                     ' Changing the selection runs cmbPaperFormat_SelectedIndexChanged, which fills
@@ -188,34 +188,34 @@ Public Class frmPictureIndex
             ' The stored code is -1 or matches no format. Only then are the stored width and
             ' height used; otherwise the format selection above supplies them.
             If intTmp = -1 Or intCount = cmbPaperFormat.Items.Count Then ' User format
-                intTmp = PathTracker.ReadIntKey(strSection, KEY_RENMODE2, m_strProfDir)
+                intTmp = IniFile.ReadIntKey(strSection, KEY_RENMODE2, m_strProfDir)
                 If intTmp >= nudPaperWidth.Minimum And intTmp <= nudPaperWidth.Maximum Then nudPaperWidth.Value = intTmp
-                intTmp = PathTracker.ReadIntKey(strSection, KEY_RENMODE3, m_strProfDir)
+                intTmp = IniFile.ReadIntKey(strSection, KEY_RENMODE3, m_strProfDir)
                 If intTmp >= nudPaperHeight.Minimum And intTmp <= nudPaperHeight.Maximum Then nudPaperHeight.Value = intTmp
             End If
 
-            intTmp = PathTracker.ReadIntKey(strSection, KEY_RENMODE4, m_strProfDir)
+            intTmp = IniFile.ReadIntKey(strSection, KEY_RENMODE4, m_strProfDir)
             If intTmp = 1 Then optLandscape.Checked = True Else optPortrait.Checked = True
 
             ' Each stored value is applied only inside the control's range, because setting a
             ' NumericUpDown outside it throws. A missing or out-of-range value leaves the current
             ' one.
-            intTmp = PathTracker.ReadIntKey(strSection, KEY_RENMODE_P, m_strProfDir)
+            intTmp = IniFile.ReadIntKey(strSection, KEY_RENMODE_P, m_strProfDir)
             If intTmp >= nudMarginTop.Minimum And intTmp <= nudMarginTop.Maximum Then nudMarginTop.Value = intTmp
-            intTmp = PathTracker.ReadIntKey(strSection, KEY_RENMODE_S, m_strProfDir)
+            intTmp = IniFile.ReadIntKey(strSection, KEY_RENMODE_S, m_strProfDir)
             If intTmp >= nudMarginBottom.Minimum And intTmp <= nudMarginBottom.Maximum Then nudMarginBottom.Value = intTmp
-            intTmp = PathTracker.ReadIntKey(strSection, KEY_RENMODE2_P, m_strProfDir)
+            intTmp = IniFile.ReadIntKey(strSection, KEY_RENMODE2_P, m_strProfDir)
             If intTmp >= nudMarginLeft.Minimum And intTmp <= nudMarginLeft.Maximum Then nudMarginLeft.Value = intTmp
-            intTmp = PathTracker.ReadIntKey(strSection, KEY_RENMODE2_S, m_strProfDir)
+            intTmp = IniFile.ReadIntKey(strSection, KEY_RENMODE2_S, m_strProfDir)
             If intTmp >= nudMarginRight.Minimum And intTmp <= nudMarginRight.Maximum Then nudMarginRight.Value = intTmp
 
-            intTmp = PathTracker.ReadIntKey(strSection, KEY_PIC_NUMHORIZ, m_strProfDir)
+            intTmp = IniFile.ReadIntKey(strSection, KEY_PIC_NUMHORIZ, m_strProfDir)
             If intTmp >= nudPicsHorizontal.Minimum And intTmp <= nudPicsHorizontal.Maximum Then nudPicsHorizontal.Value = intTmp
-            intTmp = PathTracker.ReadIntKey(strSection, KEY_PIC_NUMVERT, m_strProfDir)
+            intTmp = IniFile.ReadIntKey(strSection, KEY_PIC_NUMVERT, m_strProfDir)
             If intTmp >= nudPicsVertical.Minimum And intTmp <= nudPicsVertical.Maximum Then nudPicsVertical.Value = intTmp
-            intTmp = PathTracker.ReadIntKey(strSection, KEY_PIC_MINDIST_X, m_strProfDir)
+            intTmp = IniFile.ReadIntKey(strSection, KEY_PIC_MINDIST_X, m_strProfDir)
             If intTmp >= nudMinDistanceX.Minimum And intTmp <= nudMinDistanceX.Maximum Then nudMinDistanceX.Value = intTmp
-            intTmp = PathTracker.ReadIntKey(strSection, KEY_PIC_MINDIST_Y, m_strProfDir)
+            intTmp = IniFile.ReadIntKey(strSection, KEY_PIC_MINDIST_Y, m_strProfDir)
             If intTmp >= nudMinDistanceY.Minimum And intTmp <= nudMinDistanceY.Maximum Then nudMinDistanceY.Value = intTmp
         End If
 
@@ -251,7 +251,7 @@ Public Class frmPictureIndex
             MsgBox(DialogHelper.GetText("Messages", "589", m_intCellWidth.ToString, m_intCellHeight.ToString), MsgBoxStyle.Exclamation, DialogHelper.GetText("Messages", "592"))
         Else
             ' Selection Window for the targetfile
-            Dim strTempFile As String = PathTracker.fstrGetProfileString(Me.Name, "LastPdfFile", AppState.SettingsFile)
+            Dim strTempFile As String = IniFile.fstrGetProfileString(Me.Name, "LastPdfFile", AppState.SettingsFile)
             If strTempFile = "" Then strTempFile = "PictureIndex.pdf"
 
             With AppState.MainForm.dlgSave
@@ -418,7 +418,7 @@ Public Class frmPictureIndex
             m_objPDFDoc.endDoc()
             m_objPDFDoc.Dispose()
 
-            PathTracker.SaveValue(Me.Name, "LastPdfFile", strTempFile, AppState.SettingsFile)
+            IniFile.SaveValue(Me.Name, "LastPdfFile", strTempFile, AppState.SettingsFile)
             Me.Cursor = Cursors.Default
 
             ' The PDF is built in the temp file and then moved. An existing target is deleted

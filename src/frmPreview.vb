@@ -91,31 +91,31 @@ Public NotInheritable Class frmPreview
 
 			Try
 
-				Dim intAppW As Integer = PathTracker.ReadIntKey(SP_Preview, "Width", AppState.SettingsFile)
+				Dim intAppW As Integer = IniFile.ReadIntKey(SP_Preview, "Width", AppState.SettingsFile)
 
 				If (intAppW > .MinimumSize.Width) And (intAppW <= Screen.PrimaryScreen.WorkingArea.Width) Then
 					.Width = intAppW
 				End If
 
-				Dim intAppH As Integer = PathTracker.ReadIntKey(SP_Preview, "Height", AppState.SettingsFile)
+				Dim intAppH As Integer = IniFile.ReadIntKey(SP_Preview, "Height", AppState.SettingsFile)
 
 				If (intAppH > .MinimumSize.Height) And (intAppH <= Screen.PrimaryScreen.WorkingArea.Height) Then
 					.Height = intAppH
 				End If
 
-				Dim intAppLeft As Integer = PathTracker.ReadIntKey(SP_Preview, "Left", AppState.SettingsFile)
+				Dim intAppLeft As Integer = IniFile.ReadIntKey(SP_Preview, "Left", AppState.SettingsFile)
 
 				' Keeps the saved Left only if at least 20 px of the window stays on screen and it
 				' isn't -1; otherwise 0.
 				.Left = IIf((intAppLeft >= 20 - .Width) And (intAppLeft <> -1) And (intAppLeft < (Screen.PrimaryScreen.WorkingArea.Width - 20)), intAppLeft, 0)
 
-				Dim intAppTop As Integer = PathTracker.ReadIntKey(SP_Preview, "Top", AppState.SettingsFile)
+				Dim intAppTop As Integer = IniFile.ReadIntKey(SP_Preview, "Top", AppState.SettingsFile)
 
 				.Top = IIf(intAppTop >= 20 - .Height And (intAppTop <> -1) And (intAppTop < Screen.PrimaryScreen.WorkingArea.Height - 20), intAppTop, 0)
 
 				ControlHelper.FillComboBox(cmbZoom, "", 1)
 
-				Dim intImgScale As Integer = PathTracker.ReadIntKey(SP_Preview, "imgScale", AppState.SettingsFile)
+				Dim intImgScale As Integer = IniFile.ReadIntKey(SP_Preview, "imgScale", AppState.SettingsFile)
 
 				' A saved -1 (no selection) leaves the zoom unselected.
 				If intImgScale >= 0 Then
@@ -132,11 +132,11 @@ Public NotInheritable Class frmPreview
 
 	Private Sub frmPreview_FormClosed(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
-		PathTracker.SaveValue(SP_Preview, "Left", CStr(Left), AppState.SettingsFile)
-		PathTracker.SaveValue(SP_Preview, "Top", CStr(Top), AppState.SettingsFile)
-		PathTracker.SaveValue(SP_Preview, "Width", CStr(Width), AppState.SettingsFile)
-		PathTracker.SaveValue(SP_Preview, "Height", CStr(Height), AppState.SettingsFile)
-		PathTracker.SaveValue(SP_Preview, "imgScale", CStr(cmbZoom.SelectedIndex), AppState.SettingsFile)
+		IniFile.SaveValue(SP_Preview, "Left", CStr(Left), AppState.SettingsFile)
+		IniFile.SaveValue(SP_Preview, "Top", CStr(Top), AppState.SettingsFile)
+		IniFile.SaveValue(SP_Preview, "Width", CStr(Width), AppState.SettingsFile)
+		IniFile.SaveValue(SP_Preview, "Height", CStr(Height), AppState.SettingsFile)
+		IniFile.SaveValue(SP_Preview, "imgScale", CStr(cmbZoom.SelectedIndex), AppState.SettingsFile)
 
 		AppState.MainForm.mnuImgPreview.Checked = False
 		AppState.MainForm.tlsMain_ImgPreview.Checked = False

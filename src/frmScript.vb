@@ -56,7 +56,7 @@ Public Class frmScript
                 If LCase(sFullName) Like "*.xml" Then
                     ' Files whose title cannot be read are left out of the list without notice.
                     Try
-                        sName = PathTracker.GetScriptTitle("frmScript", "lstScript_1", sFullName)
+                        sName = IniFile.GetScriptTitle("frmScript", "lstScript_1", sFullName)
                         lstScript.Items.Add(New clsListWithItemData(sName, sFullName))
                     Catch ex As Exception
                     End Try

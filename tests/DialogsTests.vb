@@ -36,8 +36,8 @@ Public Class DialogsTests
                                        End Sub)
             Ui.Run(Sub() App.AppState.MainForm.mnuOptions.PerformClick())
             Assert.True(flag And standard)
-            Assert.Equal("100", App.PathTracker.fstrGetProfileString(App.StringTable.GetString(12017), App.StringTable.GetString(21960), ini))
-            Assert.Equal("1", App.PathTracker.fstrGetProfileString(App.StringTable.GetString(12017), App.StringTable.GetString(21985) & "2", ini))
+            Assert.Equal("100", App.IniFile.fstrGetProfileString(App.StringTable.GetString(12017), App.StringTable.GetString(21960), ini))
+            Assert.Equal("1", App.IniFile.fstrGetProfileString(App.StringTable.GetString(12017), App.StringTable.GetString(21985) & "2", ini))
 
             Restart(Nothing)
             Assert.Equal(Path.Combine(App.AppState.ApplicationFolder, "English.lng"), App.DialogHelper.LanguageFile)
@@ -164,7 +164,7 @@ Public Class DialogsTests
         Assert.Equal(2, texts.Count)
         Assert.Equal(texts(0), texts(1))
         Assert.Equal(-1, App.SessionState.CheckRegistration())
-        Assert.Equal("", App.PathTracker.fstrGetProfileString("Registration", "Licence", App.AppState.SettingsFile))
+        Assert.Equal("", App.IniFile.fstrGetProfileString("Registration", "Licence", App.AppState.SettingsFile))
 
         Dim opened As Boolean
         Ui.OnDialog(Of frmAutoUpdate)(Sub(d)

@@ -4,26 +4,26 @@ Public Class HelperTests
     <Fact>
     Public Sub IniValueWrittenAndReadBack()
         Dim ini = Path.Combine(Ui.NewFolder(), "test.ini")
-        App.PathTracker.SaveValue("Sec", "Text", " a b ", ini)
-        App.PathTracker.SaveValue("Sec", "Number", 42, ini)
-        App.PathTracker.SaveValue("Sec", "Empty", "", ini)
-        App.PathTracker.Flush(ini)
-        Assert.Equal("a b", App.PathTracker.fstrGetProfileString("sec", "text", ini))
-        Assert.Equal(42, App.PathTracker.ReadIntKey("Sec", "Number", ini))
-        Assert.Equal(-1, App.PathTracker.ReadIntKey("Sec", "Text", ini))
-        Assert.Equal(-1, App.PathTracker.ReadIntKey("Sec", "Empty", ini))
-        Assert.Equal("", App.PathTracker.fstrGetProfileString("Sec", "Missing", ini))
-        Assert.Equal(-1, App.PathTracker.ReadIntKey("Other", "Number", ini))
-        App.PathTracker.DeleteKey("Sec", "Number", ini)
-        Assert.Equal(-1, App.PathTracker.ReadIntKey("Sec", "Number", ini))
-        Assert.Equal("a b", App.PathTracker.fstrGetProfileString("Sec", "Text", ini))
+        App.IniFile.SaveValue("Sec", "Text", " a b ", ini)
+        App.IniFile.SaveValue("Sec", "Number", 42, ini)
+        App.IniFile.SaveValue("Sec", "Empty", "", ini)
+        App.IniFile.Flush(ini)
+        Assert.Equal("a b", App.IniFile.fstrGetProfileString("sec", "text", ini))
+        Assert.Equal(42, App.IniFile.ReadIntKey("Sec", "Number", ini))
+        Assert.Equal(-1, App.IniFile.ReadIntKey("Sec", "Text", ini))
+        Assert.Equal(-1, App.IniFile.ReadIntKey("Sec", "Empty", ini))
+        Assert.Equal("", App.IniFile.fstrGetProfileString("Sec", "Missing", ini))
+        Assert.Equal(-1, App.IniFile.ReadIntKey("Other", "Number", ini))
+        App.IniFile.DeleteKey("Sec", "Number", ini)
+        Assert.Equal(-1, App.IniFile.ReadIntKey("Sec", "Number", ini))
+        Assert.Equal("a b", App.IniFile.fstrGetProfileString("Sec", "Text", ini))
     End Sub
 
     ''' <summary>Issue 4: start-up loads the language stored in the main INI; a look-up fills its placeholders.</summary>
     <Fact>
     Public Sub ChosenLanguageLoadedAtStartAndFilled()
         Dim sec = App.StringTable.GetString(12017), key = App.StringTable.GetString(27494)
-        Dim oldName = App.PathTracker.fstrGetProfileString(sec, key, App.AppState.SettingsFile)
+        Dim oldName = App.IniFile.fstrGetProfileString(sec, key, App.AppState.SettingsFile)
         Dim oldFile = App.DialogHelper.LanguageFile, oldAppFolder = App.AppState.ApplicationFolder, oldSuffix = App.AppState.HelpPrefix
         ' The application folder holds the language files: a temporary one with two of them.
         Dim appFolder = Ui.NewFolder() & Path.DirectorySeparatorChar
@@ -33,13 +33,13 @@ Public Class HelperTests
         Next
         Try
             App.AppState.ApplicationFolder = appFolder
-            App.PathTracker.SaveValue(sec, key, "CdTest", App.AppState.SettingsFile)
+            App.IniFile.SaveValue(sec, key, "CdTest", App.AppState.SettingsFile)
             App.AppStartup.Initialize()
             Assert.Equal(Path.Combine(appFolder, "CdTest.lng"), App.DialogHelper.LanguageFile)
             Assert.Equal("3 of 12 files copied to 3" & vbCrLf & "Done", App.DialogHelper.GetText("Messages", "Copied", 3, 12))
             Assert.Equal("", App.DialogHelper.GetText("Messages", "Missing", 1))
         Finally
-            App.PathTracker.SaveValue(sec, key, oldName, App.AppState.SettingsFile)
+            App.IniFile.SaveValue(sec, key, oldName, App.AppState.SettingsFile)
             App.DialogHelper.LanguageFile = oldFile
             App.AppState.ApplicationFolder = oldAppFolder
             App.AppState.HelpPrefix = oldSuffix

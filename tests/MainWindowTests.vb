@@ -37,7 +37,7 @@ Public Class MainWindowTests
                    first.mnuViewIcons.PerformClick()
                    Ui.Raise(first, "OnFormClosing", New FormClosingEventArgs(CloseReason.UserClosing, False))
                End Sub)
-        Assert.Equal("1", PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(21445), AppState.SettingsFile))
+        Assert.Equal("1", IniFile.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(21445), AppState.SettingsFile))
 
         ' The next start reads them, shows the trial notice with its countdown (its button waits),
         ' and its close the end-of-trial notice.
@@ -136,7 +136,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub PowerOpenLoadsFolderFilesWithOrWithoutSubfolders()
         Dim dir = Ui.NewFolder("a.txt", "b.txt", "sub/c.txt")
-        PathTracker.SaveValue("OpenPower", "LastFolder", dir, AppState.SettingsFile)
+        IniFile.SaveValue("OpenPower", "LastFolder", dir, AppState.SettingsFile)
         Dim open = Function(subfolders As Boolean) OpenWith(Main.tlsMain_OpenFile_Power,
             Function(f)
                 Dim d = TryCast(f, frmOpenPower)
@@ -348,7 +348,7 @@ Public Class MainWindowTests
                    Main.mnuViewIconSizeMain.DropDownItems(Array.IndexOf(sizes, "48 x 48")).PerformClick()
                    Main.mnuViewDetailsIcons.PerformClick()
                End Sub)
-        Assert.Equal("48", PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(20957), AppState.SettingsFile))
+        Assert.Equal("48", IniFile.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(20957), AppState.SettingsFile))
         ' The thumbnail is made in the background.
         Dim thumb = Path.Combine(dir, "p.jpg")
         WaitForWorkers()

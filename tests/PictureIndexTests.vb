@@ -64,7 +64,7 @@ Public Class PictureIndexTests
             Assert.Contains("(" & n & ": " & files(n - 1) & ") Tj", pdf)
         Next
         Assert.DoesNotContain("(4: ", pdf)
-        Assert.Equal(target, App.PathTracker.fstrGetProfileString("frmPictureIndex", "LastPdfFile", App.AppState.SettingsFile))
+        Assert.Equal(target, App.IniFile.fstrGetProfileString("frmPictureIndex", "LastPdfFile", App.AppState.SettingsFile))
     End Sub
 
     <Fact>

@@ -81,7 +81,7 @@ Public Class ScriptTests
             Ui.LoadIntoList(Ui.NewFolder("a.txt"))
             Dim scripts As String = Path.Combine(Ui.Run(Function() App.AppState.SettingsFolder), "Scripts")
 
-            File.Delete(Directory.GetFiles(scripts).Single(Function(f) App.PathTracker.GetScriptTitle("frmScript", "lstScript_1", f) = titles(0)))
+            File.Delete(Directory.GetFiles(scripts).Single(Function(f) App.IniFile.GetScriptTitle("frmScript", "lstScript_1", f) = titles(0)))
             Ui.Run(Sub()
                        m.tlsScript_cmbSelected.SelectedIndex = m.tlsScript_cmbSelected.FindStringExact(titles(0))
                        m.tlsScript_RunSelected.PerformClick()
@@ -101,7 +101,7 @@ Public Class ScriptTests
                                       End Sub)
             Ui.Run(Sub() m.mnuStartRunScript.PerformClick())
             Assert.Equal(-1, stillListed)
-            Assert.DoesNotContain(Directory.GetFiles(scripts), Function(f) App.PathTracker.GetScriptTitle("frmScript", "lstScript_1", f) = titles(1))
+            Assert.DoesNotContain(Directory.GetFiles(scripts), Function(f) App.IniFile.GetScriptTitle("frmScript", "lstScript_1", f) = titles(1))
             Assert.Equal(-1, Ui.Run(Function() m.tlsScript_cmbSelected.FindStringExact(titles(1))))
             Assert.Equal({"a.txt"}, Ui.Column(3))
         Finally

@@ -11,19 +11,19 @@ Namespace Global.App
         ''' application folder, and sets the help-file prefix.
         ''' </summary>
         Friend Sub Initialize()
-            Dim languageName As String = PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(27494), AppState.SettingsFile)
+            Dim languageName As String = IniFile.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(27494), AppState.SettingsFile)
 
             DialogHelper.LanguageFile = Path.Combine(AppState.ApplicationFolder, DefaultLanguageFile)
             If languageName <> "" Then
                 For Each strFile As String In Directory.GetFiles(AppState.ApplicationFolder, "*.lng")
-                    If PathTracker.fstrGetProfileString(StringTable.GetString(3309), StringTable.GetString(27580), strFile) = languageName Then
+                    If IniFile.fstrGetProfileString(StringTable.GetString(3309), StringTable.GetString(27580), strFile) = languageName Then
                         DialogHelper.LanguageFile = strFile
                         Exit For
                     End If
                 Next
             Else
                 ' Stored, so that frmOptions finds and shows the language in use.
-                PathTracker.SaveValue(StringTable.GetString(12017), StringTable.GetString(27494), PathTracker.fstrGetProfileString(StringTable.GetString(3309), StringTable.GetString(27580), DialogHelper.LanguageFile), AppState.SettingsFile)
+                IniFile.SaveValue(StringTable.GetString(12017), StringTable.GetString(27494), IniFile.fstrGetProfileString(StringTable.GetString(3309), StringTable.GetString(27580), DialogHelper.LanguageFile), AppState.SettingsFile)
             End If
 
             ' Help references are built as HelpPrefix & file, so help files are looked for in the

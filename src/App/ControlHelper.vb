@@ -297,7 +297,7 @@ Namespace Global.App
                 Scripts.AddScriptStep(key, colValues)
             Else
                 For Each kvValue As KeyValuePair(Of String, String) In colValues
-                    PathTracker.SaveValue(key, kvValue.Key, kvValue.Value, AppState.SettingsFile)
+                    IniFile.SaveValue(key, kvValue.Key, kvValue.Value, AppState.SettingsFile)
                 Next
             End If
         End Sub
@@ -314,7 +314,7 @@ Namespace Global.App
                 Dim ctlItem As Control = TryCast(objItem, Control)
                 If ctlItem Is Nothing OrElse ctlItem.Name = "" Then Continue For
                 If Not IsStateControl(ctlItem) Then Continue For
-                strValue = PathTracker.fstrGetProfileString(key, ctlItem.Name, strFile)
+                strValue = IniFile.fstrGetProfileString(key, ctlItem.Name, strFile)
                 If strValue <> "" Then ApplyValue(ctlItem, strValue)
                 If mode = 1 And AppState.AutoCompleteSetting = 100 And TypeOf ctlItem Is TextBox Then
                     LoadAutoComplete(DirectCast(ctlItem, TextBox), key, strFile)
@@ -393,7 +393,7 @@ Namespace Global.App
             Dim colEntries As New List(Of String)
             Dim strEntry As String
             Do
-                strEntry = PathTracker.fstrGetProfileString(section, txtItem.Name & AUTOCOMPLETE_KEY & CStr(colEntries.Count + 1), file).Replace(TEXT_WRAP, "")
+                strEntry = IniFile.fstrGetProfileString(section, txtItem.Name & AUTOCOMPLETE_KEY & CStr(colEntries.Count + 1), file).Replace(TEXT_WRAP, "")
                 If strEntry <> "" Then colEntries.Add(strEntry)
             Loop While strEntry <> "" And colEntries.Count < 100
             txtItem.AutoCompleteCustomSource.Clear()

@@ -20,7 +20,7 @@ Namespace Global.App
         ''' arguments in turn, and \n by a line break.
         ''' </summary>
         Friend Function GetText(ByVal section As String, ByVal key As String, ByVal ParamArray args() As Object) As String
-            Return ControlHelper.FormatText(PathTracker.fstrGetProfileString(section, key, LanguageFile), args).Replace("\n", vbCrLf)
+            Return ControlHelper.FormatText(IniFile.fstrGetProfileString(section, key, LanguageFile), args).Replace("\n", vbCrLf)
         End Function
 
         ''' <summary>

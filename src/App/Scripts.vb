@@ -18,7 +18,7 @@ Namespace Global.App
 
 #Region "Scripts"
         ''' <summary>
-        ''' A script file (SettingsFolder\Scripts\&lt;title&gt;.xml, written through PathTracker) holds
+        ''' A script file (SettingsFolder\Scripts\&lt;title&gt;.xml, written through IniFile) holds
         ''' its title in [frmScript] lstScript_1 and one section per step, "1", "2", ...: the key
         ''' SCRIPT_DIALOG_KEY names the dialog, the other keys are its control values as
         ''' ControlHelper.SaveDialogState writes them (a frmNameStructure step holds only
@@ -59,11 +59,11 @@ Namespace Global.App
             If strTitle <> "" Then
                 Dim strFile As String = Path.Combine(ScriptFolder(), ControlHelper.StripIllegalCharacters(strTitle, "_") & ".xml")
                 If File.Exists(strFile) Then File.Delete(strFile)
-                PathTracker.SaveValue(SCRIPT_TITLE_SECTION, SCRIPT_TITLE_KEY, strTitle, strFile)
+                IniFile.SaveValue(SCRIPT_TITLE_SECTION, SCRIPT_TITLE_KEY, strTitle, strFile)
                 For intStep As Integer = 1 To RecordedSteps.Count
-                    PathTracker.SaveValue(CStr(intStep), SCRIPT_DIALOG_KEY, RecordedSteps(intStep - 1).Key, strFile)
+                    IniFile.SaveValue(CStr(intStep), SCRIPT_DIALOG_KEY, RecordedSteps(intStep - 1).Key, strFile)
                     For Each kvValue As KeyValuePair(Of String, String) In RecordedSteps(intStep - 1).Value
-                        PathTracker.SaveValue(CStr(intStep), kvValue.Key, kvValue.Value, strFile)
+                        IniFile.SaveValue(CStr(intStep), kvValue.Key, kvValue.Value, strFile)
                     Next
                 Next
             End If
@@ -83,7 +83,7 @@ Namespace Global.App
             UpdateScriptControls()
             ReplayStep = 1
             Do
-                Dim strDialog As String = PathTracker.fstrGetProfileString(CStr(ReplayStep), SCRIPT_DIALOG_KEY, ReplayFile)
+                Dim strDialog As String = IniFile.fstrGetProfileString(CStr(ReplayStep), SCRIPT_DIALOG_KEY, ReplayFile)
                 If strDialog = "" Then Exit Do
                 RunScriptStep(strDialog)
                 ReplayStep += 1
@@ -130,7 +130,7 @@ Namespace Global.App
                 For Each fiScript As FileInfo In colFiles
                     ' A file whose title cannot be read is left out, as in frmScript.
                     Try
-                        .Items.Add(New clsListWithItemData(PathTracker.GetScriptTitle(SCRIPT_TITLE_SECTION, SCRIPT_TITLE_KEY, fiScript.FullName), fiScript.FullName))
+                        .Items.Add(New clsListWithItemData(IniFile.GetScriptTitle(SCRIPT_TITLE_SECTION, SCRIPT_TITLE_KEY, fiScript.FullName), fiScript.FullName))
                     Catch ex As Exception
                     End Try
                 Next

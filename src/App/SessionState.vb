@@ -40,7 +40,7 @@ Namespace Global.App
         ''' </summary>
         Friend Function CheckRegistration() As Integer
             Dim intResult As Integer = -1
-            Dim strLicence As String = PathTracker.fstrGetProfileString("Registration", "Licence", AppState.SettingsFile)
+            Dim strLicence As String = IniFile.fstrGetProfileString("Registration", "Licence", AppState.SettingsFile)
 
             Mode = SessionMode.EVALUATION_LICENCE
             If strLicence <> "" Then
@@ -49,7 +49,7 @@ Namespace Global.App
                 ' leaves the demo.
                 If intResult = 25 Or intResult = 0 Then Mode = SessionMode.FREE_LICENCE Else intResult = -1
             End If
-            If intResult = -1 And PathTracker.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(22011), AppState.SettingsFile) = StringTable.GetString(22030) Then intResult = -2
+            If intResult = -1 And IniFile.fstrGetProfileString(StringTable.GetString(12017), StringTable.GetString(22011), AppState.SettingsFile) = StringTable.GetString(22030) Then intResult = -2
             Return intResult
         End Function
 

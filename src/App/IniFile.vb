@@ -6,7 +6,7 @@ Namespace Global.App
     ''' keys are matched without regard to case, the first match counts, and values are trimmed
     ''' and lose one pair of enclosing quotes. Every write goes to the file at once.
     ''' </summary>
-    Friend Module PathTracker
+    Friend Module IniFile
         Private trackedEntries As New Collection
         ''' <summary>
         ''' Value type: changing a copy read from trackedEntries leaves the stored entry unchanged.
