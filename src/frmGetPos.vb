@@ -66,7 +66,7 @@ Public Class frmGetPos
 
         DialogHelper.TranslateForm(Me, "")
         If item Is Nothing Then item = AppState.MainForm.lstFiles.Items(0)
-        txtName.Text = FileRenamer.SplitPath(item.SubItems(3).Text)
+        txtName.Text = FileRenamer.WithoutExtension(item.SubItems(3).Text)
 
         ' Start with the pick the caller's boxes hold.
         Select Case PickMode()

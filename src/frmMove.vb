@@ -188,7 +188,7 @@ Public NotInheritable Class frmMove
         VScrollFile.Maximum = AppState.MainForm.lstFiles.Items.Count + VScrollFile.LargeChange - 1
 
         ' Expects at least one listed file.
-        txtFileName.Text = FileRenamer.SplitPath(AppState.MainForm.lstFiles.Items.Item(0).SubItems(3).Text)
+        txtFileName.Text = FileRenamer.WithoutExtension(AppState.MainForm.lstFiles.Items.Item(0).SubItems(3).Text)
     End Sub
     Private Sub HScrollMove_ValueChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles HScrollMove.ValueChanged
         txtPos.Text = CStr(HScrollMove.Value)
@@ -217,7 +217,7 @@ Public NotInheritable Class frmMove
 
         'set the text to be the same as the selected.
         'the param is the exact index of the file without the header
-        txtFileName.Text = FileRenamer.SplitPath(AppState.MainForm.lstFiles.Items.Item(VScrollFile.Value - 1).SubItems(3).Text)
+        txtFileName.Text = FileRenamer.WithoutExtension(AppState.MainForm.lstFiles.Items.Item(VScrollFile.Value - 1).SubItems(3).Text)
 
         txtFileName.Focus()
 

@@ -143,7 +143,7 @@ Public Class frmNewNamesFromFile
                             ' The new name's extension is only stripped when it is at most 4
                             ' characters; a longer one stays as part of the name before the
                             ' original extension is added.
-                            strNewName = IIf(strExt.Length <= 4, FileRenamer.SplitPath(El.SubItems(3).Text), El.SubItems(3).Text).ToString
+                            strNewName = IIf(strExt.Length <= 4, FileRenamer.WithoutExtension(El.SubItems(3).Text), El.SubItems(3).Text).ToString
 
                             'Add original extension
                             El.SubItems(3).Text = strNewName & strOriginalString

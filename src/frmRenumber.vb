@@ -309,7 +309,7 @@ Public NotInheritable Class frmRenumber
                 newLvItem.SubItems.Add(Format(entry, StringTable.GetString(30528)))   'position in lstFiles
                 ' The Tag keeps the plain lstFiles index, whatever the number format of column 1.
                 newLvItem.Tag = entry
-                newLvItem.SubItems.Add(FileRenamer.SplitPath(tempString))  'path and filename without extension
+                newLvItem.SubItems.Add(FileRenamer.WithoutExtension(tempString))  'path and filename without extension
                 newLvItem.SubItems.Add(FileRenamer.GetFileExtension(tempString, True))   'just the extension (".???")
                 newLvItem.SubItems.Add("")  'prefix
                 newLvItem.SubItems.Add("")  'suffix

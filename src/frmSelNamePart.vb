@@ -89,7 +89,7 @@ Public NotInheritable Class frmSelNamePart
             txtResult.Text = ""
         Else
             cmdOK.Enabled = True
-            txtResult.Text = FileRenamer.SelNamePart(FileRenamer.SplitPath(txtFileName.Text), txtSeparator.Text, CInt(cmbPartCount.Text), CheckStateConverter.ToBoolean(CType(chkRemoveBlanks.CheckState, Integer), False))
+            txtResult.Text = FileRenamer.SelNamePart(FileRenamer.WithoutExtension(txtFileName.Text), txtSeparator.Text, CInt(cmbPartCount.Text), CheckStateConverter.ToBoolean(CType(chkRemoveBlanks.CheckState, Integer), False))
         End If
     End Sub
 

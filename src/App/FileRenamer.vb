@@ -41,9 +41,9 @@ Namespace Global.App
         End Function
 
         ''' <summary>
-        ''' The name or path without its extension, so SplitPath(x) &amp; GetFileExtension(x, True) = x.
+        ''' The name or path without its extension, so WithoutExtension(x) &amp; GetFileExtension(x, True) = x.
         ''' </summary>
-        Public Function SplitPath(ByVal name As String) As String
+        Public Function WithoutExtension(ByVal name As String) As String
             Return name.Substring(0, name.Length - GetFileExtension(name, True).Length)
         End Function
 
@@ -115,7 +115,7 @@ Namespace Global.App
 
         ''' <summary>As ChangeFullNames, on the name without extension; the extension is kept.</summary>
         Private Sub ChangeNames(ByVal change As Func(Of ListViewItem, Integer, String, String))
-            ChangeFullNames(Function(item, index, fullName) change(item, index, SplitPath(fullName)) & GetFileExtension(fullName, True))
+            ChangeFullNames(Function(item, index, fullName) change(item, index, WithoutExtension(fullName)) & GetFileExtension(fullName, True))
         End Sub
 
 #End Region
@@ -374,7 +374,7 @@ Namespace Global.App
             Dim keepOld As Boolean = choice.StartsWith("""AddOldExtension""")
             Dim newExtension As String = ""
             If choice.Contains("*") Then newExtension = choice.Substring(choice.IndexOf("*"c) + 1).TrimStart("."c)
-            ChangeFullNames(Function(item, index, fullName) SplitPath(fullName) & If(keepOld, GetFileExtension(fullName, True), "") & If(newExtension = "", "", "." & newExtension))
+            ChangeFullNames(Function(item, index, fullName) WithoutExtension(fullName) & If(keepOld, GetFileExtension(fullName, True), "") & If(newExtension = "", "", "." & newExtension))
         End Sub
 
         ''' <summary>
@@ -393,7 +393,7 @@ Namespace Global.App
                 End If
                 If forName OrElse forExtension Then
                     ChangeFullNames(Function(item, index, fullName)
-                                        Dim name As String = SplitPath(fullName)
+                                        Dim name As String = WithoutExtension(fullName)
                                         Dim extension As String = GetFileExtension(fullName, True)
                                         If forName Then name = ConvertCase(name, caseKey)
                                         If forExtension Then extension = ConvertCase(extension, caseKey)
@@ -495,7 +495,7 @@ Namespace Global.App
                 ChangeNames(Function(item, index, name) MoveRange(name, moveFrom, moveTo, insertBefore))
             Else
                 With AppState.MainForm.lstFiles.Items(fileIndex).SubItems(3)
-                    .Text = MoveRange(SplitPath(.Text), moveFrom, moveTo, insertBefore) & GetFileExtension(.Text, True)
+                    .Text = MoveRange(WithoutExtension(.Text), moveFrom, moveTo, insertBefore) & GetFileExtension(.Text, True)
                 End With
                 AppState.MainForm.refreshPreview()
             End If
@@ -558,7 +558,7 @@ Namespace Global.App
             Dim path As String = item.Name
             Select Case prefix
                 Case MyConsts.FUNCTION_FILE_NAME
-                    If n = 1 Then Return SplitPath(item.SubItems(3).Text)
+                    If n = 1 Then Return WithoutExtension(item.SubItems(3).Text)
                     If n = 2 Then Return IO.Path.GetFileName(ControlHelper.RemoveBackslash(item.SubItems(1).Text))
                 Case MyConsts.FUNCTION_FILE_DATE_TIME
                     If n >= 1 AndAlso n <= 12 Then Return SourceDate(item, If(n > 6, 0, 1)).ToString(DateParts((n - 1) Mod 6))
@@ -709,7 +709,7 @@ Namespace Global.App
                 If args.Length >= 4 Then
                     Dim part As Integer
                     Integer.TryParse(Mid(args(2), 3), part)
-                    result = SelNamePart(SplitPath(item.SubItems(3).Text), Mid(args(1), 3), part, Mid(args(3), 3).Trim() = "1")
+                    result = SelNamePart(WithoutExtension(item.SubItems(3).Text), Mid(args(1), 3), part, Mid(args(3), 3).Trim() = "1")
                 End If
             End If
             For n As Integer = 1 To 1000
