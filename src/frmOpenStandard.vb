@@ -7,7 +7,7 @@ Public NotInheritable Class frmOpenStandard
     Private mblnClearOnUncheck As Boolean
 
     Public Sub New()
-        mstrAllFilesText = DialogHelper.GetText(DialogHelper.sRegTexts, "s32AllFiles")
+        mstrAllFilesText = DialogHelper.GetText(DialogHelper.OPEN_STANDARD_SECTION, "s32AllFiles")
         mblnClearOnUncheck = True
 
         ' This call is required by the Windows Form Designer.
@@ -43,21 +43,21 @@ Public NotInheritable Class frmOpenStandard
     End Sub
 
     Private Sub frmOpenStandard_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        chkAllFiles.Text = DialogHelper.GetText(sRegTexts, "chkAllFiles")
-        chkSubFolders.Text = DialogHelper.GetText(sRegTexts, "chkSubFolders")
+        chkAllFiles.Text = DialogHelper.GetText(OPEN_STANDARD_SECTION, "chkAllFiles")
+        chkSubFolders.Text = DialogHelper.GetText(OPEN_STANDARD_SECTION, "chkSubFolders")
         DlgCmdCancelCaption = DialogHelper.GetText(Resource_Labels, "DlgCmdCancelCaption")
         DlgCmdOkCaption = DialogHelper.GetText(Resource_Labels, "DlgCmdOkCaption")
-        DlgLblFileNameCaption = DialogHelper.GetText(sRegTexts, "DlgLblFileNameCaption")
-        DlgLblFileTypeCaption = DialogHelper.GetText(sRegTexts, "DlgLblFileTypeCaption")
-        DlgLblLookInCaption = DialogHelper.GetText(sRegTexts, "DlgLblLookInCaption")
+        DlgLblFileNameCaption = DialogHelper.GetText(OPEN_STANDARD_SECTION, "DlgLblFileNameCaption")
+        DlgLblFileTypeCaption = DialogHelper.GetText(OPEN_STANDARD_SECTION, "DlgLblFileTypeCaption")
+        DlgLblLookInCaption = DialogHelper.GetText(OPEN_STANDARD_SECTION, "DlgLblLookInCaption")
 
         Dim intStored As Integer
-        intStored = IniFile.ReadIntKey(sRegTexts, "b16ChkAllFiles",
+        intStored = IniFile.ReadIntKey(OPEN_STANDARD_SECTION, "b16ChkAllFiles",
                                     AppState.SettingsFile)
         ' -1 means nothing stored; a stored value is used as a CheckState and runs
         ' chkAllFiles_CheckStateChanged when it differs.
         If intStored <> -1 Then chkAllFiles.CheckState = intStored
-        intStored = IniFile.ReadIntKey(sRegTexts, "b16ChkSubDlgState",
+        intStored = IniFile.ReadIntKey(OPEN_STANDARD_SECTION, "b16ChkSubDlgState",
                                     AppState.SettingsFile)
         If intStored <> -1 Then chkSubFolders.CheckState = intStored
 

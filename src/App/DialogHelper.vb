@@ -8,7 +8,7 @@ Namespace Global.App
     ''' </summary>
     Friend Module DialogHelper
         ''' <summary>Section of the standard open dialog's texts; also its section in the main INI.</summary>
-        Friend Const sRegTexts As String = "OpenStandard"
+        Friend Const OPEN_STANDARD_SECTION As String = "OpenStandard"
         ''' <summary>Section of the button captions shared by the dialogs.</summary>
         Friend Const Resource_Labels As String = "Labels"
 

@@ -31,8 +31,8 @@ Namespace Global.App
 			Dim strPaths As New List(Of String)
 
 			If objDialog.ShowDialog() = DialogResult.OK Then
-				IniFile.SaveValue(sRegTexts, "b16ChkAllFiles", CInt(objDialog.chkAllFiles.CheckState), AppState.SettingsFile)
-				IniFile.SaveValue(sRegTexts, "b16ChkSubDlgState", CInt(objDialog.chkSubFolders.CheckState), AppState.SettingsFile)
+				IniFile.SaveValue(OPEN_STANDARD_SECTION, "b16ChkAllFiles", CInt(objDialog.chkAllFiles.CheckState), AppState.SettingsFile)
+				IniFile.SaveValue(OPEN_STANDARD_SECTION, "b16ChkSubDlgState", CInt(objDialog.chkSubFolders.CheckState), AppState.SettingsFile)
 				If objDialog.chkAllFiles.CheckState = CheckState.Checked Then
 					strPaths.Add(objDialog.DlgFileName)
 					' A chosen file stands for its folder.
