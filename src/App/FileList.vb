@@ -13,13 +13,13 @@ Namespace Global.App
 #End Region
 
 		''' <summary>
-		''' Adds a file, or the files of a folder, as rows of the main list. flag = True also takes
+		''' Adds a file, or the files of a folder, as rows of the main list. includeSubfolders = True also takes
 		''' the files of every subfolder. Rows already in the list are skipped, hidden files are
 		''' taken only when ShowHiddenFiles (show hidden files) is on, and loading stops when
 		''' CancelFlag becomes 1 (the cancel button); the caller resets it and refreshes.
 		''' </summary>
-		Public Sub LoadFiles(ByVal path As String, ByVal flag As Boolean)
-			AddPath(path, flag, ListedPaths())
+		Public Sub LoadFiles(ByVal path As String, ByVal includeSubfolders As Boolean)
+			AddPath(path, includeSubfolders, ListedPaths())
 		End Sub
 
 		''' <summary>
@@ -82,14 +82,14 @@ Namespace Global.App
 		''' <summary>
 		''' Loads several paths with the cancel button enabled, then refreshes the list.
 		''' </summary>
-		Friend Sub LoadPathList(ByVal paths As List(Of String), ByVal flag As Boolean)
+		Friend Sub LoadPathList(ByVal paths As List(Of String), ByVal includeSubfolders As Boolean)
 			Dim objListed As HashSet(Of String) = ListedPaths()
 			Dim strPath As String
 
 			AppState.MainForm.Cursor = Cursors.WaitCursor
 			AppState.MainForm.tlsLeft_CancelAction.Enabled = True
 			For Each strPath In paths
-				AddPath(strPath, flag, objListed)
+				AddPath(strPath, includeSubfolders, objListed)
 				If AppState.CancelFlag = 1 Then Exit For
 			Next
 			AppState.CancelFlag = 0
@@ -111,7 +111,7 @@ Namespace Global.App
 			Return objListed
 		End Function
 
-		Private Sub AddPath(ByVal path As String, ByVal flag As Boolean, ByVal listed As HashSet(Of String))
+		Private Sub AddPath(ByVal path As String, ByVal includeSubfolders As Boolean, ByVal listed As HashSet(Of String))
 			Dim objRows As New List(Of ListViewItem)
 			Dim strFiles() As String = New String() {}
 			Dim strFolders() As String = New String() {}
@@ -124,7 +124,7 @@ Namespace Global.App
 				' An unreadable folder is skipped.
 				Try
 					strFiles = IO.Directory.GetFiles(path)
-					If flag Then strFolders = IO.Directory.GetDirectories(path)
+					If includeSubfolders Then strFolders = IO.Directory.GetDirectories(path)
 				Catch
 				End Try
 				Array.Sort(strFiles)
