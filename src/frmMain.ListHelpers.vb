@@ -273,7 +273,7 @@ Partial Public Class frmMain
             ' An empty EXIF column is not loaded yet; Resolve writes the date, or key 21163's text
             ' when the file has none.
             If Me.lstFiles.Items(i).SubItems(6).Text = "" Then
-                NameResolver.Resolve(i)
+                ExifDates.ReadDateTaken(i)
             End If
             Application.DoEvents()
         Next i
@@ -303,7 +303,7 @@ Partial Public Class frmMain
                         strName = lviTMP.Name + Format(CType(i, Decimal), "0000")
                     Case 4, 5, 6
                         ' An empty column 6 is filled in before it is used as a key.
-                        If intColumn = 6 And lviTMP.SubItems(intColumn).Text.Trim = "" Then lviTMP.SubItems(6).Text = NameResolver.Resolve(i)
+                        If intColumn = 6 And lviTMP.SubItems(intColumn).Text.Trim = "" Then lviTMP.SubItems(6).Text = ExifDates.ReadDateTaken(i)
                         strName = Regex.Replace(lviTMP.SubItems(intColumn).Text, StringTable.GetString(21180), "") + Chr(32)
                         strName = strName + Format(CType(i, Decimal), "0000")
                 End Select

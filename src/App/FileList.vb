@@ -149,7 +149,7 @@ Namespace Global.App
 		''' <summary>
 		''' One row: Name = full path, 21 subitems, columns 1-5 and 7 filled, the size's number in
 		''' the Tag of column 7, column 9 = the name (the first undo step). Column 6 (EXIF date)
-		''' stays empty until NameResolver fills it.
+		''' stays empty until ExifDates.ReadDateTaken fills it.
 		''' </summary>
 		Private Sub AddRow(ByVal file As IO.FileInfo, ByVal listed As HashSet(Of String), ByVal rows As List(Of ListViewItem))
 			Dim objRow As ListViewItem

@@ -239,9 +239,9 @@ Namespace Global.App
             Return IO.File.GetLastWriteTime(path)
         End Function
 
-        ''' <summary>The EXIF date taken of a row, as NameResolver writes it into column 6; False when the file has none.</summary>
+        ''' <summary>The EXIF date taken of a row, as ExifDates.ReadDateTaken writes it into column 6; False when the file has none.</summary>
         Private Function ExifTaken(ByVal item As ListViewItem, ByRef taken As Date) As Boolean
-            Return Date.TryParseExact(NameResolver.Resolve(item.Index), "yyyy-MM-dd HH:mm:ss", Nothing, Globalization.DateTimeStyles.None, taken)
+            Return Date.TryParseExact(ExifDates.ReadDateTaken(item.Index), "yyyy-MM-dd HH:mm:ss", Nothing, Globalization.DateTimeStyles.None, taken)
         End Function
 
         ''' <summary>A property of the file's EXIF data (clsEXIF), "" when it has none.</summary>

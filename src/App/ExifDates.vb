@@ -1,14 +1,14 @@
 Imports CydeDor
 
 Namespace Global.App
-	Friend Module NameResolver
+	Friend Module ExifDates
 
 		''' <summary>
 		''' Reads the EXIF date taken of main-list row index, writes it into column 6 as
 		''' "yyyy-MM-dd HH:mm:ss" (like the file dates in columns 4 and 5) and returns it. A file
 		''' without one gets key 21163's text, so it is not read again.
 		''' </summary>
-		Friend Function Resolve(ByVal index As Integer) As String
+		Friend Function ReadDateTaken(ByVal index As Integer) As String
 			Dim strDate As String = ""
 			Dim dtmTaken As Date
 			Dim objExif As clsEXIF
