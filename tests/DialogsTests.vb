@@ -1,4 +1,4 @@
-''' <summary>Issue 12: options, assistant, about box and licence entry, update, image preview.</summary>
+''' <summary>Options, assistant, about box and licence entry, update, image preview.</summary>
 <Collection("Program")>
 Public Class DialogsTests
 

@@ -1,6 +1,6 @@
 <Collection("Program")>
 Public Class HelperTests
-    ''' <summary>Issue 4: a value written, committed and read back; "" and -1 when absent or not a number.</summary>
+    ''' <summary>A value written, committed and read back; "" and -1 when absent or not a number.</summary>
     <Fact>
     Public Sub IniValueWrittenAndReadBack()
         Dim ini = Path.Combine(Ui.NewFolder(), "test.ini")
@@ -19,7 +19,7 @@ Public Class HelperTests
         Assert.Equal("a b", App.IniFile.fstrGetProfileString("Sec", "Text", ini))
     End Sub
 
-    ''' <summary>Issue 4: start-up loads the language stored in the main INI; a look-up fills its placeholders.</summary>
+    ''' <summary>Start-up loads the language stored in the main INI; a look-up fills its placeholders.</summary>
     <Fact>
     Public Sub ChosenLanguageLoadedAtStartAndFilled()
         Dim sec = App.StringTable.GetString(12017), key = App.StringTable.GetString(27494)
@@ -46,7 +46,7 @@ Public Class HelperTests
         End Try
     End Sub
 
-    ''' <summary>Issue 4: FormatInStyle and ParseInStyle number to text and back, in each numbering style.</summary>
+    ''' <summary>FormatInStyle and ParseInStyle number to text and back, in each numbering style.</summary>
     <Fact>
     Public Sub NumberFormatBothWaysForEachStyle()
         Dim cases = {(0, -7, "-7"), (1, 1994, "MCMXCIV"), (2, 26, "Z"), (3, 703, "aaa")}
@@ -60,7 +60,7 @@ Public Class HelperTests
     End Sub
 
     ''' <summary>
-    ''' Issue 5: frmDateTime, opened from the menu with "save dialog settings" on, stores its values
+    ''' frmDateTime, opened from the menu with "save dialog settings" on, stores its values
     ''' on OK (mode 1) and shows them again when opened next, the option buttons in a GroupBox too.
     ''' </summary>
     <Fact>
