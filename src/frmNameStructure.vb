@@ -444,6 +444,9 @@ Public NotInheritable Class frmNameStructure
         Else
             cmdStructureEdit.Enabled = False
             cmdStructureRemove.Enabled = False
+            ' No row, no structure: a removed or cancelled one is not applied.
+            txtName.Text = ""
+            txtStructure.Text = ""
         End If
     End Sub
 

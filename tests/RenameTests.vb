@@ -220,6 +220,14 @@ Public Class RenameTests
     Public Sub NameStructureBuildsNamesFromCounterAndName()
         Assert.Equal({"01_a.txt", "02_b.txt"}, Open(Of frmNameStructure)({"a.txt", "b.txt"}, 0, Nothing, Sub(m) m.mnuRename99_Click(m.mnuRenameStructure, EventArgs.Empty),
             Sub(d)
+                ' With no structure left, one started and cancelled is not kept either.
+                While d.lstStructures.Items.Count > 0
+                    Press(d, "cmdStructureRemove")
+                End While
+                Press(d, "cmdStructureAdd")
+                d.txtStructure.Text = "(Name)x"
+                Press(d, "cmdStructureCancel")
+                Assert.Equal("", d.txtStructure.Text)
                 Press(d, "cmdStructureAdd")
                 d.txtStructure.Text = "(Counter)01(/Counter)_(Name)"
                 Press(d, "cmdStructureOK")
