@@ -180,7 +180,7 @@ Public NotInheritable Class frmDateTime
                 cmdOK.Focus()
 
                 If Scripts.ReplayMode = 1 Then
-                    ' With Columns = 1, activating the form runs OK at once, which applies the
+                    ' With ReplayMode = 1, activating the form runs OK at once, which applies the
                     ' stamp and closes the dialog without user input.
                     cmdOK_Click(cmdOK, New System.EventArgs())
                 End If
@@ -208,8 +208,8 @@ Public NotInheritable Class frmDateTime
         ToolTipHelper.PositionForm(Me, -1, -1)
         Call ControlHelper.FillComboBox(cmbIntChr, StringTable.GetString(2172) & DialogHelper.GetText("Replace", StringTable.GetString(2175)) & StringTable.GetString(2192), 1)
 
-        ' The dialog state is loaded from the form name's section with mode 1 for Columns = 0,
-        ' and from the script step Priority with mode 2 for Columns 1 or 2.
+        ' The dialog state is loaded from the form name's section with mode 1 for ReplayMode = 0,
+        ' and from the script step ReplayStep with mode 2 for ReplayMode 1 or 2.
         Select Case Scripts.ReplayMode
             Case 0
                 If (AppState.SaveDialogSettings Or AppState.AutoCompleteSetting <> -1) Then

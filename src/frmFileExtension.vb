@@ -8,7 +8,7 @@ Public NotInheritable Class frmFileExtension
     Private Sub cmdApply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdApply.Click
         Dim strTemp As String
         ' Saves the control values under the form name in mode 1, which Load reads back when
-        ' Columns is 0.
+        ' ReplayMode is 0.
         If AppState.SaveDialogSettings Or AppState.AutoCompleteSetting <> -1 Then
             If Scripts.ReplayMode = 0 Then
                 ControlHelper.SaveDialogState(Me, Me.Name, 1)
@@ -60,7 +60,7 @@ Public NotInheritable Class frmFileExtension
                 Me.Text = DialogHelper.GetText(StringTable.GetString(2100), StringTable.GetString(2119)) & " " & Me.Text
                 cmdOK.Focus()
                 If Scripts.ReplayMode = 1 Then
-                    ' When Columns is 1 the dialog applies and closes itself on activation,
+                    ' When ReplayMode is 1 the dialog applies and closes itself on activation,
                     ' without waiting for the user.
                     Me.cmdOK_Click(cmdOK, New System.EventArgs())
                 End If

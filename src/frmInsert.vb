@@ -234,7 +234,7 @@ Public Class frmInsert
                     Me.Text = DialogHelper.GetText("Captions", "ShowChangeCommand") & g_strDashChar & Me.Text
                     Call cmdOK.Focus()
                     If Scripts.ReplayMode = 1 Then
-                        ' When Columns is 1, the step is applied and the form closed straight away
+                        ' When ReplayMode is 1, the step is applied and the form closed straight away
                         ' without user input.
                         Call cmdOK_Click(cmdOK, New System.EventArgs())
                     End If

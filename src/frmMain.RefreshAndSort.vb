@@ -330,7 +330,10 @@ Partial Public NotInheritable Class frmMain
 
                 columnIndex = 8
 
-            Case 4 To 6, 20 'do nothing
+            Case 4 To 6, 20
+                ' These columns sort by their own text. A refresh passes -1, so the column is
+                ' taken from SortColumn.
+                columnIndex = Me.SortColumn
             ' Any other sort column leaves headers, menu checks and order untouched.
             Case Else
                 Me.Cursor = Cursors.Default

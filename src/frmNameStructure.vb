@@ -351,8 +351,8 @@ Public NotInheritable Class frmNameStructure
     End Sub
 
     ''' <summary>
-    ''' On replay (Columns 1 or 2) the step's structure is loaded into txtStructure, which Apply
-    ''' uses; with Columns 1 the dialog applies it and closes without user input.
+    ''' On replay (ReplayMode 1 or 2) the step's structure is loaded into txtStructure, which Apply
+    ''' uses; with ReplayMode 1 the dialog applies it and closes without user input.
     ''' </summary>
     Private Sub frmNameStructure_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Activated
         If Not blnFirstActivation Then Exit Sub

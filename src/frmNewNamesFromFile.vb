@@ -25,12 +25,14 @@ Public Class frmNewNamesFromFile
     Private Sub selSeparator()
         ' Setting SelectedIndex raises cmbSeparator_SelectedIndexChanged, which loads the file.
         ' These indexes must match that handler. An unrecognised separator leaves the selection
-        ' unchanged.
+        ' unchanged. An index that stays the same raises no event, so the new file is loaded here.
+        Dim intIndex As Integer = cmbSeparator.SelectedIndex
         Select Case StructureFile.GetSeparator(txtFile.Text)
             Case "|" : cmbSeparator.SelectedIndex = 3
             Case vbTab : cmbSeparator.SelectedIndex = 2
             Case "," : cmbSeparator.SelectedIndex = 1
         End Select
+        If cmbSeparator.SelectedIndex = intIndex And intIndex > 0 Then cmbSeparator_SelectedIndexChanged(cmbSeparator, New System.EventArgs)
     End Sub
 
     ' - Populate the dropdown controls with the columns of the file
@@ -116,6 +118,8 @@ Public Class frmNewNamesFromFile
                 Dim str As String
                 Dim str2 As String
                 For intX = 1 To arrOutput.GetUpperBound(1)
+                    ' A row without the old-name column has no old name and matches no file.
+                    If arrOutput(1, intX) Is Nothing Then Continue For
                     str = arrOutput(1, intX).ToUpper
                     ' Both sides are uppercased, so matching ignores case. An old name containing
                     ' " [ " is compared with the item's Name instead of its third column.

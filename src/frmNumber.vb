@@ -135,8 +135,8 @@ Public NotInheritable Class frmNumber
 
     Private Sub frmNumber_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
         If mblnFirstTime Then
-            ' With Columns 0, history is read under the same condition that writes it in cmdApply.
-            ' With 1 or 2, settings are read from the history slot keyed by Priority. With 1, the
+            ' With ReplayMode 0, history is read under the same condition that writes it in cmdApply.
+            ' With 1 or 2, settings are read from the history slot keyed by ReplayStep. With 1, the
             ' dialog also applies them and closes at once, with no user input.
             Select Case Scripts.ReplayMode
                 Case 0

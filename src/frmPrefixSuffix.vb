@@ -13,7 +13,7 @@ Partial Public NotInheritable Class frmPrefixSuffix
     Private Sub cmdApply_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) _
                                Handles cmdApply.Click
         Dim strNames As String
-        ' This mirrors the Load condition for Columns 0, so the preview turned on there in
+        ' This mirrors the Load condition for ReplayMode 0, so the preview turned on there in
         ' mode 1 is turned off again before applying.
         If (App.AppState.SaveDialogSettings Or App.AppState.AutoCompleteSetting <> -1) And _
             App.Scripts.ReplayMode = 0 Then App.ControlHelper.SaveDialogState(Me, Me.Name, 1)
@@ -48,7 +48,7 @@ Partial Public NotInheritable Class frmPrefixSuffix
             Case 1, 2
                 Me.Text = App.DialogHelper.GetText(App.StringTable.GetString(2100), App.StringTable.GetString(2119)) & App.StringTable.GetString(2146) & Text
                 cmdOK.Focus()
-                ' When Columns is 1, activating the form applies and closes it at once, with
+                ' When ReplayMode is 1, activating the form applies and closes it at once, with
                 ' no input from the user.
                 If App.Scripts.ReplayMode = 1 Then Call cmdOK_Click(Nothing, Nothing)
         End Select

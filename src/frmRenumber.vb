@@ -267,7 +267,7 @@ Public NotInheritable Class frmRenumber
                 Case 1, 2
                     Me.Text = DialogHelper.GetText(StringTable.GetString(30482), StringTable.GetString(30501)) & StringTable.GetString(2146) & Me.Text
                     cmdOK.Focus()
-                    ' With Columns 1, the dialog confirms itself without user input.
+                    ' With ReplayMode 1, the dialog confirms itself without user input.
                     If Scripts.ReplayMode = 1 Then cmdOK_Click(cmdOK, New EventArgs)
             End Select
         End If
@@ -440,7 +440,7 @@ Public NotInheritable Class frmRenumber
     End Sub
 
     Private Sub lstFilesSorted_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lstFilesSorted.SelectedIndexChanged
-        cmdUp.Enabled = Not lstFilesSorted.SelectedIndex = 0
+        cmdUp.Enabled = lstFilesSorted.SelectedIndex > 0
         cmdDown.Enabled = Not lstFilesSorted.SelectedIndex = lstFilesSorted.Items.Count - 1
         cmdR2L.Enabled = Not lstFilesSorted.Items.Count = 0
         cmdL2R.Enabled = Not lstFilesUnsorted.Items.Count = 0

@@ -240,7 +240,7 @@ Public Class frmReplace
                 nudTo.Value = decHelp
             End If
             ' This runs on the first activation only, so the caption prefix is added once. When
-            ' Columns is 1, the dialog applies and closes itself without user input.
+            ' ReplayMode is 1, the dialog applies and closes itself without user input.
             Select Case Scripts.ReplayMode
                 Case 1, 2
                     Me.Text = DialogHelper.GetText(StringTable.GetString(2100), StringTable.GetString(2119)) & StringTable.GetString(2146) & Me.Text

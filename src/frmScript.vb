@@ -4,7 +4,7 @@ Public Class frmScript
 	Inherits System.Windows.Forms.Form
 	
 	Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
-		' Columns 0 marks a cancel; Start sets 1 for run all or 2 for step by step.
+		' ReplayMode 0 marks a cancel; Start sets 1 for run all or 2 for step by step.
 		Scripts.ReplayMode = 0
 		Me.Close()
 	End Sub

@@ -100,7 +100,7 @@ Public Class frmTrim
                 Case 1, 2
                     Me.Text = DialogHelper.GetText(StringTable.GetString(2100), StringTable.GetString(2119)) & " | " & Me.Text
                     cmdOK.Focus()
-                    ' With Columns = 1 the dialog applies the trim and closes without user input.
+                    ' With ReplayMode = 1 the dialog applies the trim and closes without user input.
                     If Scripts.ReplayMode = 1 Then
                         cmdOK_Click(cmdOK, New System.EventArgs)
                     End If

@@ -95,7 +95,7 @@ Public NotInheritable Class frmULCase
                     Me.Text = DialogHelper.GetText(StringTable.GetString(2100), StringTable.GetString(2119)) & StringTable.GetString(2146) & Me.Text
                     Call cmdOK.Focus()
                     If Scripts.ReplayMode = 1 Then
-                        ' With Columns = 1 the dialog applies the command and closes on its first
+                        ' With ReplayMode = 1 the dialog applies the command and closes on its first
                         ' activation without user input.
                         Me.cmdOK_Click(cmdOK, New System.EventArgs())
                     End If

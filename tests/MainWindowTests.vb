@@ -331,6 +331,20 @@ Public Class MainWindowTests
                    Main.refreshPreview()
                End Sub)
         Assert.Equal("a.txt,cc.txt,bbb.txt,0.txt", Names())
+        ' A date sort holds when the list is refreshed: a row loaded later goes to its place.
+        Dim dated = Ui.NewFolder("x.txt", "y.txt")
+        Dim later = Ui.NewFolder("z.txt")
+        File.SetLastWriteTime(Path.Combine(dated, "x.txt"), New Date(2020, 1, 3))
+        File.SetLastWriteTime(Path.Combine(dated, "y.txt"), New Date(2020, 1, 1))
+        File.SetLastWriteTime(Path.Combine(later, "z.txt"), New Date(2020, 1, 2))
+        Ui.LoadIntoList(dated)
+        header(5)
+        Assert.Equal("y.txt,x.txt", Names())
+        Ui.Run(Sub()
+                   FileList.LoadFiles(later, False)
+                   Main.refreshPreview()
+               End Sub)
+        Assert.Equal("y.txt,z.txt,x.txt", Names())
     End Sub
 
     <Fact>

@@ -66,6 +66,16 @@ Public Class RenameTests
                 d.txtInit.Text = "10"
                 d.txtInc.Text = "5"
             End Sub))
+        ' With every entry moved to the unassigned list, Up is off.
+        Open(Of frmRenumber)({"x1.txt", "x2.txt"}, 0, Nothing, Sub(m) m.mnuRename02_Click(m.mnuRename02, EventArgs.Empty),
+            Sub(d)
+                For i = 1 To 2
+                    Press(d, "cmdR2L")
+                Next
+                steps.Add(d.cmdUp.Enabled.ToString())
+                Press(d, "cmdCancel")
+            End Sub)
+        Assert.Equal({"False"}, steps)
     End Sub
 
     <Fact>
@@ -251,6 +261,21 @@ Public Class RenameTests
                 d.cmbNewFN.SelectedIndex = 1
                 d.cmbNewFNopt_1.SelectedIndex = 2
                 d.txtStructure.Text = "<1>-<2>"
+                d.chkKeepFileExtension.Checked = True
+            End Sub))
+        ' A second file with the same separator is read anew; its row without the old-name column
+        ' matches no file.
+        Dim other = Path.Combine(Path.GetDirectoryName(list), "other.csv")
+        File.WriteAllText(other, "new,old" & vbLf & "q,a.txt" & vbLf & "r" & vbLf)
+        Assert.Equal({"q.txt", "b.txt"}, Open(Of frmNewNamesFromFile)({"a.txt", "b.txt"}, 0, Nothing, Sub(m) m.mnuNewNamesFromFile_Click(m.mnuNewNamesFromFile, EventArgs.Empty),
+            Sub(d)
+                d.txtFile.Text = list
+                d.cmbSeparator.SelectedIndex = 1
+                Ui.Answer(Ui.FileDialogAnswer(other))
+                Press(d, "cmdSelFile")
+                d.cmbOldFN.SelectedIndex = 1
+                d.cmbNewFN.SelectedIndex = 0
+                d.txtStructure.Text = "<1>"
                 d.chkKeepFileExtension.Checked = True
             End Sub))
     End Sub
