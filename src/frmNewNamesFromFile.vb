@@ -25,14 +25,15 @@ Public Class frmNewNamesFromFile
     Private Sub selSeparator()
         ' Setting SelectedIndex raises cmbSeparator_SelectedIndexChanged, which loads the file.
         ' These indexes must match that handler. An unrecognised separator leaves the selection
-        ' unchanged. An index that stays the same raises no event, so the new file is loaded here.
+        ' unchanged.
         Dim intIndex As Integer = cmbSeparator.SelectedIndex
         Select Case StructureFile.GetSeparator(txtFile.Text)
             Case "|" : cmbSeparator.SelectedIndex = 3
             Case vbTab : cmbSeparator.SelectedIndex = 2
             Case "," : cmbSeparator.SelectedIndex = 1
         End Select
-        If cmbSeparator.SelectedIndex = intIndex And intIndex > 0 Then cmbSeparator_SelectedIndexChanged(cmbSeparator, New System.EventArgs)
+        ' An index that stays the same raises no event, so the new file is loaded here.
+        If cmbSeparator.SelectedIndex = intIndex And intIndex > 0 Then cmbSeparator_SelectedIndexChanged(Nothing, Nothing)
     End Sub
 
     ' - Populate the dropdown controls with the columns of the file
